@@ -1,0 +1,6 @@
+''' <summary>
+''' Merges with the designer's partial class, where all controls are declared.
+''' </summary>
+Friend Class frmVisitorLogsList
+
+End Class

@@ -1,0 +1,248 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCanteenItems
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.Dg_CanteenItem = New System.Windows.Forms.DataGridView()
+        Me.Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ItemName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ItemCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.EmployeeContribution = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.EmployerContribution = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.btn_Delete = New System.Windows.Forms.Button()
+        Me.btn_Edit = New System.Windows.Forms.Button()
+        Me.btn_Add = New System.Windows.Forms.Button()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.lbl_TotalRecords = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        CType(Me.Dg_CanteenItem, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel2.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Dg_CanteenItem
+        '
+        Me.Dg_CanteenItem.AllowUserToAddRows = False
+        Me.Dg_CanteenItem.AllowUserToDeleteRows = False
+        Me.Dg_CanteenItem.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.WhiteSmoke
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Black
+        Me.Dg_CanteenItem.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.Dg_CanteenItem.BackgroundColor = System.Drawing.Color.White
+        Me.Dg_CanteenItem.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Desktop
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.Dg_CanteenItem.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.Dg_CanteenItem.ColumnHeadersHeight = 25
+        Me.Dg_CanteenItem.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.Dg_CanteenItem.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Id, Me.ItemName, Me.ItemCode, Me.EmployeeContribution, Me.EmployerContribution})
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Dg_CanteenItem.DefaultCellStyle = DataGridViewCellStyle3
+        Me.Dg_CanteenItem.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Dg_CanteenItem.EnableHeadersVisualStyles = False
+        Me.Dg_CanteenItem.GridColor = System.Drawing.Color.Black
+        Me.Dg_CanteenItem.Location = New System.Drawing.Point(0, 42)
+        Me.Dg_CanteenItem.MultiSelect = False
+        Me.Dg_CanteenItem.Name = "Dg_CanteenItem"
+        Me.Dg_CanteenItem.ReadOnly = True
+        Me.Dg_CanteenItem.RowHeadersVisible = False
+        Me.Dg_CanteenItem.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Dg_CanteenItem.Size = New System.Drawing.Size(751, 332)
+        Me.Dg_CanteenItem.TabIndex = 32
+        '
+        'Id
+        '
+        Me.Id.DataPropertyName = "CanteenItemId"
+        Me.Id.HeaderText = "CanteenItemId"
+        Me.Id.Name = "Id"
+        Me.Id.ReadOnly = True
+        Me.Id.Visible = False
+        '
+        'ItemName
+        '
+        Me.ItemName.DataPropertyName = "CanteenItemName"
+        Me.ItemName.HeaderText = "Item Name"
+        Me.ItemName.Name = "ItemName"
+        Me.ItemName.ReadOnly = True
+        Me.ItemName.Width = 120
+        '
+        'ItemCode
+        '
+        Me.ItemCode.DataPropertyName = "CanteenItemCode"
+        Me.ItemCode.HeaderText = "Item Code"
+        Me.ItemCode.Name = "ItemCode"
+        Me.ItemCode.ReadOnly = True
+        Me.ItemCode.Width = 120
+        '
+        'EmployeeContribution
+        '
+        Me.EmployeeContribution.DataPropertyName = "EmployeeContribution"
+        Me.EmployeeContribution.HeaderText = "Employee Contribution"
+        Me.EmployeeContribution.Name = "EmployeeContribution"
+        Me.EmployeeContribution.ReadOnly = True
+        Me.EmployeeContribution.Width = 200
+        '
+        'EmployerContribution
+        '
+        Me.EmployerContribution.DataPropertyName = "EmployerContribution"
+        Me.EmployerContribution.HeaderText = "Employer Contribution"
+        Me.EmployerContribution.Name = "EmployerContribution"
+        Me.EmployerContribution.ReadOnly = True
+        Me.EmployerContribution.Width = 200
+        '
+        'Panel2
+        '
+        Me.Panel2.BackColor = System.Drawing.Color.SteelBlue
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(751, 42)
+        Me.Panel2.TabIndex = 33
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.Location = New System.Drawing.Point(3, 11)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(139, 18)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Canteen Item List"
+        '
+        'btn_Delete
+        '
+        Me.btn_Delete.Location = New System.Drawing.Point(19, 89)
+        Me.btn_Delete.Name = "btn_Delete"
+        Me.btn_Delete.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Delete.TabIndex = 2
+        Me.btn_Delete.Text = "Delete"
+        Me.btn_Delete.UseVisualStyleBackColor = True
+        '
+        'btn_Edit
+        '
+        Me.btn_Edit.Location = New System.Drawing.Point(19, 60)
+        Me.btn_Edit.Name = "btn_Edit"
+        Me.btn_Edit.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Edit.TabIndex = 1
+        Me.btn_Edit.Text = "Edit"
+        Me.btn_Edit.UseVisualStyleBackColor = True
+        '
+        'btn_Add
+        '
+        Me.btn_Add.Location = New System.Drawing.Point(19, 31)
+        Me.btn_Add.Name = "btn_Add"
+        Me.btn_Add.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Add.TabIndex = 0
+        Me.btn_Add.Text = "Add"
+        Me.btn_Add.UseVisualStyleBackColor = True
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.BackColor = System.Drawing.Color.LightGray
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lbl_TotalRecords})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 374)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(751, 22)
+        Me.StatusStrip1.SizingGrip = False
+        Me.StatusStrip1.TabIndex = 34
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'lbl_TotalRecords
+        '
+        Me.lbl_TotalRecords.Name = "lbl_TotalRecords"
+        Me.lbl_TotalRecords.Size = New System.Drawing.Size(121, 17)
+        Me.lbl_TotalRecords.Text = "ToolStripStatusLabel1"
+        '
+        'Panel3
+        '
+        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel3.Controls.Add(Me.btn_Delete)
+        Me.Panel3.Controls.Add(Me.btn_Add)
+        Me.Panel3.Controls.Add(Me.btn_Edit)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Right
+        Me.Panel3.Location = New System.Drawing.Point(640, 42)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(111, 332)
+        Me.Panel3.TabIndex = 36
+        '
+        'frmCanteenItems
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(751, 396)
+        Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.Dg_CanteenItem)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmCanteenItems"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Canteen Item List"
+        CType(Me.Dg_CanteenItem, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Dg_CanteenItem As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btn_Delete As System.Windows.Forms.Button
+    Friend WithEvents btn_Edit As System.Windows.Forms.Button
+    Friend WithEvents btn_Add As System.Windows.Forms.Button
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lbl_TotalRecords As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ItemName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ItemCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployeeContribution As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployerContribution As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

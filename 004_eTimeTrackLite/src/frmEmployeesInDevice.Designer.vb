@@ -1,0 +1,332 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmEmployeesInDevice
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.cxtn_UserFp = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.SynchronizeToDatabaseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ModifyPrivilegeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DeleteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TransferToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UpdateNameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.pnl_DevicesTitle = New System.Windows.Forms.Panel()
+        Me.btn_SetPrivilege = New System.Windows.Forms.Button()
+        Me.btn_SyncToServer = New System.Windows.Forms.Button()
+        Me.btn_Delete = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dgEmployeeBiometricDetails = New System.Windows.Forms.DataGridView()
+        Me.Check = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.DeviceEmployeeCode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DeviceEmployeeName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Privilege = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.CardNumber = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DevicePassword = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.EmployeePassword = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DeviceFingerprint = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DeviceFingerprintId = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.chk_All = New System.Windows.Forms.CheckBox()
+        Me.cxtn_UserFp.SuspendLayout()
+        Me.pnl_DevicesTitle.SuspendLayout()
+        CType(Me.dgEmployeeBiometricDetails, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'cxtn_UserFp
+        '
+        Me.cxtn_UserFp.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SynchronizeToDatabaseToolStripMenuItem, Me.ModifyPrivilegeToolStripMenuItem, Me.DeleteToolStripMenuItem, Me.TransferToolStripMenuItem, Me.UpdateNameToolStripMenuItem})
+        Me.cxtn_UserFp.Name = "cxtn_UserFp"
+        Me.cxtn_UserFp.Size = New System.Drawing.Size(203, 114)
+        '
+        'SynchronizeToDatabaseToolStripMenuItem
+        '
+        Me.SynchronizeToDatabaseToolStripMenuItem.Name = "SynchronizeToDatabaseToolStripMenuItem"
+        Me.SynchronizeToDatabaseToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.SynchronizeToDatabaseToolStripMenuItem.Text = "Synchronize to Server"
+        '
+        'ModifyPrivilegeToolStripMenuItem
+        '
+        Me.ModifyPrivilegeToolStripMenuItem.Name = "ModifyPrivilegeToolStripMenuItem"
+        Me.ModifyPrivilegeToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.ModifyPrivilegeToolStripMenuItem.Text = "Modify Privilege"
+        '
+        'DeleteToolStripMenuItem
+        '
+        Me.DeleteToolStripMenuItem.Name = "DeleteToolStripMenuItem"
+        Me.DeleteToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.DeleteToolStripMenuItem.Text = "Delete"
+        '
+        'TransferToolStripMenuItem
+        '
+        Me.TransferToolStripMenuItem.Name = "TransferToolStripMenuItem"
+        Me.TransferToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.TransferToolStripMenuItem.Text = "Transfer to Other Device"
+        '
+        'UpdateNameToolStripMenuItem
+        '
+        Me.UpdateNameToolStripMenuItem.Name = "UpdateNameToolStripMenuItem"
+        Me.UpdateNameToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.UpdateNameToolStripMenuItem.Text = "Update Name"
+        '
+        'pnl_DevicesTitle
+        '
+        Me.pnl_DevicesTitle.BackColor = System.Drawing.Color.SteelBlue
+        Me.pnl_DevicesTitle.Controls.Add(Me.btn_SetPrivilege)
+        Me.pnl_DevicesTitle.Controls.Add(Me.btn_SyncToServer)
+        Me.pnl_DevicesTitle.Controls.Add(Me.btn_Delete)
+        Me.pnl_DevicesTitle.Controls.Add(Me.Label1)
+        Me.pnl_DevicesTitle.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnl_DevicesTitle.Location = New System.Drawing.Point(0, 0)
+        Me.pnl_DevicesTitle.Name = "pnl_DevicesTitle"
+        Me.pnl_DevicesTitle.Size = New System.Drawing.Size(762, 43)
+        Me.pnl_DevicesTitle.TabIndex = 15
+        '
+        'btn_SetPrivilege
+        '
+        Me.btn_SetPrivilege.Location = New System.Drawing.Point(489, 10)
+        Me.btn_SetPrivilege.Name = "btn_SetPrivilege"
+        Me.btn_SetPrivilege.Size = New System.Drawing.Size(75, 23)
+        Me.btn_SetPrivilege.TabIndex = 18
+        Me.btn_SetPrivilege.Text = "Set Privilege"
+        Me.btn_SetPrivilege.UseVisualStyleBackColor = True
+        '
+        'btn_SyncToServer
+        '
+        Me.btn_SyncToServer.Location = New System.Drawing.Point(570, 10)
+        Me.btn_SyncToServer.Name = "btn_SyncToServer"
+        Me.btn_SyncToServer.Size = New System.Drawing.Size(105, 23)
+        Me.btn_SyncToServer.TabIndex = 19
+        Me.btn_SyncToServer.Text = "Sync to Server"
+        Me.btn_SyncToServer.UseVisualStyleBackColor = True
+        '
+        'btn_Delete
+        '
+        Me.btn_Delete.Location = New System.Drawing.Point(681, 10)
+        Me.btn_Delete.Name = "btn_Delete"
+        Me.btn_Delete.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Delete.TabIndex = 20
+        Me.btn_Delete.Text = "Delete"
+        Me.btn_Delete.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.Location = New System.Drawing.Point(8, 13)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(165, 18)
+        Me.Label1.TabIndex = 4
+        Me.Label1.Text = "Employees in Device"
+        '
+        'dgEmployeeBiometricDetails
+        '
+        Me.dgEmployeeBiometricDetails.AllowUserToAddRows = False
+        Me.dgEmployeeBiometricDetails.AllowUserToDeleteRows = False
+        Me.dgEmployeeBiometricDetails.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.WhiteSmoke
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Black
+        Me.dgEmployeeBiometricDetails.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgEmployeeBiometricDetails.BackgroundColor = System.Drawing.Color.White
+        Me.dgEmployeeBiometricDetails.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Desktop
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgEmployeeBiometricDetails.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.dgEmployeeBiometricDetails.ColumnHeadersHeight = 25
+        Me.dgEmployeeBiometricDetails.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.dgEmployeeBiometricDetails.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Check, Me.DeviceEmployeeCode, Me.DeviceEmployeeName, Me.Privilege, Me.CardNumber, Me.DevicePassword, Me.EmployeePassword, Me.DeviceFingerprint, Me.DeviceFingerprintId})
+        Me.dgEmployeeBiometricDetails.ContextMenuStrip = Me.cxtn_UserFp
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgEmployeeBiometricDetails.DefaultCellStyle = DataGridViewCellStyle3
+        Me.dgEmployeeBiometricDetails.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgEmployeeBiometricDetails.EnableHeadersVisualStyles = False
+        Me.dgEmployeeBiometricDetails.GridColor = System.Drawing.Color.Black
+        Me.dgEmployeeBiometricDetails.Location = New System.Drawing.Point(0, 43)
+        Me.dgEmployeeBiometricDetails.Margin = New System.Windows.Forms.Padding(0, 3, 3, 3)
+        Me.dgEmployeeBiometricDetails.MultiSelect = False
+        Me.dgEmployeeBiometricDetails.Name = "dgEmployeeBiometricDetails"
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle4.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgEmployeeBiometricDetails.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.dgEmployeeBiometricDetails.RowHeadersVisible = False
+        Me.dgEmployeeBiometricDetails.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.dgEmployeeBiometricDetails.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgEmployeeBiometricDetails.ShowCellErrors = False
+        Me.dgEmployeeBiometricDetails.ShowCellToolTips = False
+        Me.dgEmployeeBiometricDetails.ShowEditingIcon = False
+        Me.dgEmployeeBiometricDetails.ShowRowErrors = False
+        Me.dgEmployeeBiometricDetails.Size = New System.Drawing.Size(762, 511)
+        Me.dgEmployeeBiometricDetails.TabIndex = 0
+        '
+        'Check
+        '
+        Me.Check.DataPropertyName = "Check"
+        Me.Check.HeaderText = ""
+        Me.Check.Name = "Check"
+        Me.Check.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Check.Width = 30
+        '
+        'DeviceEmployeeCode
+        '
+        Me.DeviceEmployeeCode.DataPropertyName = "DeviceEmployeeCode"
+        Me.DeviceEmployeeCode.HeaderText = "D.Emp Code"
+        Me.DeviceEmployeeCode.Name = "DeviceEmployeeCode"
+        Me.DeviceEmployeeCode.ReadOnly = True
+        Me.DeviceEmployeeCode.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DeviceEmployeeCode.Width = 120
+        '
+        'DeviceEmployeeName
+        '
+        Me.DeviceEmployeeName.DataPropertyName = "DeviceEmployeeName"
+        Me.DeviceEmployeeName.HeaderText = "D.Emp Name"
+        Me.DeviceEmployeeName.Name = "DeviceEmployeeName"
+        Me.DeviceEmployeeName.ReadOnly = True
+        Me.DeviceEmployeeName.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DeviceEmployeeName.Width = 130
+        '
+        'Privilege
+        '
+        Me.Privilege.DataPropertyName = "DevicePrivilege"
+        Me.Privilege.HeaderText = "D.Privilege"
+        Me.Privilege.Name = "Privilege"
+        Me.Privilege.ReadOnly = True
+        Me.Privilege.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Privilege.Width = 105
+        '
+        'CardNumber
+        '
+        Me.CardNumber.DataPropertyName = "DeviceCardNumber"
+        Me.CardNumber.HeaderText = "D.CardNumber"
+        Me.CardNumber.Name = "CardNumber"
+        Me.CardNumber.ReadOnly = True
+        Me.CardNumber.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.CardNumber.Width = 135
+        '
+        'DevicePassword
+        '
+        Me.DevicePassword.DataPropertyName = "DevicePassword"
+        Me.DevicePassword.HeaderText = "D.Password"
+        Me.DevicePassword.Name = "DevicePassword"
+        Me.DevicePassword.ReadOnly = True
+        Me.DevicePassword.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DevicePassword.Width = 115
+        '
+        'EmployeePassword
+        '
+        Me.EmployeePassword.DataPropertyName = "EmployeePassword"
+        Me.EmployeePassword.HeaderText = "EmployeePassword"
+        Me.EmployeePassword.Name = "EmployeePassword"
+        Me.EmployeePassword.Visible = False
+        Me.EmployeePassword.Width = 120
+        '
+        'DeviceFingerprint
+        '
+        Me.DeviceFingerprint.DataPropertyName = "DeviceFingerprint"
+        Me.DeviceFingerprint.HeaderText = "D.FingerprintsTemplate"
+        Me.DeviceFingerprint.Name = "DeviceFingerprint"
+        Me.DeviceFingerprint.ReadOnly = True
+        Me.DeviceFingerprint.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DeviceFingerprint.Visible = False
+        Me.DeviceFingerprint.Width = 130
+        '
+        'DeviceFingerprintId
+        '
+        Me.DeviceFingerprintId.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.DeviceFingerprintId.DataPropertyName = "DeviceFingerprintId"
+        Me.DeviceFingerprintId.HeaderText = "D.Fingerprints"
+        Me.DeviceFingerprintId.Name = "DeviceFingerprintId"
+        '
+        'chk_All
+        '
+        Me.chk_All.AutoSize = True
+        Me.chk_All.Location = New System.Drawing.Point(10, 50)
+        Me.chk_All.Name = "chk_All"
+        Me.chk_All.Size = New System.Drawing.Size(15, 14)
+        Me.chk_All.TabIndex = 17
+        Me.chk_All.UseVisualStyleBackColor = True
+        '
+        'frmEmployeesInDevice
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(762, 554)
+        Me.Controls.Add(Me.chk_All)
+        Me.Controls.Add(Me.dgEmployeeBiometricDetails)
+        Me.Controls.Add(Me.pnl_DevicesTitle)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmEmployeesInDevice"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Employees In Device"
+        Me.cxtn_UserFp.ResumeLayout(False)
+        Me.pnl_DevicesTitle.ResumeLayout(False)
+        Me.pnl_DevicesTitle.PerformLayout()
+        CType(Me.dgEmployeeBiometricDetails, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents cxtn_UserFp As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SynchronizeToDatabaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModifyPrivilegeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TransferToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpdateNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnl_DevicesTitle As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dgEmployeeBiometricDetails As System.Windows.Forms.DataGridView
+    Friend WithEvents chk_All As System.Windows.Forms.CheckBox
+    Friend WithEvents Check As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DeviceEmployeeCode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DeviceEmployeeName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Privilege As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CardNumber As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DevicePassword As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployeePassword As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DeviceFingerprint As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DeviceFingerprintId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btn_SetPrivilege As System.Windows.Forms.Button
+    Friend WithEvents btn_SyncToServer As System.Windows.Forms.Button
+    Friend WithEvents btn_Delete As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,247 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmLeavesType
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.lbl_TotalRecords = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.btn_Delete = New System.Windows.Forms.Button()
+        Me.btn_Edit = New System.Windows.Forms.Button()
+        Me.btn_Add = New System.Windows.Forms.Button()
+        Me.Dg_LeaveType = New System.Windows.Forms.DataGridView()
+        Me.Id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.LeaveTypeName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Gender = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.YearlyLimit = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.CarryForwardLimit = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.StatusStrip1.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        CType(Me.Dg_LeaveType, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.BackColor = System.Drawing.Color.LightGray
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lbl_TotalRecords})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 384)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(590, 22)
+        Me.StatusStrip1.SizingGrip = False
+        Me.StatusStrip1.TabIndex = 18
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'lbl_TotalRecords
+        '
+        Me.lbl_TotalRecords.Name = "lbl_TotalRecords"
+        Me.lbl_TotalRecords.Size = New System.Drawing.Size(121, 17)
+        Me.lbl_TotalRecords.Text = "ToolStripStatusLabel1"
+        '
+        'Panel2
+        '
+        Me.Panel2.BackColor = System.Drawing.Color.SteelBlue
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(590, 38)
+        Me.Panel2.TabIndex = 23
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.Location = New System.Drawing.Point(3, 11)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(125, 18)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Leave Type List"
+        '
+        'Panel3
+        '
+        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer), CType(CType(235, Byte), Integer))
+        Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel3.Controls.Add(Me.btn_Delete)
+        Me.Panel3.Controls.Add(Me.btn_Edit)
+        Me.Panel3.Controls.Add(Me.btn_Add)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Right
+        Me.Panel3.Location = New System.Drawing.Point(482, 38)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(108, 346)
+        Me.Panel3.TabIndex = 24
+        '
+        'btn_Delete
+        '
+        Me.btn_Delete.Location = New System.Drawing.Point(16, 87)
+        Me.btn_Delete.Name = "btn_Delete"
+        Me.btn_Delete.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Delete.TabIndex = 2
+        Me.btn_Delete.Text = "Delete"
+        Me.btn_Delete.UseVisualStyleBackColor = True
+        '
+        'btn_Edit
+        '
+        Me.btn_Edit.Location = New System.Drawing.Point(16, 58)
+        Me.btn_Edit.Name = "btn_Edit"
+        Me.btn_Edit.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Edit.TabIndex = 1
+        Me.btn_Edit.Text = "Edit"
+        Me.btn_Edit.UseVisualStyleBackColor = True
+        '
+        'btn_Add
+        '
+        Me.btn_Add.Location = New System.Drawing.Point(16, 29)
+        Me.btn_Add.Name = "btn_Add"
+        Me.btn_Add.Size = New System.Drawing.Size(75, 23)
+        Me.btn_Add.TabIndex = 0
+        Me.btn_Add.Text = "Add"
+        Me.btn_Add.UseVisualStyleBackColor = True
+        '
+        'Dg_LeaveType
+        '
+        Me.Dg_LeaveType.AllowUserToAddRows = False
+        Me.Dg_LeaveType.AllowUserToDeleteRows = False
+        Me.Dg_LeaveType.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.WhiteSmoke
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.Black
+        Me.Dg_LeaveType.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.Dg_LeaveType.BackgroundColor = System.Drawing.Color.White
+        Me.Dg_LeaveType.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Desktop
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.Menu
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.Dg_LeaveType.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.Dg_LeaveType.ColumnHeadersHeight = 25
+        Me.Dg_LeaveType.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.Dg_LeaveType.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Id, Me.LeaveTypeName, Me.Gender, Me.YearlyLimit, Me.CarryForwardLimit})
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.LightSteelBlue
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.Dg_LeaveType.DefaultCellStyle = DataGridViewCellStyle3
+        Me.Dg_LeaveType.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Dg_LeaveType.EnableHeadersVisualStyles = False
+        Me.Dg_LeaveType.GridColor = System.Drawing.Color.Black
+        Me.Dg_LeaveType.Location = New System.Drawing.Point(0, 38)
+        Me.Dg_LeaveType.MultiSelect = False
+        Me.Dg_LeaveType.Name = "Dg_LeaveType"
+        Me.Dg_LeaveType.ReadOnly = True
+        Me.Dg_LeaveType.RowHeadersVisible = False
+        Me.Dg_LeaveType.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.Dg_LeaveType.Size = New System.Drawing.Size(482, 346)
+        Me.Dg_LeaveType.TabIndex = 0
+        '
+        'Id
+        '
+        Me.Id.DataPropertyName = "LeaveTypeId"
+        Me.Id.HeaderText = "LeaveTypeId"
+        Me.Id.Name = "Id"
+        Me.Id.ReadOnly = True
+        Me.Id.Visible = False
+        '
+        'LeaveTypeName
+        '
+        Me.LeaveTypeName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.LeaveTypeName.DataPropertyName = "LeaveTypeSName"
+        Me.LeaveTypeName.HeaderText = "Leave Type Name"
+        Me.LeaveTypeName.Name = "LeaveTypeName"
+        Me.LeaveTypeName.ReadOnly = True
+        '
+        'Gender
+        '
+        Me.Gender.DataPropertyName = "Gender"
+        Me.Gender.HeaderText = "Gender"
+        Me.Gender.Name = "Gender"
+        Me.Gender.ReadOnly = True
+        Me.Gender.Width = 90
+        '
+        'YearlyLimit
+        '
+        Me.YearlyLimit.DataPropertyName = "YearlyLimit"
+        Me.YearlyLimit.HeaderText = "Yearly Limit"
+        Me.YearlyLimit.Name = "YearlyLimit"
+        Me.YearlyLimit.ReadOnly = True
+        '
+        'CarryForwardLimit
+        '
+        Me.CarryForwardLimit.DataPropertyName = "CarryForwardLimit"
+        Me.CarryForwardLimit.HeaderText = "Carry Forward Limit"
+        Me.CarryForwardLimit.Name = "CarryForwardLimit"
+        Me.CarryForwardLimit.ReadOnly = True
+        Me.CarryForwardLimit.Width = 150
+        '
+        'frmLeavesType
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(590, 406)
+        Me.Controls.Add(Me.Dg_LeaveType)
+        Me.Controls.Add(Me.Panel3)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmLeavesType"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Leave Type List"
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        CType(Me.Dg_LeaveType, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lbl_TotalRecords As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btn_Delete As System.Windows.Forms.Button
+    Friend WithEvents btn_Edit As System.Windows.Forms.Button
+    Friend WithEvents btn_Add As System.Windows.Forms.Button
+    Friend WithEvents Dg_LeaveType As System.Windows.Forms.DataGridView
+    Friend WithEvents Id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LeaveTypeName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Gender As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyLimit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CarryForwardLimit As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

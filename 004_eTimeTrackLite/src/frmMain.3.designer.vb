@@ -1,0 +1,54 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MonthlyReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YearlyReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DepartmentMatrix As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CompanyMatrix As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmployeeGraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DepartmentGraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CompanyGraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsAndLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents stllbl_link1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripButtonUser As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonChangePassword As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonLogOff As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonMasterSettings As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonCompanyDetails As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonDepartments As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonPublicHoliday As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonShiftDetails As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonshiftCalender As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonEmpCategory As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonLeaveTypes As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonDepartmentShift As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonEmployeeDetails As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonEmployeeShiftDetails As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonLeaveEntries As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonSpecialoffEntries As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonLogRecords As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents BackUpDatabaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LeaveEntriesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutDoorEntriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TileHorizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TileVerticalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArrangeIconsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CascadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CloseAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LeaveSummaryToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContinuesAbnormallyReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackAndClearLogRecordsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestoreLogRecordsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripimportFromeTimeTrack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripImportEmpOtherDetails As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripExportEmpOtherDetails4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PayrollToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalaryStructuresToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
