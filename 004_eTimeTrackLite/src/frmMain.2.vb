@@ -25,7 +25,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ExtendEvaluationPeriodToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ExtendEvaluationPeriodToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExtendEvaluationPeriodToolStripMenuItem.Click
         Dim frm As New frmExtendEvaluation
         frm.Owner = Me
         frm.ShowDialog()

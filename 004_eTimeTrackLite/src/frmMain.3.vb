@@ -345,11 +345,11 @@ Partial Public Class frmMain
         Users.ShowDialog()
     End Sub
 
-    Private Sub LogOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LogOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogOffToolStripMenuItem.Click
         Call Logoff()
     End Sub
 
-    Private Sub ChangePasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ChangePasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangePasswordToolStripMenuItem.Click
         Dim ChangePassword As New frmChangePassword
         ChangePassword.Owner = Me
         ChangePassword.ShowDialog()
@@ -624,10 +624,10 @@ Partial Public Class frmMain
         objfrmMasterDetails.Owner = Me
         objfrmMasterDetails.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLogOff.Click
         Call Logoff()
     End Sub
-    Private Sub ToolStripButtonChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonChangePassword.Click
         Dim ChangePassword As New frmChangePassword
         ChangePassword.Owner = Me
         ChangePassword.ShowDialog()

@@ -1,0 +1,38 @@
+Imports System.Reflection
+
+''' <summary>Runs a form's own handler the way a click would, and answers every window the code opens
+''' (message boxes and dialogs) with the given answer, recording what each one said.</summary>
+Public Class FormDriver
+
+    ''' <summary>What the windows said, "Caption|Message" for a message box, "FormName|Caption" for a form.</summary>
+    Public ReadOnly Shown As New List(Of String)
+    Public Answer As DialogResult = DialogResult.OK
+
+    ''' <summary>Calls the named handler of the form with (sender, EventArgs.Empty).</summary>
+    Public Sub Click(ByVal Target As Form, ByVal Handler As String, Optional ByVal Args As EventArgs = Nothing)
+        Dim Method As MethodInfo = Target.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Run(Target, Sub() Method.Invoke(Target, New Object() {Target, If(Args, EventArgs.Empty)}))
+    End Sub
+
+    ''' <summary>Runs an action; any form that opens meanwhile, but Target, is recorded and closed.</summary>
+    Public Sub Run(ByVal Target As Form, ByVal Action As Action)
+        Dim Before As New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim Ticker As New Timer With {.Interval = 50}
+        AddHandler Ticker.Tick, Sub()
+                                    For Each Opened As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If Opened Is Target OrElse Before.Contains(Opened) OrElse Not Opened.Visible Then Continue For
+                                        Dim Text As FieldInfo = Opened.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Shown.Add(If(Text IsNot Nothing, Opened.Text & "|" & CStr(Text.GetValue(Opened)), Opened.Name & "|" & Opened.Text))
+                                        Opened.DialogResult = Answer
+                                        Opened.Close()
+                                    Next
+                                End Sub
+        Ticker.Start()
+        Try
+            Action()
+        Finally
+            Ticker.Stop()
+            Ticker.Dispose()
+        End Try
+    End Sub
+End Class
