@@ -9,7 +9,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Timer Tick Event"
-    Private Sub tmrMain_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tmrMain_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrMain.Tick
         Dim trd As Thread
         ' When UploadLogsrunningTest1 is set, the whole tick does nothing. Only the device logs
         ' branch sets it, and nothing in this file clears it.
@@ -295,7 +295,7 @@ Partial Public Class frmMain
         End If
     End Sub
 #End Region
-    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         ' Only six of the job flags are checked. The absent SMS and the two employee email jobs do
         ' not block stopping the timer.
         If UploadLogsrunning Or ExportAttLogsRunning Or SendLateEarlyEmailNotificationRunning Or SendAbsentEmailNotificationRunning Or SyncUserInfo Or SyncDateTime Then
@@ -322,7 +322,7 @@ Partial Public Class frmMain
             NotfyIcon.ShowBalloonTip(0)
         End If
     End Sub
-    Private Sub btnClose_Click(sender As Object, e As System.EventArgs)
+    Private Sub btnClose_Click(sender As Object, e As System.EventArgs) Handles btnClose.Click
         ' The tray icon is hidden before End. End terminates the process at once without running
         ' further form cleanup, so the icon could otherwise stay in the tray.
         NotfyIcon.Visible = False

@@ -185,7 +185,7 @@ Partial Public Class frmMain
     ''' Every option change is saved at once. These events also fire when the controls are set from
     ''' code, so each such set causes a save.
     ''' </summary>
-    Private Sub Chk_SendAbsentNotification_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_SendAbsentNotification.CheckedChanged
+    Private Sub Chk_SendAbsentNotification_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_SendAbsentNotification.CheckedChanged, chk_AbsentMailToEmp.CheckedChanged
         SaveSettings()
     End Sub
 
@@ -197,19 +197,19 @@ Partial Public Class frmMain
         SaveSettings()
     End Sub
 
-    Private Sub drp_SendAbsentEmailHour_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendAbsentEmailHour.SelectedIndexChanged
+    Private Sub drp_SendAbsentEmailHour_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendAbsentEmailHour.SelectedIndexChanged, drp_AbsentEmployeeHour.SelectedIndexChanged
         SaveSettings()
     End Sub
 
-    Private Sub drp_SendAbsentEmailMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendAbsentEmailMin.SelectedIndexChanged
+    Private Sub drp_SendAbsentEmailMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendAbsentEmailMin.SelectedIndexChanged, drp_AbsentEmployeeMinute.SelectedIndexChanged
         SaveSettings()
     End Sub
 
-    Private Sub drp_SendEarlyLateEmailMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendEarlyLateEmailMin.SelectedIndexChanged
+    Private Sub drp_SendEarlyLateEmailMin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendEarlyLateEmailMin.SelectedIndexChanged, drp_LateEarlyEmployeeMinute.SelectedIndexChanged
         SaveSettings()
     End Sub
 
-    Private Sub drp_SendEarlyLateEmailHour_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendEarlyLateEmailHour.SelectedIndexChanged
+    Private Sub drp_SendEarlyLateEmailHour_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SendEarlyLateEmailHour.SelectedIndexChanged, drp_LateEarlyEmployeeHour.SelectedIndexChanged
         SaveSettings()
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class frmMain
         SaveSettings()
     End Sub
 
-    Private Sub Chk_SendLateEarlyNotification_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_SendLateEarlyNotification.CheckedChanged
+    Private Sub Chk_SendLateEarlyNotification_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_SendLateEarlyNotification.CheckedChanged, chk_SendLateEarlyMailToEmp.CheckedChanged
         SaveSettings()
     End Sub
 
@@ -571,7 +571,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub lnkSendAbsentSMS_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkSendAbsentSMS_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSendAbsentSMS.LinkClicked
         MessageBox.Show("Use eTimetracklite main application to update settings.")
     End Sub
 

@@ -68,6 +68,8 @@ Partial Public Class frmMain
     Private SendEmployeeAbsentEmailNotificationRunning As Boolean
 
     Private IsPageLoaded As Boolean
+    ' Set once SaveSettings has written the settings.
+    Private GoAhead As Boolean
 
     ''' <summary>
     ''' Dim at class level is Private. These DataSets are created with each form instance, so they
