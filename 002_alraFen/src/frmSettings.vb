@@ -65,7 +65,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub lnk_SelectFormat_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnk_SelectFormat.LinkClicked
-        Dim objSettings As New frm_Settings
+        Dim objSettings As New frmCustomFormatLogs
         objSettings.ShowDialog()
     End Sub
 End Class
