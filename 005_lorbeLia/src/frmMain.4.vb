@@ -52,7 +52,7 @@ Partial Public Class frmMain
                     CheckDeviceactivationCodeStatus = False
 
                     Dim errormessage As String = ""
-                    CType(eDataTransfer1SyncUserInfo.GetValue(RowIndex), Axzkemkeeper.AxCZKEM).GetSerialNumber(1, DeviceSerialNumber)
+                    CType(eDataTransfer1SyncDateTime.GetValue(RowIndex), Axzkemkeeper.AxCZKEM).GetSerialNumber(1, DeviceSerialNumber)
                     Dim objDataTable As New DataTable("SourceTableName")
                     eTimeTrackLiteLibrary.Manage.DeviceManagement.CreateMetaDatatableForDeviceActivationService(objDataTable, DeviceSerialNumber, ObjMasterSettings)
                     eTimeTrackLiteLibrary.Manage.DeviceManagement.GetActualDeviceActivationCode(DeviceSerialNumber, ActualDeviceActivationCode)
