@@ -127,9 +127,35 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 CREATE TABLE AuditLogs (AuditLogId INTEGER PRIMARY KEY AUTOINCREMENT, AuditLogType TEXT, UserName TEXT, OperationType TEXT, Description TEXT, IPAddress TEXT, LogDateTime DATETIME, URLDetail TEXT);
 
 -- == Organisation, people and administration (issue 4)
-CREATE TABLE Companies (CompanyId INTEGER PRIMARY KEY AUTOINCREMENT, CompanyFName TEXT NOT NULL, CompanySName TEXT NOT NULL, Address TEXT DEFAULT '', CompanyeMail TEXT DEFAULT '', CompanyWebsite TEXT DEFAULT '', IsVisible INTEGER DEFAULT 1);
+CREATE TABLE Companies (CompanyId INTEGER PRIMARY KEY AUTOINCREMENT, CompanyFName TEXT NOT NULL, CompanySName TEXT NOT NULL, Address TEXT DEFAULT '', CompanyeMail TEXT DEFAULT '', CompanyWebsite TEXT DEFAULT '', IsVisible INTEGER DEFAULT 1, Logo BLOB);
 INSERT INTO Companies (CompanyFName, CompanySName) VALUES ('Default Company', 'DC');
-CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT);
+CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT,
+  EmployeeCode TEXT NOT NULL DEFAULT '', EmployeeName TEXT DEFAULT '', CompanyId INTEGER DEFAULT 1, DepartmentId INTEGER DEFAULT 1, CategoryId INTEGER DEFAULT 1,
+  Status TEXT DEFAULT 'Working', DOJ DATETIME, DOC DATETIME, DOR DATETIME, Designation TEXT DEFAULT '', EmployementType TEXT DEFAULT '', Location TEXT DEFAULT '',
+  Grade TEXT DEFAULT '', Team TEXT DEFAULT '', ShiftGroupId INTEGER DEFAULT 0, ShiftRosterId INTEGER DEFAULT 0, HolidayGroup INTEGER DEFAULT -1, Gender TEXT DEFAULT 'Male',
+  AadhaarNumber TEXT DEFAULT '', DeviceCode TEXT DEFAULT '', EmployeeRFIDNumber TEXT DEFAULT '', DeviceExpiryRule INTEGER DEFAULT 0, DeviceExpirySartDate TEXT DEFAULT '2000-01-01',
+  DeviceExpiryEndDate TEXT DEFAULT '2025-01-01', LastModifiedBy TEXT DEFAULT '', RecordStatus INTEGER DEFAULT 1, EmployeePic BLOB, LoginName TEXT DEFAULT '', LoginPassword TEXT DEFAULT '',
+  IsRecieveNotification INTEGER DEFAULT 0, FatherName TEXT DEFAULT '', MotherName TEXT DEFAULT '', Nomenee1 TEXT DEFAULT '', Nomenee2 TEXT DEFAULT '', PermanentAddress TEXT DEFAULT '',
+  ResidentialAddress TEXT DEFAULT '', PlaceOfBirth TEXT DEFAULT '', DOB DATETIME, ContactNo TEXT DEFAULT '', Email TEXT DEFAULT '', Remarks TEXT DEFAULT '', BloodGroup TEXT DEFAULT '',
+  MaritalStatus TEXT DEFAULT '', Nationality TEXT DEFAULT '', OverallExperience TEXT DEFAULT '', Qualifications TEXT DEFAULT '', ReferenceDetail TEXT DEFAULT '',
+  EmergencyContact TEXT DEFAULT '', PassportNumber TEXT DEFAULT '', EmployeeExtensionNo TEXT DEFAULT '', EmployeeWorkPlace TEXT DEFAULT '');
+-- The departments an employee's login may see (the Login tab of the employee details).
+CREATE TABLE EmployeeDepartments (EmployeeId INTEGER NOT NULL, DepartmentId INTEGER NOT NULL);
+CREATE TABLE Departments (DepartmentId INTEGER PRIMARY KEY AUTOINCREMENT, DepartmentFName TEXT NOT NULL, DepartmentSName TEXT NOT NULL, Description TEXT DEFAULT '');
+INSERT INTO Departments (DepartmentFName, DepartmentSName) VALUES ('Default', 'Default');
+CREATE TABLE DepartmentHeads (DepartmentId INTEGER NOT NULL, EmployeeId INTEGER NOT NULL);
+CREATE TABLE Categories (CategoryId INTEGER PRIMARY KEY AUTOINCREMENT, CategoryFName TEXT NOT NULL, CategorySName TEXT NOT NULL, OvertimeFormula TEXT DEFAULT '',
+  MinOT INTEGER DEFAULT 0, MaxOT INTEGER DEFAULT 0, ChkMarkHalfDayLate INTEGER DEFAULT 0, ChkMarkEarlyGoing INTEGER DEFAULT 0, MarkHalfDayLateMins INTEGER DEFAULT 0,
+  MarkHalfDayEarlyGoingMins INTEGER DEFAULT 0, GraceTime INTEGER DEFAULT 0, EarlyGoingGraceTime INTEGER DEFAULT 0, ConsiderFirstLastPunch INTEGER DEFAULT 0,
+  ConsiderEarlyPunch INTEGER DEFAULT 0, ConsiderLatePunch INTEGER DEFAULT 0, CalculateHalfDay INTEGER DEFAULT 0, CalculateAbsentDay INTEGER DEFAULT 0, HalfDayMins INTEGER DEFAULT 0,
+  AbsentDayMins INTEGER DEFAULT 0, PCalculateHalfDay INTEGER DEFAULT 0, PCalculateAbsentDay INTEGER DEFAULT 0, PHalfDayMins INTEGER DEFAULT 0, PAbsentDayMins INTEGER DEFAULT 0,
+  DeductBreakHours INTEGER DEFAULT 0, SaturdayWeeklyOff INTEGER DEFAULT 0, SundayWeeklyOff INTEGER DEFAULT 0, WeeklyOff1 INTEGER DEFAULT 0, WeeklyOff2 INTEGER DEFAULT 0,
+  WhichSaturday TEXT DEFAULT '', TransferHPintoCompOff INTEGER DEFAULT 0, TransferWOPintoCompOff INTEGER DEFAULT 0, ForMissedPunch INTEGER DEFAULT 0, MarkWOandHAsAbsent INTEGER DEFAULT 0,
+  MarkWOandHAsPreDayAbsent INTEGER DEFAULT 0, MarkWOandHAsBothDayAbsent INTEGER DEFAULT 0, MarkAsAbsentForLate INTEGER DEFAULT 0, ContiousLateDay INTEGER DEFAULT 0, AbsentDayType TEXT DEFAULT '');
+INSERT INTO Categories (CategoryFName, CategorySName) VALUES ('Default', 'Default');
+CREATE TABLE MailDetails (SMTPHost TEXT DEFAULT '', Port INTEGER DEFAULT 25, email TEXT DEFAULT '', SMTPUserName TEXT DEFAULT '', SMTPPassword TEXT DEFAULT '', EnableSSL INTEGER DEFAULT 0);
+CREATE TABLE SMSDetails (SMSURL TEXT DEFAULT '', SMSEnable INTEGER DEFAULT 0, SMSTextFormat TEXT DEFAULT '', SMSForAbsentees INTEGER DEFAULT 0, SMSForSinglePunch INTEGER DEFAULT 0,
+  AbsentTextFormat TEXT DEFAULT '', AbsentBeginTime TEXT DEFAULT '00:00', AbsentEndTime TEXT DEFAULT '00:00', NewLogDiffTimeinHr INTEGER DEFAULT 0, LastRunDate TEXT DEFAULT '');
 
 -- == Shifts, holidays, leaves, manual entries, attendance (issue 5)
 

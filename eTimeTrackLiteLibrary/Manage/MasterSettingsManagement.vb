@@ -96,5 +96,34 @@ Namespace Manage
             DatabaseConnection.ExecuteNonQuery("INSERT INTO SupportDetails (SupportingCompanyName, Address1, Address2, CompanyContactNo, Website) VALUES (@p0,@p1,@p2,@p3,@p4)", SupportingCompanyName, Address1, Address2, CompanyContactNo, Website)
         End Sub
 
+        ''' <summary>Saves the fields of the master settings screen.</summary>
+        Public Shared Sub UpdateMasterDetails(ByVal Settings As MasterSettings, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.ExecuteNonQuery("UPDATE MasterSettings SET IsAlphaNumericEmployeeCode=@p0, IsEmpCodeAndEmpCodeInDeviceIsSame=@p1, IsFixedShift=@p2, shiftBeginTime=@p3, shiftEndTime=@p4, AttendanceYearStartDate=@p5, AttendanceYearStartMonth=@p6, ExtraHourShiftExpires=@p7, PunchBeginDuration=@p8, MinDiffBetweenTwoPunch=@p9, IsAutoBackUp=@p10, BackUpdays=@p11, AutoBackuppath=@p12, IsAutoShift=@p13",
+                    Settings.IsAlphaNumericEmployeeCode, Settings.IsEmpCodeAndEmpCodeInDeviceIsSame, Settings.IsFixedShift, Settings.shiftBeginTime, Settings.shiftEndTime, Settings.AttendanceYearStartDate, Settings.AttendanceYearStartMonth, Settings.ExtraHourShiftExpires, Settings.PunchBeginDuration, Settings.MinDiffBetweenTwoPunch, Settings.IsAutoBackUp, Settings.BackUpdays, Settings.AutoBackuppath, Settings.IsAutoShift)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Saves the memo subjects, texts and signature.</summary>
+        Public Shared Sub UpdateMemoDetails(ByVal Settings As MasterSettings, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.ExecuteNonQuery("UPDATE MasterSettings SET MemoSignature=@p0, MemoAbsentSubject=@p1, MemoAbsentText=@p2, MemoLateEarlySubject=@p3, MemoLateEarlyText=@p4, MemoMissedPunchSubject=@p5, MemoMissedPunchText=@p6, MemoHalfDayForLateEarlySubject=@p7, MemoHalfDayForLateEarlyText=@p8",
+                    Settings.MemoSignature, Settings.MemoAbsentSubject, Settings.MemoAbsentText, Settings.MemoLateEarlySubject, Settings.MemoLateEarlyText, Settings.MemoMissedPunchSubject, Settings.MemoMissedPunchText, Settings.MemoHalfDayForLateEarlySubject, Settings.MemoHalfDayForLateEarlyText)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Whether the device logs are cleared from the devices after each download.</summary>
+        Public Shared Sub UpdateAutoClearLogs(ByVal IsAutoClearLogs As Boolean, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.ExecuteNonQuery("UPDATE MasterSettings SET IsAutoClearLogs=@p0", IsAutoClearLogs)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
     End Class
 End Namespace
