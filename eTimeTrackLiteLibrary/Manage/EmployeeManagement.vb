@@ -1,4 +1,5 @@
 Imports eTimeTrackLiteLibrary.Data.Common
+Imports eTimeTrackLiteLibrary.Data.Master
 
 Namespace Manage
     ''' <summary>Employees: their records, lists, codes in the devices and other details.</summary>
@@ -9,6 +10,309 @@ Namespace Manage
             Try
                 EmployeeCount = CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Employees"))
                 DeviceCount = CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Devices"))
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The employee rows with the names of their company, department and category, as the
+        ''' employee grids and filters read them (EmployeeCodeInDevice, EmployeesStatus ...).</summary>
+        Private Const EmployeeView As String = "SELECT e.*, e.DeviceCode AS EmployeeCodeInDevice, e.Status AS EmployeesStatus, c.CompanyFName, c.CompanySName, c.Address AS CompanyAddress, c.IsVisible AS CompanyIsVisible, d.DepartmentFName, d.DepartmentSName, t.CategoryFName, t.CategorySName FROM Employees e LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories t ON t.CategoryId=e.CategoryId"
+
+        ''' <summary>The employees of the user's companies (invisible companies only with AccessInvisible),
+        ''' filtered by the form's DataColumn expression and sorted by employee code.</summary>
+        Public Shared Function LoadEmployees(ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, Optional ByVal AscDesc As String = "") As DataTable
+            Dim Table As DataTable = DatabaseConnection.GetDataTable(EmployeeView & " ORDER BY e.EmployeeId")
+            Dim Filter As String = If(AccessInvisible, "", "(CompanyIsVisible = 1) and ")
+            If Trim(CompanyIdList) <> "" Then Filter &= "CompanyId in (" & CompanyIdList & ") and "
+            Filter &= "(" & If(Trim(FilterExpression) = "", "EmployeeId > 0", FilterExpression) & ")"
+            Return DatabaseConnection.FilterTable(Table, Filter, "EmployeeCode" & If(Trim(AscDesc) = "", " ASC", AscDesc))
+        End Function
+
+        Public Shared Sub GetEmployeeDetailsWithFilterExperession(ByRef View As DataView, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, Optional ByVal AscDesc As String = "")
+            Try
+                View = LoadEmployees(CompanyIdList, AccessInvisible, FilterExpression, AscDesc).DefaultView
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The ids of the filtered employees; with a table given, their rows too.</summary>
+        Public Shared Sub GetEmployeeDetailsInArraylist(ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef EmployeeIdList As ArrayList, ByRef ErrObj As ErrorObj, ByRef EmployeeTable As DataTable)
+            Try
+                Dim Table As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, FilterExpression)
+                If EmployeeIdList Is Nothing Then EmployeeIdList = New ArrayList
+                For Each Row As DataRow In Table.Rows
+                    EmployeeIdList.Add(CInt(Row("EmployeeId")))
+                Next
+                If EmployeeTable IsNot Nothing Then EmployeeTable.Merge(Table)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub GetEmployeeIdList(ByRef EmployeeIdList As ArrayList, ByVal CompanyIdList As String, ByVal FilterExpression As String, ByVal AscDesc As String)
+            Try
+                For Each Row As DataRow In LoadEmployees(CompanyIdList, True, FilterExpression, AscDesc).Rows
+                    EmployeeIdList.Add(CInt(Row("EmployeeId")))
+                Next
+            Catch ex As Exception
+            End Try
+        End Sub
+
+        ''' <summary>The employees as RecordList items named "code : name".</summary>
+        Public Shared Sub GetEmployeeCodeList(ByRef CodeList As ArrayList, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByRef ErrObj As ErrorObj)
+            Try
+                For Each Row As DataRow In LoadEmployees(CompanyIdList, AccessInvisible, "").Rows
+                    CodeList.Add(New RecordList With {.Id = CInt(Row("EmployeeId")), .Name = Row("EmployeeCode") & " : " & Row("EmployeeName")})
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Number of employees per designation: Designation, EmployeeCount.</summary>
+        Public Shared Sub GetEmployeesDesignationGroupwise(ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef Result As DataTable, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, FilterExpression)
+                Result = New DataTable
+                Result.Columns.Add("Designation")
+                Result.Columns.Add("EmployeeCount", GetType(Integer))
+                For Each Designation As String In Table.AsEnumerable().Select(Function(r) CStr(If(IsDBNull(r("Designation")), "", r("Designation")))).Distinct().OrderBy(Function(s) s)
+                    Result.Rows.Add(Designation, Table.Select("Designation = '" & Designation.Replace("'", "''") & "'").Length)
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Private Shared Sub DistinctValues(ByVal Column As String, ByRef List As ArrayList, ByRef ErrObj As ErrorObj)
+            Try
+                For Each Row As DataRow In DatabaseConnection.GetDataTable("SELECT DISTINCT " & Column & " FROM Employees WHERE " & Column & " <> '' ORDER BY " & Column).Rows
+                    List.Add(CStr(Row(0)))
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub GetDesignationFromEmployee(ByRef List As ArrayList, ByRef ErrObj As ErrorObj)
+            DistinctValues("Designation", List, ErrObj)
+        End Sub
+
+        Public Shared Sub GetEmployeementTypeFromEmployee(ByRef List As ArrayList, ByRef ErrObj As ErrorObj)
+            DistinctValues("EmployementType", List, ErrObj)
+        End Sub
+
+        Public Shared Sub GetLocationFromEmployee(ByRef List As ArrayList, ByRef ErrObj As ErrorObj)
+            DistinctValues("Location", List, ErrObj)
+        End Sub
+
+        Public Shared Sub GetGradeFromEmployee(ByRef List As ArrayList, ByRef ErrObj As ErrorObj)
+            DistinctValues("Grade", List, ErrObj)
+        End Sub
+
+        Public Shared Sub GetTeamFromEmployee(ByRef List As ArrayList, ByRef ErrObj As ErrorObj)
+            DistinctValues("Team", List, ErrObj)
+        End Sub
+
+        ''' <summary>The employee with EmployeeId, with its company, department and category names and company logo.</summary>
+        Public Shared Sub GetEmployeeDetailsById(ByRef Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = DatabaseConnection.GetDataTable(EmployeeView & " WHERE e.EmployeeId=@p0", Employee.EmployeeId)
+                If Table.Rows.Count = 0 Then
+                    ErrObj.Message = "Employee not found."
+                    Exit Sub
+                End If
+                DatabaseConnection.FillEntity(Employee, Table.Rows(0))
+                Dim Logo As Object = DatabaseConnection.ExecuteScalar("SELECT Logo FROM Companies WHERE CompanyId=@p0", Employee.CompanyId)
+                Employee.CompanyLogo = If(Logo Is Nothing, Nothing, CType(Logo, Byte()))
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The employee code must be given and unique; so must the code in device.</summary>
+        Private Shared Function ValidateEmployee(ByVal Employee As Employee) As String
+            If Trim(Employee.EmployeeCode) = "" Then Return "Please enter Employee Code."
+            If Trim(Employee.EmployeeName) = "" Then Return "Please enter Employee Name."
+            If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Employees WHERE EmployeeCode=@p0 AND EmployeeId<>@p1", Employee.EmployeeCode, Employee.EmployeeId)) > 0 Then Return "Employee Code already exists."
+            If Employee.DeviceCode = "" Then Employee.DeviceCode = Employee.EmployeeCode
+            If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Employees WHERE DeviceCode=@p0 AND EmployeeId<>@p1", Employee.DeviceCode, Employee.EmployeeId)) > 0 Then Return "Employee Code in Device already exists."
+            Return ""
+        End Function
+
+        Private Shared ReadOnly RecordColumns() As String = {"EmployeeCode", "EmployeeName", "CompanyId", "DepartmentId", "CategoryId", "Status", "DOJ", "DOC", "DOR", "Designation", "EmployementType", "Location", "Grade", "Team", "ShiftGroupId", "ShiftRosterId", "HolidayGroup", "Gender", "AadhaarNumber", "DeviceCode", "EmployeeRFIDNumber", "DeviceExpiryRule", "DeviceExpirySartDate", "DeviceExpiryEndDate", "LastModifiedBy", "RecordStatus"}
+        Private Shared ReadOnly OtherColumns() As String = {"FatherName", "MotherName", "Nomenee1", "Nomenee2", "PermanentAddress", "ResidentialAddress", "PlaceOfBirth", "DOB", "ContactNo", "Email", "Remarks", "BloodGroup", "MaritalStatus", "Nationality", "OverallExperience", "Qualifications", "ReferenceDetail", "EmergencyContact", "PassportNumber", "LastModifiedBy"}
+
+        Private Shared Function ValueOf(ByVal Employee As Employee, ByVal Column As String) As Object
+            Dim Value As Object = GetType(Employee).GetProperty(Column).GetValue(Employee, Nothing)
+            If TypeOf Value Is Date AndAlso CDate(Value) = Date.MinValue Then Return Nothing
+            Return Value
+        End Function
+
+        Private Shared Sub UpdateColumns(ByVal Employee As Employee, ByVal Columns() As String)
+            Dim Values As List(Of Object) = Columns.Select(Function(c) ValueOf(Employee, c)).ToList()
+            Values.Add(Employee.EmployeeId)
+            DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET " & String.Join(",", Columns.Select(Function(c, i) c & "=@p" & i)) & " WHERE EmployeeId=@p" & Columns.Length, Values.ToArray())
+        End Sub
+
+        Public Shared Sub AddEmployee(ByRef Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                ErrObj.Message = ValidateEmployee(Employee)
+                If ErrObj.Message <> "" Then Exit Sub
+                Dim Record As Employee = Employee
+                Employee.EmployeeId = DatabaseConnection.Insert("INSERT INTO Employees (" & String.Join(",", RecordColumns) & ") VALUES (" & String.Join(",", RecordColumns.Select(Function(c, i) "@p" & i)) & ")", RecordColumns.Select(Function(c) ValueOf(Record, c)).ToArray())
+                If Employee.EmployeePic IsNot Nothing Then DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET EmployeePic=@p0 WHERE EmployeeId=@p1", Employee.EmployeePic, Employee.EmployeeId)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub UpdateEmployeeById(ByVal Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                ErrObj.Message = ValidateEmployee(Employee)
+                If ErrObj.Message <> "" Then Exit Sub
+                UpdateColumns(Employee, RecordColumns)
+                If Employee.EmployeePic IsNot Nothing Then DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET EmployeePic=@p0 WHERE EmployeeId=@p1", Employee.EmployeePic, Employee.EmployeeId)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Deletes the employee with its login departments and department headships.</summary>
+        Public Shared Sub DeleteEmployeeById(ByVal EmployeeId As Integer, ByVal LastModifiedBy As String, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.ExecuteNonQuery("DELETE FROM Employees WHERE EmployeeId=@p0", EmployeeId)
+                DatabaseConnection.ExecuteNonQuery("DELETE FROM EmployeeDepartments WHERE EmployeeId=@p0", EmployeeId)
+                DatabaseConnection.ExecuteNonQuery("DELETE FROM DepartmentHeads WHERE EmployeeId=@p0", EmployeeId)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub GetEmployeeotherDetailsById(ByRef Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT EmployeeId, " & String.Join(",", OtherColumns) & " FROM Employees WHERE EmployeeId=@p0", Employee.EmployeeId)
+                If Table.Rows.Count = 0 Then
+                    ErrObj.Message = "Employee not found."
+                    Exit Sub
+                End If
+                DatabaseConnection.FillEntity(Employee, Table.Rows(0))
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub UpdateEmployeeotherDetailsById(ByVal Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                UpdateColumns(Employee, OtherColumns)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The employee's login name, notification flag and the departments its login may see.</summary>
+        Public Shared Sub GetEmployeeDepartmentsList(ByRef Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT LoginName, IsRecieveNotification FROM Employees WHERE EmployeeId=@p0", Employee.EmployeeId)
+                If Table.Rows.Count > 0 Then
+                    Employee.LoginName = If(IsDBNull(Table.Rows(0)(0)), "", CStr(Table.Rows(0)(0)))
+                    Employee.IsRecieveNotification = If(IsDBNull(Table.Rows(0)(1)), Nothing, CInt(Table.Rows(0)(1)))
+                End If
+                Employee.EmployeeDepartmentList = New ArrayList
+                For Each Row As DataRow In DatabaseConnection.GetDataTable("SELECT DepartmentId FROM EmployeeDepartments WHERE EmployeeId=@p0 ORDER BY DepartmentId", Employee.EmployeeId).Rows
+                    Employee.EmployeeDepartmentList.Add(CInt(Row(0)))
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Saves the login name (unique), the password when one is given, the notification
+        ''' flag and the login's departments.</summary>
+        Public Shared Sub UpdateEmployeeLoginDetailsByEmployeeId(ByVal Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                If Employee.LoginName <> "" AndAlso CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Employees WHERE LoginName=@p0 AND EmployeeId<>@p1", Employee.LoginName, Employee.EmployeeId)) > 0 Then
+                    ErrObj.Message = "Login name already exists."
+                    Exit Sub
+                End If
+                DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET LoginName=@p0, IsRecieveNotification=@p1, LastModifiedBy=@p2 WHERE EmployeeId=@p3", Employee.LoginName, If(Employee.IsRecieveNotification, 0), Employee.LastModifiedBy, Employee.EmployeeId)
+                If Employee.LoginPassword <> "" Then DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET LoginPassword=@p0 WHERE EmployeeId=@p1", Employee.LoginPassword, Employee.EmployeeId)
+                DatabaseConnection.ExecuteNonQuery("DELETE FROM EmployeeDepartments WHERE EmployeeId=@p0", Employee.EmployeeId)
+                For Each DepartmentId As Object In Employee.EmployeeDepartmentList
+                    DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeeDepartments (EmployeeId, DepartmentId) VALUES (@p0,@p1)", Employee.EmployeeId, CInt(DepartmentId))
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Private Shared ReadOnly MultipleUpdateColumns() As String = {"DepartmentId", "CompanyId", "HolidayGroup", "ShiftGroupId", "CategoryId", "Status", "Designation", "Location", "Grade", "Team", "EmployementType"}
+
+        ''' <summary>Sets one field (named as in MultipleUpdateColumns) of the listed employees.</summary>
+        Public Shared Sub UpdateMultipleEmployee(ByVal EmployeeList As ArrayList, ByVal FieldName As String, ByVal Value As String, ByVal UserName As String, ByRef ErrObj As ErrorObj)
+            Try
+                If Not MultipleUpdateColumns.Contains(FieldName) Then
+                    ErrObj.Message = "Unknown employee field " & FieldName & "."
+                    Exit Sub
+                End If
+                For Each EmployeeId As Object In EmployeeList
+                    DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET " & FieldName & "=@p0, LastModifiedBy=@p1 WHERE EmployeeId=@p2", Value, UserName, CInt(EmployeeId))
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The id of the employee with the employee's EmployeeCode, 0 when none.</summary>
+        Public Shared Sub getEmployeeIdbyEmployeeCode(ByRef Employee As Employee, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Value As Object = DatabaseConnection.ExecuteScalar("SELECT EmployeeId FROM Employees WHERE EmployeeCode=@p0", Employee.EmployeeCode)
+                Employee.EmployeeId = If(Value Is Nothing, 0, CInt(Value))
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Function getEmployeeEmailbyEmployeeCode(ByVal EmployeeCode As String, ByRef ErrObj As ErrorObj) As String
+            Try
+                Return CStr(If(DatabaseConnection.ExecuteScalar("SELECT Email FROM Employees WHERE EmployeeCode=@p0", EmployeeCode), ""))
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+                Return ""
+            End Try
+        End Function
+
+        ''' <summary>The employee whose code in the devices is DeviceCode. A user a device knows and the
+        ''' database does not is added as a new employee (code and code in device = DeviceCode, the name
+        ''' the device holds, the default company and category, DepartmentId or the default department).
+        ''' The id is returned in EmployeeId and in ReturnEmployeeId.</summary>
+        Public Shared Sub getEmployeeIdbyDeviceCode(ByVal DeviceCode As String, ByVal UserId As Integer, ByRef EmployeeId As Integer, ByRef ErrObj As ErrorObj, ByRef Privilege As Integer, ByRef Name As String, ByRef ReturnEmployeeId As Integer, Optional ByRef DepartmentId As Integer = 0)
+            Try
+                Dim Value As Object = DatabaseConnection.ExecuteScalar("SELECT EmployeeId FROM Employees WHERE DeviceCode=@p0", DeviceCode)
+                If Value Is Nothing Then
+                    Dim NewEmployee As New Employee With {.EmployeeCode = DeviceCode, .DeviceCode = DeviceCode, .EmployeeName = If(Trim(Name) = "", DeviceCode, Trim(Name)), .CompanyId = 1, .DepartmentId = If(DepartmentId > 0, DepartmentId, 1), .CategoryId = 1, .Status = "Working", .DOJ = Date.Today, .DOC = Date.Today, .EmployementType = "Permanent", .HolidayGroup = -1, .Gender = "Male", .DeviceExpirySartDate = "2000-01-01", .DeviceExpiryEndDate = "2025-01-01"}
+                    AddEmployee(NewEmployee, ErrObj)
+                    Value = NewEmployee.EmployeeId
+                End If
+                EmployeeId = CInt(Value)
+                ReturnEmployeeId = EmployeeId
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The employee whose code in the devices is DeviceCode, for logs received from the
+        ''' web; an unknown code is reported in ErrorMsg and asks for the warning sound.</summary>
+        Public Shared Sub GetEmployeeIdbyDeviceCodeForWeb(ByVal DeviceCode As String, ByVal UserId As Integer, ByRef EmployeeId As Integer, ByRef ErrObj As ErrorObj, ByRef ErrorMsg As String, ByRef IsPlaySound As Integer)
+            Try
+                Dim Value As Object = DatabaseConnection.ExecuteScalar("SELECT EmployeeId FROM Employees WHERE DeviceCode=@p0", DeviceCode)
+                EmployeeId = If(Value Is Nothing, 0, CInt(Value))
+                If Value Is Nothing Then
+                    ErrorMsg = "Employee with code " & DeviceCode & " is not registered."
+                    IsPlaySound = 1
+                End If
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
