@@ -318,5 +318,90 @@ Namespace Manage
             End Try
         End Sub
 
+        ''' <summary>The employees of the user's companies for the export file, with the export's column names.</summary>
+        Public Shared Sub GetEmployeeDetailsForExport(ByRef Data As DataSet, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, "")
+                Dim Export As DataTable = Table.DefaultView.ToTable("Employees", False, "EmployeeId", "EmployeeCode", "EmployeeName", "EmployeeCodeInDevice", "CompanySName", "DepartmentSName", "Location", "Designation", "Grade", "Team", "CategorySName", "EmployementType", "Gender", "DOJ", "DOC", "EmployeeRFIDNumber", "EmployeesStatus", "DOR", "DeviceExpiryRule", "DeviceExpirySartDate", "DeviceExpiryEndDate")
+                Export.Columns("DeviceExpirySartDate").ColumnName = "DeviceExpiryStartDate"
+                Export.Columns.Add("ShiftRoaster")
+                For Each Row As DataRow In Export.Rows
+                    If IsDBNull(Row("DOR")) Then Row("DOR") = New Date(3000, 1, 1)
+                    If IsDBNull(Row("DOJ")) Then Row("DOJ") = New Date(1900, 1, 1)
+                    If IsDBNull(Row("DOC")) Then Row("DOC") = New Date(1900, 1, 1)
+                Next
+                Data.Tables.Add(Export)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The other details of the user's employees for the export file.</summary>
+        Public Shared Sub GetEmployeeDetailsForExportOther(ByRef Data As DataSet, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Export As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, "").DefaultView.ToTable("Employees", False, "EmployeeId", "EmployeeCode", "FatherName", "MotherName", "ContactNo", "Email", "DOB", "PlaceOfBirth", "Nomenee1", "Nomenee2", "ResidentialAddress", "PermanentAddress", "BloodGroup", "Remarks", "LoginName")
+                Export.Columns("Email").ColumnName = "eMail"
+                For Each Row As DataRow In Export.Rows
+                    If IsDBNull(Row("DOB")) Then Row("DOB") = New Date(1900, 1, 1)
+                Next
+                Data.Tables.Add(Export)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The id of the company, department or category with this short (or full) name; a
+        ''' missing one is added unless MustExist, which reports it instead.</summary>
+        Private Shared Function FindOrAdd(ByVal Table As String, ByVal Prefix As String, ByVal Name As String, ByVal MustExist As Boolean, ByRef Message As String) As Integer
+            Dim Value As Object = DatabaseConnection.ExecuteScalar("SELECT " & Prefix & "Id FROM " & Table & " WHERE " & Prefix & "SName=@p0 OR " & Prefix & "FName=@p0 ORDER BY " & Prefix & "Id LIMIT 1", Name)
+            If Value IsNot Nothing Then Return CInt(Value)
+            If MustExist Then
+                Message = Prefix & " " & Name & " does not exist."
+                Return 0
+            End If
+            Return DatabaseConnection.Insert("INSERT INTO " & Table & " (" & Prefix & "FName, " & Prefix & "SName) VALUES (@p0,@p0)", Name)
+        End Function
+
+        ''' <summary>Imports one employee of the import file: its company, department and category are
+        ''' found by name (added when missing, unless ValidateCompanyDepartment asks that company and
+        ''' department exist); an employee whose code exists is updated, else added. With AddOnly an
+        ''' existing code is reported instead. Returns "" or the error.</summary>
+        Public Shared Function ImportEmployee(ByVal Employee As Employee, ByVal UserId As Integer, ByVal ValidateCompanyDepartment As Boolean, Optional ByVal AddOnly As Boolean = False) As String
+            Try
+                Dim Message As String = ""
+                Employee.CompanyId = FindOrAdd("Companies", "Company", Employee.CompanySName, ValidateCompanyDepartment, Message)
+                If Message = "" Then Employee.DepartmentId = FindOrAdd("Departments", "Department", Employee.DepartmentSName, ValidateCompanyDepartment, Message)
+                If Message = "" Then Employee.CategoryId = FindOrAdd("Categories", "Category", Employee.CategorySName, False, Message)
+                If Message <> "" Then Return Message
+                If DatabaseConnection.ExecuteScalar("SELECT 1 FROM UserCompanies WHERE UserId=@p0 AND CompanyId=@p1", UserId, Employee.CompanyId) Is Nothing Then DatabaseConnection.ExecuteNonQuery("INSERT INTO UserCompanies (UserId, CompanyId) VALUES (@p0,@p1)", UserId, Employee.CompanyId)
+                If Employee.Status = "" Then Employee.Status = "Working"
+                Dim ErrObj As New ErrorObj
+                Dim Existing As New Employee With {.EmployeeCode = Employee.EmployeeCode}
+                getEmployeeIdbyEmployeeCode(Existing, ErrObj)
+                If Existing.EmployeeId <> 0 AndAlso AddOnly Then Return "Employee Code already exists."
+                Employee.EmployeeId = Existing.EmployeeId
+                If Employee.EmployeeId = 0 Then AddEmployee(Employee, ErrObj) Else UpdateEmployeeById(Employee, ErrObj)
+                Return ErrObj.Message
+            Catch ex As Exception
+                Return ex.Message
+            End Try
+        End Function
+
+        ''' <summary>Imports the other details (and login) of an existing employee found by code.</summary>
+        Public Shared Function ImportEmployeeOther(ByVal Employee As Employee, ByVal UserId As Integer) As String
+            Try
+                Dim ErrObj As New ErrorObj
+                getEmployeeIdbyEmployeeCode(Employee, ErrObj)
+                If ErrObj.Message <> "" Then Return ErrObj.Message
+                If Employee.EmployeeId = 0 Then Return "Employee Code " & Employee.EmployeeCode & " does not exist."
+                UpdateColumns(Employee, OtherColumns.Where(Function(c) c <> "LastModifiedBy").ToArray())
+                DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET LoginName=@p0 WHERE EmployeeId=@p1", Employee.LoginName, Employee.EmployeeId)
+                If Employee.LoginPassword <> "" Then DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET LoginPassword=@p0 WHERE EmployeeId=@p1", Employee.LoginPassword, Employee.EmployeeId)
+                Return ""
+            Catch ex As Exception
+                Return ex.Message
+            End Try
+        End Function
+
     End Class
 End Namespace
