@@ -46,6 +46,15 @@ Public Class frmFolderPath
             Else
                 MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+        ElseIf Me.Text = "Employee Photo Path" Then
+            UpdateEmployeePhotoPath(Trim(txt_path.Text), objErr)
+            If objErr.Message = "" Then
+                MessageBox.Show("Employee Photo Path saved Successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Main.ObjMasterSettings.EmployeePhotoPath = Trim(txt_path.Text)
+                Me.Close()
+            Else
+                MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End If
     End Sub
 

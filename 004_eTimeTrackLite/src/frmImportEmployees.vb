@@ -89,7 +89,7 @@ Public Class frmImportEmployees
             Dim ProcessorArch As String
             ' This variable reflects the running process, so a 32-bit process on 64-bit Windows
             ' reports x86 and gets Jet. Jet 4.0 has no 64-bit provider, hence ACE for 64-bit.
-            ProcessorArch = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+            ProcessorArch = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
             If ProcessorArch.IndexOf("64") > 0 Then
                 strProvider = "Microsoft.ACE.OLEDB.12.0"
             Else
@@ -108,7 +108,7 @@ Public Class frmImportEmployees
 
             adaptera.TableMappings.Add("Table", "Net-informations.com")
             tablex = New DataTable
-            adaptera.Fill(tablex)
+            tablex = ExcelStandIn.ExcelSheetReader.ReadSheet(txt_Path.Text, If(ImportOtherDetails, "Employeelistotherdetails$", "EmployeeList$"))
             cnn.Close()
             aArray = New String(tablex.Columns.Count - 1) {}
             Dim co As Integer = 0

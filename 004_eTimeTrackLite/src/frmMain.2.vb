@@ -228,7 +228,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ImportFromOtherDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportFromOtherDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportFromOtherDatabaseToolStripMenuItem.Click, ToolStripimportFromeTimeTrack.Click
         Dim frm As New frmImportFromOtherDatabase
         frm.Owner = Me
         frm.ShowDialog()
@@ -257,7 +257,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub SMSSettingsToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SMSSettingsToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SMSSettingsToolStripMenuItem13.Click
         Dim frm As New frmSMSSettings
         frm.Owner = Me
         frm.ShowDialog()
@@ -329,7 +329,7 @@ Partial Public Class frmMain
         Frm.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub AuditLogsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub AuditLogsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AuditLogsToolStripMenuItem.Click
         Dim Frm As New frmAuditLogs
         Frm.MdiParent = Me
         Frm.Show()
@@ -368,7 +368,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub RaisingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RaisingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RaisingToolStripMenuItem.Click
         Dim frm As New frmRaiseComplaintWithTorrania
         frm.Owner = Me
         frm.ShowDialog()

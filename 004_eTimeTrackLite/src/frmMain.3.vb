@@ -339,7 +339,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Modal with the main window as owner, so the main window is blocked until the dialog closes.
     ''' </summary>
-    Private Sub UsersToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UsersToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UsersToolStripMenuItem.Click
         Dim Users As New frmUsers
         Users.Owner = Me
         Users.ShowDialog()
@@ -425,12 +425,12 @@ Partial Public Class frmMain
             EmployeeShiftSchedulerToolStripMenuItem.Enabled = False
         End If
     End Sub
-    Private Sub CompanyDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CompanyDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyDetailsToolStripMenuItem.Click
         Dim objCompany As New frmCompany
         objCompany.Owner = Me
         objCompany.ShowDialog()
     End Sub
-    Private Sub MasterSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MasterSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MasterSettingsToolStripMenuItem.Click
         Dim objfrmMasterDetails As New frmMasterDetails
         objfrmMasterDetails.Owner = Me
         objfrmMasterDetails.ShowDialog()
@@ -439,12 +439,28 @@ Partial Public Class frmMain
         ' not re-run here.
         UpdateStatus()
     End Sub
+
+    Private Sub MailSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MailSettingsToolStripMenuItem.Click
+        Dim frm As New frmMailSettings With {.Owner = Me}
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub BackUpDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackUpDatabaseToolStripMenuItem.Click
+        Dim frm As New frmBackupDB With {.Owner = Me}
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub FolderPathForEmployeePhotoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FolderPathForEmployeePhotoToolStripMenuItem.Click
+        Dim frm As New frmFolderPath With {.Owner = Me, .Text = "Employee Photo Path"}
+        frm.txt_path.Text = ObjMasterSettings.EmployeePhotoPath
+        frm.ShowDialog()
+    End Sub
     Private Sub ShiftDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim objfrmShift As New frmShifts
         objfrmShift.Owner = Me
         objfrmShift.ShowDialog()
     End Sub
-    Private Sub CategoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CategoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CategoryToolStripMenuItem.Click
         Dim objfrmCategory As New frmCategory
         objfrmCategory.Owner = Me
         objfrmCategory.ShowDialog()
@@ -457,7 +473,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Opens a new MDI child on every click, and an already open employee window is not reused.
     ''' </summary>
-    Private Sub EmployeeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeToolStripMenuItem.Click
         Dim frmEmployees As New frmEmployees
         frmEmployees.MdiParent = Me
         frmEmployees.Show()
@@ -471,7 +487,7 @@ Partial Public Class frmMain
         objfrmLeavesType.Owner = Me
         objfrmLeavesType.ShowDialog()
     End Sub
-    Private Sub DepartmentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DepartmentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartmentsToolStripMenuItem.Click
         Dim objfrmDepartments As New frmDepartments
         objfrmDepartments.Owner = Me
         objfrmDepartments.ShowDialog()
@@ -550,7 +566,7 @@ Partial Public Class frmMain
         frmCompanyDepartmentShifts.WindowState = Windows.Forms.FormWindowState.Normal
         frmCompanyDepartmentShifts.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub ToolStripButtonUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonUser.Click
         Dim objUser As New frmUsers
         objUser.Owner = Me
         objUser.ShowDialog()
@@ -589,7 +605,7 @@ Partial Public Class frmMain
         objfrmLeavesType.Owner = Me
         objfrmLeavesType.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonEmpCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonEmpCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonEmpCategory.Click
         Dim objfrmCategory As New frmCategory
         objfrmCategory.Owner = Me
         objfrmCategory.ShowDialog()
@@ -609,17 +625,17 @@ Partial Public Class frmMain
         objfrmHolidays.Owner = Me
         objfrmHolidays.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonDepartments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonDepartments_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonDepartments.Click
         Dim objfrmDepartments As New frmDepartments
         objfrmDepartments.Owner = Me
         objfrmDepartments.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonCompanyDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonCompanyDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonCompanyDetails.Click
         Dim objCompany As New frmCompany
         objCompany.Owner = Me
         objCompany.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonMasterSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonMasterSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonMasterSettings.Click
         Dim objfrmMasterDetails As New frmMasterDetails
         objfrmMasterDetails.Owner = Me
         objfrmMasterDetails.ShowDialog()
@@ -639,7 +655,7 @@ Partial Public Class frmMain
         frmEmployeeShifts.WindowState = Windows.Forms.FormWindowState.Normal
         frmEmployeeShifts.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub ToolStripButtonEmployeeDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonEmployeeDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonEmployeeDetails.Click
         Dim frmEmployees As New frmEmployees
         frmEmployees.MdiParent = Me
         frmEmployees.Show()
@@ -686,7 +702,7 @@ Partial Public Class frmMain
     ''' Shown modeless but owned by the main window, so it stays above it and closes with it while
     ''' the main window remains usable.
     ''' </summary>
-    Private Sub ImportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportEmployeesToolStripMenuItem.Click
         Dim Import As New frmImportEmployees
         Import.Owner = Me
         Import.Show()
@@ -695,9 +711,19 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Modeless and owned, like the import window, so the main window stays usable during export.
     ''' </summary>
-    Private Sub ExportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportEmployeesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportEmployeesToolStripMenuItem.Click
         Dim Export As New frmExportEmployees
         Export.Owner = Me
+        Export.Show()
+    End Sub
+
+    Private Sub ToolStripImportEmpOtherDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripImportEmpOtherDetails.Click
+        Dim Import As New frmImportEmployees With {.ImportOtherDetails = True, .Owner = Me}
+        Import.Show()
+    End Sub
+
+    Private Sub ToolStripExportEmpOtherDetails4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripExportEmpOtherDetails4.Click
+        Dim Export As New frmExportEmployees With {.ExportOtherDEtails = True, .Owner = Me}
         Export.Show()
     End Sub
 

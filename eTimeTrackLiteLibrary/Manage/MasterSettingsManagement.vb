@@ -125,5 +125,14 @@ Namespace Manage
             End Try
         End Sub
 
+        ''' <summary>The folder of the employee photos.</summary>
+        Public Shared Sub UpdateEmployeePhotoPath(ByVal PhotoPath As String, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.ExecuteNonQuery("UPDATE MasterSettings SET EmployeePhotoPath=@p0", PhotoPath)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
     End Class
 End Namespace
