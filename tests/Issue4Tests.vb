@@ -1,0 +1,202 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports eTimeTrackLiteLibrary
+Imports eTimeTrackLiteLibrary.Data.Admin
+Imports eTimeTrackLiteLibrary.Data.Common
+Imports eTimeTrackLiteLibrary.Data.Master
+Imports eTimeTrackLiteLibrary.Manage
+Imports Xunit
+
+<Collection("Database")>
+Public Class Issue4Tests
+
+    Private Shared Function NewEmployee(ByVal Code As String) As Employee
+        Return New Employee With {.EmployeeCode = Code, .EmployeeName = "Name " & Code, .CompanyId = 1, .DepartmentId = 1, .CategoryId = 1, .Status = "Working", .DOJ = #1/2/2026#, .DOC = #1/2/2026#}
+    End Function
+
+    <Fact>
+    Public Sub CompanyAddEditDeleteAndDuplicate()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj, C As New Company With {.CompanyFName = "Acme Ltd", .CompanySName = "ACME", .IsVisible = True}
+            CompanyManagement.AddCompany(C, 1, Err)
+            Assert.Equal("", Err.Message)
+            C.CompanyFName = "Acme Limited"
+            CompanyManagement.UpdateCompany(C, Err)
+            Dim View As New DataView
+            CompanyManagement.GetCompanyDetails(View, True, "", Err)
+            Assert.Equal("Acme Limited", View.ToTable().Select("CompanyId=" & C.CompanyId)(0)("CompanyFName"))
+            CompanyManagement.AddCompany(New Company With {.CompanyFName = "Other", .CompanySName = "ACME"}, 1, Err)
+            Assert.Equal("Company name already exists.", Err.Message)
+            Err = New ErrorObj
+            CompanyManagement.DeleteCompany(C.CompanyId, Err)
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Companies"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DepartmentWithEmployeesIsKeptAndHeadsListed()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj, D As New Department With {.DepartmentFullName = "Sales", .DepartmentShortName = "SL"}
+            DepartmentManagement.AddDepartment(D, Err)
+            Dim E As Employee = NewEmployee("7")
+            E.DepartmentId = D.DepartmentId
+            EmployeeManagement.AddEmployee(E, Err)
+            DepartmentManagement.AddEditDepartmentHeads(D.DepartmentId, E.EmployeeId, Err)
+            Dim Heads As New DataView
+            DepartmentManagement.GetDepartmentHeads(D.DepartmentId, Heads, Err)
+            Assert.Equal(1, Heads.Count)
+            DepartmentManagement.DeleteDepartment(D.DepartmentId, Err)
+            Assert.NotEqual("", Err.Message)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CategoryRulesSavedAndDeleted()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj, C As New Category With {.CategoryFName = "Staff", .CategorySName = "ST", .GraceTime = 10, .WhichSaturday = "2,4"}
+            CategoryManagement.AddCategory(C, Err)
+            Dim Loaded As New Category With {.CategoryId = C.CategoryId}
+            CategoryManagement.GetCategoryDetailsById(Loaded, Err)
+            Assert.Equal(10, Loaded.GraceTime)
+            Assert.Equal("2,4", Loaded.WhichSaturday)
+            CategoryManagement.DeleteCategoryById(C.CategoryId, Err)
+            Assert.Equal("", Err.Message)
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Categories"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeAddEditFilterDeleteAndValidation()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj, E As Employee = NewEmployee("100")
+            EmployeeManagement.AddEmployee(E, Err)
+            Assert.Equal("", Err.Message)
+            E.Designation = "Clerk"
+            EmployeeManagement.UpdateEmployeeById(E, Err)
+            Dim View As New DataView
+            EmployeeManagement.GetEmployeeDetailsWithFilterExperession(View, "1", False, " EmployeeCode Like '%10%' and EmployeesStatus = 'Working' And  EmployeeId >0 ", Err)
+            Assert.Equal(1, View.Count)
+            Assert.Equal("Clerk", View(0)("Designation"))
+            Assert.Equal("100", View(0)("EmployeeCodeInDevice"))
+            EmployeeManagement.AddEmployee(NewEmployee("100"), Err)
+            Assert.Equal("Employee Code already exists.", Err.Message)
+            Err = New ErrorObj
+            EmployeeManagement.AddEmployee(NewEmployee(""), Err)
+            Assert.Equal("Please enter Employee Code.", Err.Message)
+            Err = New ErrorObj
+            EmployeeManagement.DeleteEmployeeById(E.EmployeeId, "admin", Err)
+            Assert.Equal(0L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Employees"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UserWithoutPermissionLosesIt()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj
+            Dim U As New User With {.Login = "clerk", .Password = Utilities.EncryptPassword.getEncryptedPassword("pw"), .RoleName = "Clerk", .CompanyList = New ArrayList From {1}, .PermissionList = New ArrayList From {"38", "39"}}
+            UserManagement.AddUser(U, Err)
+            Assert.Equal("", Err.Message)
+            Dim Login As New User With {.Login = "clerk", .Password = U.Password}
+            UserManagement.GetLoginDetails(Login, Err)
+            Assert.Contains("Employees", Login.PermissionNameList)
+            Assert.DoesNotContain("Users", Login.PermissionNameList)
+            UserManagement.AddUser(New User With {.Login = "clerk", .Password = "x"}, Err)
+            Assert.Equal("Login name already exists.", Err.Message)
+            Err = New ErrorObj
+            UserManagement.DeleteUser(U.UserId, Err)
+            Dim Users As New DataView
+            UserManagement.GetUsersList(Users, True, Err)
+            Assert.Equal(1, Users.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AuditLogListedForItsMonth()
+        Using Db As New TestDatabase
+            AuditLogManagement.AddAuditLogDetails(New AuditLogs With {.AuditLogType = "AdminAuditLogs", .UserName = "admin", .OperationType = "Add Company X", .LogDateTime = "2026-03-05 10:00:00"})
+            AuditLogManagement.AddAuditLogDetails(New AuditLogs With {.AuditLogType = "AdminAuditLogs", .UserName = "admin", .OperationType = "Old", .LogDateTime = "2026-02-05 10:00:00"})
+            Dim View As New DataView, Err As New ErrorObj
+            AuditLogManagement.GetAuditLogList(View, "3", "2026", "AdminAuditLogs", Err, "100000", " dl.LogDateTime >= #2026-03-01 00:00 # And  dl.LogDateTime <= #2026-03-31 23:59:59 #  ")
+            Assert.Equal("", Err.Message)
+            Assert.Equal(1, View.Count)
+            Assert.Equal("Add Company X", View(0)("OperationType"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MasterSettingsSavedAndReadBack()
+        Using Db As New TestDatabase
+            Dim S As New MasterSettings, Err As New ErrorObj
+            MasterSettingsManagement.GetMasterSettingsDetails(S, Err)
+            S.shiftBeginTime = "08:30"
+            S.BackUpdays = 3
+            S.IsAutoBackUp = True
+            MasterSettingsManagement.UpdateMasterDetails(S, Err)
+            Dim Read As New MasterSettings
+            MasterSettingsManagement.GetMasterSettingsDetails(Read, Err)
+            Assert.Equal("08:30", Read.shiftBeginTime)
+            Assert.Equal(3, Read.BackUpdays)
+            Assert.True(Read.IsAutoBackUp)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeesExportedAndImported()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj
+            Dim E As Employee = NewEmployee("55")
+            E.CompanySName = "NEWCO" : E.DepartmentSName = "HR" : E.CategorySName = "Default"
+            Assert.Equal("", EmployeeManagement.ImportEmployee(E, 1, False, False))
+            Assert.Equal("Company NOPE does not exist.", EmployeeManagement.ImportEmployee(New Employee With {.EmployeeCode = "56", .EmployeeName = "N", .CompanySName = "NOPE", .DepartmentSName = "HR"}, 1, True, False))
+            Dim Ds As New DataSet
+            EmployeeManagement.GetEmployeeDetailsForExport(Ds, "", True, Err)
+            Dim FileName As String = Path.Combine(Db.Folder, "Employeelist.csv")
+            Utilities.ExportImport.ExportToExcel("EmployeeCode,EmployeeName", FileName, "New")
+            Utilities.ExportImport.ExportToExcel(Utilities.ExportImport.FormatEmployeeRecordDeskTop(Ds.Tables(0), 0, "yyyy-MM-dd"), FileName, "")
+            Dim Lines() As String = File.ReadAllLines(FileName)
+            Assert.Equal(2, Lines.Length)
+            Assert.StartsWith("55,Name 55,55,NEWCO,HR,", Lines(1))
+            Assert.Contains(",2026-01-02,2026-01-02,", Lines(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TestMailReachesTheSmtpServer()
+        Using Db As New TestDatabase
+            Dim Listener As New TcpListener(IPAddress.Loopback, 0)
+            Listener.Start()
+            Dim Port As Integer = CType(Listener.LocalEndpoint, IPEndPoint).Port
+            Dim Received As String = ""
+            Dim Server As New Threading.Thread(Sub()
+                                                  Using Client As TcpClient = Listener.AcceptTcpClient(), Stream As NetworkStream = Client.GetStream()
+                                                      Dim Reader As New StreamReader(Stream), Writer As New StreamWriter(Stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                                      Writer.WriteLine("220 sink")
+                                                      Dim InData As Boolean = False
+                                                      Do
+                                                          Dim Line As String = Reader.ReadLine()
+                                                          If Line Is Nothing Then Exit Do
+                                                          If InData Then
+                                                              If Line = "." Then InData = False : Writer.WriteLine("250 ok") Else Received &= Line & vbLf
+                                                          ElseIf Line.StartsWith("DATA") Then
+                                                              InData = True : Writer.WriteLine("354 go")
+                                                          ElseIf Line.StartsWith("QUIT") Then
+                                                              Writer.WriteLine("221 bye") : Exit Do
+                                                          ElseIf Line.StartsWith("EHLO") Then
+                                                              Writer.WriteLine("250 sink")
+                                                          Else
+                                                              Writer.WriteLine("250 ok")
+                                                          End If
+                                                      Loop
+                                                  End Using
+                                              End Sub)
+            Server.Start()
+            Dim Err As New ErrorObj
+            MailManagement.UpdateMailDetails(New MailDetails With {.SMTPHost = "127.0.0.1", .Port = Port, .email = "from@example.com"}, Err)
+            Assert.Equal("", MailManagement.Sendmail("to@example.com", "Hi", "Hi,This is test Mail.", True, False))
+            Server.Join(5000)
+            Listener.Stop()
+            Assert.Contains("This is test Mail.", Received)
+        End Using
+    End Sub
+End Class
