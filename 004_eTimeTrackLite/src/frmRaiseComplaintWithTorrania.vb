@@ -7,6 +7,8 @@ Imports System.Net
 
 
 Public Class frmRaiseComplaintWithTorrania
+    ''' <summary>The vendor's complaint server: appSettings "ComplaintServer" of the program's .config, else this machine.</summary>
+    Private ReadOnly ComplaintServer As String = If(System.Configuration.ConfigurationManager.AppSettings("ComplaintServer"), "http://127.0.0.1:8731")
     Private Sub frmRaiseComplaintWithTorrania_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
     Private Sub enabledisablecontrols(ByVal Isenable As Boolean, ByVal DisplayText As String)
@@ -77,7 +79,7 @@ Public Class frmRaiseComplaintWithTorrania
         End Try
         Try
             Using testClient = New System.Net.WebClient()
-                Using testStream = testClient.OpenRead("http://support.example")
+                Using testStream = testClient.OpenRead(ComplaintServer)
                 End Using
             End Using
         Catch
@@ -123,7 +125,7 @@ Public Class frmRaiseComplaintWithTorrania
         End Try
 
         Try
-            Dim absUrl As String = "http://support.example/ReceiveComplaints.aspx"
+            Dim absUrl As String = ComplaintServer & "/ReceiveComplaints.aspx"
             Dim encoding As New ASCIIEncoding()
             Dim postData As String = String.Format("CustomerName={0}&CustomerCity={1}&CustomerAddress={2}&ContactPersonName={3}&ContactPersonNumber={4}&ContactPersonEmail={5}&Description={6}&EmployeesCount={7}&DevicesCount={8}&SerialNumbers={9}&ActivationCode={10}&LicenseKey={11}", txt_CustomerName.Text.Trim(), txt_City.Text.Trim(), txt_Address.Text.Trim(), txt_Name.Text.Trim(), txt_Number.Text.Trim(), txt_Email.Text.Trim(), txt_Description.Text.Trim(), EmployeesCount.ToString().Trim(), DevicesCount.ToString().Trim(), DevicesSerialNumbers.ToString().Trim(), ActivationCode.ToString.Trim(), License.ToString.Trim())
             Dim dataBytes As Byte() = encoding.GetBytes(postData)
