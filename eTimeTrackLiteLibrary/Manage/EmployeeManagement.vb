@@ -403,5 +403,14 @@ Namespace Manage
             End Try
         End Function
 
+        ''' <summary>The employee code of the employee enrolled in the devices under a device code; "" when none is.</summary>
+        Public Shared Sub GetEmployeeCodeByEmployeeDeviceCode(ByVal DeviceCode As String, ByRef EmployeeCode As String, ByRef ErrObj As ErrorObj)
+            Try
+                EmployeeCode = CStr(If(DatabaseConnection.ExecuteScalar("SELECT EmployeeCode FROM Employees WHERE DeviceCode=@p0", DeviceCode), ""))
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
     End Class
 End Namespace
