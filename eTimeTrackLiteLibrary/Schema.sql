@@ -137,6 +137,14 @@ CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT);
 CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT);
 
 -- == Reports, canteen, memos (issues 7 and 8)
+CREATE TABLE CanteenItems (CanteenItemId INTEGER PRIMARY KEY AUTOINCREMENT, CanteenItemName TEXT NOT NULL DEFAULT '', CanteenItemSName TEXT DEFAULT '',
+  CanteenItemCode TEXT NOT NULL DEFAULT '', EmployeeContribution REAL DEFAULT 0, EmployerContribution REAL DEFAULT 0);
+CREATE TABLE CanteenTimings (CanteenTimingId INTEGER PRIMARY KEY AUTOINCREMENT, CanteenTimingName TEXT NOT NULL DEFAULT '', CanteenTimingCode TEXT DEFAULT '',
+  DefaultItem INTEGER DEFAULT 0, BeginTime TEXT DEFAULT '00:00', EndTime TEXT DEFAULT '00:00');
+-- The fields a custom CSV export writes, in order, per report (frm_customReport).
+CREATE TABLE ExportedLists (ReportName TEXT NOT NULL, FieldOrder INTEGER NOT NULL, Name TEXT DEFAULT '', Valuename TEXT DEFAULT '');
+CREATE TABLE CustomOTSettings (WorkDurationTransactionCode TEXT DEFAULT '', NormalOTTransactionCode TEXT DEFAULT '', HolidayOTTransactionCode TEXT DEFAULT '',
+  WeeklyOffOTTransactionCode TEXT DEFAULT '', NormalOTMultiplyBy REAL DEFAULT 1, HolidayOTMultiplyBy REAL DEFAULT 1, WeekOffOTMultiplyBy REAL DEFAULT 1);
 
 -- == Payroll (issue 9)
 

@@ -7,5 +7,8 @@ Namespace Data.Common
         Public Overrides Function ToString() As String
             Return Name
         End Function
+
+        ''' <summary>The value behind the name: a column name of a custom export, a running total.</summary>
+        Public Property Valuename As String = ""
     End Class
 End Namespace
