@@ -54,7 +54,8 @@ Partial Public Class frmReportViewer
         End If
     End Sub
 
-    Private Sub frmReportViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmReportViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GenerateReportByName()
     End Sub
     ''' <summary>
     ''' Builds the daily punch snapshot, one row per listed employee, then picks the layout by
