@@ -1,7 +1,10 @@
+#If False Then ' the attribute stands on frmReportFilter3.2.Designer.vb
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+#End If
 Partial Class frmReportFilter3
     Inherits System.Windows.Forms.Form
 
+#If False Then ' Dispose and InitializeComponent of this form are built from frmReportFilter3.2.Designer.vb
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -10,10 +13,12 @@ Partial Class frmReportFilter3
         End If
         MyBase.Dispose(disposing)
     End Sub
+#End If
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+#If False Then
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -681,6 +686,7 @@ Partial Class frmReportFilter3
         Me.PerformLayout()
 
     End Sub
+#End If
     Friend WithEvents drp_ReportType As System.Windows.Forms.ComboBox
     Friend WithEvents Dtp_Todate As System.Windows.Forms.DateTimePicker
     Friend WithEvents lbl_todate As System.Windows.Forms.Label

@@ -14,6 +14,15 @@ Partial Public Class frmReportViewer
     Public ShowContactNo As Boolean
     Public GroupType As String = ""
     Public dtEmpCountWithDesignation As DataTable
+    Public dtEmployeesList As DataTable
+    Public CheckTime As String = ""
+    Public ContiousAbnormallydays As Integer
+    Public arrCompanyId As ArrayList
+    Public arrDepartmentId As ArrayList
+    Public WorkDurationTransactionCode As String = ""
+    Public NormalOTTransactionCode As String = ""
+    Public HolidayOTTransactionCode As String = ""
+    Public WeeklyOffOTTransactionCode As String = ""
 
     ''' <summary>Generates the report ReportName asks for (called from the Load handler).</summary>
     Private Sub GenerateReportByName()

@@ -12,6 +12,7 @@ Partial Public Class frmReportViewer
     Public objEmployeeList As ArrayList
     Dim ObjSourceDataset As DataSet
 
+#If False Then ' the fuller copies of these six members (minimum punch difference) are built from frmReportViewer.7.vb
     ''' <summary>
     ''' Builds one LogRecords row per work code and day on which the employee punched that code.
     ''' Nothing is added for an employee with no records in SourceDataset.Tables(0).
@@ -455,6 +456,7 @@ Partial Public Class frmReportViewer
 
     End Sub
 
+#End If
     ''' <summary>
     ''' One row per employee for the whole range, with punch counts per work code. The row is added
     ''' whenever at least one work code exists, even if every count is 0.
