@@ -8,7 +8,7 @@ Partial Public Class frmMain
     ''' dialog. ReportName is the value handed to the filter form, while Text only sets the window
     ''' caption.
     ''' </summary>
-    Private Sub AttendanceSummaryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AttendanceSummaryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttendanceSummaryReportToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         frm.ReportName = "Attendance Summary Report"
         frm.Text = "Attendance Summary Report"
@@ -19,8 +19,123 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub SAPP10P20ExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>Opens a report filter form with its ReportName, caption and report type preset.</summary>
+    Private Sub OpenReportFilter(ByVal frm As Form, ByVal ReportName As String, ByVal ReportType As String)
+        CallByName(frm, "ReportName", CallType.Let, ReportName)
+        frm.Text = ReportName
+        If ReportType <> "" Then CType(frm.Controls.Find("drp_ReportType", True)(0), ComboBox).SelectedItem = ReportType
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub BasicAttendanceReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BasicAttendanceReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterdaily, "Daily Attendance Report", "Basic Report")
+    End Sub
+    Private Sub DetailedAttendanceReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetailedAttendanceReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterdaily, "Daily Attendance Report", "Detailed Report")
+    End Sub
+    Private Sub DailySummaryAttendanceReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailySummaryAttendanceReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterdaily, "Daily Attendance Report", "Summary Report")
+    End Sub
+    Private Sub DailySummaryAttendanceReportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailySummaryAttendanceReportToolStripMenuItem1.Click
+        OpenReportFilter(New frmReportFilterdaily, "Daily Attendance Report", "Detailed Summary Report")
+    End Sub
+    Private Sub InOutDurationReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InOutDurationReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterdaily, "Daily Attendance Report", "In Out Duration Report")
+    End Sub
+    Private Sub CSVExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CSVExportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterdaily, "Daily Attendance Report", "CSV Export")
+    End Sub
+    Private Sub PresentReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresentReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Present", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub AbsentReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AbsentReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Absent", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub LateComingReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LateComingReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Late Coming", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub EarlyGoingReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EarlyGoingReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Early Going", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub ShortWorkedRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShortWorkedRecordsToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Short Worked", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub MissedOutPunchReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MissedOutPunchReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Missed Out Punch", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub LeaveRecordsReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeaveRecordsReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "On Leave", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub OutDoorDutyRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutDoorDutyRecordsToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "On OutDoor Duty", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+    Private Sub ExtraWorkedRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExtraWorkedRecordsToolStripMenuItem.Click
+        Dim frm As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Extra Worked", .Owner = Me}
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub SAPP10P20ExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SAPP10P20ExportToolStripMenuItem.Click
         Dim frm As New frmP10P20Export
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub DepartmentSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartmentSummaryToolStripMenuItem.Click
+        Dim frm As New frmReportFilterDepartmentsummary With {.ReportName = "Department Summary Report"}
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub GenerateMemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerateMemo.Click
+        Dim frm As New frmGenerateMemo
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+        Dim frm As New frm_customReport With {.ReportName = "Attendance Logs"}
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
+        Dim frm As New frm_customReport With {.ReportName = "Device Logs"}
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub AttendanceLogsEmployeeWiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttendanceLogsEmployeeWiseToolStripMenuItem.Click
+        Dim frm As New frmReportFilterLogReports With {.ReportName = "Log Records Report"}
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
+        Dim frm As New frmThirdParty
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub WorkCodeWiseDailyReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkCodeWiseDailyReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterLogReports With {.ReportName = "Work Code Report(Daily)"}
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub WorkCodeWiseSummaryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkCodeWiseSummaryReportToolStripMenuItem.Click
+        Dim frm As New frmReportFilterLogReports With {.ReportName = "Work Code Report(Consolidated)"}
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub CanteenMenuItemsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CanteenMenuItemsToolStripMenuItem.Click
+        Dim frm As New frmCanteenItems
+        frm.Owner = Me
+        frm.ShowDialog()
+    End Sub
+    Private Sub CanteenTimingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CanteenTimingsToolStripMenuItem.Click
+        Dim frm As New frmCanteenTimings
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
@@ -31,7 +146,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         ' This handler and MonthlyHourwiseSummaryToolStripMenuItem_Click pass the same ReportName.
         ' They differ only in the drp_ReportType preset and the caption.
         Dim frm As New frmReportFilterMonthlyandYearly
@@ -42,6 +157,43 @@ Partial Public Class frmMain
         frm.drp_ReportType.SelectedItem = "CSV Export(Short Report)"
         frm.Owner = Me
         frm.ShowDialog()
+    End Sub
+
+    Private Sub MonthlyBasicReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyBasicReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "Basic Report")
+    End Sub
+    Private Sub MonthlySummaryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlySummaryReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "Summary Report")
+    End Sub
+    Private Sub MonthlyBasicWorkDurationReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyBasicWorkDurationReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "Basic Work Duration")
+    End Sub
+    Private Sub MonthlyDetailedWorkDurationReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyDetailedWorkDurationReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "Detailed Work Duration")
+    End Sub
+    Private Sub MonthlyPeriodWiseReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyPeriodWiseReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "Periodwise Report")
+    End Sub
+    Private Sub OTSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OTSummaryToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "OT Summary")
+    End Sub
+    Private Sub CSVExportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CSVExportToolStripMenuItem1.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Monthly Status Report", "CSV Export")
+    End Sub
+    Private Sub EmployeeShiftSchedulerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeShiftSchedulerToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Employee Shift Scheduler", "")
+    End Sub
+    Private Sub MusterRollReportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MusterRollReportToolStripMenuItem1.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "MUSTER ROLL CUM WAGES REGISTER", "")
+    End Sub
+    Private Sub FormJToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FormJToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "FORM J", "")
+    End Sub
+    Private Sub DetailedFormJToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetailedFormJToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Detailed FORM J", "")
+    End Sub
+    Private Sub LeaveSummaryToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeaveSummaryToolStripMenuItem1.Click
+        OpenReportFilter(New frmReportFilterMonthlyandYearly, "Leave Summary Report", "")
     End Sub
 
     Private Sub ShiftGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
@@ -125,7 +277,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub AttendanceInOutStatusReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AttendanceInOutStatusReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttendanceInOutStatusReportToolStripMenuItem.Click
         Dim frm As New frmReportFilterdaily
         ' Owner is assigned before the presets here, which is harmless because all of them are
         ' still set before ShowDialog.
@@ -136,7 +288,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub LastDayStatusReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LastDayStatusReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastDayStatusReportToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         ' This handler uses the same frmReportFilter3 form as the daily reports. Only ReportName
         ' tells this report apart from them.
@@ -144,6 +296,52 @@ Partial Public Class frmMain
         frm.Text = "Last Day Status Report"
         frm.Owner = Me
         frm.ShowDialog()
+    End Sub
+
+    Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
+        OpenReportFilter(New frmReportFilter3, "Random Check Report", "")
+    End Sub
+    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
+        OpenReportFilter(New frmReportFilter3, "Daily Log Report", "")
+    End Sub
+    Private Sub ContinuesAbnormallyReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContinuesAbnormallyReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "Continous Abnormally Report", "")
+    End Sub
+    Private Sub DailyEmployeeWiseLogReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailyEmployeeWiseLogReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "Daily Log Report", "")
+    End Sub
+    Private Sub LeaveEntriesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeaveEntriesToolStripMenuItem1.Click
+        OpenReportFilter(New frmReportFilter3, "Leave Entries Report", "")
+    End Sub
+    Private Sub OutDoorEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutDoorEntriesToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "OutDoor Entries Report", "")
+    End Sub
+    Private Sub CompanyGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyGraph.Click
+        OpenReportFilter(New frmReportFilter3, "Company Graph", "")
+    End Sub
+    Private Sub CompanyMatrix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyMatrix.Click
+        OpenReportFilter(New frmReportFilter3, "Company Employement Type Matrix", "")
+    End Sub
+    Private Sub DepartmentGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartmentGraph.Click
+        OpenReportFilter(New frmReportFilter3, "Department Graph", "")
+    End Sub
+    Private Sub DepartmentMatrix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartmentMatrix.Click
+        OpenReportFilter(New frmReportFilter3, "Department Employement Type Matrix", "")
+    End Sub
+    Private Sub EmployeeGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeGraph.Click
+        OpenReportFilter(New frmReportFilter3, "Employee Graph", "")
+    End Sub
+    Private Sub WorkingEmployeesReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkingEmployeesReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "Employee Details Report", "")
+    End Sub
+    Private Sub ResignedEmployeesReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResignedEmployeesReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "Employee Details Report", "")
+    End Sub
+    Private Sub DailyEmployeeWiseConsumptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailyEmployeeWiseConsumptionToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "Daily Canteen Report", "")
+    End Sub
+    Private Sub SummaryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SummaryReportToolStripMenuItem.Click
+        OpenReportFilter(New frmReportFilter3, "Canteen Summary Report", "")
     End Sub
 
     Private Sub GreetingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -166,7 +364,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub MonthlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         frm.ReportName = "Monthly Late Arrival/Early Departure Report"
         frm.Text = "Monthly Late Arrival/Early Departure Report"
@@ -174,7 +372,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub CustomMonthlyStatusReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CustomMonthlyStatusReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomMonthlyStatusReportToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         frm.ReportName = "Custom Monthly Status Report"
         frm.Text = "Custom Monthly Status Report"
@@ -191,7 +389,7 @@ Partial Public Class frmMain
         frm.Show()
     End Sub
 
-    Private Sub ManualEntryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ManualEntryReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualEntryReportToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         frm.ReportName = "Manual Entries Report"
         frm.Text = "Manual Entries Report"
@@ -234,7 +432,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub MonthlyHourwiseSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyHourwiseSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyHourwiseSummaryToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         ' This is the same ReportName as the plain Monthly Status Report. The hour-wise variant is
         ' selected only by the drp_ReportType value, so changing the caption alone does not change
@@ -246,7 +444,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub MonthlyDesignationSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyDesignationSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyDesignationSheetToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         ' Shares the Monthly Status Report name. Only the drp_ReportType value makes this the
         ' designation sheet.
@@ -267,7 +465,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub WorkCodeReportDailyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WorkCodeReportDailyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkCodeReportDailyToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         frm.ReportName = "Work Code Report(Daily)"
         frm.Text = "Work Code Report(Daily)"
@@ -275,7 +473,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub WorkCodeReportConsolidatedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WorkCodeReportConsolidatedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkCodeReportConsolidatedToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         frm.ReportName = "Work Code Report(Consolidated)"
         frm.Text = "Work Code Report(Consolidated)"
@@ -283,7 +481,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub PunchReportByDatetimeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub PunchReportByDatetimeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PunchReportByDatetimeToolStripMenuItem.Click
         Dim frm As New frmReportFilterdailySnap
         frm.ReportName = "Daily Snapshot Report"
         frm.Text = "Daily Snapshot Report"
@@ -294,14 +492,14 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub DeviceLogsCountReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeviceLogsCountReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeviceLogsCountReportToolStripMenuItem.Click
         Dim frm As New frmReportFilterLogReports
         frm.ReportName = "Device Logs Count Report"
         frm.Text = "Device Logs Count Report"
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
-    Private Sub MonthlyFirstInReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyFirstInReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyFirstInReportToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         frm.ReportName = "Monthly First In Report"
         frm.Text = "Monthly First In Report"
@@ -310,7 +508,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub MonthlyLateEarlyMusterReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyLateEarlyMusterReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyLateEarlyMusterReportToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         ' Shares the Monthly Status Report name. The Late+Early Muster Detail variant comes only
         ' from the combo preset.
@@ -337,14 +535,14 @@ Partial Public Class frmMain
         Frm.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub DailyExceptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DailyExceptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailyExceptionToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         frm.ReportName = "Daily Exception Report"
         frm.Text = "Daily Exception Report"
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
-    Private Sub MonthlySummaryDurationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub MonthlySummaryDurationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlySummaryDurationToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         frm.ReportName = "Monthly Duration Summary Report"
         frm.Text = "Monthly Duration Summary Report"
@@ -352,7 +550,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub CustomOTReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub CustomOTReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomOTReportToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyCustomOT
         frm.ReportName = "Custom OT Report"
         frm.Text = "Custom OT Report"
@@ -360,7 +558,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub MonthlyCSVExportSpineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyCSVExportSpineToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyCSVExportSpineToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         frm.ReportName = "Monthly CSV Export Report"
         frm.Text = "Monthly CSV Export Report"
@@ -374,7 +572,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub MonthlyDetailedWorkDurationReportFourPunchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MonthlyDetailedWorkDurationReportFourPunchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonthlyDetailedWorkDurationReportFourPunchToolStripMenuItem.Click
         Dim frm As New frmReportFilterMonthlyandYearly
         ' Shares the Monthly Status Report name. The four-punch variant comes only from the combo
         ' preset, and the caption is for display.
@@ -385,7 +583,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub DailySheetDeisgnationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DailySheetDeisgnationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailySheetDeisgnationToolStripMenuItem.Click
         Dim frm As New frmReportFilter3
         frm.ReportName = "Daily Sheet Designation"
         frm.Text = "Daily Sheet Designation"

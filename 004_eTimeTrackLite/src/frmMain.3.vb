@@ -701,7 +701,7 @@ Partial Public Class frmMain
         Export.Show()
     End Sub
 
-    Private Sub YearlyReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub YearlyReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YearlyReportsToolStripMenuItem.Click
         Dim objfrmReportFilterMonthlyandYearly As New frmReportFilterMonthlyandYearly
         ' ReportName is assigned before ShowDialog, so the filter form already has it when it
         ' loads.

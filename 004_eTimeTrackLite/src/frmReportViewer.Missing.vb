@@ -102,12 +102,16 @@ Partial Public Class frmReportViewer
                                 CalculateMonthlySummary(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
                             Case "OT Summary"
                                 CalculateOTSummary(objEmployee, Days, DayFrom, ObjSourceDataset, Target, ReportType)
-                            Case "Detailed Report", "In Out Duration Report"
+                            Case "Detailed Work Duration"
                                 CalculateDetailedWorkingDuration(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
-                            Case "Detailed Report(Four Punch)"
+                            Case "Detailed Work Duration(Four Punch)"
                                 CalculateDetailedWorkingDurationFourPunch(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
-                            Case "Period Wise Report"
+                            Case "Periodwise Report"
                                 CalculatePeriodwiseReportSummary(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
+                            Case "Monthly Hour Wise Summary"
+                                CalculateMonthlyDurationSummary(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
+                            Case "Late+Early Muster Detail"
+                                CalculateMonthlyLateArrivalEarlyDepartureReport(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
                             Case Else
                                 CalculateBasicWorkingDuration(objEmployee, Days, DayFrom, ObjSourceDataset, Target)
                         End Select
@@ -317,7 +321,7 @@ Partial Public Class frmReportViewer
             Dim Punches As New DataView(Logs.Tables(0), "EmployeeId=" & objEmployee.EmployeeId, "LogDate", DataViewRowState.CurrentRows)
             If Punches.Count = 0 Then Continue For
             Dim IsIn As Boolean = (Punches.Count Mod 2 = 1)
-            If (ReportType = "In") = IsIn Then AddPunchRow(Punches(Punches.Count - 1), TargetDataset)
+            If (String.Compare(ReportType, "in", True) = 0) = IsIn Then AddPunchRow(Punches(Punches.Count - 1), TargetDataset)
         Next
     End Sub
 
