@@ -64,15 +64,6 @@ Namespace Utilities
             Return New Date(Value.Year, Value.Month, Date.DaysInMonth(Value.Year, Value.Month))
         End Function
 
-        ''' <summary>The week of the year (weeks start on Sunday, the first week holds 1 January).</summary>
-        Public Shared Function CalculateWeekNumber(ByVal Value As Date) As Integer
-            Return Globalization.CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(Value, Globalization.CalendarWeekRule.FirstDay, DayOfWeek.Sunday)
-        End Function
-
-        Public Shared Function PrefixZeroInString(ByVal Value As String, ByVal Length As Integer) As String
-            Return CStr(Value).PadLeft(Length, "0"c)
-        End Function
-
         ''' <summary>The provider name under which SQL Server databases are recorded ("sqloledb" becomes "SQLOLEDB").</summary>
         Public Shared Sub GetSQLProviderType(ByRef ProviderName As Object)
             If LCase(CStr(ProviderName)) = "sqloledb" Then ProviderName = "SQLOLEDB"
@@ -130,6 +121,16 @@ Namespace Utilities
             Dim Text As String = If(Whole = 0, "Zero", Words(Whole))
             If Cents > 0 Then Text &= " and " & Cents.ToString("00") & "/100"
             Return Text & " Only"
+        End Function
+
+        ''' <summary>Pads Value on the left with zeros to Digits characters.</summary>
+        Public Shared Sub PrefixZeroInString(ByRef Value As String, ByVal Digits As Integer)
+            Value = Value.PadLeft(Digits, "0"c)
+        End Sub
+
+        ''' <summary>The week of the month a date falls in: "1st" .. "5th".</summary>
+        Public Shared Function CalculateWeekNumber(ByVal Day As Date) As String
+            Return New String() {"1st", "2nd", "3rd", "4th", "5th"}((Day.Day - 1) \ 7)
         End Function
 
     End Class
