@@ -528,6 +528,70 @@ Partial Public Class frmMain
         objfrmleaveSummary.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmleaveSummary.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
+    Private Sub SalaryStructuresToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalaryStructuresToolStripMenuItem.Click
+        ShowPayrollChild(New frmSalaryStructure)
+    End Sub
+    Private Sub LoansToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoansToolStripMenuItem.Click
+        ShowPayrollChild(New frmLoan)
+    End Sub
+    Private Sub ReimbursementRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReimbursementRecordsToolStripMenuItem.Click
+        ShowPayrollChild(New frmReimbrusement)
+    End Sub
+    Private Sub PayslipRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PayslipRecordsToolStripMenuItem.Click
+        ShowPayrollChild(New frmEmployeePayslip)
+    End Sub
+    ''' <summary>Opens a payroll screen as a maximised MDI child, as the other registers open.</summary>
+    Private Sub ShowPayrollChild(ByVal PayrollForm As Form)
+        PayrollForm.MdiParent = Me
+        PayrollForm.Show()
+        PayrollForm.WindowState = Windows.Forms.FormWindowState.Normal
+        PayrollForm.WindowState = Windows.Forms.FormWindowState.Maximized
+    End Sub
+    Private Sub GeneratePayslipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GeneratePayslipToolStripMenuItem.Click
+        ShowPayrollReportFilter("Generate Payslip")
+    End Sub
+    Private Sub GeneratePayslipWithAttendanceDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GeneratePayslipWithAttendanceDetailsToolStripMenuItem.Click
+        ShowPayrollReportFilter("Generate Payslip With Attendance Details")
+    End Sub
+    Private Sub PTReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PTReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Monthly PT Report")
+    End Sub
+    Private Sub ESICReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ESICReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Monthly ESIC Report")
+    End Sub
+    Private Sub PFReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PFReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Monthly PF Report")
+    End Sub
+    Private Sub TDSReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TDSReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Monthly TDS Report")
+    End Sub
+    Private Sub OTReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OTReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Monthly OT Details Report")
+    End Sub
+    Private Sub LOPReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LOPReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Monthly LOP Details Report")
+    End Sub
+    Private Sub BankTransferStatementToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BankTransferStatementToolStripMenuItem.Click
+        ShowPayrollReportFilter("Bank Transfer Statement Report")
+    End Sub
+    Private Sub Form2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Form2ToolStripMenuItem.Click
+        ShowPayrollReportFilter("Form 2A")
+    End Sub
+    Private Sub LoanReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoanReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Loan Details Report")
+    End Sub
+    Private Sub ReimbursementReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReimbursementReportToolStripMenuItem.Click
+        ShowPayrollReportFilter("Reimbursement Details Report")
+    End Sub
+    ''' <summary>Opens the payroll report filter for a report, as the payroll program does.</summary>
+    Private Sub ShowPayrollReportFilter(ByVal ReportName As String)
+        Dim ReportForm As New frmPayrollReportFilter
+        ReportForm.lbl_ReportName.Text = ReportName
+        ReportForm.Text = ReportName
+        ReportForm.ReportName = ReportName
+        ReportForm.Owner = Me
+        ReportForm.ShowDialog()
+    End Sub
     Private Sub EmployeeShiftsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim frmEmployeeShifts As New frmEmployeeShifts
         frmEmployeeShifts.MdiParent = Me
