@@ -141,3 +141,23 @@ CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT);
 -- == Payroll (issue 9)
 
 -- == Visitors, vehicles, access cards (issue 11)
+CREATE TABLE Visitors (VisitorId INTEGER PRIMARY KEY AUTOINCREMENT, VisitorName TEXT NOT NULL, VisitorCompany TEXT DEFAULT '', VisitorAddress TEXT DEFAULT '',
+  VisitorPhoneNo TEXT DEFAULT '', VisitorMobileNo TEXT DEFAULT '', VisitorEmail TEXT DEFAULT '', VisitorRemarks TEXT DEFAULT '', VisitorLocation TEXT DEFAULT '',
+  VisitorType TEXT DEFAULT '', VisitorDesignation TEXT DEFAULT '', IsRegularVisitor INTEGER DEFAULT 0, IsVIPVisitor INTEGER DEFAULT 0, FpTemplate1 TEXT DEFAULT '', FpTemplate2 TEXT DEFAULT '');
+CREATE TABLE VisitorLogs (VisitorLogId INTEGER PRIMARY KEY AUTOINCREMENT, VisitorId INTEGER NOT NULL, VisitorName TEXT DEFAULT '', EmployeeId INTEGER DEFAULT 0,
+  EmployeeName TEXT DEFAULT '', EmployeeCompany TEXT DEFAULT '', EmployeeDepartment TEXT DEFAULT '', EmployeeDesignation TEXT DEFAULT '', EmployeeWorkPlace TEXT DEFAULT '',
+  EmployeeExtensionNo TEXT DEFAULT '', Purpose TEXT DEFAULT '', GateNo TEXT DEFAULT '', VechileRegNo TEXT DEFAULT '', VehicleType TEXT DEFAULT '', VisitorInTime DATETIME,
+  VisitorOutTime DATETIME, VisitorStatus TEXT DEFAULT '', BadgeValidity TEXT DEFAULT '', MaterialCarried TEXT DEFAULT '', AccessCardId INTEGER DEFAULT 0, IdCard TEXT DEFAULT '',
+  VisitorLogRemarks TEXT DEFAULT '', IsAlone INTEGER DEFAULT 1, NoofPeople TEXT DEFAULT '');
+CREATE TABLE Vehicles (VehicleId INTEGER PRIMARY KEY AUTOINCREMENT, VehicleNumber TEXT NOT NULL, VehicleType TEXT DEFAULT '', VehicleBrand TEXT DEFAULT '',
+  VehicleModel TEXT DEFAULT '', VehicleEdition TEXT DEFAULT '', VehicleOwnerName TEXT DEFAULT '', VehicleOwnerPhoneNumber TEXT DEFAULT '', RecordStatus INTEGER DEFAULT 1);
+-- The vehicle types the vehicle screens offer ("None" is a new vehicle's type).
+CREATE TABLE VehicleTypes (VehicleType TEXT PRIMARY KEY);
+INSERT INTO VehicleTypes (VehicleType) VALUES ('None'), ('2 Wheeler'), ('4 Wheeler');
+CREATE TABLE VehicleLogs (VehicleLogId INTEGER PRIMARY KEY AUTOINCREMENT, VehicleId INTEGER NOT NULL, EmployeeId INTEGER DEFAULT 0, EmployeeCode TEXT DEFAULT '',
+  EmployeeName TEXT DEFAULT '', CompanySName TEXT DEFAULT '', DepartmentSName TEXT DEFAULT '', Purpose TEXT DEFAULT '', GateNumber TEXT DEFAULT '',
+  MaterialCarriedInside TEXT DEFAULT '', Status TEXT DEFAULT '', VehicleInTime DATETIME, VehicleOutTime DATETIME, BadgeRemarks TEXT DEFAULT '', BadgeValidity TEXT DEFAULT '');
+CREATE TABLE AccessCards (AccessCardId INTEGER PRIMARY KEY AUTOINCREMENT, AccessCardNumber TEXT NOT NULL UNIQUE, AccessCardName TEXT DEFAULT '', Description TEXT DEFAULT '');
+-- A card's rights on a terminal: the dates and daily hours, in the terminal's time zone TimeZoneIndex (1 to 50).
+CREATE TABLE AccessCardDevices (AccessCardDeviceId INTEGER PRIMARY KEY AUTOINCREMENT, AccessCardId INTEGER NOT NULL, DeviceId INTEGER NOT NULL, FromDate DATETIME,
+  ToDate DATETIME, BeginTime TEXT DEFAULT '00:00', EndTime TEXT DEFAULT '23:59', TimeZoneIndex INTEGER NOT NULL);
