@@ -294,7 +294,7 @@ Public Class frmLogin
             objws.Url = Main.ObjMasterSettings.WebURL
             objws.Timeout = 2000
             Dim ds As New DataSet
-            Dim dsAction As New Data.DataSet
+            Dim dsAction As New System.Data.DataSet
 
             ds.Tables.Add("LiecenceDetails")
             ds.Tables("LiecenceDetails").Columns.Add("ActivationCode")
