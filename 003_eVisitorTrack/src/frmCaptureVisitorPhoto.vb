@@ -26,7 +26,13 @@ Public Class frmCaptureVisitorPhoto
     Declare Function capCreateCaptureWindowA Lib "avicap32.dll" (ByVal lpszWindowName As String, ByVal dwStyle As Integer, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Short, ByVal hWndParent As Integer, ByVal nID As Integer) As Integer
     Declare Function capGetDriverDescriptionA Lib "avicap32.dll" (ByVal wDriver As Short, ByVal lpszName As String, ByVal cbName As Integer, ByVal lpszVer As String, ByVal cbVer As Integer) As Boolean
     Private Sub frmCapture_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        OpenPreviewWindow()
+        ' Without the avicap32 capture driver (as on Mono) the form still opens, says why, and
+        ' keeps Browse and Save.
+        Try
+            OpenPreviewWindow()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
         btn_SavePhoto.Enabled = False
     End Sub
 
