@@ -13,7 +13,7 @@ Namespace Manage
             Return DatabaseConnection.FilterTable(Table, Filter)
         End Function
 
-        Public Shared Sub GetCompanyNamesList(ByRef CompanyList As ArrayList, ByVal AccessInvisible As Boolean, ByVal CompanyIdList As String, ByRef ErrObj As ErrorObj)
+        Public Shared Function GetCompanyNamesList(ByRef CompanyList As ArrayList, ByVal AccessInvisible As Boolean, ByVal CompanyIdList As String, ByRef ErrObj As ErrorObj) As Integer
             Try
                 For Each Row As DataRow In LoadCompanies(AccessInvisible, CompanyIdList).Rows
                     CompanyList.Add(New RecordList With {.Id = CInt(Row("CompanyId")), .Name = CStr(Row("CompanyFName"))})
@@ -21,7 +21,8 @@ Namespace Manage
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
-        End Sub
+            Return CompanyList.Count
+        End Function
 
         ''' <summary>The grid of the companies screen: CompanyId, CompanyFName, CompanySName, CompanyIsVisible (Boolean).</summary>
         Public Shared Sub GetCompanyDetails(ByRef View As DataView, ByVal AccessInvisible As Boolean, ByVal CompanyIdList As String, ByRef ErrObj As ErrorObj)

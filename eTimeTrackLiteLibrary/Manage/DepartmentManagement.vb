@@ -5,7 +5,7 @@ Namespace Manage
     ''' <summary>Departments and their heads (employees who get the department's notifications).</summary>
     Public Class DepartmentManagement
 
-        Public Shared Sub GetDepartmentNamesList(ByRef DepartmentList As ArrayList, ByRef ErrObj As ErrorObj)
+        Public Shared Function GetDepartmentNamesList(ByRef DepartmentList As ArrayList, ByRef ErrObj As ErrorObj) As Integer
             Try
                 For Each Row As DataRow In DatabaseConnection.GetDataTable("SELECT DepartmentId, DepartmentFName FROM Departments ORDER BY DepartmentId").Rows
                     DepartmentList.Add(New RecordList With {.Id = CInt(Row("DepartmentId")), .Name = CStr(Row("DepartmentFName"))})
@@ -13,7 +13,8 @@ Namespace Manage
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
-        End Sub
+            Return DepartmentList.Count
+        End Function
 
         ''' <summary>The grid of the departments screen: DepartmentId, DepartmentFName, DepartmentSName, Description.</summary>
         Public Shared Sub GetDepartmentList(ByRef View As DataView, ByRef ErrObj As ErrorObj)
