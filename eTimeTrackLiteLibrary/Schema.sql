@@ -134,7 +134,70 @@ CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT);
 -- == Shifts, holidays, leaves, manual entries, attendance (issue 5)
 
 -- == Devices, device logs, access control (issue 6)
-CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT);
+CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT,
+  DeviceFName TEXT DEFAULT '', DeviceSName TEXT DEFAULT '', DeviceDirection TEXT DEFAULT 'inout', SerialNumber TEXT DEFAULT '', ConnectionType TEXT DEFAULT 'Tcp/IP',
+  IpAddress TEXT DEFAULT '', BaudRate TEXT DEFAULT '', ComPort TEXT DEFAULT '', CommKey TEXT DEFAULT '0', DownLoadType INTEGER DEFAULT 1, DeviceLocation TEXT DEFAULT '',
+  DeviceType TEXT DEFAULT 'Attendance', FaceDeviceType TEXT DEFAULT '', DeviceActivationCode TEXT DEFAULT '', CompanyId INTEGER DEFAULT 1,
+  LastLogDownloadDate DATETIME, C1 TEXT DEFAULT 'False');
+-- The activation codes the device-activation service confirmed, per serial number (empty on a fresh install).
+CREATE TABLE DeviceActivations (SerialNumber TEXT NOT NULL, ActivationCode TEXT NOT NULL);
+-- Punches downloaded from the terminals: UserId is the code in the device, C1 the device's direction,
+-- C4 the attendance state (punch direction id), C5 the verify mode.
+CREATE TABLE DeviceLogs (DeviceLogId INTEGER PRIMARY KEY AUTOINCREMENT, DownloadDate DATETIME, DeviceId INTEGER NOT NULL, UserId TEXT NOT NULL,
+  LogDate DATETIME NOT NULL, Direction TEXT DEFAULT '', AttDirection TEXT DEFAULT '', C1 TEXT DEFAULT '', C2 TEXT DEFAULT '', C3 TEXT DEFAULT '', C4 TEXT DEFAULT '',
+  C5 TEXT DEFAULT '', C6 TEXT DEFAULT '', C7 TEXT DEFAULT '', WorkCode TEXT DEFAULT '0', FileName TEXT DEFAULT '', AttendancePhoto BLOB, IsApproved INTEGER DEFAULT 1,
+  TableName TEXT DEFAULT 'DeviceLogs');
+CREATE TABLE DeviceStatusLogs (DeviceStatusLogId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceId INTEGER NOT NULL, DeviceStatus TEXT DEFAULT '', LastDeviceStatusOn DATETIME);
+CREATE TABLE EmployeesBio (BioId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, EmployeeCodeInDevice TEXT DEFAULT '', Bio TEXT DEFAULT '',
+  BioType TEXT DEFAULT 'Fingerprint', BioVersion TEXT DEFAULT '', FingerIndex INTEGER DEFAULT 0, CompanyId INTEGER DEFAULT 1);
+CREATE TABLE ParallelDatabaseDetails (DeviceId TEXT DEFAULT '', DatabaseType TEXT DEFAULT '', ServerName TEXT DEFAULT '', Port TEXT DEFAULT '', Service TEXT DEFAULT '',
+  DatabaseName TEXT DEFAULT '', DatabaseUserName TEXT DEFAULT '', DatabasePassword TEXT DEFAULT '', TableName TEXT DEFAULT '', EmployeeCode TEXT DEFAULT '',
+  LogDateTime TEXT DEFAULT '', LogDateTimeFormat TEXT DEFAULT '', LogDateTime2 TEXT DEFAULT '', LogDateTime2Format TEXT DEFAULT '', LogDate TEXT DEFAULT '',
+  LogDateFormat TEXT DEFAULT '', LogDate2 TEXT DEFAULT '', LogDate2Format TEXT DEFAULT '', LogTime TEXT DEFAULT '', LogTimeFormat TEXT DEFAULT '', LogTime2 TEXT DEFAULT '',
+  LogTime2Format TEXT DEFAULT '', DownloadDate TEXT DEFAULT '', DownloadDateFormat TEXT DEFAULT '', Direction TEXT DEFAULT '', InValue TEXT DEFAULT '',
+  OutValue TEXT DEFAULT '', DeviceShortName TEXT DEFAULT '', SerialNumb TEXT DEFAULT '', VerifyMode TEXT DEFAULT '', WorkCode TEXT DEFAULT '', AttPhoto TEXT DEFAULT '',
+  IsReservedField1 INTEGER DEFAULT 0, ReservedField1 TEXT DEFAULT '', ReservedField1Value TEXT DEFAULT '', IsReservedField2 INTEGER DEFAULT 0,
+  ReservedField2 TEXT DEFAULT '', ReservedField2Value TEXT DEFAULT '', IsParallelDatabaseDowload INTEGER DEFAULT 0);
+-- The custom format of exported log records (one row, frmCustomFormatLogs).
+CREATE TABLE LogRecordsFormatSettings (UploadlogToTxtFile INTEGER DEFAULT 0, FileName TEXT DEFAULT 'yyyyMMdd', PrefixFileName TEXT DEFAULT '', FileExtenstion TEXT DEFAULT 'txt',
+  FieldSeperator TEXT DEFAULT ',', Field_1_Name TEXT DEFAULT '', Field_2_Name TEXT DEFAULT '', Field_3_Name TEXT DEFAULT '', Field_4_Name TEXT DEFAULT '', Field_5_Name TEXT DEFAULT '',
+  Field_6_Name TEXT DEFAULT '', Field_7_Name TEXT DEFAULT '', Field_8_Name TEXT DEFAULT '', Field_9_Name TEXT DEFAULT '', Field_1_Format TEXT DEFAULT '', Field_2_Format TEXT DEFAULT '',
+  Field_3_Format TEXT DEFAULT '', Field_4_Format TEXT DEFAULT '', Field_5_Format TEXT DEFAULT '', Field_6_Format TEXT DEFAULT '', Field_7_Format TEXT DEFAULT '',
+  Field_8_Format TEXT DEFAULT '', Field_9_Format TEXT DEFAULT '', Out_Dir_lbl_Name TEXT DEFAULT '', Out_Dir_txtBox_name TEXT DEFAULT '', Out_Dir_txtbox_Value TEXT DEFAULT '',
+  In_Dir_txtbox_Value TEXT DEFAULT '', BreakIn_txtbx_value TEXT DEFAULT '', BreakOut_txtbx_value TEXT DEFAULT '', SqlStatus INTEGER DEFAULT 0, MSAccessStatus INTEGER DEFAULT 0,
+  OracleStatus INTEGER DEFAULT 0);
+INSERT INTO LogRecordsFormatSettings (UploadlogToTxtFile) VALUES (0);
+CREATE TABLE DeviceGreetings (DeviceGreetingId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceId INTEGER DEFAULT 0, Content TEXT DEFAULT '', GreetingType TEXT DEFAULT '',
+  StartTime DATETIME, ValidMinutes INTEGER DEFAULT 0);
+CREATE TABLE EmployeeGreetings (EmployeeGreetingId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceGreetingId INTEGER NOT NULL, EmployeeId INTEGER NOT NULL);
+CREATE TABLE WorkCodes (Id INTEGER PRIMARY KEY AUTOINCREMENT, WorkCode INTEGER DEFAULT 0, WorkCodeName TEXT DEFAULT '', Description TEXT DEFAULT '', IsCanteen INTEGER DEFAULT 0);
+CREATE TABLE BuildingLocations (BuildingLocationId INTEGER PRIMARY KEY AUTOINCREMENT, BuildingLocationName TEXT NOT NULL, BuildingLocationType TEXT DEFAULT '',
+  Description TEXT DEFAULT '', ParentBuildingLocationId INTEGER DEFAULT 0);
+CREATE TABLE Controllers (ControllerId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerName TEXT NOT NULL, SerialPortNo TEXT DEFAULT '', Type TEXT DEFAULT '',
+  IsTCTIP INTEGER DEFAULT 1, IPAddress TEXT DEFAULT '', IPPortNo TEXT DEFAULT '', BaudRate TEXT DEFAULT '', BuildingLocationId INTEGER DEFAULT 0, DoorCount INTEGER DEFAULT 0,
+  AntiPassBack INTEGER DEFAULT 0, AntiPassBackSettingsInfo TEXT DEFAULT '', InterLock INTEGER DEFAULT 0, SwitchTwoDoorTwoWay INTEGER DEFAULT 0, AutoSynchronizeDeviceTime INTEGER DEFAULT 0);
+CREATE TABLE Doors (ControllerDoorId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerId INTEGER NOT NULL, DoorNumber INTEGER DEFAULT 0, DoorName TEXT DEFAULT '',
+  IsAttendance INTEGER DEFAULT 0, VerifyMode TEXT DEFAULT '', LockDriveDuration INTEGER DEFAULT 3, DoorStatusDelay INTEGER DEFAULT 0, CloseAndReverseLock INTEGER DEFAULT 0,
+  SensorType TEXT DEFAULT '', ValidTimeZoneId INTEGER DEFAULT 0, NormalOpenTimeZoneId INTEGER DEFAULT 0, PunchInterval INTEGER DEFAULT 0, DuressPassword TEXT DEFAULT '',
+  EmergencyPassword TEXT DEFAULT '');
+CREATE TABLE ControllerCommands (ControllerCommandId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerId INTEGER NOT NULL, ControllerCommandContent TEXT DEFAULT '',
+  CreatedDate DATETIME, ExecutionDate DATETIME, Status TEXT DEFAULT 'Pending');
+CREATE TABLE ControllerLogs (ControllerLogId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerId INTEGER, DoorNumber INTEGER, CardNo TEXT DEFAULT '', EventType TEXT DEFAULT '', LogDate DATETIME);
+CREATE TABLE ControllerHolidays (HolidayId INTEGER PRIMARY KEY AUTOINCREMENT, HolidayName TEXT NOT NULL, HolidayDate DATETIME, HolidayTypeId INTEGER DEFAULT 1, IsAnnualCycle INTEGER DEFAULT 0);
+CREATE TABLE TimeZones (TimeZoneId INTEGER PRIMARY KEY AUTOINCREMENT, TimeZoneName TEXT NOT NULL, Description TEXT DEFAULT '', SundayTiming TEXT DEFAULT '', MondayTiming TEXT DEFAULT '',
+  TuesdayTiming TEXT DEFAULT '', WeddayTiming TEXT DEFAULT '', ThursdayTiming TEXT DEFAULT '', FridayTiming TEXT DEFAULT '', SatdayTiming TEXT DEFAULT '',
+  HoliDayType1Timing TEXT DEFAULT '', HoliDayType2Timing TEXT DEFAULT '', HoliDayType3Timing TEXT DEFAULT '');
+CREATE TABLE AccessGroups (AccessGroupId INTEGER PRIMARY KEY AUTOINCREMENT, AccessGroupName TEXT NOT NULL, Description TEXT DEFAULT '');
+CREATE TABLE AccessGroupDoors (AccessGroupId INTEGER NOT NULL, ControllerId INTEGER NOT NULL, ControllerDoorId INTEGER NOT NULL, TimeZoneId INTEGER DEFAULT 0);
+CREATE TABLE AccessGroupEmployees (AccessGroupId INTEGER NOT NULL, EmployeeId INTEGER NOT NULL);
+CREATE TABLE MultiGroups (MultiGroupId INTEGER PRIMARY KEY AUTOINCREMENT, MultiGroupName TEXT NOT NULL, Description TEXT DEFAULT '');
+CREATE TABLE MultiGroupMembers (MultiGroupId INTEGER NOT NULL, EmployeeId INTEGER NOT NULL);
+CREATE TABLE MultiCardCombinations (MultiCardCombinationId INTEGER PRIMARY KEY AUTOINCREMENT, MultiCardCombinationName TEXT NOT NULL, ControllerId INTEGER, DoorId INTEGER,
+  PersonCount INTEGER DEFAULT 0, TotalGroupCount INTEGER DEFAULT 0, Group1 INTEGER DEFAULT 0, Group2 INTEGER DEFAULT 0, Group3 INTEGER DEFAULT 0, Group4 INTEGER DEFAULT 0, Group5 INTEGER DEFAULT 0);
+CREATE TABLE FirstCards (FirstCardId INTEGER PRIMARY KEY AUTOINCREMENT, FirstCardName TEXT NOT NULL, ControllerId INTEGER, DoorId INTEGER, TimeZoneId INTEGER DEFAULT 0);
+CREATE TABLE FirstCardMembers (FirstCardId INTEGER NOT NULL, EmployeeId INTEGER NOT NULL);
+CREATE TABLE LinkageSettings (LinkageSettingId INTEGER PRIMARY KEY AUTOINCREMENT, LinkageSettingName TEXT NOT NULL, ControllerId INTEGER, EventType TEXT DEFAULT '',
+  InAddr TEXT DEFAULT '', OutType TEXT DEFAULT '', OutAddr TEXT DEFAULT '', OutTime INTEGER DEFAULT 0);
 
 -- == Reports, canteen, memos (issues 7 and 8)
 

@@ -1,0 +1,7 @@
+Namespace Data.Master
+    ''' <summary>A work code the terminals offer (table WorkCodes).</summary>
+    Public Class WorkCode
+        Public Property WorkCode As Integer
+        Public Property WorkCodeName As String = ""
+    End Class
+End Namespace
