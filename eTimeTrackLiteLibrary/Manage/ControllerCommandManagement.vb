@@ -33,12 +33,10 @@ Namespace Manage
             Next
         End Sub
 
-        ''' <summary>Queues a door's settings for its controller, or for every controller when AllPanel.</summary>
-        Public Shared Sub AddDoorDetailsCommand(ByVal AllPanel As Boolean, ByVal Command As ControllerCommand, ByVal ControllerId As Integer, ByVal DoorCommand As String, ByRef ErrObj As ErrorObj)
-            Command.ControllerCommandContent = DoorCommand
+        ''' <summary>Queues a door's settings (the command's content) for its controller, or for each
+        ''' controller of the list when AllPanel.</summary>
+        Public Shared Sub AddDoorDetailsCommand(ByVal AllPanel As Boolean, ByVal Command As ControllerCommand, ByVal ControllerId As Integer, ByVal Controllers As ArrayList, ByRef ErrObj As ErrorObj)
             If AllPanel Then
-                Dim Controllers As New ArrayList
-                ControllerManagement.GetControllerList(Controllers, ErrObj)
                 AddForControllers(Command, Controllers, ErrObj)
             Else
                 AddForController(Command, ControllerId, ErrObj)

@@ -61,9 +61,11 @@ Namespace Manage
             End Try
         End Sub
 
-        Public Shared Sub DeleteEmployeeGreetingById(ByVal EmployeeGreetingId As Integer, ByRef ErrObj As ErrorObj)
+        Public Shared Sub DeleteEmployeeGreetingById(ByVal EmployeeGreetingIds As ArrayList, ByRef ErrObj As ErrorObj)
             Try
-                DatabaseConnection.ExecuteNonQuery("DELETE FROM EmployeeGreetings WHERE EmployeeGreetingId=@p0", EmployeeGreetingId)
+                For Each Id As Object In EmployeeGreetingIds
+                    DatabaseConnection.ExecuteNonQuery("DELETE FROM EmployeeGreetings WHERE EmployeeGreetingId=@p0", CInt(Id))
+                Next
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try

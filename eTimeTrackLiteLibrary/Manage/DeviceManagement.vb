@@ -508,7 +508,7 @@ Namespace Manage
             Try
                 Dim Row As DataRow = EmployeeRowByDeviceCode(DeviceCode)
                 If Row Is Nothing Then ErrObj.Message = "Employee not found." : Exit Sub
-                User.EmployeeId = CInt(Row("EmployeeId")) : User.EmployeeCodeInDevice = DeviceCode : User.EmployeeName = Field(Row, "EmployeeName")
+                User.EmployeeId = CInt(Row("EmployeeId")) : User.EmployeeCodeInDevice = DeviceCode : User.EmployeeName = Field(Row, "EmployeeName") : User.UserName = User.EmployeeName : User.UserPin = DeviceCode
                 User.CardNumber = Field(Row, "EmployeeRFIDNumber") : User.Password = Field(Row, "EmployeeDevicePassword") : User.Group = Field(Row, "EmployeeDeviceGroup")
                 Dim Privileges() As String = {"Normal User", "Registant", "Administrator", "Super Administrator"}
                 Dim P As Integer

@@ -3,7 +3,7 @@ Namespace Data.Master
     Public Class ControllerHoliday
         Public Property HolidayId As Integer
         Public Property HolidayName As String = ""
-        Public Property HolidayDate As Date
+        Public Property HolidayDate As Object
         Public Property HolidayTypeId As Integer
         Public Property HolidayType As String = ""
         Public Property IsAnnualCycle As Boolean

@@ -8,5 +8,7 @@ Namespace Data.Master
         Public Property Password As String = ""
         Public Property Group As String = ""
         Public Property Privilege As String = ""
+        Public Property UserName As String = ""
+        Public Property UserPin As String = ""
     End Class
 End Namespace

@@ -1,0 +1,171 @@
+Imports eTimeTrackLiteLibrary
+Imports eTimeTrackLiteLibrary.Data.Common
+Imports eTimeTrackLiteLibrary.Data.Master
+Imports eTimeTrackLiteLibrary.Manage
+Imports Xunit
+
+<Collection("Database")>
+Public Class Issue6Tests
+
+    Private Shared Function AddDevice(ByVal Name As String, ByVal Direction As String) As Integer
+        Dim Id As Integer, ErrObj As New ErrorObj
+        DeviceManagement.AddDevice(Id, New Device With {.DeviceFName = Name, .DeviceSName = Name, .DeviceDirection = Direction, .IpAddress = "127.0.0.1", .SerialNumber = "SN-" & Name}, ErrObj)
+        Assert.Equal("", ErrObj.Message)
+        Return Id
+    End Function
+
+    Private Shared Sub Punch(ByVal DeviceId As Integer, ByVal Code As String, ByVal Time As String, Optional ByVal TerminalDirection As String = "in")
+        Dim ErrObj As New ErrorObj
+        DeviceManagement.AddDeviceLogs(New DeviceLogs With {.DeviceId = DeviceId, .DeviceEmpCode = Code, .LogDateInString = Time, .DeviceDirection = TerminalDirection, .VerifyMode = "1"}, ErrObj)
+        Assert.Equal("", ErrObj.Message)
+    End Sub
+
+    <Fact>
+    Public Sub DeviceIsAddedEditedAndDeleted()
+        Using Db As New TestDatabase
+            Dim Id As Integer = AddDevice("Gate", "in")
+            Dim ErrObj As New ErrorObj
+            Dim Device As New Device With {.DeviceId = Id}
+            DeviceManagement.GetDeviceDetailsById(Device, ErrObj)
+            Device.DeviceLocation = "Lobby"
+            DeviceManagement.UpdateDeviceById(Device, ErrObj)
+            Dim View As DataView = Nothing
+            DeviceManagement.GetDeviceDetails(View, ErrObj, "", "DeviceLocation='Lobby'")
+            Assert.Equal(1, View.Count)
+            Assert.Equal(Id, CInt(View(0)("Id")))
+            DeviceManagement.AddDevice(0, New Device With {.DeviceSName = "Gate"}, ErrObj)
+            Assert.NotEqual("", ErrObj.Message)
+            DeviceManagement.DeleteDeviceById(Id, New ErrorObj)
+            DeviceManagement.GetDeviceDetails(View, New ErrorObj, "")
+            Assert.Equal(0, View.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LogsAlreadyDownloadedAreSkipped()
+        Using Db As New TestDatabase
+            Dim Id As Integer = AddDevice("Gate", "inout")
+            Punch(Id, "7", "2026-01-05 09:00:00")
+            Punch(Id, "7", "2026-01-05 18:00:00", "out")
+            Punch(Id, "7", "2026-01-05 09:00:00")
+            Assert.Equal(2L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs"))
+            Assert.Equal("out", DatabaseConnection.ExecuteScalar("SELECT Direction FROM DeviceLogs WHERE LogDate=@p0", CDate("2026-01-05 18:00:00")))
+            Dim Last As String = ""
+            DeviceManagement.GetLastLogDownloadDate(Id, Last, New ErrorObj)
+            Assert.Equal(CDate("2026-01-05 18:00:00"), CDate(Last))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DirectionFollowsTheDevice()
+        Using Db As New TestDatabase
+            Dim InDevice As Integer = AddDevice("In", "in")
+            Dim Alternate As Integer = AddDevice("Alt", "altinout")
+            Punch(InDevice, "1", "2026-01-05 18:00:00", "out")
+            Assert.Equal("in", DatabaseConnection.ExecuteScalar("SELECT Direction FROM DeviceLogs WHERE UserId='1'"))
+            Punch(Alternate, "2", "2026-01-05 09:00:00", "out")
+            Punch(Alternate, "2", "2026-01-05 13:00:00", "out")
+            Punch(Alternate, "2", "2026-01-05 14:00:00", "out")
+            Punch(Alternate, "2", "2026-01-06 09:00:00", "out")
+            Dim Directions As New List(Of String)
+            For Each Row As DataRow In DatabaseConnection.GetDataTable("SELECT Direction FROM DeviceLogs WHERE UserId='2' ORDER BY LogDate").Rows
+                Directions.Add(CStr(Row(0)))
+            Next
+            Assert.Equal({"in", "out", "in", "in"}, Directions.ToArray())
+            Assert.Equal("", DeviceManagement.GetLastDirection(CDate("2026-01-07 09:00:00"), "2", New ErrorObj))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnconfirmedDeviceStaysBehindTheActivationCheck()
+        Using Db As New TestDatabase
+            Dim Code As String = ""
+            DeviceManagement.GetActualDeviceActivationCode("SN-1", Code)
+            Assert.NotEqual("", Code)
+            Dim Again As String = ""
+            DeviceManagement.GetActualDeviceActivationCode("SN-1", Again)
+            Assert.NotEqual(Code, Again)
+            ' The state an activation confirmed by the service leaves.
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceActivations (SerialNumber, ActivationCode) VALUES ('SN-1', 'confirmed')")
+            DeviceManagement.GetActualDeviceActivationCode("SN-1", Code)
+            Assert.Equal("confirmed", Code)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CustomLogFormatIsSavedAndReadBack()
+        Using Db As New TestDatabase
+            Dim ErrObj As New ErrorObj
+            DeviceManagement.SaveFormatSettings(New FormatSettings With {.UploadlogToTxtFile = True, .FileName = "yyyyMMdd", .FileExtenstion = "csv", .FieldSeperator = ";", .Field_1_Name = "Employee Code", .Field_2_Name = "Reserved Field", .Field_2_Format = "GATE1", .Out_Dir_lbl_Name = "lbl_Out_Dir3", .Out_Dir_txtbox_Value = "O"}, ErrObj)
+            Assert.Equal("", ErrObj.Message)
+            Dim Check, Sql, Access, Oracle As Boolean
+            Dim F, P, E, S, D1, D2, D3, D4, D5, D6, D7, D8, D9, F1, F2, F3, F4, F5, F6, F7, F8, F9, L1, L2, InD, OutD, BI, BO As String
+            DeviceManagement.GetLogRecordsFormatSettings(Check, F, P, E, S, D1, D2, D3, D4, D5, D6, D7, D8, D9, F1, F2, F3, F4, F5, F6, F7, F8, F9, L1, L2, InD, OutD, BI, BO, Sql, Access, Oracle, ErrObj)
+            Assert.True(Check)
+            Assert.Equal({"csv", ";", "Employee Code", "Reserved Field", "lbl_Out_Dir3", "O"}, {E, S, D1, D2, L1, OutD})
+            Dim Value As String = ""
+            DeviceManagement.GetFieldValueBySequenceNumber(2, Value, ErrObj)
+            Assert.Equal("GATE1", Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimeZoneAndControllerAreAddedAndListed()
+        Using Db As New TestDatabase
+            Dim ErrObj As New ErrorObj
+            TimeZoneManagement.AddTimeZone(New TimeZone With {.TimeZoneName = "Office", .MondayTiming = "09:00-18:00"}, ErrObj)
+            Dim Zones As New ArrayList
+            TimeZoneManagement.GetTimeZoneList(Zones, ErrObj)
+            Assert.Equal({"None", "Office"}, Zones.Cast(Of RecordList).Select(Function(R) R.Name).ToArray())
+            Dim Controller As New Controller With {.ControllerName = "Main", .DoorCount = 2, .Type = "2 Door"}
+            ControllerManagement.AddController(Controller, ErrObj)
+            Assert.Equal("", ErrObj.Message)
+            Dim Doors As DataView = Nothing
+            ControllerManagement.GetControllerDoorsByControllerId(Doors, ErrObj)
+            Assert.Equal(2, Doors.Count)
+            ControllerManagement.AddController(New Controller With {.ControllerName = "Main"}, ErrObj)
+            Assert.NotEqual("", ErrObj.Message)
+            Dim Controllers As New ArrayList
+            ControllerManagement.GetControllerList(Controllers, New ErrorObj)
+            ControllerCommandManagement.AddTimeZoneControllerCommand(New ControllerCommand With {.ControllerCommandContent = "data update timezone 1"}, Controllers, New ErrorObj)
+            Dim Commands As DataView = Nothing
+            ControllerCommandManagement.GetControllerCommands(Commands, New ErrorObj)
+            Assert.Equal("Main", Commands(0)("ControllerName"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccessGroupIsListedAndDeleted()
+        Using Db As New TestDatabase
+            Dim ErrObj As New ErrorObj
+            Dim Controller As New Controller With {.ControllerName = "Main", .DoorCount = 1}
+            ControllerManagement.AddController(Controller, ErrObj)
+            Dim GroupId As Integer = DatabaseConnection.Insert("INSERT INTO AccessGroups (AccessGroupName) VALUES ('Staff')")
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO AccessGroupDoors (AccessGroupId, ControllerId, ControllerDoorId) VALUES (@p0,@p1,@p2)", GroupId, Controller.ControllerId, Controller.DoorIdList(0))
+            Dim Groups As DataView = Nothing
+            AccessGroupManagement.GetAccessGroups(Groups, ErrObj)
+            Assert.Equal("Staff", Groups(0)("AccessGroupName"))
+            Dim Controllers As New ArrayList
+            AccessGroupManagement.GetAccessGroupControllerlistInArraylist(Controllers, GroupId, ErrObj)
+            Assert.Equal("Main", CType(Controllers(0), RecordList).Name)
+            AccessGroupManagement.DeleteAccessGroup(GroupId, ErrObj)
+            AccessGroupManagement.GetAccessGroups(Groups, ErrObj)
+            Assert.Equal(0, Groups.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UsbUserAndTemplateRecordsRoundTrip()
+        Dim User(71) As Byte
+        UDiskManagement.SetSSRUserInfoToDat(User, 12, 3, "1234", "Asha", 998877, 1, "", 12)
+        Dim Pin, Privilege, Card, Group As Integer, Pass, Name, Zones, Pin2 As String
+        UDiskManagement.GetSSRUserInfoFromDat(User, Pin, Privilege, Pass, Name, Card, Group, Zones, Pin2)
+        Assert.Equal({"12", "3", "1234", "Asha", "998877", "1", "12"}, {CStr(Pin), CStr(Privilege), Pass, Name, CStr(Card), CStr(Group), Pin2})
+        Dim Template() As Byte = Nothing
+        UDiskManagement.SetTemplateToDat(Template, 608, 12, 6, 1, "TEMPLATEDATA")
+        Dim Size, Finger, Flag As Integer, Data As String = ""
+        UDiskManagement.GetTemplateFromDat(Template, Size, Pin, Finger, Flag, Data)
+        Assert.Equal({"608", "12", "6", "TEMPLATEDATA"}, {CStr(Size), CStr(Pin), CStr(Finger), Data})
+    End Sub
+
+End Class
