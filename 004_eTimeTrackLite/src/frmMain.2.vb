@@ -50,13 +50,33 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub DeviceStatusLogsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub DeviceStatusLogsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeviceStatusLogsToolStripMenuItem.Click
         Dim frm As New frmDeviceStatusLogs
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub PunchMonitoringToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ParallelDatabaseExportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParallelDatabaseExportToolStripMenuItem.Click
+        Call (New frmManuallyExportToParallelDB With {.Owner = Me}).ShowDialog()
+    End Sub
+
+    Private Sub BackAndClearLogRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackAndClearLogRecordsToolStripMenuItem.Click
+        Call (New frmBackupLogs With {.Owner = Me}).ShowDialog()
+    End Sub
+
+    Private Sub RestoreLogRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreLogRecordsToolStripMenuItem.Click
+        Call (New frmRestore With {.Owner = Me}).ShowDialog()
+    End Sub
+
+    Private Sub ExportDeviceLogsInCustomFormatToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportDeviceLogsInCustomFormatToolStripMenuItem.Click
+        Call (New frmCustomFormatLogs With {.Owner = Me}).ShowDialog()
+    End Sub
+
+    Private Sub WorkCodeListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkCodeListToolStripMenuItem.Click
+        Call (New frmWorkCodeList With {.Owner = Me}).ShowDialog()
+    End Sub
+
+    Private Sub PunchMonitoringToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PunchMonitoringToolStripMenuItem.Click
         Dim Frm As New frmPunchMonitoring
         ' MdiParent is set before Show so the form opens inside the main window instead of as a
         ' separate top-level window.
@@ -69,25 +89,25 @@ Partial Public Class frmMain
         Frm.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub ControllersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ControllersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControllersToolStripMenuItem.Click
         Dim frm As New frmControllers
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem18.Click
         Dim frm As New frmControllerHolidays
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
         Dim frm As New frmBuildingLocation
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
         ' Opens the same form as ControllersToolStripMenuItem_Click, so both menu entries behave
         ' identically.
         Dim frm As New frmControllers
@@ -95,31 +115,31 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem16.Click
         Dim frm As New frmTimeZones
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem17.Click
         Dim frm As New frmAccessGroups
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem19.Click
         Dim frm As New frmMultiGroups
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem20.Click
         Dim frm As New frmServerSentCommands
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem21.Click
         Dim frm As New frmOnlineDownloader
         frm.Owner = Me
         frm.ShowDialog()
@@ -146,13 +166,13 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub GreetingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GreetingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GreetingsToolStripMenuItem.Click
         Dim Frm As New frmDeviceGreetings
         Frm.Owner = Me
         Frm.ShowDialog()
     End Sub
 
-    Private Sub EmployeesGreetingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeesGreetingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeesGreetingsToolStripMenuItem.Click
         Dim Frm As New frmEmployeesGreetings
         Frm.MdiParent = Me
         Frm.Show()
@@ -205,24 +225,24 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ImportUsersFromUSBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportUsersFromUSBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportUsersFromUSBToolStripMenuItem.Click
         Dim frm As New frmImportUsersFromUSB
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
-    Private Sub ExportUsersToUSBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ExportUsersToUSBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportUsersToUSBToolStripMenuItem.Click
         Dim frm As New frmExportUsersToUSB
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub UploadUsersToMultipleDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UploadUsersToMultipleDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UploadUsersToMultipleDeviceToolStripMenuItem.Click
         Dim frm As New frmUploadUsersToMultipleDevice
         frm.Owner = Me
         frm.ShowDialog()
     End Sub
 
-    Private Sub DeleteUsersFromMultipleDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DeleteUsersFromMultipleDeviceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteUsersFromMultipleDeviceToolStripMenuItem.Click
         Dim frm As New frmDeleteUsersFromMultipleDevice
         frm.Owner = Me
         frm.ShowDialog()

@@ -498,7 +498,7 @@ Partial Public Class frmMain
         objfrmLeaveEntries.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmLeaveEntries.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub LogRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LogRecordsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogRecordsToolStripMenuItem.Click
         Dim objfrmDeviceLogs As New frmDeviceLogs
         objfrmDeviceLogs.MdiParent = Me
         objfrmDeviceLogs.Show()
@@ -555,7 +555,7 @@ Partial Public Class frmMain
         objUser.Owner = Me
         objUser.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonLogRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonLogRecords_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLogRecords.Click
         Dim objfrmDeviceLogs As New frmDeviceLogs
         objfrmDeviceLogs.MdiParent = Me
         objfrmDeviceLogs.Show()
@@ -646,7 +646,7 @@ Partial Public Class frmMain
         frmEmployees.WindowState = Windows.Forms.FormWindowState.Normal
         frmEmployees.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub DownloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DownloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadToolStripMenuItem.Click
         ' The devices screen opens as a maximized MDI child. Its menu item is enabled only with
         ' DeviceManagement.
         Dim frmDevices As New frmDevices
