@@ -19,6 +19,26 @@ Public Module Main
     Public User As String = ""
     Public Password As String = ""
 
+    ' The text-export layout that frmCustomFormatLogs reads and writes (DeviceManagement.GetLogRecordsFormatSettings).
+    Public CheckStatus As Boolean
+    Public FileName As String = ""
+    Public PrefixFileName As String = ""
+    Public FileExtension As String = ""
+    Public Separator As String = ""
+    Public DataField1 As String = "", DataField2 As String = "", DataField3 As String = "", DataField4 As String = "", DataField5 As String = ""
+    Public DataField6 As String = "", DataField7 As String = "", DataField8 As String = "", DataField9 As String = ""
+    Public Format1 As String = "", Format2 As String = "", Format3 As String = "", Format4 As String = "", Format5 As String = ""
+    Public Format6 As String = "", Format7 As String = "", Format8 As String = "", Format9 As String = ""
+    Public lbl1 As String = ""
+    Public Lbl2 As String = ""
+    Public InDir As String = ""
+    Public OutDir As String = ""
+    Public BreakIn As String = ""
+    Public BreakOut As String = ""
+    Public SqlStatus As Boolean
+    Public MSAccessStatus As Boolean
+    Public OracleStatus As Boolean
+
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
