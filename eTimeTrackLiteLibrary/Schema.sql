@@ -132,6 +132,58 @@ INSERT INTO Companies (CompanyFName, CompanySName) VALUES ('Default Company', 'D
 CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT);
 
 -- == Shifts, holidays, leaves, manual entries, attendance (issue 5)
+-- Shifts and shift calendars share one id range (ShiftType 'Shift' or 'ShiftCalendar'), as the
+-- schedules refer to either. Shift 1 is the weekly off, shift 2 the general (fixed) shift.
+CREATE TABLE Shifts (ShiftId INTEGER PRIMARY KEY AUTOINCREMENT, ShiftFullName TEXT NOT NULL, ShiftShortName TEXT NOT NULL, ShiftType TEXT DEFAULT 'Shift',
+  ShiftBeginTime TEXT DEFAULT '00:00', ShiftEndTime TEXT DEFAULT '00:00', Break1 INTEGER DEFAULT 0, Break1BeginTime TEXT DEFAULT '', Break1EndTime TEXT DEFAULT '',
+  Break2 INTEGER DEFAULT 0, Break2BeginTime TEXT DEFAULT '', Break2EndTime TEXT DEFAULT '', FlexibleShift INTEGER DEFAULT 0, PunchBeginDuration INTEGER DEFAULT 0,
+  punchEndDuration INTEGER DEFAULT 0, IsGraceTimeApplicable INTEGER DEFAULT 0, GraceTime TEXT DEFAULT '', IsPartialDayApplicable INTEGER DEFAULT 0,
+  PartialDay TEXT DEFAULT '', PartialDayBeginTime TEXT DEFAULT '', PartialDayEndTime TEXT DEFAULT '');
+INSERT INTO Shifts (ShiftId, ShiftFullName, ShiftShortName, ShiftBeginTime, ShiftEndTime) VALUES (1, 'Weekly Off', 'WO', '00:00', '00:00'), (2, 'General Shift', 'GS', '09:00', '18:00');
+CREATE TABLE ShiftCalendarShifts (ShiftCalendarId INTEGER NOT NULL, ShiftDate DATETIME NOT NULL, ShiftId INTEGER NOT NULL);
+CREATE TABLE ShiftGroups (ShiftGroupId INTEGER PRIMARY KEY AUTOINCREMENT, ShiftGroupFName TEXT NOT NULL, ShiftGroupSName TEXT DEFAULT '');
+CREATE TABLE ShiftGroupShifts (ShiftGroupId INTEGER NOT NULL, ShiftId INTEGER NOT NULL);
+CREATE TABLE ShiftRotationMasters (ShiftRotationMasterId INTEGER PRIMARY KEY AUTOINCREMENT, ShiftRotationMasterName TEXT NOT NULL, ShiftRotationMasterType TEXT DEFAULT 'Daily',
+  BeginDay DATETIME, EndDay DATETIME, SundayWeeklyOff INTEGER DEFAULT 0, WeeklyOff1 INTEGER DEFAULT 0, WhichDayWeeklyOff1 TEXT DEFAULT '', SaturdayWeeklyOff INTEGER DEFAULT 0,
+  WeeklyOff2 INTEGER DEFAULT 6, WhichDayWeeklyOff2 TEXT DEFAULT '', WhichSaturDay TEXT DEFAULT '', Shiftidlist TEXT DEFAULT '',
+  Day1 TEXT DEFAULT '', Day2 TEXT DEFAULT '', Day3 TEXT DEFAULT '', Day4 TEXT DEFAULT '', Day5 TEXT DEFAULT '', Day6 TEXT DEFAULT '', Day7 TEXT DEFAULT '', Day8 TEXT DEFAULT '', Day9 TEXT DEFAULT '', Day10 TEXT DEFAULT '', Day11 TEXT DEFAULT '', Day12 TEXT DEFAULT '', Day13 TEXT DEFAULT '', Day14 TEXT DEFAULT '', Day15 TEXT DEFAULT '', Day16 TEXT DEFAULT '', Day17 TEXT DEFAULT '', Day18 TEXT DEFAULT '', Day19 TEXT DEFAULT '', Day20 TEXT DEFAULT '', Day21 TEXT DEFAULT '', Day22 TEXT DEFAULT '', Day23 TEXT DEFAULT '', Day24 TEXT DEFAULT '', Day25 TEXT DEFAULT '', Day26 TEXT DEFAULT '', Day27 TEXT DEFAULT '', Day28 TEXT DEFAULT '', Day29 TEXT DEFAULT '', Day30 TEXT DEFAULT '', Day31 TEXT DEFAULT '',
+  ShiftId1 INTEGER DEFAULT 0, ShiftId2 INTEGER DEFAULT 0, ShiftId3 INTEGER DEFAULT 0, ShiftId4 INTEGER DEFAULT 0, ShiftId5 INTEGER DEFAULT 0, ShiftId6 INTEGER DEFAULT 0, ShiftId7 INTEGER DEFAULT 0, ShiftId8 INTEGER DEFAULT 0, ShiftId9 INTEGER DEFAULT 0, ShiftId10 INTEGER DEFAULT 0, ShiftId11 INTEGER DEFAULT 0, ShiftId12 INTEGER DEFAULT 0, ShiftId13 INTEGER DEFAULT 0, ShiftId14 INTEGER DEFAULT 0, ShiftId15 INTEGER DEFAULT 0, ShiftId16 INTEGER DEFAULT 0, ShiftId17 INTEGER DEFAULT 0, ShiftId18 INTEGER DEFAULT 0, ShiftId19 INTEGER DEFAULT 0, ShiftId20 INTEGER DEFAULT 0, ShiftId21 INTEGER DEFAULT 0, ShiftId22 INTEGER DEFAULT 0, ShiftId23 INTEGER DEFAULT 0, ShiftId24 INTEGER DEFAULT 0, ShiftId25 INTEGER DEFAULT 0, ShiftId26 INTEGER DEFAULT 0, ShiftId27 INTEGER DEFAULT 0, ShiftId28 INTEGER DEFAULT 0, ShiftId29 INTEGER DEFAULT 0, ShiftId30 INTEGER DEFAULT 0, ShiftId31 INTEGER DEFAULT 0);
+CREATE TABLE CompanyDepartmentShifts (CompanyDepartmentShiftId INTEGER PRIMARY KEY AUTOINCREMENT, CompanyId INTEGER NOT NULL, DepartmentId INTEGER NOT NULL,
+  ShiftId INTEGER NOT NULL, ShiftType TEXT DEFAULT 'Shift', FromDate DATETIME, ToDate DATETIME, LastModifiedDate DATETIME);
+CREATE TABLE EmployeeShifts (EmployeeShiftId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, ShiftId INTEGER NOT NULL, ShiftType TEXT DEFAULT 'Shift',
+  FromDate DATETIME, ToDate DATETIME, LastModifiedBy TEXT DEFAULT '', LastModifiedDate DATETIME);
+-- One shift for one employee on one day (the shift schedule screen); it overrides the ranges above.
+CREATE TABLE EmployeeShiftSchedule (EmployeeId INTEGER NOT NULL, ShiftDate DATETIME NOT NULL, ShiftId INTEGER NOT NULL);
+CREATE TABLE ExtraHourShifts (ExtraHourshiftId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, OnBehalfEmployeeId INTEGER DEFAULT 0,
+  MultiShiftdate DATETIME, IsCompensated INTEGER DEFAULT 0, CompensatedDate DATETIME, Remarks TEXT DEFAULT '');
+CREATE TABLE Holidays (HolidayId INTEGER PRIMARY KEY AUTOINCREMENT, HolidayName TEXT NOT NULL, HolidayDate DATETIME NOT NULL, Description TEXT DEFAULT '',
+  CompanyId INTEGER DEFAULT 0, HolidayGroups TEXT DEFAULT '');
+CREATE TABLE LeaveTypes (LeaveTypeId INTEGER PRIMARY KEY AUTOINCREMENT, LeaveTypeFName TEXT NOT NULL, LeaveTypeSName TEXT NOT NULL, Description TEXT DEFAULT '',
+  YearlyLimit REAL DEFAULT 0, CarryforwardLimit REAL DEFAULT 0, ConsiderHoliday INTEGER DEFAULT 0, ConsiderWeeklyOff INTEGER DEFAULT 0,
+  IsAllowNegativeBalance INTEGER DEFAULT 0, Gender TEXT DEFAULT 'All', MarkedAs TEXT DEFAULT 'Leave');
+CREATE TABLE LeaveEntries (LeaveEntryId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, LeaveTypeId INTEGER NOT NULL, FromDate DATETIME, ToDate DATETIME,
+  LeaveStatus TEXT DEFAULT 'FullDay', LeaveDuration TEXT DEFAULT '', Remarks TEXT DEFAULT '', ApprovedBy TEXT DEFAULT '', IsApproved INTEGER DEFAULT 0,
+  CreatedDate DATETIME, LastModifiedBy TEXT DEFAULT '', LastModifiedDate DATETIME);
+-- The leaves an employee is allowed in a year, where they differ from the leave type's yearly limit.
+CREATE TABLE EmployeeLeaves (EmployeeId INTEGER NOT NULL, LeaveTypeId INTEGER NOT NULL, LeaveYear TEXT NOT NULL, AllowedLeaves REAL DEFAULT 0);
+CREATE TABLE SpecialEntries (SpecialEntryId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, SpecialType TEXT DEFAULT 'OD', FromDate DATETIME, ToDate DATETIME,
+  BeginTime TEXT DEFAULT '', EndTime TEXT DEFAULT '', BeginTime2 TEXT DEFAULT '', EndTime2 TEXT DEFAULT '', Duration TEXT DEFAULT '', Remarks TEXT DEFAULT '',
+  ApprovedBy TEXT DEFAULT '', IsApproved INTEGER DEFAULT 0, CreatedDate DATETIME, LastModifiedBy TEXT DEFAULT '', LastModifiedDate DATETIME);
+-- Punches entered by hand; UserId is the employee's code in the devices, as in DeviceLogs.
+CREATE TABLE ManualEntries (ManualEntryId INTEGER PRIMARY KEY AUTOINCREMENT, UserId TEXT NOT NULL, DeviceId INTEGER DEFAULT 0, Direction TEXT DEFAULT '',
+  ManualEntryDate DATETIME NOT NULL, WorkCode TEXT DEFAULT '', IsApproved INTEGER DEFAULT 0, EntryBy TEXT DEFAULT '', EntryStatus TEXT DEFAULT '',
+  CreatedDate DATETIME, LastModifiedDate DATETIME);
+-- One row per employee and day, written by the attendance calculation. Times of a missing punch
+-- are 1900-01-01; durations are minutes; flags are -1 (true) or 0; OverTimeE is -1 unless the
+-- overtime was edited by hand (IsOTPreserved keeps it through a recalculation).
+CREATE TABLE AttendanceLogs (AttendanceLogId INTEGER PRIMARY KEY AUTOINCREMENT, AttendanceDate DATETIME NOT NULL, EmployeeId INTEGER NOT NULL,
+  ShiftId INTEGER DEFAULT 0, ShiftSName TEXT DEFAULT '', ShiftBeginTime TEXT DEFAULT '', ShiftEndTime TEXT DEFAULT '', ShiftDuration INTEGER DEFAULT 0,
+  InTime DATETIME, InDeviceId INTEGER DEFAULT 0, OutTime DATETIME, OutDeviceId INTEGER DEFAULT 0, PunchRecords TEXT DEFAULT '',
+  Duration INTEGER DEFAULT 0, LateBy INTEGER DEFAULT 0, EarlyBy INTEGER DEFAULT 0, OverTime INTEGER DEFAULT 0, OverTimeE INTEGER DEFAULT -1, IsOTPreserved INTEGER DEFAULT 0,
+  Present REAL DEFAULT 0, Absent REAL DEFAULT 0, WeeklyOff INTEGER DEFAULT 0, Holiday INTEGER DEFAULT 0,
+  IsOnLeave INTEGER DEFAULT 0, LeaveTypeId INTEGER DEFAULT 0, LeaveTypeSName TEXT DEFAULT '', LeaveStatus TEXT DEFAULT '', LeaveDuration REAL DEFAULT 0, LeaveRemarks TEXT DEFAULT '',
+  IsonSpecialOff INTEGER DEFAULT 0, SpecialOffType TEXT DEFAULT '', SpecialOffRemark TEXT DEFAULT '', SpecialOffDuration INTEGER DEFAULT 0,
+  MissedOutPunch INTEGER DEFAULT 0, MissedInPunch INTEGER DEFAULT 0, Status TEXT DEFAULT '', StatusCode TEXT DEFAULT '', Remarks TEXT DEFAULT '');
 
 -- == Devices, device logs, access control (issue 6)
 CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT);
