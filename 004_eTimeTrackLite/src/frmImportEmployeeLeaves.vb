@@ -83,7 +83,7 @@ Public Class frmImportEmployeeLeaves
             DataAdapter = New System.Data.OleDb.OleDbDataAdapter("select * from [EmployeeList$]", MyConnection)
             DataAdapter.TableMappings.Add("Table", "Net-informations.com")
             My_dt = New DataTable
-            DataAdapter.Fill(My_dt)
+            My_dt = ExcelStandIn.ExcelSheetReader.ReadSheet(txt_Path.Text, "EmployeeList$")
             MyConnection.Close()
             Dim CoumnHeader(My_dt.Columns.Count - 1) As String
             Dim c As Integer = 0

@@ -44,7 +44,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ShiftGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ShiftGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShiftGroupsToolStripMenuItem.Click
         Dim frm As New frmShiftGroupList
         frm.Owner = Me
         frm.ShowDialog()
@@ -160,7 +160,7 @@ Partial Public Class frmMain
         Frm.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub ShiftRotationMastersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) 
+    Private Sub ShiftRotationMastersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShiftRotationMastersToolStripMenuItem.Click
         Dim frm As New frmShiftRoster
         frm.Owner = Me
         frm.ShowDialog()
@@ -182,7 +182,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub ExportLeaveSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExportLeaveSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportLeaveSummaryToolStripMenuItem.Click
         Dim frm As New frmExportEmployeeLeaveSummary
         frm.Owner = Me
         ' Unlike the other forms opened here, this one uses Show, which is modeless. The handler
@@ -321,7 +321,7 @@ Partial Public Class frmMain
         frm.ShowDialog()
     End Sub
 
-    Private Sub EmployeeShiftScheduleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeeShiftScheduleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeShiftScheduleToolStripMenuItem.Click
         Dim Frm As New frmEmployeeShiftSchedule
         Frm.MdiParent = Me
         Frm.Show()

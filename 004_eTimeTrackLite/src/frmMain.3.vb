@@ -439,7 +439,7 @@ Partial Public Class frmMain
         ' not re-run here.
         UpdateStatus()
     End Sub
-    Private Sub ShiftDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShiftDetailsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShiftDetailsToolStripMenuItem.Click
         Dim objfrmShift As New frmShifts
         objfrmShift.Owner = Me
         objfrmShift.ShowDialog()
@@ -449,7 +449,7 @@ Partial Public Class frmMain
         objfrmCategory.Owner = Me
         objfrmCategory.ShowDialog()
     End Sub
-    Private Sub HolidaysToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HolidaysToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HolidaysToolStripMenuItem.Click
         Dim objfrmHolidays As New frmHolidays
         objfrmHolidays.Owner = Me
         objfrmHolidays.ShowDialog()
@@ -466,7 +466,7 @@ Partial Public Class frmMain
         frmEmployees.WindowState = Windows.Forms.FormWindowState.Normal
         frmEmployees.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub LeaveTypesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LeaveTypesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeaveTypesToolStripMenuItem.Click
         Dim objfrmLeavesType As New frmLeavesType
         objfrmLeavesType.Owner = Me
         objfrmLeavesType.ShowDialog()
@@ -476,12 +476,12 @@ Partial Public Class frmMain
         objfrmDepartments.Owner = Me
         objfrmDepartments.ShowDialog()
     End Sub
-    Private Sub ShiftCalendarsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShiftCalendarsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShiftCalendarsToolStripMenuItem.Click
         Dim objfrmShiftCalendars As New frmShiftCalendars
         objfrmShiftCalendars.Owner = Me
         objfrmShiftCalendars.ShowDialog()
     End Sub
-    Private Sub SpecialEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SpecialEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpecialEntriesToolStripMenuItem.Click
         Dim frmSpecialOffEntries As New frmSpecialOffEntries
         frmSpecialOffEntries.MdiParent = Me
         ' The same form serves outdoor and special-off entries. Only the caption set here tells
@@ -491,7 +491,7 @@ Partial Public Class frmMain
         frmSpecialOffEntries.WindowState = Windows.Forms.FormWindowState.Normal
         frmSpecialOffEntries.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub LeaveEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LeaveEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeaveEntriesToolStripMenuItem.Click
         Dim objfrmLeaveEntries As New frmLeaveEntries
         objfrmLeaveEntries.MdiParent = Me
         objfrmLeaveEntries.Show()
@@ -505,14 +505,14 @@ Partial Public Class frmMain
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub AttendanceRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AttendanceRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttendanceRegisterToolStripMenuItem.Click
         Dim objfrmDeviceLogs As New frmAttendanceRegister
         objfrmDeviceLogs.MdiParent = Me
         objfrmDeviceLogs.Show()
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub OTRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OTRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OTRegisterToolStripMenuItem.Click
         ' A separate MDI child is created per click, so several register windows can be open at
         ' once.
         Dim objfrmDeviceLogs As New frmOTRegister
@@ -521,21 +521,21 @@ Partial Public Class frmMain
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub LeaveSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LeaveSummaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LeaveSummaryToolStripMenuItem.Click
         Dim objfrmleaveSummary As New frmleaveSummary
         objfrmleaveSummary.MdiParent = Me
         objfrmleaveSummary.Show()
         objfrmleaveSummary.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmleaveSummary.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub EmployeeShiftsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeeShiftsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmployeeShiftsToolStripMenuItem.Click
         Dim frmEmployeeShifts As New frmEmployeeShifts
         frmEmployeeShifts.MdiParent = Me
         frmEmployeeShifts.Show()
         frmEmployeeShifts.WindowState = Windows.Forms.FormWindowState.Normal
         frmEmployeeShifts.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub MultiShiftEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MultiShiftEntriesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultiShiftEntriesToolStripMenuItem.Click
         Dim ExtraHourShift As New frmExtraHourShift
         ExtraHourShift.MdiParent = Me
         ExtraHourShift.Show()
@@ -543,7 +543,7 @@ Partial Public Class frmMain
         ExtraHourShift.WindowState = Windows.Forms.FormWindowState.Maximized
 
     End Sub
-    Private Sub DepartmentShiftsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DepartmentShiftsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DepartmentShiftsToolStripMenuItem.Click
         Dim frmCompanyDepartmentShifts As New frmCompanyDepartmentShifts
         frmCompanyDepartmentShifts.MdiParent = Me
         frmCompanyDepartmentShifts.Show()
@@ -562,7 +562,7 @@ Partial Public Class frmMain
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmDeviceLogs.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub ToolStripButtonSpecialoffEntries_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonSpecialoffEntries_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSpecialoffEntries.Click
         Dim frmSpecialOffEntries As New frmSpecialOffEntries
         frmSpecialOffEntries.MdiParent = Me
         frmSpecialOffEntries.Text = "OutDoor Entries"
@@ -570,21 +570,21 @@ Partial Public Class frmMain
         frmSpecialOffEntries.WindowState = Windows.Forms.FormWindowState.Normal
         frmSpecialOffEntries.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub ToolStripButtonLeaveEntries_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonLeaveEntries_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLeaveEntries.Click
         Dim objfrmLeaveEntries As New frmLeaveEntries
         objfrmLeaveEntries.MdiParent = Me
         objfrmLeaveEntries.Show()
         objfrmLeaveEntries.WindowState = Windows.Forms.FormWindowState.Normal
         objfrmLeaveEntries.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub ToolStripButtonDepartmentShift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonDepartmentShift_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonDepartmentShift.Click
         Dim frmCompanyDepartmentShifts As New frmCompanyDepartmentShifts
         frmCompanyDepartmentShifts.MdiParent = Me
         frmCompanyDepartmentShifts.Show()
         frmCompanyDepartmentShifts.WindowState = Windows.Forms.FormWindowState.Normal
         frmCompanyDepartmentShifts.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
-    Private Sub ToolStripButtonLeaveTypes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonLeaveTypes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonLeaveTypes.Click
         Dim objfrmLeavesType As New frmLeavesType
         objfrmLeavesType.Owner = Me
         objfrmLeavesType.ShowDialog()
@@ -594,17 +594,17 @@ Partial Public Class frmMain
         objfrmCategory.Owner = Me
         objfrmCategory.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonshiftCalender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonshiftCalender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonshiftCalender.Click
         Dim objfrmShiftCalendars As New frmShiftCalendars
         objfrmShiftCalendars.Owner = Me
         objfrmShiftCalendars.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonShiftDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonShiftDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonShiftDetails.Click
         Dim objfrmShift As New frmShifts
         objfrmShift.Owner = Me
         objfrmShift.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonPublicHoliday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonPublicHoliday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPublicHoliday.Click
         Dim objfrmHolidays As New frmHolidays
         objfrmHolidays.Owner = Me
         objfrmHolidays.ShowDialog()
@@ -632,7 +632,7 @@ Partial Public Class frmMain
         ChangePassword.Owner = Me
         ChangePassword.ShowDialog()
     End Sub
-    Private Sub ToolStripButtonEmployeeShiftDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonEmployeeShiftDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonEmployeeShiftDetails.Click
         Dim frmEmployeeShifts As New frmEmployeeShifts
         frmEmployeeShifts.MdiParent = Me
         frmEmployeeShifts.Show()
@@ -656,7 +656,7 @@ Partial Public Class frmMain
         frmDevices.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
 
-    Private Sub CalculateAttendanceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CalculateAttendanceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculateAttendanceToolStripMenuItem.Click
         Dim objfrmCalculateAttendance As New frmCalculateAttendance
         My.Forms.frmCalculateAttendance.Owner = Me
         My.Forms.frmCalculateAttendance.ShowDialog()
@@ -674,7 +674,7 @@ Partial Public Class frmMain
         frmSpecialOffEntries.WindowState = Windows.Forms.FormWindowState.Maximized
     End Sub
 
-    Private Sub AttLogsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AttLogsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttLogsToolStripMenuItem.Click
         Dim AttLogs As New frmAttLogs
         AttLogs.MdiParent = Me
         AttLogs.Show()
