@@ -16,7 +16,7 @@ Public Class Issue5Tests
     ''' 10 minutes, Sunday off).</summary>
     Private Shared Function NewEmployee() As Integer
         Dim Columns As List(Of String) = DatabaseConnection.GetColumns("Employees")
-        For Each Name As String In {"EmployeeCode", "EmployeeName", "EmployeeCodeInDevice", "CompanyId", "DepartmentId", "CategoryId", "ShiftRosterId"}
+        For Each Name As String In {"EmployeeCode", "EmployeeName", "DeviceCode", "Status", "CompanyId", "DepartmentId", "CategoryId", "ShiftRosterId"}
             If Not Columns.Contains(Name) Then DatabaseConnection.ExecuteNonQuery("ALTER TABLE Employees ADD " & Name)
         Next
         If Not DatabaseConnection.GetColumns("Devices").Contains("DeviceSName") Then DatabaseConnection.ExecuteNonQuery("ALTER TABLE Devices ADD DeviceSName")
@@ -24,7 +24,7 @@ Public Class Issue5Tests
         DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS Categories (CategoryId INTEGER PRIMARY KEY, CategoryFName, CategorySName, GraceTime, EarlyGoingGraceTime, SundayWeeklyOff, WeeklyOff1, SaturdayWeeklyOff, WeeklyOff2, WhichSaturday)")
         DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS DeviceLogs (DeviceLogId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceId INTEGER, UserId TEXT, LogDate DATETIME, Direction TEXT, WorkCode TEXT)")
         DatabaseConnection.ExecuteNonQuery("INSERT INTO Categories (CategoryId, CategorySName, GraceTime, EarlyGoingGraceTime, SundayWeeklyOff, WeeklyOff1, SaturdayWeeklyOff, WeeklyOff2) VALUES (1, 'G', 10, 0, 1, 0, 0, 6)")
-        Return DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, EmployeeCodeInDevice, CompanyId, DepartmentId, CategoryId, ShiftRosterId) VALUES ('E7', 'Asha', '7', 1, 1, 1, 0)")
+        Return DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DepartmentId, CategoryId, ShiftRosterId) VALUES ('E7', 'Asha', '7', 1, 1, 1, 0)")
     End Function
 
     Private Shared Sub Punch(ByVal At As Date, Optional ByVal Direction As String = "")

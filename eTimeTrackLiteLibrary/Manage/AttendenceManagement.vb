@@ -6,8 +6,9 @@ Namespace Manage
     ''' and the employee view the lists of this area join their rows to.</summary>
     Public Class AttendenceManagement
 
-        ''' <summary>Employees with their company, department and category names.</summary>
-        Friend Const EmployeeViewSql As String = "SELECT e.*, c.CompanySName, c.CompanyFName, c.IsVisible AS CompanyIsVisible, d.DepartmentSName, d.DepartmentFName, g.CategorySName, g.CategoryFName " &
+        ''' <summary>Employees with their company, department and category names, the code in devices and
+        ''' status under the names the grids and filters use (as EmployeeManagement's view).</summary>
+        Friend Const EmployeeViewSql As String = "SELECT e.*, e.DeviceCode AS EmployeeCodeInDevice, e.Status AS EmployeesStatus, c.CompanySName, c.CompanyFName, c.IsVisible AS CompanyIsVisible, d.DepartmentSName, d.DepartmentFName, g.CategorySName, g.CategoryFName " &
             "FROM Employees e LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories g ON g.CategoryId=e.CategoryId"
 
         ''' <summary>Keeps the rows of the user's companies (visible ones unless AccessInvisible) that

@@ -37,7 +37,7 @@ Namespace Manage
                 Dim Settings As New MasterSettings, SettingsError As New ErrorObj
                 MasterSettingsManagement.GetMasterSettingsDetails(Settings, SettingsError)
 
-                Dim Code As String = Convert.ToString(Field(Employee, "EmployeeCodeInDevice"))
+                Dim Code As String = Convert.ToString(Field(Employee, "DeviceCode"))
                 If Code = "" Then Code = Convert.ToString(Field(Employee, "EmployeeCode"))
                 Dim Punches As DataTable = DatabaseConnection.GetDataTable("SELECT LogDate, Direction, DeviceId FROM DeviceLogs WHERE UserId=@p0 AND LogDate>=@p1 AND LogDate<@p2 UNION ALL SELECT ManualEntryDate, Direction, DeviceId FROM ManualEntries WHERE UserId=@p0 AND ManualEntryDate>=@p1 AND ManualEntryDate<@p2 ORDER BY 1", Code, FromDate.Date.AddDays(-1), ToDate.Date.AddDays(2))
 
