@@ -216,7 +216,7 @@ CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT,
   DeviceFName TEXT DEFAULT '', DeviceSName TEXT DEFAULT '', DeviceDirection TEXT DEFAULT 'inout', SerialNumber TEXT DEFAULT '', ConnectionType TEXT DEFAULT 'Tcp/IP',
   IpAddress TEXT DEFAULT '', BaudRate TEXT DEFAULT '', ComPort TEXT DEFAULT '', CommKey TEXT DEFAULT '0', DownLoadType INTEGER DEFAULT 1, DeviceLocation TEXT DEFAULT '',
   DeviceType TEXT DEFAULT 'Attendance', FaceDeviceType TEXT DEFAULT '', DeviceActivationCode TEXT DEFAULT '', CompanyId INTEGER DEFAULT 1,
-  LastLogDownloadDate DATETIME, C1 TEXT DEFAULT 'False');
+  LastLogDownloadDate DATETIME, C1 TEXT DEFAULT 'False', TimeZone TEXT DEFAULT '');
 -- The activation codes the device-activation service confirmed, per serial number (empty on a fresh install).
 CREATE TABLE DeviceActivations (SerialNumber TEXT NOT NULL, ActivationCode TEXT NOT NULL);
 -- Punches downloaded from the terminals: UserId is the code in the device, C1 the device's direction,

@@ -418,7 +418,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub AttendanceCalculationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frm As New FrmTestAttendanceLogs
+        Dim frm As New TestAttendance
         frm.Owner = Me
         frm.ShowDialog()
     End Sub

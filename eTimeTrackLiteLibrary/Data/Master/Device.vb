@@ -16,5 +16,6 @@ Namespace Data.Master
         Public Property DeviceType As String = ""
         Public Property FaceDeviceType As String = ""
         Public Property DeviceActivationCode As String = ""
+        Public Property TimeZone As String = ""
     End Class
 End Namespace
