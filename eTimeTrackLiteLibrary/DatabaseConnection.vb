@@ -235,4 +235,60 @@ Public Class DatabaseConnection
         ExecuteNonQuery("INSERT INTO DownloaderSettings (DownloadInterval, DownloadText, DownLoadPath, AutoLogin, UserName, Password) VALUES (@p0,@p1,@p2,@p3,@p4,@p5)", DownloadInterval, DownloadText, DownLoadPath, AutoLogin, User, Utilities.Encryption64.Encrypt(Password, "DownloaderSettings"))
     End Sub
 
+    ' == Another attendance database to import from (frmImportFromOtherDatabase)
+
+    ''' <summary>Opens another database by the connection string a Test...ForOtherDB made: OleDb
+    ''' (Provider=...; an Access file, which Mono's OleDb can't read), SQLite (Version=3), Oracle
+    ''' ((DESCRIPTION=...), which needs Oracle's client library) or else SQL Server.</summary>
+    Public Shared Function OpenOtherDB(ByVal ConnectionString As String) As Common.DbConnection
+        Dim Invariant As String = "System.Data.SqlClient"
+        If ConnectionString.StartsWith("Provider=") Then
+            Invariant = "System.Data.OleDb"
+        ElseIf ConnectionString.Contains(";Version=3;") Then
+            Invariant = "Mono.Data.Sqlite"
+        ElseIf ConnectionString.Contains("(DESCRIPTION=") Then
+            Invariant = "System.Data.OracleClient"
+        End If
+        Dim Connection As Common.DbConnection = Common.DbProviderFactories.GetFactory(Invariant).CreateConnection()
+        Connection.ConnectionString = ConnectionString
+        Connection.Open()
+        Return Connection
+    End Function
+
+    Private Shared Function TestOtherDB(ByVal ConnectionString As String) As String
+        Try
+            Using Connection As Common.DbConnection = OpenOtherDB(ConnectionString)
+            End Using
+            Return ""
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>Tests a database file ("MS Access"): a file this build wrote (SQLite, whatever its
+    ''' extension) opens through SQLite, any other through the Jet OleDb provider. Returns "" or the error.</summary>
+    Public Shared Function TestDBForOtherDB(ByVal DataType As String, ByVal FilePath As String, ByVal IsPasswordProtected As Boolean, ByVal Password As String, ByRef ConnectionString As String) As String
+        If Not File.Exists(FilePath) Then Return "The file " & FilePath & " does not exist."
+        Dim Header(15) As Byte
+        Using Stream As FileStream = File.OpenRead(FilePath)
+            Stream.Read(Header, 0, 16)
+        End Using
+        If Text.Encoding.ASCII.GetString(Header, 0, 15) = "SQLite format 3" Then
+            ConnectionString = "Data Source=" & FilePath & ";Version=3;"
+        Else
+            ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FilePath & If(IsPasswordProtected, ";Jet OLEDB:Database Password=" & Password, "")
+        End If
+        Return TestOtherDB(ConnectionString)
+    End Function
+
+    Public Shared Function TestSqlDBForOtherDB(ByVal DataType As String, ByVal ServerName As String, ByVal DatabaseName As String, ByVal AuthenticationType As String, ByVal UserName As String, ByVal Password As String, ByRef ConnectionString As String) As String
+        ConnectionString = "Data Source=" & ServerName & ";Initial Catalog=" & DatabaseName & ";" & If(AuthenticationType = "Windows Authentication", "Integrated Security=SSPI", "User ID=" & UserName & ";Password=" & Password)
+        Return TestOtherDB(ConnectionString)
+    End Function
+
+    Public Shared Function TestOracleDBForOtherDB(ByVal Host As String, ByVal UserName As String, ByVal Password As String, ByVal Port As String, ByVal ServiceName As String, ByRef ConnectionString As String) As String
+        ConnectionString = "Data Source=(DESCRIPTION=(ADDRESS=(PROTOCOL=TCP)(HOST=" & Host & ")(PORT=" & Port & "))(CONNECT_DATA=(SERVICE_NAME=" & ServiceName & ")));User Id=" & UserName & ";Password=" & Password
+        Return TestOtherDB(ConnectionString)
+    End Function
+
 End Class

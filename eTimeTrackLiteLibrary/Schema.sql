@@ -138,7 +138,8 @@ CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT,
   IsRecieveNotification INTEGER DEFAULT 0, FatherName TEXT DEFAULT '', MotherName TEXT DEFAULT '', Nomenee1 TEXT DEFAULT '', Nomenee2 TEXT DEFAULT '', PermanentAddress TEXT DEFAULT '',
   ResidentialAddress TEXT DEFAULT '', PlaceOfBirth TEXT DEFAULT '', DOB DATETIME, ContactNo TEXT DEFAULT '', Email TEXT DEFAULT '', Remarks TEXT DEFAULT '', BloodGroup TEXT DEFAULT '',
   MaritalStatus TEXT DEFAULT '', Nationality TEXT DEFAULT '', OverallExperience TEXT DEFAULT '', Qualifications TEXT DEFAULT '', ReferenceDetail TEXT DEFAULT '',
-  EmergencyContact TEXT DEFAULT '', PassportNumber TEXT DEFAULT '', EmployeeExtensionNo TEXT DEFAULT '', EmployeeWorkPlace TEXT DEFAULT '');
+  EmergencyContact TEXT DEFAULT '', PassportNumber TEXT DEFAULT '', EmployeeExtensionNo TEXT DEFAULT '', EmployeeWorkPlace TEXT DEFAULT '',
+  EmployeeDevicePassword TEXT DEFAULT '', EmployeeDeviceGroup TEXT DEFAULT '1', DevicePrivilege TEXT DEFAULT '0');
 -- The departments an employee's login may see (the Login tab of the employee details).
 CREATE TABLE EmployeeDepartments (EmployeeId INTEGER NOT NULL, DepartmentId INTEGER NOT NULL);
 CREATE TABLE Departments (DepartmentId INTEGER PRIMARY KEY AUTOINCREMENT, DepartmentFName TEXT NOT NULL, DepartmentSName TEXT NOT NULL, Description TEXT DEFAULT '');

@@ -455,5 +455,116 @@ Namespace Manage
             SalaryStructureManagement.AddDistinct(List, "SELECT BankName FROM EmployeePayDetails", ErrObj)
         End Sub
 
+        ' == Second wave: biometric lists, the employee's shifts, entry approval
+
+        ''' <summary>The filtered employees with their device password, group and privilege (C7), and the
+        ''' number of fingerprints, faces, palms and AI faces stored in EmployeesBio. With OnlyWithBio,
+        ''' only employees holding the BioType asked for ("All", "Finger", "Face_Desktop", "Palm",
+        ''' "AIFace", "Card", "Password").</summary>
+        Public Shared Sub GetEmployeeBioDetailsWithFilterExperession(ByRef View As DataView, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, ByVal OnlyWithBio As Boolean, ByVal BioType As String, Optional ByVal AscDesc As String = "")
+            Try
+                Dim Table As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, FilterExpression, AscDesc)
+                Dim Counts As DataTable = DatabaseConnection.GetDataTable("SELECT EmployeeId, BioType, COUNT(*) AS N FROM EmployeesBio GROUP BY EmployeeId, BioType")
+                Table.Columns.Add("DevicePassword", GetType(String))
+                Table.Columns.Add("C7", GetType(String))
+                Dim CountColumns(,) As String = {{"FPCount", "Fingerprint"}, {"FaceCount", "Face"}, {"PalmCount", "Palm"}, {"AIFaceCount", "AIFace"}}
+                For c As Integer = 0 To 3
+                    Table.Columns.Add(CountColumns(c, 0), GetType(Integer))
+                Next
+                Dim Kept As DataTable = Table.Clone()
+                For Each Row As DataRow In Table.Rows
+                    For Each Name As String In {"EmployeeDevicePassword", "EmployeeDeviceGroup", "EmployeeRFIDNumber", "EmployeeCodeInDevice"}
+                        Row(Name) = Convert.ToString(Row(Name))
+                    Next
+                    Row("DevicePassword") = Row("EmployeeDevicePassword")
+                    Row("C7") = Convert.ToString(Row("DevicePrivilege"))
+                    Dim Total As Integer = 0
+                    For c As Integer = 0 To 3
+                        Dim Found() As DataRow = Counts.Select("EmployeeId=" & CInt(Row("EmployeeId")) & " and BioType='" & CountColumns(c, 1) & "'")
+                        Row(CountColumns(c, 0)) = If(Found.Length > 0, CInt(Found(0)("N")), 0)
+                        Total += CInt(Row(CountColumns(c, 0)))
+                    Next
+                    Dim HasCard As Boolean = CStr(Row("EmployeeRFIDNumber")) <> "" AndAlso CStr(Row("EmployeeRFIDNumber")) <> "0"
+                    Dim HasPassword As Boolean = CStr(Row("EmployeeDevicePassword")) <> "" AndAlso CStr(Row("EmployeeDevicePassword")) <> "0"
+                    Dim Has As Boolean
+                    Select Case BioType
+                        Case "Finger" : Has = CInt(Row("FPCount")) > 0
+                        Case "Face_Desktop", "Face" : Has = CInt(Row("FaceCount")) > 0
+                        Case "Palm" : Has = CInt(Row("PalmCount")) > 0
+                        Case "AIFace" : Has = CInt(Row("AIFaceCount")) > 0
+                        Case "Card" : Has = HasCard
+                        Case "Password" : Has = HasPassword
+                        Case Else : Has = Total > 0 OrElse HasCard OrElse HasPassword
+                    End Select
+                    If Not OnlyWithBio OrElse Has Then Kept.ImportRow(Row)
+                Next
+                View = Kept.DefaultView
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The stored biometrics (BioId is the finger or face number, as the terminals take it),
+        ''' filtered by the forms' expression (EmployeeId in (...), BioType, BioVersion).</summary>
+        Public Shared Sub GetEmployeeBioWithFilterExperession(ByRef View As DataView, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT EmployeeId, EmployeeCodeInDevice, Bio, Bio AS FaceBio1, '' AS FaceBio2, BioType, BioVersion, FingerIndex AS BioId, CompanyId FROM EmployeesBio ORDER BY EmployeeId, FingerIndex")
+                View = DatabaseConnection.FilterTable(Table, FilterExpression).DefaultView
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>As GetEmployeeBioWithFilterExperession, for the employees whose ids are listed.</summary>
+        Public Shared Sub GetEmployeeBioWithFilterExperessionForOracle(ByRef View As DataView, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, ByVal EmployeeIdList As ArrayList)
+            Dim Ids As New List(Of String) From {"0"}
+            For Each Id As Object In EmployeeIdList
+                Ids.Add(CInt(Id).ToString())
+            Next
+            GetEmployeeBioWithFilterExperession(View, "EmployeeId in (" & String.Join(",", Ids) & ") and (" & If(Trim(FilterExpression) = "", "EmployeeId > 0", FilterExpression) & ")", ErrObj)
+        End Sub
+
+        ''' <summary>The shifts that apply to an employee between two dates: tables EmployeeShift (the
+        ''' employee's own), Departmentshift (those of the company and department) and ShiftCalendershift
+        ''' (the days of the shift calendars), each with ShiftSName.</summary>
+        Public Shared Sub GetEmployeeShifts(ByVal Data As DataSet, ByVal FromDate As String, ByVal ToDate As String, ByVal EmployeeId As Integer, ByVal DepartmentId As Integer, ByVal CompanyId As Integer, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Queries(,) As String = {{"EmployeeShift", "SELECT s.*, h.ShiftShortName AS ShiftSName FROM EmployeeShifts s LEFT JOIN Shifts h ON h.ShiftId=s.ShiftId WHERE s.FromDate<=@p1 AND s.ToDate>=@p0 AND s.EmployeeId=@p2 ORDER BY s.FromDate"},
+                                            {"Departmentshift", "SELECT s.*, h.ShiftShortName AS ShiftSName FROM CompanyDepartmentShifts s LEFT JOIN Shifts h ON h.ShiftId=s.ShiftId WHERE s.FromDate<=@p1 AND s.ToDate>=@p0 AND s.DepartmentId=@p2 AND s.CompanyId=@p3 ORDER BY s.FromDate"},
+                                            {"ShiftCalendershift", "SELECT c.*, h.ShiftShortName AS ShiftSName FROM ShiftCalendarShifts c LEFT JOIN Shifts h ON h.ShiftId=c.ShiftId WHERE c.ShiftDate>=@p0 AND c.ShiftDate<=@p1 ORDER BY c.ShiftDate"}}
+                For i As Integer = 0 To 2
+                    Dim Table As DataTable = DatabaseConnection.GetDataTable(Queries(i, 1), CDate(FromDate), CDate(ToDate), If(i = 0, EmployeeId, DepartmentId), CompanyId)
+                    Table.TableName = Queries(i, 0)
+                    If Data.Tables.Contains(Table.TableName) Then Data.Tables.Remove(Table.TableName)
+                    Data.Tables.Add(Table)
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Sets the approval, remarks and approver of the listed leave ("Leave"), special ("OD")
+        ''' or hand-entered punch ("ManualLog", each with its table; ManualEntries keep only the
+        ''' approval) entries. Downloaded device logs need no approval and are left as they are.</summary>
+        Public Shared Sub UpdateMultipleEmployeeEntries(ByVal EntryIdList As ArrayList, ByVal IsApproved As Integer, ByVal Remarks As String, ByVal UpdateName As String, ByVal ApprovedBy As String, ByVal Login As String, ByVal TableNameList As ArrayList, ByRef ErrObj As ErrorObj)
+            Try
+                For i As Integer = 0 To EntryIdList.Count - 1
+                    Dim Id As Integer = CInt(EntryIdList(i))
+                    Select Case UpdateName
+                        Case "Leave"
+                            DatabaseConnection.ExecuteNonQuery("UPDATE LeaveEntries SET IsApproved=@p0, Remarks=@p1, ApprovedBy=@p2, LastModifiedBy=@p3, LastModifiedDate=@p4 WHERE LeaveEntryId=@p5", IsApproved, Remarks, ApprovedBy, Login, Now, Id)
+                        Case "OD"
+                            DatabaseConnection.ExecuteNonQuery("UPDATE SpecialEntries SET IsApproved=@p0, Remarks=@p1, ApprovedBy=@p2, LastModifiedBy=@p3, LastModifiedDate=@p4 WHERE SpecialEntryId=@p5", IsApproved, Remarks, ApprovedBy, Login, Now, Id)
+                        Case "ManualLog"
+                            If i < TableNameList.Count AndAlso CStr(TableNameList(i)) = "ManualEntries" Then
+                                DatabaseConnection.ExecuteNonQuery("UPDATE ManualEntries SET IsApproved=@p0, LastModifiedDate=@p1 WHERE ManualEntryId=@p2", IsApproved, Now, Id)
+                            End If
+                    End Select
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
     End Class
 End Namespace

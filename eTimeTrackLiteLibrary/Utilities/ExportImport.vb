@@ -35,5 +35,10 @@ Namespace Utilities
             Return FormatRow(Table, Index, DateFormat, {"EmployeeCode", "FatherName", "MotherName", "ContactNo", "eMail", "DOB", "PlaceOfBirth", "Nomenee1", "Nomenee2", "ResidentialAddress", "PermanentAddress", "BloodGroup", "Remarks", "LoginName"})
         End Function
 
+        ''' <summary>One salary structure as the SalaryStructure file holds it (the columns of its header).</summary>
+        Public Shared Function FormatEmployeeSalaryStructureRecord(ByVal Table As DataTable, ByVal Index As Integer, ByVal DateFormat As String) As String
+            Return FormatRow(Table, Index, DateFormat, {"EmployeeCode", "EffectiveDate", "Basic", "HRA", "DA", "Conveyance", "TDS", "PF", "PFEmployerContribution", "ESIC", "ESICEmployerContribution", "PT", "OTPerHour", "LOP"})
+        End Function
+
     End Class
 End Namespace
