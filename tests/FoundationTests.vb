@@ -10,11 +10,11 @@ Public Class FoundationTests
     Private Shared ReadOnly TrialFile As String = Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), "Random.dat")
 
     Private Shared Function LogIn(ByVal Name As String, ByVal Password As String, Optional ByVal Answer As DialogResult = DialogResult.No) As FormDriver
-        Dim Login As New eTimeTrackLite.frmLogin
-        Login.txt_LoginName.Text = Name
-        Login.txt_password.Text = Password
+        Dim Form As New eTimeTrackLite.frmLogin
+        Form.txt_LoginName.Text = Name
+        Form.txt_password.Text = Password
         Dim Driver As New FormDriver With {.Answer = Answer}
-        Driver.Click(Login, "btn_Login_Click")
+        Driver.Click(Form, "btn_Login_Click")
         Return Driver
     End Function
 

@@ -34,7 +34,7 @@ Public Class Issue10Tests
     <Fact>
     Public Sub PunchCodeFindsItsEmployeeOrRaisesTheAlert()
         Using Db As New TestDatabase
-            Dim Id As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeCodeInDevice, CompanyId) VALUES ('E-7', '7', 1)")
+            Dim Id As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, DeviceCode, CompanyId) VALUES ('E-7', '7', 1)")
             Dim Code As String = "", ErrObj As New ErrorObj
             EmployeeManagement.GetEmployeeCodeByEmployeeDeviceCode("7", Code, ErrObj)
             Assert.Equal("E-7", Code)
