@@ -46,5 +46,91 @@ Namespace Manage
             End Try
         End Sub
 
+        ''' <summary>Adds the group and its doors; AccessGroupId is set to the new id.</summary>
+        Public Shared Sub AddAccessGroup(ByVal Group As AccessGroup, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.InsertEntity("AccessGroups", Group, "AccessGroupId")
+                SaveAccessGroupDoors(Group)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub UpdateAccessGroup(ByVal Group As AccessGroup, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.UpdateEntity("AccessGroups", Group, "AccessGroupId")
+                SaveAccessGroupDoors(Group)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Private Shared Sub SaveAccessGroupDoors(ByVal Group As AccessGroup)
+            DatabaseConnection.ExecuteNonQuery("DELETE FROM AccessGroupDoors WHERE AccessGroupId=@p0", Group.AccessGroupId)
+            For Each DoorId As Object In Group.DoorIdList
+                DatabaseConnection.ExecuteNonQuery("INSERT INTO AccessGroupDoors (AccessGroupId, ControllerId, ControllerDoorId, TimeZoneId) SELECT @p0, ControllerId, ControllerDoorId, @p1 FROM Doors WHERE ControllerDoorId=@p2", Group.AccessGroupId, Group.TimeZoneId, CInt(DoorId))
+            Next
+        End Sub
+
+        ''' <summary>The group's name, description, time zone and doors.</summary>
+        Public Shared Sub GetAccessGroupDetailsById(ByRef Group As AccessGroup, ByRef ErrObj As ErrorObj)
+            Try
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT * FROM AccessGroups WHERE AccessGroupId=@p0", Group.AccessGroupId)
+                If Table.Rows.Count = 0 Then
+                    ErrObj.Message = "Access group not found."
+                    Exit Sub
+                End If
+                DatabaseConnection.FillEntity(Group, Table.Rows(0))
+                Group.DoorIdList = New ArrayList
+                For Each Row As DataRow In DatabaseConnection.GetDataTable("SELECT ControllerDoorId, TimeZoneId FROM AccessGroupDoors WHERE AccessGroupId=@p0", Group.AccessGroupId).Rows
+                    Group.DoorIdList.Add(CInt(Row(0)))
+                    Group.TimeZoneId = CInt(Row(1))
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>The group's doors with their controller and door number (for its commands).</summary>
+        Public Shared Sub GetAccessGroupDoors(ByVal AccessGroupId As Integer, ByRef DoorView As DataView, ByRef ErrObj As ErrorObj)
+            Try
+                DoorView = DatabaseConnection.GetDataTable("SELECT a.ControllerId, a.ControllerDoorId, a.TimeZoneId, d.DoorNumber FROM AccessGroupDoors a JOIN Doors d ON d.ControllerDoorId=a.ControllerDoorId WHERE a.AccessGroupId=@p0 ORDER BY a.ControllerId, d.DoorNumber", AccessGroupId).DefaultView
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        ''' <summary>Adds the employees of EmplyeeIdList; the codes of those already members are listed in ErrorMessage.</summary>
+        Public Shared Sub AddAccessGroupMembers(ByVal Group As AccessGroup, ByRef ErrorMessage As String, ByRef ErrObj As ErrorObj)
+            Try
+                For Each Item As Object In Group.EmplyeeIdList
+                    Dim Id As Integer = MultiGroupManagement.EmployeeIdOf(Item)
+                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM AccessGroupEmployees WHERE AccessGroupId=@p0 AND EmployeeId=@p1", Group.AccessGroupId, Id)) > 0 Then
+                        ErrorMessage &= CStr(If(DatabaseConnection.ExecuteScalar("SELECT EmployeeCode FROM Employees WHERE EmployeeId=@p0", Id), Id)) & ","
+                    Else
+                        DatabaseConnection.ExecuteNonQuery("INSERT INTO AccessGroupEmployees (AccessGroupId, EmployeeId) VALUES (@p0,@p1)", Group.AccessGroupId, Id)
+                    End If
+                Next
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub DeleteAccessGroupMembers(ByVal AccessGroupId As Integer, ByVal EmployeeId As Integer, ByRef ErrObj As ErrorObj)
+            Try
+                DatabaseConnection.ExecuteNonQuery("DELETE FROM AccessGroupEmployees WHERE AccessGroupId=@p0 AND EmployeeId=@p1", AccessGroupId, EmployeeId)
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
+        Public Shared Sub GetAccessGroupMembers(ByVal AccessGroupId As Integer, ByRef MemberView As DataView, ByRef ErrObj As ErrorObj)
+            Try
+                MemberView = DatabaseConnection.GetDataTable(String.Format(MultiGroupManagement.MemberSelect, "AccessGroupEmployees", "AccessGroupId"), AccessGroupId).DefaultView
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
     End Class
 End Namespace

@@ -552,5 +552,15 @@ Namespace Manage
             End Try
         End Sub
 
+        ''' <summary>The punches stored after the log id given and on or after the date given, with the
+        ''' employee and device they belong to (frmPunchMonitoring).</summary>
+        Public Shared Sub GetDeviceLogsForMonitoring(ByRef LogView As DataView, ByVal AfterDeviceLogId As Integer, ByVal FromDate As Date, ByRef ErrObj As ErrorObj)
+            Try
+                LogView = DatabaseConnection.GetDataTable("SELECT l.DeviceLogId, l.LogDate, l.DownloadDate, l.UserId, e.EmployeeCode, e.EmployeeName, d.DeviceSName, l.Direction, l.WorkCode FROM DeviceLogs l LEFT JOIN Employees e ON e.DeviceCode=l.UserId LEFT JOIN Devices d ON d.DeviceId=l.DeviceId WHERE l.DeviceLogId>@p0 AND l.LogDate>=@p1 ORDER BY l.DeviceLogId", AfterDeviceLogId, FromDate).DefaultView
+            Catch ex As Exception
+                ErrObj.Message = ex.Message
+            End Try
+        End Sub
+
     End Class
 End Namespace

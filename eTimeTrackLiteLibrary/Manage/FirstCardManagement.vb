@@ -49,7 +49,8 @@ Namespace Manage
 
         Public Shared Sub AddFirstCardMembers(ByVal FirstCard As FirstCard, ByRef ErrorMessage As String, ByRef ErrObj As ErrorObj)
             Try
-                For Each Id As Object In FirstCard.EmplyeeIdList
+                For Each Item As Object In FirstCard.EmplyeeIdList
+                    Dim Id As Integer = MultiGroupManagement.EmployeeIdOf(Item)
                     If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM FirstCardMembers WHERE FirstCardId=@p0 AND EmployeeId=@p1", FirstCard.FirstCardId, CInt(Id))) > 0 Then
                         ErrorMessage &= CStr(Id) & ","
                     Else

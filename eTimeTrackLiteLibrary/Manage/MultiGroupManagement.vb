@@ -53,7 +53,8 @@ Namespace Manage
         ''' <summary>Adds the employees of EmplyeeIdList; the codes of those already members are listed in ErrorMessage.</summary>
         Public Shared Sub AddMultiGroupMembers(ByVal Group As MultiGroup, ByRef ErrorMessage As String, ByRef ErrObj As ErrorObj)
             Try
-                For Each Id As Object In Group.EmplyeeIdList
+                For Each Item As Object In Group.EmplyeeIdList
+                    Dim Id As Integer = EmployeeIdOf(Item)
                     If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM MultiGroupMembers WHERE MultiGroupId=@p0 AND EmployeeId=@p1", Group.MultiGroupId, CInt(Id))) > 0 Then
                         ErrorMessage &= CStr(If(DatabaseConnection.ExecuteScalar("SELECT EmployeeCode FROM Employees WHERE EmployeeId=@p0", CInt(Id)), Id)) & ","
                     Else
@@ -80,6 +81,13 @@ Namespace Manage
                 ErrObj.Message = ex.Message
             End Try
         End Sub
+
+        ''' <summary>The employee id of an item of a member list: frmSelectEmployees returns Employee
+        ''' objects, the delete menus ids.</summary>
+        Friend Shared Function EmployeeIdOf(ByVal Item As Object) As Integer
+            If TypeOf Item Is Employee Then Return CType(Item, Employee).EmployeeId
+            Return CInt(Item)
+        End Function
 
     End Class
 End Namespace

@@ -3,5 +3,7 @@ Namespace Data.Master
     Public Class WorkCode
         Public Property WorkCode As Integer
         Public Property WorkCodeName As String = ""
+        Public Property Description As String = ""
+        Public Property IsCanteen As Boolean
     End Class
 End Namespace
