@@ -341,7 +341,7 @@ Partial Class frmDevices
         'Check
         '
         Me.Check.HeaderText = ""
-        Me.Check.Name = "Check"
+        Me.Check.Name = "check"
         Me.Check.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Check.Width = 30
         '

@@ -490,7 +490,7 @@ Public Class frmDeleteUsersFromMultipleDevice
                         Dim RecordSelected As Integer = 0
 
                         While rowId < dgEmployeeBiometricDetails.Rows.Count
-                            If dgEmployeeBiometricDetails.Rows(rowId).Cells("check").EditedFormattedValue = True Then
+                            If dgEmployeeBiometricDetails.Rows(rowId).Cells("Check").EditedFormattedValue = True Then
                                 Try
                                     FilterExpression = FilterExpression + dgEmployeeBiometricDetails.Rows(rowId).Cells("EmployeeId").Value.ToString + ","
                                     RecordSelected = RecordSelected + 1

@@ -729,7 +729,7 @@ Partial Class frmDeviceDetails
         'Check
         '
         Me.Check.HeaderText = ""
-        Me.Check.Name = "Check"
+        Me.Check.Name = "check"
         Me.Check.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.Check.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         Me.Check.Width = 20

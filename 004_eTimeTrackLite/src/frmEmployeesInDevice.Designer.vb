@@ -199,7 +199,7 @@ Partial Class frmEmployeesInDevice
         '
         Me.Check.DataPropertyName = "Check"
         Me.Check.HeaderText = ""
-        Me.Check.Name = "Check"
+        Me.Check.Name = "check"
         Me.Check.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.Check.Width = 30
         '

@@ -270,7 +270,7 @@ Public Class frmExportUsersToUSB
         Dim iLoop As Integer
         iLoop = 0
         While (iLoop < dgEmployeeBiometricDetails.Rows.Count)
-            dgEmployeeBiometricDetails("check", iLoop).Value = status
+            dgEmployeeBiometricDetails("Check", iLoop).Value = status
             iLoop = iLoop + 1
         End While
 
@@ -329,7 +329,7 @@ Public Class frmExportUsersToUSB
 
             ' EditedFormattedValue also counts a tick the user has just clicked but not yet
             ' committed.
-            If CType(dgEmployeeBiometricDetails("check", lindex), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
+            If CType(dgEmployeeBiometricDetails("Check", lindex), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
                 Try
                     ' If reading EmployeeId fails, the row is skipped and neither listed nor
                     ' counted.

@@ -46,7 +46,7 @@ Public Class frmMultiCardCombinationDetails
         ObjMultiCardCombination.TotalGroupCount = Dg_GroupAndPersons.RowCount
 
         While rowcount < Dg_GroupAndPersons.RowCount
-            If Dg_GroupAndPersons.Item("check", rowcount).EditedFormattedValue = True Then
+            If Dg_GroupAndPersons.Item("Check", rowcount).EditedFormattedValue = True Then
                 Dim GroupPersonCount As Integer = 0
                 ' An empty count is taken as zero persons.
                 If Dg_GroupAndPersons.Item("NoofPerson", rowcount).Value = "" Then
@@ -206,7 +206,7 @@ Public Class frmMultiCardCombinationDetails
                 rowcount = 0
                 While rowcount < Dg_GroupAndPersons.RowCount
                     If Values = CStr(Dg_GroupAndPersons.Rows(rowcount).Cells("Id").Value) Then
-                        CType(Dg_GroupAndPersons.Rows(rowcount).Cells("check"), DataGridViewCheckBoxCell).Value = True
+                        CType(Dg_GroupAndPersons.Rows(rowcount).Cells("Check"), DataGridViewCheckBoxCell).Value = True
                         ChangeColor = CType(Dg_GroupAndPersons.Rows(rowcount).Cells("NoofPerson"), DataGridViewTextBoxCell).Value
                         If ChangeColor = "" Then
                             ChangeColor = 1

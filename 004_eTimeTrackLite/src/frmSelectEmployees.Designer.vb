@@ -234,7 +234,7 @@ Partial Class frmSelectEmployees
         '
         Me.Check.DataPropertyName = "Check"
         Me.Check.HeaderText = ""
-        Me.Check.Name = "Check"
+        Me.Check.Name = "check"
         Me.Check.Width = 35
         '
         'Id

@@ -88,7 +88,7 @@ Public Class frmTimeZones
         If Dg_TimeZone.SelectedRows.Count > 0 Then
             ' The zone with Id 1 is the built-in one, so Delete is turned off whenever its row is
             ' selected. The hidden Id column holds TimeZoneId.
-            If Dg_TimeZone.SelectedRows(0).Cells("id").Value = 1 Then
+            If Dg_TimeZone.SelectedRows(0).Cells("Id").Value = 1 Then
                 btn_Delete.Enabled = False
             Else
                 btn_Delete.Enabled = True
@@ -112,7 +112,7 @@ Public Class frmTimeZones
         If GridDataView.Count = 0 Then
             btn_Edit.Enabled = False
             btn_Delete.Enabled = False
-        ElseIf Dg_TimeZone.SelectedRows(0).Cells("id").Value = 1 Then
+        ElseIf Dg_TimeZone.SelectedRows(0).Cells("Id").Value = 1 Then
             btn_Delete.Enabled = False
         Else
             btn_Edit.Enabled = True

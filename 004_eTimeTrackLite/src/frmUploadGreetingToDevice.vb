@@ -179,7 +179,7 @@ Public Class frmUploadGreetingToDevice
 
                     ' CBool of an unset cell gives False, so rows that were never ticked are
                     ' skipped.
-                    If CBool(Drow.Cells("check").Value) Then
+                    If CBool(Drow.Cells("Check").Value) Then
 
                         ContentId = CInt(Drow.Cells("Id").Value)
                         ' Only the exact cell text "Public" is sent as 253. Any other type text is

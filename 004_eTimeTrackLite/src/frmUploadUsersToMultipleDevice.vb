@@ -624,7 +624,7 @@ Public Class frmUploadUsersToMultipleDevice
                         Dim pin_list As New ArrayList
                         If DatabaseConnection.DBTypeCode = "123" Then
                             While FilterDataCount < dgEmployeeBiometricDetails.Rows.Count
-                                If CType(dgEmployeeBiometricDetails("check", FilterDataCount), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
+                                If CType(dgEmployeeBiometricDetails("Check", FilterDataCount), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
                                     Try
                                         FilterString = " EmployeeId >0 "
                                         pin_list.Add(dgEmployeeBiometricDetails("EmployeeId", FilterDataCount).Value.ToString)
@@ -666,7 +666,7 @@ Public Class frmUploadUsersToMultipleDevice
 #Region "Other than oracle"
 
                             While FilterDataCount < dgEmployeeBiometricDetails.Rows.Count
-                                If CType(dgEmployeeBiometricDetails("check", FilterDataCount), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
+                                If CType(dgEmployeeBiometricDetails("Check", FilterDataCount), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
                                     Try
                                         FilterString = FilterString & dgEmployeeBiometricDetails("EmployeeId", FilterDataCount).Value.ToString & ","
                                         UsersUploadedCount = UsersUploadedCount + 1

@@ -264,7 +264,7 @@ Public Class frmUploadUsersToOtherDevice
         ' Sets the Check cells directly, without changing TotalSelectedUsers.
         For index As Integer = 0 To dgEmployeeBiometricDetails.Rows.Count - 1
 
-            dgEmployeeBiometricDetails.Item("check", index).Value = status
+            dgEmployeeBiometricDetails.Item("Check", index).Value = status
 
         Next
     End Sub
@@ -355,7 +355,7 @@ Public Class frmUploadUsersToOtherDevice
             While (cnt < dgEmployeeBiometricDetails.Rows.Count)
                 ' A row whose EmployeeId cannot be read is skipped without being counted, so
                 ' noOfUsersForSMS counts only ids actually added.
-                If CType(dgEmployeeBiometricDetails.Item("check", cnt), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
+                If CType(dgEmployeeBiometricDetails.Item("Check", cnt), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
                     Try
                         EmpIdString = " EmployeeId >0 "
                         arrEmpId.Add(dgEmployeeBiometricDetails.Item("EmployeeId", cnt).Value.ToString())
@@ -463,7 +463,7 @@ Public Class frmUploadUsersToOtherDevice
             End If
         Else
             For cnt = 0 To dgEmployeeBiometricDetails.Rows.Count - 1
-                If CType(dgEmployeeBiometricDetails.Item("check", cnt), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
+                If CType(dgEmployeeBiometricDetails.Item("Check", cnt), DataGridViewCheckBoxCell).EditedFormattedValue = True Then
                     Try
                         EmpIdString = EmpIdString + dgEmployeeBiometricDetails.Item("EmployeeId", cnt).Value.ToString() + ","
                         noOfUsersForSMS = noOfUsersForSMS + 1
