@@ -106,7 +106,10 @@ Namespace Manage
         Public Shared Sub GetEmployeeLogDetailsWithFilterExperession(ByRef LogView As DataView, ByVal CompanyIdList As String, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, ByVal Month As String, ByVal Year As String)
             Try
                 Dim First As New Date(CInt(Year), CInt(Month), 1)
-                LogView = New DataView(EmployeePunches(First, First.AddMonths(1).AddDays(-1), CompanyIdList, FilterExpression))
+                Dim Table As DataTable = EmployeePunches(First, First.AddMonths(1).AddDays(-1), CompanyIdList, FilterExpression)
+                ' frmDeviceLogs adds its own ApprovedStatus column to what it receives.
+                Table.Columns.Remove("ApprovedStatus")
+                LogView = New DataView(Table)
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
