@@ -9,7 +9,7 @@ Public Class Issue6Tests
 
     Private Shared Function AddDevice(ByVal Name As String, ByVal Direction As String) As Integer
         Dim Id As Integer, ErrObj As New ErrorObj
-        DeviceManagement.AddDevice(Id, New Device With {.DeviceFName = Name, .DeviceSName = Name, .DeviceDirection = Direction, .IpAddress = "127.0.0.1", .SerialNumber = "SN-" & Name}, ErrObj)
+        DeviceManagement.AddDevice(Id, New Device With {.DeviceFName = Name, .DeviceSName = Name, .DeviceDirection = Direction, .IpAddress = "127.0.0.1", .ConnectionType = "Tcp/IP", .SerialNumber = "SN-" & Name}, ErrObj)
         Assert.Equal("", ErrObj.Message)
         Return Id
     End Function
@@ -166,6 +166,122 @@ Public Class Issue6Tests
         Dim Size, Finger, Flag As Integer, Data As String = ""
         UDiskManagement.GetTemplateFromDat(Template, Size, Pin, Finger, Flag, Data)
         Assert.Equal({"608", "12", "6", "TEMPLATEDATA"}, {CStr(Size), CStr(Pin), CStr(Finger), Data})
+    End Sub
+
+    '---------------------------------------------------------------- through the forms
+
+    ''' <summary>A stand-in terminal at 127.0.0.1 in the test's own folder, with the lines given.</summary>
+    Private Shared Sub Terminal(ByVal Db As TestDatabase, ByVal ParamArray Lines() As String)
+        zkemkeeper.TerminalFile.Folder = System.IO.Path.Combine(Db.Folder, "devices")
+        System.IO.Directory.CreateDirectory(zkemkeeper.TerminalFile.Folder)
+        System.IO.File.WriteAllLines(System.IO.Path.Combine(zkemkeeper.TerminalFile.Folder, "127.0.0.1.txt"), {"SerialNumber=SN-Gate", "ProductCode=x 2008", "TFT=1"}.Concat(Lines).ToArray())
+        eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .IsAdmin = True}
+    End Sub
+
+    ''' <summary>What a device the activation service confirmed leaves: its code stored for its serial.</summary>
+    Private Shared Sub Activate(ByVal DeviceId As Integer)
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceActivations (SerialNumber, ActivationCode) VALUES ('SN-Gate', 'CODE-1')")
+        DatabaseConnection.ExecuteNonQuery("UPDATE Devices SET DeviceActivationCode='CODE-1' WHERE DeviceId=@p0", DeviceId)
+    End Sub
+
+    <Fact>
+    Public Sub DownloadLogsStopsAtTheActivationCheckThenFetchesNewLogs()
+        Using Db As New TestDatabase
+            Terminal(Db, "log|7|1|0|2026-01-05 09:00:00|0", "log|7|1|1|2026-01-05 18:00:00|0", "log|8|1|0|2026-01-06 09:00:00|0")
+            Dim Id As Integer = AddDevice("Gate", "inout")
+            Punch(Id, "7", "2026-01-05 09:00:00")
+            Dim Driver As New FormDriver
+            Dim Form As New eTimeTrackLite.frmDevices
+            Driver.Run(Form, Sub() Form.Show())
+            Form.Dg_Devices("check", 0).Value = True
+            Driver.Click(Form, "btn_Start_Click")
+            Assert.Equal("W Device Error , Failed to Connect device.", Form.Dg_Devices("Status", 0).Value)
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs"))
+            Form.Close()
+            Activate(Id)
+            Form = New eTimeTrackLite.frmDevices
+            Driver.Run(Form, Sub() Form.Show())
+            Form.chk_DwonloadLogs.Checked = True
+            Form.Dg_Devices("check", 0).Value = True
+            Driver.Click(Form, "btn_Start_Click")
+            Form.Close()
+            Assert.Equal(3L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs"))
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs WHERE UserId='8'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WorkCodeIsAddedEditedAndDeletedByItsCode()
+        Using Db As New TestDatabase
+            Dim Driver As New FormDriver
+            Dim Form As New eTimeTrackLite.frmWorkCode With {.ObjWorkCode = New WorkCode With {.WorkCode = -1}}
+            Driver.Run(Form, Sub() Form.Show())
+            Form.txt_WorkCode.Text = "5"
+            Form.txt_WorkCodeName.Text = "Lunch"
+            Form.chk_IsCanteen.Checked = True
+            Driver.Click(Form, "btn_Save_Click")
+            Form = New eTimeTrackLite.frmWorkCode With {.ObjWorkCode = New WorkCode With {.WorkCode = -1}}
+            Driver.Run(Form, Sub() Form.Show())
+            Form.txt_WorkCode.Text = "5"
+            Form.txt_WorkCodeName.Text = "Other"
+            Driver.Click(Form, "btn_Save_Click")
+            Form.Close()
+            Assert.Equal({"Success|WorkCode Added Successfully. ", "Error|Work code 5 already exists."}, Driver.Shown)
+            Form = New eTimeTrackLite.frmWorkCode With {.ObjWorkCode = New WorkCode With {.WorkCode = 5}}
+            Driver.Run(Form, Sub() Form.Show())
+            Assert.Equal("Lunch", Form.txt_WorkCodeName.Text)
+            Form.txt_Description.Text = "Meal break"
+            Driver.Click(Form, "btn_Save_Click")
+            Dim View As DataView = Nothing
+            WorkCodeManagement.GetWorkCodeForCanteenList(View, New ErrorObj)
+            Assert.Equal("Meal break", View(0)("Description"))
+            WorkCodeManagement.DeleteWorkCode(5, New ErrorObj)
+            Assert.Equal(0L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM WorkCodes"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AccessGroupDetailsSaveDoorsMembersAndAuthorizations()
+        Using Db As New TestDatabase
+            Dim ErrObj As New ErrorObj
+            Dim Zone As New TimeZone With {.TimeZoneName = "Day"}
+            TimeZoneManagement.AddTimeZone(Zone, ErrObj)
+            Dim Controller As New Controller With {.ControllerName = "Main", .DoorCount = 2}
+            ControllerManagement.AddController(Controller, ErrObj)
+            Dim EmployeeId As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode) VALUES ('E1','Asha','101')")
+            Dim Driver As New FormDriver
+            Dim Form As New eTimeTrackLite.frmAccessGroupDetails
+            Driver.Run(Form, Sub() Form.Show())
+            Form.txt_AccessGroupName.Text = "Staff"
+            Form.chklst_Doors.SetItemChecked(1, True)
+            Driver.Click(Form, "btn_Save_Click")
+            Assert.True(Form.IsDirty)
+            Dim Group As New AccessGroup With {.AccessGroupId = eTimeTrackLite.Main.LastAddedId}
+            Form = New eTimeTrackLite.frmAccessGroupDetails With {.objAccessGroup = Group}
+            Driver.Run(Form, Sub() Form.Show())
+            Assert.True(Form.chklst_Doors.GetItemChecked(1))
+            Group.EmplyeeIdList = New ArrayList From {New Employee With {.EmployeeId = EmployeeId}}
+            AccessGroupManagement.AddAccessGroupMembers(Group, "", ErrObj)
+            Driver.Click(Form, "btn_Save_Click")
+            Form.Close()
+            Assert.Equal({"Success|Access Group Added Successfully. ", "Success|Access Group Updated Successfully. "}, Driver.Shown)
+            Assert.Equal("data update userauthorize Pin=101" & vbTab & "AuthorizeTimezoneId=" & Zone.TimeZoneId & vbTab & "AuthorizeDoorId=2" & vbNewLine & ";",
+                         DatabaseConnection.ExecuteScalar("SELECT ControllerCommandContent FROM ControllerCommands"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChangeIpAddressTakesOnlyANewValidAddress()
+        Dim Driver As New FormDriver
+        Dim Form As New eTimeTrackLite.frmChangeDeviceIpAddress With {.IpAddress = "127.0.0.1"}
+        Driver.Run(Form, Sub() Form.Show())
+        For Each Address As String In {"127.0.0.300", "127.0.0.1", "127.0.0.2"}
+            Form.txt_NewIpAddress.Text = Address
+            Driver.Click(Form, "btn_Ok_Click")
+        Next
+        Assert.Equal({"Error|Please enter a valid IP Address.", "Error|Please Set Different Ip Address"}, Driver.Shown)
+        Assert.True(Form.IsDirty)
+        Assert.Equal("127.0.0.2", Form.IpAddress)
     End Sub
 
 End Class
