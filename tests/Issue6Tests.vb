@@ -284,4 +284,24 @@ Public Class Issue6Tests
         Assert.Equal("127.0.0.2", Form.IpAddress)
     End Sub
 
+    <Fact>
+    Public Sub LogsAreClearedAfterTheirBackup()
+        Using Db As New TestDatabase
+            Dim Id As Integer = AddDevice("Gate", "inout")
+            Punch(Id, "7", "2026-01-05 09:00:00")
+            Punch(Id, "7", "2026-01-05 18:00:00", "out")
+            Dim Driver As New FormDriver
+            Dim Backup As New eTimeTrackLite.frmBackupLogs
+            Driver.Run(Backup, Sub() Backup.Show())
+            Backup.Dtp_FromDate.Value = #1/1/2026#
+            Backup.Dtp_Todate.Value = #1/31/2026#
+            Backup.txt_filepath.Text = Db.Folder
+            Backup.CheckBox1.Checked = True
+            Driver.Click(Backup, "btn_save_Click")
+            Assert.Equal({"Success|Backup of LogRecords created Successfully."}, Driver.Shown)
+            Assert.Equal(0L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs"))
+            Assert.Equal(2, System.IO.File.ReadAllLines(System.IO.Path.Combine(Db.Folder, "FromDate_2026-01-01ToDate_2026-01-31.bck")).Length)
+        End Using
+    End Sub
+
 End Class
