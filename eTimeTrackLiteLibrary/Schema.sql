@@ -28,7 +28,7 @@ CREATE TABLE Users (
 INSERT INTO Users (Login, Password, RoleName, IsAdmin, AccessInvisible) VALUES ('admin', '21232f297a57a5a743894a0e4a801fc3', 'Administrator', 1, 1);
 CREATE TABLE UserCompanies (UserId INTEGER NOT NULL, CompanyId INTEGER NOT NULL);
 CREATE TABLE UserPermissions (UserId INTEGER NOT NULL, PermissionId INTEGER NOT NULL);
--- The permissions of the user details tree (its node names and ids).
+-- The permissions of the user details tree (its node ids), named as the screens check them.
 CREATE TABLE Permissions (PermissionId INTEGER PRIMARY KEY, PermissionName TEXT NOT NULL);
 INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (1,'Users'),
@@ -45,9 +45,9 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (12,'DeleteCompanies'),
 (13,'Departments'),
 (14,'ViewDepartments'),
-(15,'AddDepartment'),
-(16,'EditDepartment'),
-(17,'DeleteDepartment'),
+(15,'AddDepartments'),
+(16,'EditDepartments'),
+(17,'DeleteDepartments'),
 (18,'Emp. Categories'),
 (19,'ViewEmpCategories'),
 (20,'AddEmpCategories'),
@@ -69,7 +69,7 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (36,'EditHolidays'),
 (37,'DeleteHolidays'),
 (38,'Employees'),
-(39,'ViewEmployee'),
+(39,'ViewEmployees'),
 (40,'AddEmployees'),
 (41,'EditEmployees'),
 (42,'DeleteEmployees'),
@@ -86,7 +86,7 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (53,'EmployeeShifts'),
 (54,'ViewEmployeeShifts'),
 (55,'AddEmployeeShifts'),
-(56,'Node47'),
+(56,'EditEmployeeShifts'),
 (57,'DeleteEmployeeShifts'),
 (58,'LeaveEntries'),
 (59,'ViewLeaveEntries'),
@@ -103,9 +103,9 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (70,'AddLogRecords'),
 (71,'EditLogRecords'),
 (72,'DeleteLogRecords'),
-(73,'EditOTRegister'),
-(74,'EditLeaveSummary'),
-(75,'EditAttendanceRemarks'),
+(73,'OTRegister'),
+(74,'LeaveSummary'),
+(75,'AttendanceLogs'),
 (76,'DeviceManagement'),
 (77,'ImportEmployees'),
 (78,'ExportEmployees'),
@@ -122,7 +122,9 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (90,'EditVisitors'),
 (91,'DeleteVisitors'),
 (92,'ViewVisitors'),
-(94,'AuditLogs');
+(94,'AuditLogs'),
+(95,'Edit Extra Hour Shifts'),
+(96,'Edit Leave Entries');
 
 CREATE TABLE AuditLogs (AuditLogId INTEGER PRIMARY KEY AUTOINCREMENT, AuditLogType TEXT, UserName TEXT, OperationType TEXT, Description TEXT, IPAddress TEXT, LogDateTime DATETIME, URLDetail TEXT);
 
