@@ -99,7 +99,7 @@ Public Class Issue4Tests
             Assert.Equal("", Err.Message)
             Dim Login As New User With {.Login = "clerk", .Password = U.Password}
             UserManagement.GetLoginDetails(Login, Err)
-            Assert.Contains("Employees", Login.PermissionNameList)
+            Assert.Contains("ViewEmployees", Login.PermissionNameList)
             Assert.DoesNotContain("Users", Login.PermissionNameList)
             UserManagement.AddUser(New User With {.Login = "clerk", .Password = "x"}, Err)
             Assert.Equal("Login name already exists.", Err.Message)
