@@ -199,4 +199,104 @@ Public Class Issue4Tests
             Assert.Contains("This is test Mail.", Received)
         End Using
     End Sub
+
+    ' == Second wave: jobs whose logic lives in the forms, and the members the other parts call
+
+    <Fact>
+    Public Sub EmployeesAndLogsImportedFromAnotherDatabaseFile()
+        Using Db As New TestDatabase
+            eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .Login = "admin"}
+            Dim Other As String = Path.Combine(Db.Folder, "other.mdb")
+            Using Connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Other & ";Version=3;"), Command As Mono.Data.Sqlite.SqliteCommand = Connection.CreateCommand()
+                Connection.Open()
+                Command.CommandText = "CREATE TABLE Employees (EmployeeCode, EmployeeName, Gender, Status, DOJ DATETIME, DOC DATETIME, DOR DATETIME, DOB DATETIME, EmployeeCodeInDevice, EmployeeDeviceGroup, BioPassword, CardNumber);" &
+                    "INSERT INTO Employees VALUES ('E9', 'Ravi', 'Male', 'Left', '2025-01-02', '2025-01-02', '2030-01-01', '1990-05-06', '9', 2, '1234', '5555');" &
+                    "CREATE TABLE Devices (DeviceId INTEGER, DeviceFName, DeviceSName, ConnectionType, IpAddress, SerialNumber, DeviceLocation, TimeZone);" &
+                    "INSERT INTO Devices VALUES (4, 'Gate', 'G1', 'Tcp\IP', '10.0.0.9', 'SN9', 'Gate', '330');" &
+                    "CREATE TABLE DeviceLogs_3_2026 (DeviceLogId INTEGER, DeviceId INTEGER, UserId, LogDate DATETIME);" &
+                    "INSERT INTO DeviceLogs_3_2026 VALUES (1, 4, '9', '2026-03-02 09:01:00'), (2, 4, '0', '2026-03-02 09:02:00');"
+                Command.ExecuteNonQuery()
+            End Using
+            Dim Form As New eTimeTrackLite.frmImportFromOtherDatabase, Driver As New FormDriver
+            Form.drp_dataType.SelectedItem = "MS Access"
+            Form.txt_filepath.Text = Other
+            Driver.Click(Form, "btn_TestConnection_Click")
+            Driver.Click(Form, "btnImport_Click")
+            Assert.Equal({"Success|Connection established Successfully.", "Success|1 Employees imported. 1 Logs imported."}, Driver.Shown.ToArray())
+            Dim Row As DataRow = DatabaseConnection.GetDataTable("SELECT * FROM Employees WHERE EmployeeCode='E9'").Rows(0)
+            Assert.Equal({"9", "Working", "5555", "1234", "2"}, {Row("DeviceCode"), Row("Status"), Row("EmployeeRFIDNumber"), Row("EmployeeDevicePassword"), Row("EmployeeDeviceGroup")})
+            Assert.Equal("10.0.0.9", DatabaseConnection.ExecuteScalar("SELECT d.IpAddress FROM DeviceLogs l JOIN Devices d ON d.DeviceId=l.DeviceId WHERE l.UserId='9'"))
+            Form.txt_filepath.Text = Path.Combine(Db.Folder, "missing.mdb")
+            Driver.Click(Form, "btn_TestConnection_Click")
+            Assert.StartsWith("Error|Error: The file ", Driver.Shown.Last())
+            Assert.False(Form.btnImport.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeaveEntryApprovedWithRemarksOnly()
+        Using Db As New TestDatabase
+            eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .Login = "admin"}
+            Dim Id As Integer = DatabaseConnection.Insert("INSERT INTO LeaveEntries (EmployeeId, LeaveTypeId, FromDate, ToDate) VALUES (1, 1, '2026-03-02', '2026-03-02')")
+            Dim Form As New eTimeTrackLite.frmUpdateEmployeeEntryStatus With {.UpdateName = "Leave", .EmployeeEntryList = New ArrayList From {Id}}
+            Form.chk_IsApproved.Checked = True
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "btn_update_Click")
+            Assert.Equal("|Enter Remarks.", Driver.Shown.Single())
+            Form.Txt_Remarks.Text = "ok"
+            Driver.Click(Form, "btn_update_Click")
+            Assert.True(Form.IsDirty)
+            Dim Row As DataRow = DatabaseConnection.GetDataTable("SELECT * FROM LeaveEntries").Rows(0)
+            Assert.Equal({"-1", "ok", "admin"}, {CStr(Row("IsApproved")), Row("Remarks"), Row("ApprovedBy")})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BiometricListsCountTemplatesAndKeepOnlyHoldersWhenAsked()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj, A As Employee = NewEmployee("1"), B As Employee = NewEmployee("2")
+            EmployeeManagement.AddEmployee(A, Err)
+            EmployeeManagement.AddEmployee(B, Err)
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeesBio (EmployeeId, Bio, BioType, BioVersion, FingerIndex) VALUES (@p0, 'T', 'Fingerprint', '10', 6)", A.EmployeeId)
+            Dim View As New DataView
+            EmployeeManagement.GetEmployeeBioDetailsWithFilterExperession(View, "1", True, "", Err, False, "All", " ASC")
+            Assert.Equal(2, View.Count)
+            EmployeeManagement.GetEmployeeBioDetailsWithFilterExperession(View, "1", True, "", Err, True, "Finger", " ASC")
+            Assert.Equal({A.EmployeeId, 1}, {CInt(View(0)("EmployeeId")), CInt(View(0)("FPCount"))})
+            Assert.Equal(1, View.Count)
+            EmployeeManagement.GetEmployeeBioWithFilterExperession(View, "EmployeeId in (" & A.EmployeeId & ") and BioVersion='10'", Err)
+            Assert.Equal(6, CInt(View(0)("BioId")))
+            Assert.Equal("", Err.Message)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AbsenteeSmsGoesToTheGatewayForEachAbsentEmployee()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj, E As Employee = NewEmployee("7")
+            EmployeeManagement.AddEmployee(E, Err)
+            DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET ContactNo='98765'")
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO AttendanceLogs (AttendanceDate, EmployeeId, Absent) VALUES (@p0, @p1, 1), (@p2, @p1, 0)", #3/2/2026#, E.EmployeeId, #3/3/2026#)
+            Dim Free As New TcpListener(IPAddress.Loopback, 0)
+            Free.Start()
+            Dim Port As Integer = CType(Free.LocalEndpoint, IPEndPoint).Port
+            Free.Stop()
+            Dim Gateway As New HttpListener
+            Gateway.Prefixes.Add("http://127.0.0.1:" & Port & "/")
+            Gateway.Start()
+            Dim Asked As New List(Of String)
+            Dim Server As New Threading.Thread(Sub()
+                                                   Dim Context As HttpListenerContext = Gateway.GetContext()
+                                                   Asked.Add(Context.Request.RawUrl)
+                                                   Context.Response.Close()
+                                               End Sub)
+            Server.Start()
+            Dim Sms As New SMSDetails With {.SMSURL = "http://127.0.0.1:" & Port & "/send?to=1717171717&text=$$SMSTextMessage$$", .AbsentTextFormat = "<<<EmployeeCode>>> absent <<<LogDate>>>"}
+            SMSManagement.SendAbsenteeSMS(Err, Sms, "2026-03-02", "2026-03-03")
+            Server.Join(5000)
+            Gateway.Stop()
+            Assert.Equal("", Err.Message)
+            Assert.Equal("/send?to=98765&text=7%20absent%202026-03-02", Asked.Single())
+        End Using
+    End Sub
 End Class
