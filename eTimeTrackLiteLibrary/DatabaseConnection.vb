@@ -50,9 +50,10 @@ Public Class DatabaseConnection
             Using Command As New SqliteCommand(Script, Connection, Transaction)
                 Command.ExecuteNonQuery()
             End Using
-            ' The evaluation period of a fresh install is counted from the day it was installed.
-            Using Command As New SqliteCommand("UPDATE MasterSettings SET ExpiryDate=@p0, LastWebCheckDate=@p0, LastBackUpDate=@p0", Connection, Transaction)
+            ' A fresh install is evaluated for the seven days the login's trial file also grants, from the day it was installed.
+            Using Command As New SqliteCommand("UPDATE MasterSettings SET ExpiryDate=@p1, LastWebCheckDate=@p0, LastBackUpDate=@p0", Connection, Transaction)
                 Command.Parameters.AddWithValue("@p0", Date.Today)
+                Command.Parameters.AddWithValue("@p1", Date.Today.AddDays(7))
                 Command.ExecuteNonQuery()
             End Using
             Transaction.Commit()

@@ -69,6 +69,7 @@ Public Class FoundationTests
     Public Sub LoginIsRefusedOnceTheEvaluationHasExpired()
         Using Db As New TestDatabase
             ResetTrialFile()
+            DatabaseConnection.ExecuteNonQuery("UPDATE MasterSettings SET ExpiryDate=@p0", Date.Today.AddDays(-1))
             File.WriteAllText(TrialFile, Utilities.Encryption64.Encrypt(Now.AddDays(-1).ToString("yyyy-MM-dd") & "_0", "torraniaER1234") & Environment.NewLine)
             Dim Driver As FormDriver = LogIn("admin", "admin")
             Assert.Contains(Driver.Shown, Function(Text) Text.StartsWith("frmLicenseExpiredForm|"))
