@@ -25,7 +25,9 @@ Public Class frmCaptureVehiclePhoto
                 IO.File.Delete(strFilePath)
             End If
 
-            pcb_Photo.Image.Save(strFilePath)
+            Using ImageFile As IO.Stream = IO.File.Create(strFilePath)
+                pcb_Photo.Image.Save(ImageFile, pcb_Photo.Image.RawFormat)
+            End Using
             MessageBox.Show("Vehicle Image Saved Successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
 

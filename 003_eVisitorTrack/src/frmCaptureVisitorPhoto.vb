@@ -96,9 +96,11 @@ Public Class frmCaptureVisitorPhoto
             If System.IO.File.Exists(FullImage) Then
                 System.IO.File.Delete(FullImage)
             End If
-            ' The .jpg extension does not choose the encoding; Save without a format writes the
-            ' image's own format.
-            pcb_Photo.Image.Save(FullImage)
+            ' The .jpg extension does not choose the encoding: the image is written in its own
+            ' format, through a file stream so the path maps as the program's other file calls do.
+            Using ImageFile As IO.Stream = IO.File.Create(FullImage)
+                pcb_Photo.Image.Save(ImageFile, pcb_Photo.Image.RawFormat)
+            End Using
             MessageBox.Show("Visitor Photo Saved Successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' Set only after a successful save; the calling screen reads it after the form closes.
             IsDirty = True

@@ -102,7 +102,9 @@ Public Class frmVehicleDetails
             End If
             ' Any failure here, such as an empty picture box, is swallowed and the caller gets no
             ' sign of it.
-            pct_Photo.Image.Save(Filepath)
+            Using ImageFile As IO.Stream = IO.File.Create(Filepath)
+                pct_Photo.Image.Save(ImageFile, pct_Photo.Image.RawFormat)
+            End Using
         Catch ex As Exception
         End Try
     End Sub

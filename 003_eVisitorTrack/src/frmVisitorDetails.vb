@@ -360,9 +360,13 @@ Public Class frmVisitorDetails
                 IO.File.Delete(appPath)
             End If
             If FingerPrintNo = 1 Then
-                pcb_fingerPrint1.Image.Save(appPath)
+                Using ImageFile As IO.Stream = IO.File.Create(appPath)
+                    pcb_fingerPrint1.Image.Save(ImageFile, pcb_fingerPrint1.Image.RawFormat)
+                End Using
             Else
-                pcb_fingerPrint2.Image.Save(appPath)
+                Using ImageFile As IO.Stream = IO.File.Create(appPath)
+                    pcb_fingerPrint2.Image.Save(ImageFile, pcb_fingerPrint2.Image.RawFormat)
+                End Using
             End If
            
 
@@ -379,9 +383,13 @@ Public Class frmVisitorDetails
             End If
 
             If PhotoNo = 1 Then
-                pcb_Photo1.Image.Save(appPath)
+                Using ImageFile As IO.Stream = IO.File.Create(appPath)
+                    pcb_Photo1.Image.Save(ImageFile, pcb_Photo1.Image.RawFormat)
+                End Using
             ElseIf PhotoNo = 2 Then
-                pcb_Photo2.Image.Save(appPath)
+                Using ImageFile As IO.Stream = IO.File.Create(appPath)
+                    pcb_Photo2.Image.Save(ImageFile, pcb_Photo2.Image.RawFormat)
+                End Using
             End If
 
         Catch ex As Exception
