@@ -40,6 +40,7 @@ Public Class frmCaptureFingerprint
         Dim grp As Graphics = pcb_FingerPrint.CreateGraphics
         Dim hd As IntPtr = grp.GetHdc()
         AxZKFPEngX1.PrintImageAt(hd.ToInt32(), 0, 0, pcb_FingerPrint.Width, pcb_FingerPrint.Height)
+        grp.ReleaseHdc(hd)
         grp.Dispose()
 
         ' FingerPrintNo 1 fills FpTemplate1; any other value fills FpTemplate2. A new scan

@@ -51,6 +51,7 @@ Public Class frmIdentifyVisitor
         Dim ptr As IntPtr = gr.GetHdc
 
         AxZKFPEngX1.PrintImageAt(ptr.ToInt32, 0, 0, pctbox_Fp.Width, pctbox_Fp.Height)
+        gr.ReleaseHdc(ptr)
         gr.Dispose()
 
         ' The image is shown even for a failed capture, but matching is only attempted when

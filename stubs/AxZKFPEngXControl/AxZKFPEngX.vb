@@ -135,7 +135,9 @@ Namespace AxZKFPEngXControl
                 Using g = Graphics.FromImage(b)
                     g.Clear(Color.White)
                 End Using
-                b.Save(FileName, Imaging.ImageFormat.Jpeg)
+                Using Output As Stream = File.Create(FileName)
+                    b.Save(Output, Imaging.ImageFormat.Jpeg)
+                End Using
             End Using
         End Sub
 
