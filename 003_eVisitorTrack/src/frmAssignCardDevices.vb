@@ -48,6 +48,8 @@ Public Class frmAssignCardDevices
     End Sub
 
     Private Sub btn_AssignCard_Click(sender As Object, e As EventArgs) Handles btn_AssignCard.Click
+        ' Commits a check box still being edited (a click on the button does not on Mono).
+        Dg_Devices.EndEdit()
         Dim objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         Dim selectedAccessCardId As Integer = drp_AccessCard.SelectedValue
         Dim fromDate As String = dtpFromDate.Value.ToString("yyyy-MM-dd")
