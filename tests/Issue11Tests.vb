@@ -54,19 +54,17 @@ Public Class Issue11Tests
     End Sub
 
     <Fact>
-    Public Sub ImportAddsGoodRowsAndReportsTheBadOne()
+    Public Sub ImportFormAddsGoodRowsAndReportsTheBadOne()
         Using Db As New TestDatabase
-            ' The rows after the 12-column header, split and added as frmImportVisitors does.
-            Dim Rows() As String = {"Bob,Acme,True,False,Guest,Pune,Manager,1,2,b@x,Street,none", "   ,Acme,True,False,Guest,Pune,,,,,,", "Cid,Initech,False,True,Vendor,Delhi,,,,,,"}
-            Dim Errors As New List(Of String)
-            For Each Line As String In Rows
-                Dim Cols() As String = Line.Split(","c)
-                Dim Visitor As New Visitors With {.VisitorName = Cols(0), .VisitorCompany = Cols(1), .IsRegularVisitor = CBool(Cols(2)), .IsVIPVisitor = CBool(Cols(3)), .VisitorType = Cols(4)}
-                Dim ErrObj As New ErrorObj
-                VisitorManagement.AddVisitors(Visitor, ErrObj)
-                If ErrObj.Message <> "" Then Errors.Add(ErrObj.Message)
-            Next
-            Assert.Single(Errors)
+            Dim Csv As String = IO.Path.Combine(Db.Folder, "Visitors.csv")
+            IO.File.WriteAllLines(Csv, {"VisitorName,VisitorCompany,IsRegularVisitor,IsVIPVisitor,VisitorType,VisitorLocation,VisitorDesignation,VisitorPhoneNo,VisitorMobileNo,VisitorEmail,VisitorAddress,Remarks",
+                "Bob,Acme,True,False,Guest,Pune,Manager,1,2,b@x,Street,none", "   ,Acme,True,False,Guest,Pune,,,,,,", "Cid,Initech,False,True,Vendor,Delhi,,,,,,"})
+            Dim Form As New eVisitorTrack.frmImportVisitors
+            Form.txt_Path.Text = Csv
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "btn_Import_Click")
+            Assert.Equal({"Success|Total 2 Visitor Imported Successfully.Some error occured while importing.You can see the error by clicking Display Error link."}, Driver.Shown)
+            Assert.Equal(2L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Visitors"))
             Dim Types As New ArrayList From {"All"}
             VisitorManagement.GetDistinctVisitorType(Types, New ErrorObj)
             Assert.Equal(New ArrayList From {"All", "Guest", "Vendor"}, Types)
@@ -187,6 +185,56 @@ Public Class Issue11Tests
             ReportManagement.LoadReportDataForVehicleLogs(" Vehicles.VehicleId>0 and VehicleIntime >= #" & Today("00:00:00") & "# and VehicleIntime <= #" & Today("23:59:59") & "#", ErrObj, VehicleLogs)
             Assert.Equal("", ErrObj.Message)
             Assert.Equal("KA01", VehicleLogs.Tables(0).Rows(0)("VehicleNumber"))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub CardValidityCheckTakesAnExpiredCardOffTheTerminal()
+        Using Db As New TestDatabase
+            zkemkeeper.TerminalFile.Folder = IO.Path.Combine(Db.Folder, "devices")
+            IO.Directory.CreateDirectory(zkemkeeper.TerminalFile.Folder)
+            Dim Terminal As String = IO.Path.Combine(zkemkeeper.TerminalFile.Folder, "127.0.0.1.txt")
+            IO.File.WriteAllLines(Terminal, {"SerialNumber=GATE1", "user|1|Gus||1001|0|1"})
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO Devices (DeviceId, IpAddress, ConnectionType) VALUES (1, '127.0.0.1', 'Tcp/IP')")
+            Dim Visitor As Visitors = NewVisitor("Gus")
+            Dim Card As New AccessCard With {.AccessCardNumber = "1001", .AccessCardName = "Guest 1"}
+            Dim ErrObj As New ErrorObj
+            AccessCardManagement.AddAccessCard(Card, ErrObj)
+            VisitorManagement.AddVisitorLogs(New VisitorLogs With {.VisitorId = Visitor.VisitorId, .VisitorName = "Gus", .AccessCardId = Card.AccessCardId,
+                .VisitorIntime = CDate(Today("09:00:00")), .VisitorOutTime = CDate("1900-01-01"), .VisitorStatus = "Arrived"}, ErrObj)
+            AccessCardManagement.AssignAccessCardToDevice(Card.AccessCardId, 1, Date.Today.AddDays(-3).ToString("yyyy-MM-dd"), Date.Today.AddDays(-1).ToString("yyyy-MM-dd"), "09:00", "18:00", 1, ErrObj)
+
+            Dim Form As New eVisitorTrack.frmVisitorLogs
+            Form.CheckCardValidity()
+            Assert.Equal(0L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM AccessCardDevices"))
+            Assert.DoesNotContain(IO.File.ReadAllLines(Terminal), Function(Line) Line.StartsWith("user|1|"))
+        End Using
+    End Sub
+
+    ''' <summary>Runs the report window's own Shown step and returns the rows of its first data source.</summary>
+    Private Shared Function ReportRows(ByVal Viewer As eVisitorTrack.frmrptViewer) As DataTable
+        eVisitorTrack.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1"}
+        eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings
+        Viewer.FromDate = Date.Today.ToString("yyyy-MM-dd")
+        Viewer.ToDate = Date.Today.ToString("yyyy-MM-dd")
+        Dim Driver As New FormDriver
+        Driver.Click(Viewer, "frmrptViewer_Shown")
+        Dim Report = CType(GetType(eVisitorTrack.frmrptViewer).GetField("rptViewer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Viewer), Microsoft.Reporting.WinForms.ReportViewer)
+        Return CType(Report.LocalReport.DataSources(0).Value, DataTable)
+    End Function
+
+    <Fact>
+    Public Sub ReportViewerBuildsTheVisitorReportAndTheBadge()
+        Using Db As New TestDatabase
+            Dim Visitor As Visitors = NewVisitor("Gus")
+            Dim Log As New VisitorLogs With {.VisitorId = Visitor.VisitorId, .VisitorName = "Gus", .Purpose = "Meeting", .IsAlone = True, .VisitorStatus = "Arrived & Left",
+                .VisitorIntime = CDate(Today("09:15:00")), .VisitorOutTime = CDate(Today("11:45:00"))}
+            VisitorManagement.AddVisitorLogs(Log, New ErrorObj)
+
+            Dim Visits As DataTable = ReportRows(New eVisitorTrack.frmrptViewer With {.ReportName = "Visitor Logs Report", .ReportType = "Date Wise", .FilterExpression = DayFilter()})
+            Assert.Equal("Gus", Visits.Rows(0)("VisitorName"))
+            Assert.Equal("150", CStr(Visits.Rows(0)("Duration1")))
+            Dim Badge As DataTable = ReportRows(New eVisitorTrack.frmrptViewer With {.ReportName = "Generate Badge", .objVisitorLogs = Log})
+            Assert.Equal({"Gus", "Meeting"}, {CStr(Badge.Rows(0)("VisitorName")), CStr(Badge.Rows(0)("Purpose"))})
         End Using
     End Sub
 End Class
