@@ -172,7 +172,7 @@ Friend Class frmOnlineDownloader
 
         For Dg_MachineRowIndex As Integer = 0 To Dg_Devices.Rows.Count - 1
             Application.DoEvents()
-            If (Dg_Devices("check", Dg_MachineRowIndex).EditedFormattedValue = True And Dg_Devices("ConnectionType", Dg_MachineRowIndex).Value <> "" And StopFlag = False) Then
+            If (Dg_Devices("Check", Dg_MachineRowIndex).EditedFormattedValue = True And Dg_Devices("ConnectionType", Dg_MachineRowIndex).Value <> "" And StopFlag = False) Then
 
                 eDatatransferNumber = eDatatransferNumber + 1
                 AnyDeviceSelected = True
@@ -1072,7 +1072,7 @@ UploadLogtoDB:
     End Sub
     Public Sub EnableDisableCheckBoxes(ByVal status As Boolean)
         For Index As Integer = 0 To Dg_Devices.Rows.Count - 1
-            Dg_Devices("check", Index).ReadOnly = status
+            Dg_Devices("Check", Index).ReadOnly = status
         Next
         chk_All.Enabled = Not status
 
@@ -1138,7 +1138,7 @@ UploadLogtoDB:
     End Sub
     Public Sub CheckAllCheckBoxes(ByVal status As Boolean)
         For Index As Integer = 0 To Dg_Devices.Rows.Count - 1
-            Dg_Devices("check", Index).Value = status
+            Dg_Devices("Check", Index).Value = status
             Dim DeviceId As Integer = Dg_Devices("Id", Index).Value
             Dim CheckStatus As String = ""
             If status Then
