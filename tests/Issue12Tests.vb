@@ -1,30 +1,139 @@
-Imports System.Configuration
 Imports System.IO
+Imports System.Reflection
+Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>005 lorbeLia, the scheduler: its settings in the program's App.config.</summary>
+''' <summary>005 lorbeLia, the scheduler: its jobs through frmMain's own timer and handlers, its
+''' settings in a copy of the program's App.config.</summary>
 <Collection("Database")>
 Public Class Issue12Tests
 
-    ''' <summary>The scheduler writes each setting back with Settings(Key).Value, which fails for a key
-    ''' the shipped App.config lacks; a saved "Last Run" and FTP setting are read back.</summary>
+    ''' <summary>A fresh database, a copy of the shipped App.config as the settings the scheduler reads,
+    ''' an export folder, and the scheduler window loaded on them.</summary>
+    Private Class Scheduler
+        Implements IDisposable
+        Public ReadOnly Db As New TestDatabase
+        Public ReadOnly Exports As String = Path.Combine(Db.Folder, "exports")
+        Public ReadOnly Config As String = Path.Combine(Db.Folder, "lorbeLia.exe.config")
+        Public ReadOnly Form As lorbeLia.frmMain
+        Public ReadOnly Driver As New FormDriver
+        Private ReadOnly Setup As AppDomainSetup = CType(GetType(AppDomain).GetMethod("getSetup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(AppDomain.CurrentDomain, Nothing), AppDomainSetup)
+        Private ReadOnly RunnerConfig As String = Setup.ConfigurationFile
+
+        Public Sub New()
+            Directory.CreateDirectory(Exports)
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Scheduler).Assembly.Location), "..", "..", "005_lorbeLia", "src", "App.config"), Config)
+            Setup.ConfigurationFile = Config
+            Utilities.CommonFunctions.RefreshAppSettings()
+            lorbeLia.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1"}
+            Form = New lorbeLia.frmMain
+            Form.UpdateConfigFile("DeviceLogsDirectoryPath", Exports)
+            Form.UpdateConfigFile("AttendanceLogsDirectoryPath", Exports)
+            Form.Show()
+        End Sub
+
+        ''' <summary>One tick of tmrMain, then waits until the job it started has stamped its link.</summary>
+        Public Function Tick(ByVal Link As LinkLabel, Optional ByVal Seconds As Integer = 30) As Boolean
+            Dim Before As String = Link.Text
+            Driver.Click(Form, "tmrMain_Tick")
+            Dim Until As Date = Now.AddSeconds(Seconds)
+            While Link.Text = Before AndAlso Now < Until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            Return Link.Text <> Before
+        End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Form.Dispose()
+            Setup.ConfigurationFile = RunnerConfig
+            Utilities.CommonFunctions.RefreshAppSettings()
+            Db.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>A stand-in terminal at 127.0.0.1 with two punches of yesterday, in a device row that
+    ''' holds the activation code an activated device leaves.</summary>
+    Private Shared Sub AddTerminal(ByVal Folder As String)
+        zkemkeeper.TerminalFile.Folder = Path.Combine(Folder, "devices")
+        Directory.CreateDirectory(zkemkeeper.TerminalFile.Folder)
+        Dim Day As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        File.WriteAllLines(zkemkeeper.TerminalFile.PathOf("127.0.0.1"), {"SerialNumber=T100", "ProductCode=x 2008", "TFT=1",
+            "log|7|1|0|" & Day & " 08:58:00|0", "log|7|1|1|" & Day & " 17:32:00|0"})
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceActivations (SerialNumber, ActivationCode) VALUES ('T100','A-100')")
+        DatabaseConnection.Insert("INSERT INTO Devices (DeviceFName, DeviceSName, IpAddress, SerialNumber, DeviceActivationCode) VALUES ('Gate','G1','127.0.0.1','T100','A-100')")
+    End Sub
+
+    <Fact>
+    Public Sub DueDeviceLogsJobRunsOnceWritesItsDayFileAndStampsItsLastRun()
+        Using S As New Scheduler
+            AddTerminal(S.Db.Folder)
+            S.Form.Chk_ExportDeviceLogs.Checked = True
+            S.Form.lnkExportDeviceLogs.Text = "Last Run:" & Today.AddDays(-2).ToString("yyyy-MM-dd") & " 00:00"
+            Assert.True(S.Tick(S.Form.lnkExportDeviceLogs))
+
+            Dim Day As Date = Today.AddDays(-1)
+            Dim DayFile As String = Path.Combine(S.Exports, Day.ToString("ddMMyyyy") & ".txt")
+            If Day.Month = Today.Month Then
+                Assert.Equal({"7," & Day.ToString("yyyy-MM-dd") & " 08:58:00,1,0", "7," & Day.ToString("yyyy-MM-dd") & " 17:32:00,2,0"}, File.ReadAllLines(DayFile))
+            End If
+            Assert.Equal(2L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs"))
+            Assert.StartsWith("Last Run:" & Now.ToString("yyyy-MM-dd"), S.Form.lnkExportDeviceLogs.Text)
+            Assert.StartsWith(Now.ToString("yyyy-MM-dd"), Configuration.ConfigurationManager.AppSettings("LastExportedDeviceLogsDataDate"))
+
+            ' Stamped today, the job is not due again before tomorrow.
+            Assert.False(S.Tick(S.Form.lnkExportDeviceLogs, 3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JobNotYetDueDoesNotStart()
+        Using S As New Scheduler
+            DatabaseConnection.Insert("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (1,'7',@p0,'in')", Now)
+            S.Form.Chk_ExportDeviceLogs.Checked = True
+            S.Form.lnkExportDeviceLogs.Text = "Last Run:" & Today.ToString("yyyy-MM-dd") & " 00:00"
+            Assert.False(S.Tick(S.Form.lnkExportDeviceLogs, 3))
+            Assert.Empty(Directory.GetFiles(S.Exports))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AttendanceJobWritesTheDayFileAndTheSAPFile()
+        Using S As New Scheduler
+            Dim Day As Date = Today.AddDays(-1)
+            Dim Employee As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ) VALUES ('E-7','Asha','7',1,'2020-01-01')")
+            DatabaseConnection.Insert("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (3,'7',@p0,'in')", Day.AddHours(9))
+            DatabaseConnection.Insert("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (3,'7',@p0,'out')", Day.AddHours(18))
+            S.Form.Chk_ExportAttLogs.Checked = True
+            S.Form.lnkExportAttLogs.Text = "Last Run:" & Today.AddDays(-1).ToString("yyyy-MM-dd") & " 00:00"
+            Assert.True(S.Tick(S.Form.lnkExportAttLogs))
+
+            Dim Name As String = Day.ToString("ddMMyyyy") & ".txt"
+            Assert.Equal({"E-7," & Day.ToString("dd-MMM-yyyy") & ",09:00:00,18:00:00"}, File.ReadAllLines(Path.Combine(S.Exports, Name)))
+            Assert.Equal({"PS NO.,DATE,TIME,TERMINAL ID,P10/P20", "E-7," & Day.ToString("yyyyMMdd") & ",09:00:00,3,P10", "E-7," & Day.ToString("yyyyMMdd") & ",18:00:00,3,P20"},
+                         File.ReadAllLines(Path.Combine(S.Exports, "SAPExport", Name)))
+        End Using
+    End Sub
+
+    ''' <summary>A job's Last Run set back through the date picker and its hour list are saved to
+    ''' App.config and loaded back by a new scheduler window.</summary>
     <Fact>
     Public Sub SettingsAreSavedToAppConfigAndReadBack()
-        Dim Shipped As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "005_lorbeLia", "src", "App.config")
-        Dim Copy As String = Path.Combine(Path.GetTempPath(), "lorbeLia-" & Guid.NewGuid().ToString("N") & ".exe.config")
-        File.Copy(Shipped, Copy)
-        Try
-            Dim Map As New ExeConfigurationFileMap With {.ExeConfigFilename = Copy}
-            Dim Config As Configuration = ConfigurationManager.OpenMappedExeConfiguration(Map, ConfigurationUserLevel.None)
-            Config.AppSettings.Settings("LastSyncUserInfoDate").Value = "2026-01-02 06:30"
-            Config.AppSettings.Settings("IsFTPUpload").Value = "True"
-            Config.Save(ConfigurationSaveMode.Modified)
-            Dim Reread As Configuration = ConfigurationManager.OpenMappedExeConfiguration(Map, ConfigurationUserLevel.None)
-            Assert.Equal("2026-01-02 06:30", Reread.AppSettings.Settings("LastSyncUserInfoDate").Value)
-            Assert.True(CBool(Reread.AppSettings.Settings("IsFTPUpload").Value))
-            Assert.Equal("0", Reread.AppSettings.Settings("drp_SyncUserInfoHour").Value)
-        Finally
-            File.Delete(Copy)
-        End Try
+        Using S As New Scheduler
+            Dim Picker As New lorbeLia.frmDatePicker With {.mTargetlnkLabel = S.Form.lnkSyncUserInfo, .HourMinuteValue = "6:30"}
+            Picker.Show()
+            Picker.dtp_LastRun.Value = New Date(2026, 1, 2)
+            S.Driver.Click(Picker, "btn_OK_Click")
+            S.Form.drp_SyncUserInfoHour.SelectedItem = 6
+            S.Form.Chk_SyncUserInfo.Checked = True
+            S.Form.SaveSettings()
+
+            Dim Reloaded As New lorbeLia.frmMain
+            Reloaded.Show()
+            Assert.Equal("Last Run:2026-01-02 06:30", Reloaded.lnkSyncUserInfo.Text)
+            Assert.Equal(6, Reloaded.drp_SyncUserInfoHour.SelectedItem)
+            Assert.True(Reloaded.Chk_SyncUserInfo.Checked)
+            Reloaded.Dispose()
+        End Using
     End Sub
 End Class

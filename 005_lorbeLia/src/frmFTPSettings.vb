@@ -56,7 +56,7 @@ Public Class frmFTPSettings
 
         ' Drops the cached appSettings section so later reads through ConfigurationManager see the
         ' values just saved.
-        ConfigurationManager.RefreshSection("appSettings")
+        eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
         MessageBox.Show("FTP Details Saved Sucessfully", "Sucess", MessageBoxButtons.OK)
         Me.Close()
     End Sub

@@ -84,6 +84,7 @@ Partial Public Class frmMain
                     If DeviceActivationCode <> originalActivationKey Then
                         Try
                             Dim obj As New DeviceActivationReference.DeviceActivationCodeWebService
+                            eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
                             obj.Timeout = 10000
                             res = obj.CheckForDeviceActivationCode(MetaDatasourceTable, DeviceActivationCode)
                             If DeviceActivationCode <> "" Then

@@ -69,6 +69,7 @@ Partial Public Class frmMain
                     If deviceActivationCode <> deviceActualActivationCode Then
                         Try
                             Dim ObjDeviceActivationCodeWebService As New DeviceActivationReference.DeviceActivationCodeWebService
+                            eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
                             ObjDeviceActivationCodeWebService.Timeout = 10000
 
                             strResponseActivationDB = ObjDeviceActivationCodeWebService.CheckForDeviceActivationCode(ObjDatatableActivation, deviceActivationCode)

@@ -59,6 +59,7 @@ Partial Public Class frmMain
                     If DeviceActivationCode <> ActualDeviceActivationCode Then
                         Try
                             Dim objService As New DeviceActivationReference.DeviceActivationCodeWebService
+                            eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
                             objService.Timeout = 10000
                             errormessage = objService.CheckForDeviceActivationCode(objDataTable, DeviceActivationCode)
                             If DeviceActivationCode <> "" Then

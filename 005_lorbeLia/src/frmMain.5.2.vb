@@ -179,7 +179,7 @@ Partial Public Class frmMain
             ' ConfigurationManager.AppSettings reads see the new values instead of the cached
             ' section.
             oConfiguration.Save(ConfigurationSaveMode.Modified)
-            ConfigurationManager.RefreshSection("appSettings")
+            eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
 
             GoAhead = True
         End If
@@ -217,7 +217,7 @@ Partial Public Class frmMain
         oConfiguration.AppSettings.Settings(Key).Value = Value
 
         oConfiguration.Save(ConfigurationSaveMode.Modified)
-        ConfigurationManager.RefreshSection("appSettings")
+        eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
 
     End Sub
     ''' <summary>

@@ -129,7 +129,7 @@ Partial Public Class frmMain
         ' Only modified settings are written. RefreshSection makes the next AppSettings read see
         ' the new value instead of the cached one.
         cfgFile.Save(System.Configuration.ConfigurationSaveMode.Modified)
-        ConfigurationManager.RefreshSection("appSettings")
+        eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
     End Sub
 
 #End Region

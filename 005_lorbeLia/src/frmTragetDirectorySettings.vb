@@ -26,7 +26,7 @@ Public Class frmTragetDirectorySettings
         config.AppSettings.Settings("FileExtension").Value = txt_FileExtension.Text
         config.AppSettings.Settings("FieldSeperartor").Value = CStr(drp_FieldSeperartor.SelectedItem)
         config.Save(ConfigurationSaveMode.Modified)
-        ConfigurationManager.RefreshSection("appSettings")
+        eTimeTrackLiteLibrary.Utilities.CommonFunctions.RefreshAppSettings()
         MessageBox.Show("Target Directory Settings Saved Sucessfully", "Sucess", MessageBoxButtons.OK)
         Me.Close()
     End Sub

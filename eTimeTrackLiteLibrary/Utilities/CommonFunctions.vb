@@ -133,5 +133,18 @@ Namespace Utilities
             Return New String() {"1st", "2nd", "3rd", "4th", "5th"}((Day.Day - 1) \ 7)
         End Function
 
+        ''' <summary>Makes the program's next ConfigurationManager.AppSettings reads see its own config file as
+        ''' it is now. RefreshSection does that on .NET; Mono keeps a cached copy, and once a web-service client
+        ''' has been made, Mono reads the web configuration instead: both are undone here.</summary>
+        Public Shared Sub RefreshAppSettings()
+            System.Configuration.ConfigurationManager.RefreshSection("appSettings")
+            Dim Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+            Dim Field As Reflection.FieldInfo = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", Flags)
+            Dim Client As Type = GetType(System.Configuration.ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem")
+            If Field Is Nothing OrElse Client Is Nothing Then Exit Sub
+            If Field.GetValue(Nothing) Is Nothing OrElse Field.GetValue(Nothing).GetType() IsNot Client Then Field.SetValue(Nothing, Activator.CreateInstance(Client, True))
+            Client.GetField("cfg", Flags)?.SetValue(Field.GetValue(Nothing), Nothing)
+        End Sub
+
     End Class
 End Namespace
