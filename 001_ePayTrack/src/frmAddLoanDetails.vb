@@ -82,7 +82,7 @@ Public Class frmAddLoanDetails
         lbl_EmployeeId.Text = objLoan.EmployeeId
         txt_Employee.Text = objLoan.Employee
         txt_LoanAmount.Text = objLoan.LoanAmount
-        dtp_LoanDate.Text = objLoan.LoanDate
+        dtp_LoanDate.Value = CDate(objLoan.LoanDate)
         txt_Remarks.Text = objLoan.Remarks
         drp_LoanType.Text = objLoan.LoanType
         txt_interest.Text = objLoan.InterestRate

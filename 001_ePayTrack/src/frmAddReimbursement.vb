@@ -81,7 +81,7 @@ Public Class frmAddReimbursement
         lbl_EmployeeId.Text = objReimbursement.EmployeeId
         txt_Employee.Text = objReimbursement.Employee
         txt_ReimbursementAmount.Text = objReimbursement.ReimbursementAmount
-        dtp_ReimbursementDate.Text = objReimbursement.ReimbursementDate
+        dtp_ReimbursementDate.Value = CDate(objReimbursement.ReimbursementDate)
         drp_reimbrasmentReason.Text = objReimbursement.ReimbursementReason
         txt_Remarks.Text = objReimbursement.Remarks
         chk_IsApproved.Checked = objReimbursement.IsApproved

@@ -713,9 +713,9 @@ Public Class frmEmployeePayslip
         While dg_EmployeePayslip.Rows.Count > Index
             If CType(dg_EmployeePayslip.Rows(Index).Cells("Check").Value, Integer) = 1 Then
                 If PayslipRecordId = "" Then
-                    PayslipRecordId = CType(CType(dg_EmployeePayslip.Rows(Index).Cells("PayslipRecordId").Value, Integer), String)
+                    PayslipRecordId = CType(CType(dg_EmployeePayslip.Rows(Index).Cells("PaySlipRecordId").Value, Integer), String)
                 Else
-                    PayslipRecordId = PayslipRecordId & "," & CType(CType(dg_EmployeePayslip.Rows(Index).Cells("PayslipRecordId").Value, Integer), String)
+                    PayslipRecordId = PayslipRecordId & "," & CType(CType(dg_EmployeePayslip.Rows(Index).Cells("PaySlipRecordId").Value, Integer), String)
                 End If
             End If
             Index += 1

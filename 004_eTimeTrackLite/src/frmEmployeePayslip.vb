@@ -709,9 +709,9 @@ Public Class frmEmployeePayslip
         While (dg_EmployeePayslip.Rows.Count > i)
             If CInt(dg_EmployeePayslip.Rows(i).Cells("Check").Value) = 1 Then
                 If Ids = "" Then
-                    Ids = CInt(dg_EmployeePayslip.Rows(i).Cells("PayslipRecordId").Value)
+                    Ids = CInt(dg_EmployeePayslip.Rows(i).Cells("PaySlipRecordId").Value)
                 Else
-                    Ids = Ids & "," & CInt(dg_EmployeePayslip.Rows(i).Cells("PayslipRecordId").Value)
+                    Ids = Ids & "," & CInt(dg_EmployeePayslip.Rows(i).Cells("PaySlipRecordId").Value)
                 End If
             End If
             i = i + 1
