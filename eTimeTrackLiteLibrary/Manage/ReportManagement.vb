@@ -10,7 +10,7 @@ Namespace Manage
         ' Calculated attendance days with the employee, company, department, category and shift names.
         Private Const AttendanceSql As String = "SELECT a.*, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, e.Designation, " &
             "e.EmployementType, e.Location, e.Grade, e.Team, e.Gender, e.DOJ, e.ContactNo, e.Email, e.RecordStatus, e.Status AS EmployeeStatus, " &
-            "e.DeviceCode AS EmployeeCodeInDevice, c.CompanyFName, c.CompanySName, d.DepartmentFName, d.DepartmentSName, g.CategoryFName, g.CategorySName " &
+            "e.DeviceCode AS EmployeeCodeInDevice, c.CompanyFName, c.CompanySName, d.DepartmentFName, d.DepartmentSName, g.CategoryFName, g.CategorySName, a.LeaveTypeSName AS LeaveType " &
             "FROM AttendanceLogs a JOIN Employees e ON e.EmployeeId=a.EmployeeId LEFT JOIN Companies c ON c.CompanyId=e.CompanyId " &
             "LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories g ON g.CategoryId=e.CategoryId"
 

@@ -8,7 +8,7 @@ Namespace Manage
         ''' <summary>The columns of an employee that the payroll lists show and filter on, joined to a
         ''' payroll table aliased x (its own columns come first).</summary>
         Friend Const EmployeeJoin As String = " LEFT JOIN Employees e ON e.EmployeeId = x.EmployeeId LEFT JOIN Companies c ON c.CompanyId = e.CompanyId LEFT JOIN Departments d ON d.DepartmentId = e.DepartmentId "
-        Friend Const EmployeeColumns As String = "x.*, e.*, c.CompanySName, c.CompanyFName, d.DepartmentSName"
+        Friend Const EmployeeColumns As String = "x.*, e.*, e.Status AS EmployeesStatus, c.CompanySName, c.CompanyFName, d.DepartmentSName"
 
         ''' <summary>Runs a payroll query and keeps the rows of the user's companies that match the filter.</summary>
         Friend Shared Function FilterRows(ByVal Sql As String, ByVal FilterExpression As String, ByVal CompanyIdList As String, ByVal ParamArray Args() As Object) As DataTable
