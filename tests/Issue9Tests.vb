@@ -240,4 +240,127 @@ Public Class Issue9Tests
         End Using
     End Sub
 
+    ' ---- Through the payroll program's own forms (001) ----
+
+    Private Shared ReadOnly Month1 As New Date(Now.Year, Now.Month, 1)
+
+    ''' <summary>A working employee who joined long ago, the logged-in user of company 1, and for this month: a
+    ''' structure (basic 10000, HRA 4000, PF 1200, LOP 300 a day fixed, a 500 bonus and a 200 canteen deduction),
+    ''' a 1000 auto loan repayment and an absence on the 1st.</summary>
+    Private Shared Function AddPayrollMonth() As Integer
+        ePayTrack.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .AccessInvisible = True}
+        Dim Id As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, Status, DOJ, DOR) VALUES ('E1', 'Name E1', 'Working', @p0, @p1)", New Date(2000, 1, 1), New Date(3000, 1, 1))
+        Dim Err As New ErrorObj
+        MasterSettingsManagement.GetMasterSettingsDetails(ePayTrack.Main.ObjMasterSettings, Err)
+        Dim Structure1 As New SalaryStructure With {.EmployeeId = Id, .EffectiveDate = "2000-01-01", .Basic = "10000", .HRA = "4000", .PF = "1200", .LOPPerHour = "300", .IsLOPFixed = True}
+        SalaryStructureManagement.AddSalaryStructure(Structure1, Err)
+        SalaryStructureManagement.AddSalaryEarning(New EarningDetails With {.SalaryStructureId = Structure1.SalaryStructureId, .EarningType = "Bonus", .Amount = "500"}, Err)
+        SalaryStructureManagement.AddSalaryDeductable(New DeductableDetails With {.SalaryStructureId = Structure1.SalaryStructureId, .DeductionType = "Canteen", .Amount = "200"}, Err)
+        Dim Loan1 As New Loan With {.EmployeeId = Id, .LoanType = "Housing", .LoanDate = "2000-01-01", .TotalAmount = "3000"}
+        LoanManagement.AddLoan(Loan1, Err)
+        LoanRepaymentManagement.AddLoanRepayment(New LoanRepayment With {.LoanId = Loan1.LoanId, .RepaymentMonth = Month1.Month, .RepaymentYear = Month1.Year, .TotalAmount = "1000", .IsAutoDeduct = True}, Err)
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO AttendanceLogs (AttendanceDate, EmployeeId, Absent) VALUES (@p0, @p1, 1)", Month1, Id)
+        Assert.Equal("", Err.Message)
+        Return Id
+    End Function
+
+    Private Shared Function OpenPayslips(ByVal Driver As FormDriver) As ePayTrack.frmEmployeePayslip
+        Dim Form As New ePayTrack.frmEmployeePayslip
+        Driver.Run(Form, Sub() Form.Show())
+        Return Form
+    End Function
+
+    Private Shared Function Slip(ByVal Form As ePayTrack.frmEmployeePayslip) As DataRowView
+        Return CType(Form.dg_EmployeePayslip.DataSource, DataView)(0)
+    End Function
+
+    <Fact>
+    Public Sub MonthsPayslipIsMadeFromStructureAttendanceAndLoan()
+        Using Db As New TestDatabase
+            AddPayrollMonth()
+            Dim Driver As New FormDriver
+            Dim Form As ePayTrack.frmEmployeePayslip = OpenPayslips(Driver)
+            Assert.Empty(Driver.Shown)
+            Assert.Equal(300.0, CDbl(Slip(Form)("TotalLOP")))
+            Assert.Equal(14500.0, CDbl(Slip(Form)("TotalEarning")))
+            Assert.Equal(2700.0, CDbl(Slip(Form)("TotalDeduction")))
+            Assert.Equal(11800.0, CDbl(Slip(Form)("NetSalary")))
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM PaySlipDeductions WHERE DeductionType='Housing' AND Amount=1000"))
+            Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FrozenPayslipIsNotRecalculated()
+        Using Db As New TestDatabase
+            Dim Id As Integer = AddPayrollMonth()
+            Dim Driver As New FormDriver
+            Dim Form As ePayTrack.frmEmployeePayslip = OpenPayslips(Driver)
+            Form.chk_CheckAll.Checked = True
+            Driver.Click(Form, "FreezedToolStripMenuItem_Click")
+            Assert.True(CBool(DatabaseConnection.ExecuteScalar("SELECT IsFreezed FROM PaySlips")))
+            DatabaseConnection.ExecuteNonQuery("UPDATE AttendanceLogs SET Absent=2 WHERE EmployeeId=@p0", Id)
+            Form.chk_CheckAll.Checked = True
+            Driver.Click(Form, "btn_recalculate_Click")
+            Assert.Equal(300.0, CDbl(DatabaseConnection.ExecuteScalar("SELECT TotalLOP FROM PaySlips")))
+            Form.chk_CheckAll.Checked = True
+            Driver.Click(Form, "UnFreezedToolStripMenuItem_Click")
+            Form.chk_CheckAll.Checked = True
+            Driver.Click(Form, "btn_recalculate_Click")
+            Assert.Equal(600.0, CDbl(DatabaseConnection.ExecuteScalar("SELECT TotalLOP FROM PaySlips")))
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM PaySlips"))
+            Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AutoRepaymentIsSplitOverTheMonthsAndRefusesAReversedRange()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj
+            Dim Loan1 As New Loan With {.EmployeeId = 1, .LoanDate = "2025-01-01", .TotalAmount = "1000"}
+            LoanManagement.AddLoan(Loan1, Err)
+            Dim Driver As New FormDriver
+            Dim Form As New ePayTrack.frmAutoRepaymentEntry
+            Form.objLoanRepayment.LoanId = Loan1.LoanId
+            Driver.Run(Form, Sub() Form.Show())
+            Form.drp_year.SelectedValue = 2025 : Form.drp_Month.SelectedValue = 11
+            Form.drp_endYear.SelectedValue = 2026 : Form.drp_EndMonth.SelectedValue = 1
+            Form.txt_TotalAmount.Text = "1000"
+            Driver.Click(Form, "btn_addRepayment_Click")
+            Assert.Equal({"Success|Loan Repayment Added Successfully."}, Driver.Shown)
+            Dim Repayments As DataTable = DatabaseConnection.GetDataTable("SELECT RepaymentMonth, RepaymentYear, TotalAmount, IsAutoDeduct FROM LoanRepayments ORDER BY LoanRepaymentId")
+            Assert.Equal({"11/2025/333/1", "12/2025/333/1", "1/2026/333/1"}, Repayments.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1) & "/" & CDbl(r(2)) & "/" & r(3)).ToArray())
+
+            Dim Reversed As New ePayTrack.frmAutoRepaymentEntry
+            Driver.Run(Reversed, Sub() Reversed.Show())
+            Reversed.drp_year.SelectedValue = 2026 : Reversed.drp_endYear.SelectedValue = 2025
+            Reversed.txt_TotalAmount.Text = "1000"
+            Driver.Click(Reversed, "btn_addRepayment_Click")
+            Assert.Equal("Error|End month must not be before begin month.", Driver.Shown.Last())
+            Reversed.Close()
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData("Generate Payslip", "PayslipDetails", "NetSalaryInWords", "Eleven Thousand Eight Hundred Only")>
+    <InlineData("Generate Payslip With Attendance Details", "PayslipDetails", "LOPDays", "1")>
+    <InlineData("Monthly PF Report", "PayslipDetails", "EmployeeCode", "E1")>
+    <InlineData("Loan Details Report", "LoanDetails", "LoanType", "Housing")>
+    Public Sub ReportViewerFillsPayrollDetails(ByVal ReportName As String, ByVal Table As String, ByVal Column As String, ByVal Value As String)
+        Using Db As New TestDatabase
+            AddPayrollMonth()
+            Dim Driver As New FormDriver
+            OpenPayslips(Driver).Close()
+            Dim Employees As New ArrayList, Err As New ErrorObj
+            EmployeeManagement.GetEmployeeDetailsInArraylist("1", True, " EmployeeId>0 ", Employees, Err, Nothing)
+            Dim Viewer As New ePayTrack.frmPayrollReportViewer With {.ReportName = ReportName, .FilterExpression = " EmployeeId>0 ", .objEmployeeList = Employees,
+                .FromDate = If(Table = "LoanDetails", "2000-01-01", Month1.ToString("yyyy-MM-dd")), .ToDate = Month1.AddMonths(1).AddDays(-1).ToString("yyyy-MM-dd")}
+            Driver.Run(Viewer, Sub() Viewer.Show())
+            Assert.Empty(Driver.Shown)
+            Dim Source As Microsoft.Reporting.WinForms.ReportDataSource = Viewer.rptViewer.LocalReport.DataSources.Cast(Of Microsoft.Reporting.WinForms.ReportDataSource)().First(Function(d) d.Name = "PayrollDetails_" & Table)
+            Assert.Equal(Value, CStr(CType(Source.Value, DataTable).Rows(0)(Column)))
+            Viewer.Close()
+        End Using
+    End Sub
+
 End Class
