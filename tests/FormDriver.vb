@@ -7,6 +7,8 @@ Public Class FormDriver
     ''' <summary>What the windows said, "Caption|Message" for a message box, "FormName|Caption" for a form.</summary>
     Public ReadOnly Shown As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>The folder a folder browser dialog answers with.</summary>
+    Public Folder As String
 
     ''' <summary>Calls the named handler of the form with (sender, EventArgs.Empty).</summary>
     Public Sub Click(ByVal Target As Form, ByVal Handler As String, Optional ByVal Args As EventArgs = Nothing)
@@ -21,6 +23,9 @@ Public Class FormDriver
         AddHandler Ticker.Tick, Sub()
                                     For Each Opened As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If Opened Is Target OrElse Before.Contains(Opened) OrElse Not Opened.Visible Then Continue For
+                                        Dim Owner As FieldInfo = Opened.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Dim Browser As FolderBrowserDialog = If(Owner Is Nothing, Nothing, TryCast(Owner.GetValue(Opened), FolderBrowserDialog))
+                                        If Browser IsNot Nothing Then Browser.SelectedPath = Folder
                                         Dim Text As FieldInfo = Opened.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                         Shown.Add(If(Text IsNot Nothing, Opened.Text & "|" & CStr(Text.GetValue(Opened)), Opened.Name & "|" & Opened.Text))
                                         Opened.DialogResult = Answer

@@ -304,4 +304,93 @@ Public Class Issue6Tests
         End Using
     End Sub
 
+    Private Shared Function AddEmployee() As Integer
+        Return DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, EmployeeRFIDNumber) VALUES ('E1','Asha','101','998877')")
+    End Function
+
+    <Fact>
+    Public Sub UsersAreUploadedToATerminalAndDeletedFromIt()
+        Using Db As New TestDatabase
+            Terminal(Db)
+            Activate(AddDevice("Gate", "inout"))
+            AddEmployee()
+            ' The upload screen refuses a terminal whose product code is "x 2008", the delete screen takes only that one.
+            Dim Model = Sub(Was As String, Code As String) System.IO.File.WriteAllText(zkemkeeper.TerminalFile.PathOf("127.0.0.1"), System.IO.File.ReadAllText(zkemkeeper.TerminalFile.PathOf("127.0.0.1")).Replace("ProductCode=" & Was, "ProductCode=" & Code))
+            Model("x 2008", "K40")
+            Dim Driver As New FormDriver With {.Answer = DialogResult.Yes}
+            Dim Upload As New eTimeTrackLite.frmUploadUsersToMultipleDevice
+            Driver.Run(Upload, Sub() Upload.Show())
+            Upload.dgEmployeeBiometricDetails("Check", 0).Value = True
+            Upload.Dg_Devices("Check1", 0).Value = True
+            Upload.chk_Cards.Checked = True
+            Driver.Click(Upload, "btn_Upload_Click")
+            Upload.Close()
+            Dim Users = Function() zkemkeeper.TerminalFile.Open("127.0.0.1").Kind("user")
+            Assert.Equal("user|101|Asha||998877", String.Join("|", Users()(0).Take(5)))
+            Model("K40", "x 2008")
+            Dim Delete As New eTimeTrackLite.frmDeleteUsersFromMultipleDevice
+            Driver.Run(Delete, Sub() Delete.Show())
+            Delete.dgEmployeeBiometricDetails("Check", 0).Value = True
+            Delete.Dg_Devices("Check1", 0).Value = True
+            Driver.Click(Delete, "btn_Delete_Click")
+            Delete.Close()
+            Assert.Empty(Users())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UsersExportedToUsbAreImportedBack()
+        Using Db As New TestDatabase
+            eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .IsAdmin = True}
+            Dim Id As Integer = AddEmployee()
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeesBio (EmployeeId, EmployeeCodeInDevice, Bio, BioType, BioVersion, FingerIndex) VALUES (@p0,'101','FPDATA','Fingerprint','9',6)", Id)
+            Dim Driver As New FormDriver With {.Folder = Db.Folder}
+            Dim Export As New eTimeTrackLite.frmExportUsersToUSB
+            Driver.Run(Export, Sub() Export.Show())
+            Export.dgEmployeeBiometricDetails("Check", 0).Value = True
+            Export.chk_Fingerprints.Checked = True
+            Driver.Click(Export, "btn_Upload_Click")
+            Export.Close()
+            Assert.Equal(72L, New System.IO.FileInfo(System.IO.Path.Combine(Db.Folder, "user.dat")).Length)
+            DatabaseConnection.ExecuteNonQuery("DELETE FROM Employees")
+            DatabaseConnection.ExecuteNonQuery("DELETE FROM EmployeesBio")
+            Dim Import As New eTimeTrackLite.frmImportUsersFromUSB
+            Driver.Run(Import, Sub() Import.Show())
+            Import.chk_Fingerprints.Checked = True
+            Driver.Click(Import, "btn_Download_Click")
+            Import.Close()
+            Assert.Equal("Asha|998877", DatabaseConnection.ExecuteScalar("SELECT EmployeeName || '|' || EmployeeRFIDNumber FROM Employees WHERE DeviceCode='101'"))
+            Assert.Equal("FPDATA", DatabaseConnection.ExecuteScalar("SELECT Bio FROM EmployeesBio WHERE FingerIndex=6"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LogsAreExportedInTheCustomFormat()
+        Using Db As New TestDatabase
+            eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .IsAdmin = True}
+            AddEmployee()
+            Dim Id As Integer = AddDevice("Gate", "inout")
+            Punch(Id, "101", "2026-01-05 09:00:00")
+            Punch(Id, "101", "2026-01-05 18:00:00", "out")
+            Dim Driver As New FormDriver
+            Dim Form As New eTimeTrackLite.frmCustomFormatLogs
+            Driver.Run(Form, Sub() Form.Show())
+            Form.dtp_FromDate.Value = #1/5/2026#
+            Form.dtp_Todate.Value = #1/5/2026#
+            Form.txt_filepath.Text = Db.Folder
+            Form.drp_FileNameFormat.Text = "yyyyMMdd"
+            Form.txt_FileExtension.Text = "txt"
+            Form.drp_FieldSeperartor.Text = "Comma"
+            Form.drp_DataFieldNo1.Text = "Employee code"
+            Form.drp_Format1.Text = "5"
+            Form.drp_DataFieldNo2.Text = "Punch DateTime"
+            Form.drp_Format2.Text = "yyyy-MM-dd HH:mm"
+            Form.drp_DataFieldNo3.Text = "Direction"
+            Driver.Click(Form, "btn_Save_Click")
+            Form.Close()
+            Assert.Equal({"Success|Log Records exported successfully."}, Driver.Shown)
+            Assert.Equal({"000E1,2026-01-05 09:00,0", "000E1,2026-01-05 18:00,1"}, System.IO.File.ReadAllLines(System.IO.Path.Combine(Db.Folder, "Logs", "20260105.txt")))
+        End Using
+    End Sub
+
 End Class

@@ -386,7 +386,7 @@ Public Class frmDeviceDetails
 
                 Dim PalmCount As Integer = 0
 
-                Dim architecture As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+                Dim architecture As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
                 If architecture.IndexOf("64") <= 0 Then
                     If istFTAbled Then
                         Dim strQuery As String = String.Format("Type={0}", "8")
@@ -754,7 +754,7 @@ Public Class frmDeviceDetails
                 MsgBox("W Device Error , Failed to Connect device")
                 Application.DoEvents()
             End If
-            Dim architecture As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+            Dim architecture As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
             If (architecture.IndexOf("64") > 0) Then
                 dgEmployeeBiometricDetails.Columns("PalmCount").Visible = False
             End If
@@ -1061,7 +1061,7 @@ CONTINUE_HERE:
 
             End If
             Dim BioTemplates As New List(Of BioDataBioTemplate)()
-            Dim architecture As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+            Dim architecture As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
             If (architecture.IndexOf("64") <= 0) Then
                 Try
                     If ISPalm = True Then

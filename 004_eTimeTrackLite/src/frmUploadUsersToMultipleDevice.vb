@@ -48,7 +48,7 @@ Public Class frmUploadUsersToMultipleDevice
         LoadFilterLocation()
         PopulateDatagridDevice()
         Dim platform As String
-        platform = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+        platform = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
 
         If platform.IndexOf("64") > 0 Then
             chk_Palm.Visible = False
