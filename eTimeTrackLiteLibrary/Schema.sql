@@ -86,7 +86,7 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (53,'EmployeeShifts'),
 (54,'ViewEmployeeShifts'),
 (55,'AddEmployeeShifts'),
-(56,'Node47'),
+(56,'EditEmployeeShifts'),
 (57,'DeleteEmployeeShifts'),
 (58,'LeaveEntries'),
 (59,'ViewLeaveEntries'),
@@ -122,7 +122,12 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 (90,'EditVisitors'),
 (91,'DeleteVisitors'),
 (92,'ViewVisitors'),
-(94,'AuditLogs');
+(94,'AuditLogs'),
+-- Checked by the main window and the shift screens, beside the tree's nodes.
+(95,'OTRegister'),
+(96,'LeaveSummary'),
+(97,'AttendanceLogs'),
+(98,'Edit Extra Hour Shifts');
 
 CREATE TABLE AuditLogs (AuditLogId INTEGER PRIMARY KEY AUTOINCREMENT, AuditLogType TEXT, UserName TEXT, OperationType TEXT, Description TEXT, IPAddress TEXT, LogDateTime DATETIME, URLDetail TEXT);
 
