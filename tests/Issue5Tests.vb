@@ -23,7 +23,7 @@ Public Class Issue5Tests
         DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS Departments (DepartmentId INTEGER PRIMARY KEY, DepartmentFName, DepartmentSName)")
         DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS Categories (CategoryId INTEGER PRIMARY KEY, CategoryFName, CategorySName, GraceTime, EarlyGoingGraceTime, SundayWeeklyOff, WeeklyOff1, SaturdayWeeklyOff, WeeklyOff2, WhichSaturday)")
         DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS DeviceLogs (DeviceLogId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceId INTEGER, UserId TEXT, LogDate DATETIME, Direction TEXT, WorkCode TEXT)")
-        DatabaseConnection.ExecuteNonQuery("INSERT OR REPLACE INTO Categories (CategoryId, CategoryFName, CategorySName, GraceTime, EarlyGoingGraceTime, SundayWeeklyOff, WeeklyOff1, SaturdayWeeklyOff, WeeklyOff2) VALUES (1, 'G', 'G', 10, 0, 1, 0, 0, 6)")
+        DatabaseConnection.ExecuteNonQuery("INSERT OR REPLACE INTO Categories (CategoryId, CategoryFName, CategorySName, GraceTime, EarlyGoingGraceTime, SundayWeeklyOff, WeeklyOff1, SaturdayWeeklyOff, WeeklyOff2, OvertimeFormula) VALUES (1, 'G', 'G', 10, 0, 1, 0, 0, 6, 'Total Duration - Shift Hours')")
         Return DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DepartmentId, CategoryId, ShiftRosterId) VALUES ('E7', 'Asha', '7', 1, 1, 1, 0)")
     End Function
 

@@ -230,9 +230,13 @@ Namespace Manage
                 If Early > Number(Category, "EarlyGoingGraceTime") Then Log("EarlyBy") = Early
             End If
 
-            ' Overtime: the minutes beyond the shift (all worked minutes on a weekly off or holiday),
+            ' Overtime by the category's OT formula (all worked minutes on a weekly off or holiday),
             ' none under the category's MinOT, at most its MaxOT.
+            Dim Formula As String = Convert.ToString(Field(Category, "OvertimeFormula"))
             Dim OverTime As Integer = If(IsWorkingDay, Worked - ShiftMinutes, Worked)
+            If IsWorkingDay AndAlso Worked > 0 AndAlso Formula = "Out Punch - Shift End Time" Then OverTime = CInt((CDate(OutPunch(0)) - ShiftEnd).TotalMinutes)
+            If IsWorkingDay AndAlso Worked > 0 AndAlso Formula = "Early Coming + Late Going" Then OverTime = Math.Max(0, CInt((ShiftBegin - CDate(InPunch(0))).TotalMinutes)) + Math.Max(0, CInt((CDate(OutPunch(0)) - ShiftEnd).TotalMinutes))
+            If Formula = "" OrElse Formula = "OT Not Applicable" Then OverTime = 0
             If OverTime < Math.Max(Number(Category, "MinOT"), 1) Then OverTime = 0
             If Number(Category, "MaxOT") > 0 Then OverTime = Math.Min(OverTime, Number(Category, "MaxOT"))
             Log("OverTime") = OverTime

@@ -50,7 +50,7 @@ Namespace Manage
 
         Public Shared Sub GetExtraHourShiftDetailsWithFilterExperession(ByRef ExtraHourShiftView As DataView, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj)
             Try
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT v.*, x.*, x.CompensatedDate AS CompensateDate, b.EmployeeCode AS OnBehalfEmployeeCode, b.EmployeeName AS OnBehalfEmployeeName FROM ExtraHourShifts x JOIN (" & AttendenceManagement.EmployeeViewSql & ") v ON v.EmployeeId=x.EmployeeId LEFT JOIN Employees b ON b.EmployeeId=x.OnBehalfEmployeeId ORDER BY x.MultiShiftdate")
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT v.*, x.*, b.EmployeeCode AS OnBehalfEmployeeCode, b.EmployeeName AS OnBehalfEmployeeName FROM ExtraHourShifts x JOIN (" & AttendenceManagement.EmployeeViewSql & ") v ON v.EmployeeId=x.EmployeeId LEFT JOIN Employees b ON b.EmployeeId=x.OnBehalfEmployeeId ORDER BY x.MultiShiftdate")
                 ExtraHourShiftView = New DataView(AttendenceManagement.Scope(Table, CompanyIdList, AccessInvisible, FilterExpression))
             Catch ex As Exception
                 ErrObj.Message = ex.Message

@@ -99,7 +99,7 @@ Namespace Manage
         End Sub
 
         Private Shared Function LeaveTable() As DataTable
-            Return DatabaseConnection.GetDataTable("SELECT v.*, l.*, l.Remarks AS LeaveRemarks, t.LeaveTypeSName, t.LeaveTypeFName, t.YearlyLimit, CASE WHEN l.IsApproved<>0 THEN 'Approved' ELSE 'Not Approved' END AS ApprovedStatus FROM LeaveEntries l JOIN (" & AttendenceManagement.EmployeeViewSql & ") v ON v.EmployeeId=l.EmployeeId LEFT JOIN LeaveTypes t ON t.LeaveTypeId=l.LeaveTypeId")
+            Return DatabaseConnection.GetDataTable("SELECT v.*, l.*, l.Remarks AS LeaveRemarks, t.LeaveTypeSName, t.LeaveTypeFName, t.YearlyLimit FROM LeaveEntries l JOIN (" & AttendenceManagement.EmployeeViewSql & ") v ON v.EmployeeId=l.EmployeeId LEFT JOIN LeaveTypes t ON t.LeaveTypeId=l.LeaveTypeId")
         End Function
 
         Public Shared Sub GetLeaveEntryDetailsWithFilterExperession(ByRef LeaveView As DataView, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, Optional ByVal AscDesc As String = "")

@@ -48,7 +48,7 @@ Namespace Manage
 
         Public Shared Sub GetSpecialEntryDetailsWithFilterExperession(ByRef SpecialEntryView As DataView, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, Optional ByVal AscDesc As String = "")
             Try
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT v.*, s.*, CASE WHEN s.IsApproved<>0 THEN 'Approved' ELSE 'Not Approved' END AS ApprovedStatus FROM SpecialEntries s JOIN (" & AttendenceManagement.EmployeeViewSql & ") v ON v.EmployeeId=s.EmployeeId")
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT v.*, s.* FROM SpecialEntries s JOIN (" & AttendenceManagement.EmployeeViewSql & ") v ON v.EmployeeId=s.EmployeeId")
                 SpecialEntryView = New DataView(AttendenceManagement.Scope(Table, CompanyIdList, AccessInvisible, FilterExpression, AttendenceManagement.SortBy("EmployeeCode", AscDesc) & ", FromDate"))
             Catch ex As Exception
                 ErrObj.Message = ex.Message
