@@ -199,7 +199,8 @@ Public Class frmAttLogs
         PopulateDataGrid()
     End Sub
 
-    Private Sub dtpToDate_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_ToDate.CloseUp
+    ' Mono's date picker raises no CloseUp, so a changed date reloads the grid as well.
+    Private Sub dtpToDate_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtp_ToDate.CloseUp, dtp_ToDate.ValueChanged
         Dim dtpTodate As DateTime = dtp_ToDate.Value
         ' Only the date parts are compared, so any time today is accepted.
         If CDate(dtpTodate.ToString("yyyy-MM-dd")) > CDate(Now.ToString("yyyy-MM-dd")) Then

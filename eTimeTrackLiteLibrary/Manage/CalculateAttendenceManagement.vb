@@ -42,7 +42,8 @@ Namespace Manage
                 Dim Punches As DataTable = DatabaseConnection.GetDataTable("SELECT LogDate, Direction, DeviceId FROM DeviceLogs WHERE UserId=@p0 AND LogDate>=@p1 AND LogDate<@p2 UNION ALL SELECT ManualEntryDate, Direction, DeviceId FROM ManualEntries WHERE UserId=@p0 AND ManualEntryDate>=@p1 AND ManualEntryDate<@p2 ORDER BY 1", Code, FromDate.Date.AddDays(-1), ToDate.Date.AddDays(2))
 
                 If Result Is Nothing Then Result = New DataSet
-                Dim Day As Date = FromDate.Date
+                ' No days are calculated before the employee joined.
+                Dim Day As Date = If(Field(Employee, "DOJ") IsNot Nothing AndAlso CDate(Field(Employee, "DOJ")).Date > FromDate.Date, CDate(Field(Employee, "DOJ")).Date, FromDate.Date)
                 While Day <= ToDate.Date
                     Dim Existing As DataTable = DatabaseConnection.GetDataTable("SELECT * FROM AttendanceLogs WHERE EmployeeId=@p0 AND AttendanceDate=@p1", EmployeeId, Day)
                     If Recalculate OrElse Existing.Rows.Count = 0 Then

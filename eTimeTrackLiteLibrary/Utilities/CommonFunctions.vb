@@ -81,13 +81,16 @@ Namespace Utilities
             DropDown.SelectedValue = Now.Month
         End Sub
 
-        ''' <summary>Fills a drop-down with the years from 2000 to next year, this year selected.</summary>
+        ''' <summary>Fills a drop-down with the years from 2000 to next year (value and text the year), this year selected.</summary>
         Public Shared Sub LoadYearsDropDown(ByVal DropDown As ComboBox)
-            DropDown.Items.Clear()
+            Dim Years As New ArrayList
             For Year As Integer = 2000 To Now.Year + 1
-                DropDown.Items.Add(Year.ToString())
+                Years.Add(New Data.Common.RecordList With {.Id = Year, .Name = Year.ToString()})
             Next
-            DropDown.SelectedItem = Now.Year.ToString()
+            DropDown.ValueMember = "Id"
+            DropDown.DisplayMember = "Name"
+            DropDown.DataSource = Years
+            DropDown.SelectedValue = Now.Year
         End Sub
 
         ''' <summary>Fills a drop-down with the days of the week: value 0 (Sunday) to 6 (Saturday), shown by name.</summary>
