@@ -422,6 +422,7 @@ Partial Class frmAttLogs
         Me.Check.FalseValue = "0"
         Me.Check.HeaderText = ""
         Me.Check.Name = "Check"
+        Me.Check.ReadOnly = True
         Me.Check.TrueValue = "1"
         Me.Check.Width = 30
         '
