@@ -27,6 +27,10 @@ Public Class Issue5Tests
         Return DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DepartmentId, CategoryId, ShiftRosterId) VALUES ('E7', 'Asha', '7', 1, 1, 1, 0)")
     End Function
 
+    Private Shared Sub LogIn()
+        eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True}
+    End Sub
+
     Private Shared Sub Punch(ByVal At As Date, Optional ByVal Direction As String = "")
         DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction, WorkCode) VALUES (1, '7', @p0, @p1, '0')", At, Direction)
     End Sub
@@ -121,11 +125,15 @@ Public Class Issue5Tests
             LeaveTypeManagement.AddLeaveType(LeaveType, Err)
             Dim Negative As New ArrayList
             LeaveEntryManagement.AddLeaveEntry(New LeaveEntry With {.EmployeeList = New ArrayList From {EmployeeId}, .LeaveTypeId = LeaveType.LeaveTypeId, .FromDate = Monday, .ToDate = Monday.AddDays(1), .LeaveStatus = "FullDay", .IsApproved = "-1"}, Negative, Err, False)
-            Dim View As DataView = Nothing
-            LeaveEntryManagement.GetLeaveEntryDetailsWithFilterExperession(View, "1", True, "EmployeeCode = 'E7'", Err, " asc")
-            Assert.Equal("", Err.Message)
-            Assert.Equal(1, View.Count)
-            Assert.Equal("Approved", View(0)("ApprovedStatus"))
+            LogIn()
+            Dim Form As New eTimeTrackLite.frmLeaveEntries
+            Dim Driver As New FormDriver
+            Driver.Run(Form, Sub() Form.Show())
+            Form.dtp_FromDate.Value = Monday
+            Driver.Click(Form, "btn_filter_Click")
+            Assert.Equal(1, Form.Dg_LeaveEntry.Rows.Count)
+            Assert.Equal("Approved", Form.Dg_LeaveEntry.Rows(0).Cells("ApprovedStatus").Value)
+            Form.Close()
             ' A third day is beyond the yearly limit of 2: refused and the employee is named.
             LeaveEntryManagement.AddLeaveEntry(New LeaveEntry With {.EmployeeList = New ArrayList From {EmployeeId}, .LeaveTypeId = LeaveType.LeaveTypeId, .FromDate = Monday.AddDays(7), .ToDate = Monday.AddDays(7), .LeaveStatus = "FullDay"}, Negative, Err, False)
             Assert.Equal(New Object() {EmployeeId}, Negative.ToArray())
@@ -258,6 +266,30 @@ Public Class Issue5Tests
     End Sub
 
     <Fact>
+    Public Sub OvertimeFollowsTheCategorysFormula()
+        Using Db As New TestDatabase
+            Dim EmployeeId As Integer = NewEmployee()
+            Punch(Monday.AddHours(8))
+            Punch(Monday.AddHours(19))
+            DatabaseConnection.ExecuteNonQuery("UPDATE Categories SET OvertimeFormula='Out Punch - Shift End Time'")
+            Assert.Equal(60L, Calculate(EmployeeId, Monday)("OverTime"))
+            DatabaseConnection.ExecuteNonQuery("UPDATE Categories SET OvertimeFormula='OT Not Applicable'")
+            Assert.Equal(0L, Calculate(EmployeeId, Monday)("OverTime"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoDayBeforeJoiningIsCalculated()
+        Using Db As New TestDatabase
+            Dim EmployeeId As Integer = NewEmployee()
+            DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET DOJ=@p0", Monday)
+            Dim Result As DataSet = Nothing
+            CalculateAttendenceManagement.CalculateEmployeeAttendance(EmployeeId, Monday.AddDays(-7), Monday, Result, "EmployeeId>0", True, False)
+            Assert.Equal(1L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM AttendanceLogs"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NightShiftEndsOnTheNextDay()
         Using Db As New TestDatabase
             Dim EmployeeId As Integer = NewEmployee()
@@ -270,6 +302,65 @@ Public Class Issue5Tests
             Dim Row As DataRow = Calculate(EmployeeId, Monday)
             Assert.Equal({"P", "N", "495", "15"}, {Row("StatusCode"), Row("ShiftSName"), Row("Duration").ToString(), Row("OverTime").ToString()})
             Assert.Equal(Monday.AddDays(1).AddHours(6).AddMinutes(10), CDate(Row("OutTime")))
+        End Using
+    End Sub
+
+    ' ---- through the forms
+
+    <Fact>
+    Public Sub RecalculateAttendanceFillsTheRegister()
+        Using Db As New TestDatabase
+            NewEmployee()
+            Punch(Monday.AddHours(9))
+            Punch(Monday.AddHours(18))
+            LogIn()
+            Dim Driver As New FormDriver
+            Dim Calculation As New eTimeTrackLite.frmCalculateAttendance
+            Driver.Run(Calculation, Sub() Calculation.Show())
+            Calculation.dtp_FromDate.Value = Monday.AddDays(-1)
+            Calculation.dtp_ToDate.Value = Monday.AddDays(1)
+            Driver.Click(Calculation, "btn_Calculate_Click")
+            Calculation.Close()
+            Assert.Equal({"Success|Attendance Calculated Successfully "}, Driver.Shown)
+            Dim Register As New eTimeTrackLite.frmAttendanceRegister
+            Driver.Run(Register, Sub() Register.Show())
+            Register.drp_Month.SelectedValue = 3
+            Register.drp_Year.SelectedValue = 2026
+            Driver.Click(Register, "btn_Go_Click")
+            Dim Row As DataGridViewRow = Register.dg_EmployeeAttendeanceRegister.Rows(0)
+            Assert.Equal({"WO", "P", "A", ""}, {Row.Cells("d1").Value, Row.Cells("d2").Value, Row.Cells("d3").Value, Convert.ToString(Row.Cells("d4").Value)})
+            Register.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AttendanceLogsShowTheChosenDay()
+        Using Db As New TestDatabase
+            Calculate(NewEmployee(), Monday)
+            LogIn()
+            Dim Form As New eTimeTrackLite.frmAttLogs
+            Dim Driver As New FormDriver
+            Driver.Run(Form, Sub() Form.Show())
+            Form.dtp_ToDate.Value = Monday
+            Assert.Equal("A", Form.dg_EmployeeAttendeanceLogs.Rows(0).Cells("Status").Value)
+            Form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ManualPunchNeedsAnEmployeeTicked()
+        Using Db As New TestDatabase
+            NewEmployee()
+            LogIn()
+            Dim Form As New eTimeTrackLite.frmAddManualEntry
+            Dim Driver As New FormDriver
+            Driver.Run(Form, Sub() Form.Show())
+            Form.dtp_LogDate.Value = Monday.AddHours(9)
+            Driver.Click(Form, "btn_add_Click")
+            Form.dg_EmployeeList.Rows(0).Cells("Check").Value = 1
+            Driver.Click(Form, "btn_add_Click")
+            Assert.Equal({"Error|Please Select Atleast One Employee", "Success|Manual Entry Added Successfully."}, Driver.Shown)
+            Assert.Equal(Monday.AddHours(9), CDate(DatabaseConnection.ExecuteScalar("SELECT ManualEntryDate FROM ManualEntries WHERE UserId='7'")))
         End Using
     End Sub
 
