@@ -63,7 +63,7 @@ Public Class frmImportEmployeeLeaves
         recordcount = str_lines.Length - 1
         Try
             Dim Version_Str As String
-            Version_Str = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+            Version_Str = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
             Dim OleDbProvider As String
             ' Jet 4.0 exists only as a 32-bit provider, so 64-bit processes use ACE; for example
             ' "AMD64" gives an index of 3.
@@ -75,16 +75,11 @@ Public Class frmImportEmployeeLeaves
             Dim MyConnection As System.Data.OleDb.OleDbConnection
             Dim My_dt As DataTable
             Dim DataAdapter As System.Data.OleDb.OleDbDataAdapter
-            ' Excel 8.0 reads the .xls format, and IMEX=1 reads mixed-type columns as text; the
-            ' first sheet row becomes the column names that CheckHeader compares.
-            MyConnection = New System.Data.OleDb.OleDbConnection("provider=" & OleDbProvider & ";Data Source='" & txt_Path.Text & "';Extended Properties='Excel 8.0;Imex=1;';")
-            ' The sheet must be named EmployeeList, otherwise Fill throws and the generic file
-            ' format message is shown.
-            DataAdapter = New System.Data.OleDb.OleDbDataAdapter("select * from [EmployeeList$]", MyConnection)
-            DataAdapter.TableMappings.Add("Table", "Net-informations.com")
+            ' The first sheet row becomes the column names that CheckHeader compares. The sheet
+            ' must be named EmployeeList, otherwise the read throws and the generic file format
+            ' message is shown. (No OleDb connection is made: Mono has none, the stand-in reads.)
             My_dt = New DataTable
             My_dt = ExcelStandIn.ExcelSheetReader.ReadSheet(txt_Path.Text, "EmployeeList$")
-            MyConnection.Close()
             Dim CoumnHeader(My_dt.Columns.Count - 1) As String
             Dim c As Integer = 0
             For Each col As DataColumn In My_dt.Columns
