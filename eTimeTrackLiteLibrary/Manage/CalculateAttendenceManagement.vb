@@ -42,7 +42,8 @@ Namespace Manage
                 Dim Punches As DataTable = DatabaseConnection.GetDataTable("SELECT LogDate, Direction, DeviceId FROM DeviceLogs WHERE UserId=@p0 AND LogDate>=@p1 AND LogDate<@p2 UNION ALL SELECT ManualEntryDate, Direction, DeviceId FROM ManualEntries WHERE UserId=@p0 AND ManualEntryDate>=@p1 AND ManualEntryDate<@p2 ORDER BY 1", Code, FromDate.Date.AddDays(-1), ToDate.Date.AddDays(2))
 
                 If Result Is Nothing Then Result = New DataSet
-                Dim Day As Date = FromDate.Date
+                ' No days are calculated before the employee joined.
+                Dim Day As Date = If(Field(Employee, "DOJ") IsNot Nothing AndAlso CDate(Field(Employee, "DOJ")).Date > FromDate.Date, CDate(Field(Employee, "DOJ")).Date, FromDate.Date)
                 While Day <= ToDate.Date
                     Dim Existing As DataTable = DatabaseConnection.GetDataTable("SELECT * FROM AttendanceLogs WHERE EmployeeId=@p0 AND AttendanceDate=@p1", EmployeeId, Day)
                     If Recalculate OrElse Existing.Rows.Count = 0 Then
@@ -230,9 +231,13 @@ Namespace Manage
                 If Early > Number(Category, "EarlyGoingGraceTime") Then Log("EarlyBy") = Early
             End If
 
-            ' Overtime: the minutes beyond the shift (all worked minutes on a weekly off or holiday),
+            ' Overtime by the category's OT formula (all worked minutes on a weekly off or holiday),
             ' none under the category's MinOT, at most its MaxOT.
+            Dim Formula As String = Convert.ToString(Field(Category, "OvertimeFormula"))
             Dim OverTime As Integer = If(IsWorkingDay, Worked - ShiftMinutes, Worked)
+            If IsWorkingDay AndAlso Worked > 0 AndAlso Formula = "Out Punch - Shift End Time" Then OverTime = CInt((CDate(OutPunch(0)) - ShiftEnd).TotalMinutes)
+            If IsWorkingDay AndAlso Worked > 0 AndAlso Formula = "Early Coming + Late Going" Then OverTime = Math.Max(0, CInt((ShiftBegin - CDate(InPunch(0))).TotalMinutes)) + Math.Max(0, CInt((CDate(OutPunch(0)) - ShiftEnd).TotalMinutes))
+            If Formula = "" OrElse Formula = "OT Not Applicable" Then OverTime = 0
             If OverTime < Math.Max(Number(Category, "MinOT"), 1) Then OverTime = 0
             If Number(Category, "MaxOT") > 0 Then OverTime = Math.Min(OverTime, Number(Category, "MaxOT"))
             Log("OverTime") = OverTime

@@ -87,9 +87,9 @@ Namespace Utilities
             For Year As Integer = 2000 To Now.Year + 1
                 Years.Add(New Data.Common.RecordList With {.Id = Year, .Name = Year.ToString()})
             Next
-            DropDown.DataSource = Years
             DropDown.ValueMember = "Id"
             DropDown.DisplayMember = "Name"
+            DropDown.DataSource = Years
             DropDown.SelectedValue = Now.Year
         End Sub
 
