@@ -64,6 +64,26 @@ Public Class Issue12Tests
         DatabaseConnection.Insert("INSERT INTO Devices (DeviceFName, DeviceSName, IpAddress, SerialNumber, DeviceActivationCode) VALUES ('Gate','G1','127.0.0.1','T100','A-100')")
     End Sub
 
+    ''' <summary>Starts one of Debian's Python servers on a free local port (the port fills {0} in
+    ''' Arguments); the caller kills it.</summary>
+    Private Shared Function StartServer(ByVal Folder As String, ByVal Arguments As String, ByRef Server As Process) As Integer
+        Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Probe.Start()
+        Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
+        Probe.Stop()
+        Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format(Arguments, Port)) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardOutput = True})
+        For Attempt As Integer = 1 To 100
+            Try
+                Using Client As New Net.Sockets.TcpClient("127.0.0.1", Port)
+                End Using
+                Exit For
+            Catch ex As Exception
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return Port
+    End Function
+
     <Fact>
     Public Sub DueDeviceLogsJobRunsOnceWritesItsDayFileAndStampsItsLastRun()
         Using S As New Scheduler
@@ -134,6 +154,69 @@ Public Class Issue12Tests
             Assert.Equal(6, Reloaded.drp_SyncUserInfoHour.SelectedItem)
             Assert.True(Reloaded.Chk_SyncUserInfo.Checked)
             Reloaded.Dispose()
+        End Using
+    End Sub
+
+    ''' <summary>The employee absent mail goes by its own Last Run and hour (the heads' absent mail,
+    ''' unchecked here, was stamped today) and reaches the SMTP server.</summary>
+    <Fact>
+    Public Sub EmployeeAbsentMailReachesTheSmtpServer()
+        Using S As New Scheduler
+            Dim Sink As Process = Nothing
+            Dim Port As Integer = StartServer(S.Db.Folder, "-m aiosmtpd -n -l 127.0.0.1:{0}", Sink)
+            Try
+                DatabaseConnection.ExecuteNonQuery("INSERT INTO MailDetails (SMTPHost, Port, email) VALUES ('127.0.0.1', @p0, 'scheduler@example.com')", Port)
+                DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ, Email) VALUES ('E-9','Vijay','9',1,'2020-01-01','vijay@example.com')")
+                S.Form.lnkSendAbsentEmail.Text = "Last Run:" & Today.ToString("yyyy-MM-dd") & " 00:00"
+                S.Form.lnkSendAbsentEmailEmployee.Text = "Last Run:" & Today.AddDays(-2).ToString("yyyy-MM-dd") & " 00:00"
+                S.Form.chk_AbsentMailToEmp.Checked = True
+                Assert.True(S.Tick(S.Form.lnkSendAbsentEmailEmployee))
+            Finally
+                Threading.Thread.Sleep(500)
+                Sink.Kill()
+            End Try
+            Dim Received As String = Sink.StandardOutput.ReadToEnd()
+            Assert.Contains("Subject: Absentees Notification", Received)
+            Assert.Contains("To: vijay@example.com", Received)
+            Assert.Contains("Attendance date : " & Today.AddDays(-1).ToString("dd-MMM-yyyy"), Received)
+        End Using
+    End Sub
+
+    ''' <summary>With FTP upload set, the device-log job's day file reaches the FTP server's folder.</summary>
+    <Fact>
+    Public Sub DeviceLogsFileIsUploadedToTheFtpServer()
+        Using S As New Scheduler
+            Dim Root As String = Path.Combine(S.Db.Folder, "ftp")
+            Directory.CreateDirectory(Path.Combine(Root, "devlogs"))
+            Dim Server As Process = Nothing
+            Dim Port As Integer = StartServer(S.Db.Folder, "-m pyftpdlib -i 127.0.0.1 -p {0} -w -d ftp", Server)
+            Try
+                For Each Setting As String() In {({"IsFTPUpload", "True"}), ({"FtpServer", "127.0.0.1:" & Port}), ({"FtpUserName", "anonymous"}), ({"FtpPassword", "guest"}), ({"FtpDeviceLogsDirectory", "devlogs"})}
+                    S.Form.UpdateConfigFile(Setting(0), Setting(1))
+                Next
+                DatabaseConnection.Insert("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (1,'7',@p0,'in')", Today)
+                S.Form.Chk_ExportDeviceLogs.Checked = True
+                S.Form.lnkExportDeviceLogs.Text = "Last Run:" & Today.AddDays(-1).ToString("yyyy-MM-dd") & " 00:00"
+                Assert.True(S.Tick(S.Form.lnkExportDeviceLogs))
+            Finally
+                Server.Kill()
+            End Try
+            Assert.Equal({"7," & Today.ToString("yyyy-MM-dd") & " 00:00:00,1,0"}, File.ReadAllLines(Path.Combine(Root, "devlogs", Today.ToString("ddMMyyyy") & ".txt")))
+        End Using
+    End Sub
+
+    ''' <summary>Behind the activation check (the device row holds the code an activated device
+    ''' leaves), Sync UserInfo brings the terminal's users, cards and templates into the database.</summary>
+    <Fact>
+    Public Sub SyncUserInfoReadsTheTerminalsUsersIntoTheDatabase()
+        Using S As New Scheduler
+            AddTerminal(S.Db.Folder)
+            File.AppendAllLines(zkemkeeper.TerminalFile.PathOf("127.0.0.1"), {"user|7|Asha|1234|1000007|0|1", "fp|7|0|1|TEMPLATE-7"})
+            S.Form.Chk_SyncUserInfo.Checked = True
+            S.Form.lnkSyncUserInfo.Text = "Last Run:" & Today.AddDays(-1).ToString("yyyy-MM-dd") & " 00:00"
+            Assert.True(S.Tick(S.Form.lnkSyncUserInfo))
+            Assert.Equal("Asha|1000007", DatabaseConnection.ExecuteScalar("SELECT EmployeeName || '|' || EmployeeRFIDNumber FROM Employees WHERE DeviceCode='7'"))
+            Assert.Equal("TEMPLATE-7", DatabaseConnection.ExecuteScalar("SELECT b.Bio FROM EmployeesBio b JOIN Employees e ON e.EmployeeId=b.EmployeeId WHERE e.DeviceCode='7'"))
         End Using
     End Sub
 End Class

@@ -291,7 +291,7 @@ Partial Public Class frmMain
                                         End If
                                     End If
                                     Dim listBioTemplate As New List(Of eTimeTrackLiteLibrary.Data.Master.BioDataBioTemplate)
-                                    Dim Osversion As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+                                    Dim Osversion As String = System.Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
 
                                     If (Osversion.IndexOf("64") <= 0) Then
                                         Try

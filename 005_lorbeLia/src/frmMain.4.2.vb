@@ -163,9 +163,7 @@ Partial Public Class frmMain
             End If
             'Send Absent Email To Employee
             If SendEmployeeAbsentEmailNotificationRunning = False And SendAbsentEmailNotificationRunning = False And chk_AbsentMailToEmp.CheckState = CheckState.Checked And ExportAttLogsRunning = False And SendLateEarlyEmailNotificationRunning = False And UploadLogsrunning = False And SyncUserInfo = False And SyncDateTime = False And SendEmployeeLateEarlyEmailNotificationRunning = False Then
-                ' The employee absent email uses the manager absent email's last run label and
-                ' time combos. Its due time therefore follows that job.
-                If DateAndTime.Now > DateAdd(DateInterval.Day, 1, CDate(Mid(lnkSendAbsentEmail.Text.Replace("Last Run:", ""), 1, 10))).ToString("yyyy-MM-dd") & " " & drp_SendAbsentEmailHour.SelectedItem.ToString() & ":" & drp_SendAbsentEmailMin.SelectedItem.ToString() Then
+                If DateAndTime.Now > DateAdd(DateInterval.Day, 1, CDate(Mid(lnkSendAbsentEmailEmployee.Text.Replace("Last Run:", ""), 1, 10))).ToString("yyyy-MM-dd") & " " & drp_AbsentEmployeeHour.SelectedItem.ToString() & ":" & drp_AbsentEmployeeMinute.SelectedItem.ToString() Then
                     SendEmployeeAbsentEmailNotificationRunning = True
                     trd = New Thread(New ThreadStart(AddressOf SendEmployeeAbsentEmailNotification))
                     trd.Name = "Send Absent Email Notification Thread "
