@@ -7,6 +7,8 @@ Public Class FormDriver
     ''' <summary>What the windows said, "Caption|Message" for a message box, "FormName|Caption" for a form.</summary>
     Public ReadOnly Shown As New List(Of String)
     Public Answer As DialogResult = DialogResult.OK
+    ''' <summary>The forms that opened, in order (a closed dialog keeps its controls).</summary>
+    Public ReadOnly Forms As New List(Of Form)
 
     ''' <summary>Calls the named handler of the form with (sender, EventArgs.Empty).</summary>
     Public Sub Click(ByVal Target As Form, ByVal Handler As String, Optional ByVal Args As EventArgs = Nothing)
@@ -22,6 +24,7 @@ Public Class FormDriver
                                     For Each Opened As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If Opened Is Target OrElse Before.Contains(Opened) OrElse Not Opened.Visible Then Continue For
                                         Dim Text As FieldInfo = Opened.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Forms.Add(Opened)
                                         Shown.Add(If(Text IsNot Nothing, Opened.Text & "|" & CStr(Text.GetValue(Opened)), Opened.Name & "|" & Opened.Text))
                                         Opened.DialogResult = Answer
                                         Opened.Close()

@@ -37,13 +37,15 @@ Namespace Manage
             End Try
         End Sub
 
-        ''' <summary>The ids of the filtered employees; with a table given, their rows too.</summary>
+        ''' <summary>The filtered employees (entities, as the report viewers read them); with a table given, their rows too.</summary>
         Public Shared Sub GetEmployeeDetailsInArraylist(ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef EmployeeIdList As ArrayList, ByRef ErrObj As ErrorObj, ByRef EmployeeTable As DataTable)
             Try
                 Dim Table As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, FilterExpression)
                 If EmployeeIdList Is Nothing Then EmployeeIdList = New ArrayList
                 For Each Row As DataRow In Table.Rows
-                    EmployeeIdList.Add(CInt(Row("EmployeeId")))
+                    Dim Employee As New Employee
+                    DatabaseConnection.FillEntity(Employee, Row)
+                    EmployeeIdList.Add(Employee)
                 Next
                 If EmployeeTable IsNot Nothing Then EmployeeTable.Merge(Table)
             Catch ex As Exception

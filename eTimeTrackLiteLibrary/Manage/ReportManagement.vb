@@ -18,7 +18,7 @@ Namespace Manage
         Private Const LogSql As String = "SELECT l.*, e.EmployeeId, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, " &
             "e.Designation, e.EmployementType, e.Location, e.RecordStatus, e.DeviceCode AS EmployeeCodeInDevice, c.CompanyFName, c.CompanySName, " &
             "d.DepartmentFName, d.DepartmentSName, g.CategorySName, v.DeviceFName, v.DeviceSName, v.DeviceType, v.DeviceDirection{0} " &
-            "FROM DeviceLogs l JOIN Employees e ON e.DeviceCode=l.DeviceEmpCode LEFT JOIN Devices v ON v.DeviceId=l.DeviceId " &
+            "FROM DeviceLogs l JOIN Employees e ON e.DeviceCode=l.UserId LEFT JOIN Devices v ON v.DeviceId=l.DeviceId " &
             "LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId " &
             "LEFT JOIN Categories g ON g.CategoryId=e.CategoryId{1} WHERE l.LogDate>=@p0 AND l.LogDate<@p1 ORDER BY l.LogDate"
 
@@ -83,7 +83,11 @@ Namespace Manage
         Private Shared Sub GetEntries(ByVal Sql As String, ByVal FilterExpression As String, ByRef objError As ErrorObj, ByRef EntryDataSet As DataSet, ByVal TableName As String)
             Try
                 objError.Message = ""
-                Fill(EntryDataSet, DatabaseConnection.FilterTable(DatabaseConnection.GetDataTable(Sql), FilterExpression), TableName)
+                Dim Table As DataTable = DatabaseConnection.GetDataTable(Sql)
+                For Each Row As DataRow In Table.Rows
+                    Row("IsApproved") = If(CInt(Row("IsApproved")) <> 0, -1, 0) ' the forms filter IsApproved=-1 (true) or 0
+                Next
+                Fill(EntryDataSet, DatabaseConnection.FilterTable(Table, FilterExpression), TableName)
             Catch ex As Exception
                 objError.Message = ex.Message
             End Try
@@ -95,19 +99,20 @@ Namespace Manage
 
         ''' <summary>Leave entries with the leave type's short name.</summary>
         Public Shared Sub GetLeaveEntryDetailsWithFilterExperession(ByVal FilterExpression As String, ByRef objError As ErrorObj, ByRef EntryDataSet As DataSet)
-            GetEntries("SELECT x.*, t.LeaveTypeFName, t.LeaveTypeSName" & String.Format(EmployeeJoin, "LeaveEntries") & " LEFT JOIN LeaveTypes t ON t.LeaveTypeId=x.LeaveTypeId",
+            GetEntries("SELECT x.*, x.Remarks AS LeaveRemarks, t.LeaveTypeFName, t.LeaveTypeSName" & String.Format(EmployeeJoin, "LeaveEntries") & " LEFT JOIN LeaveTypes t ON t.LeaveTypeId=x.LeaveTypeId",
                        FilterExpression, objError, EntryDataSet, "LeaveEntries")
         End Sub
 
         Public Shared Sub GetOutDoorEntryDetailsWithFilterExperession(ByVal FilterExpression As String, ByRef objError As ErrorObj, ByRef EntryDataSet As DataSet)
-            GetEntries("SELECT x.*" & String.Format(EmployeeJoin, "OutDoorEntries"), FilterExpression, objError, EntryDataSet, "OutDoorEntries")
+            GetEntries("SELECT x.*, x.Remarks AS SpecialEntriesRemarks" & String.Format(EmployeeJoin, "SpecialEntries") & " WHERE x.SpecialType='OD'", FilterExpression, objError, EntryDataSet, "OutDoorEntries")
         End Sub
 
         ''' <summary>Manual punches (device logs entered by hand) between FromDate and ToDate.</summary>
         Public Shared Sub GetManualEntryDetailsWithFilterExperession(ByVal FilterExpression As String, ByRef objError As ErrorObj, ByRef EntryDataSet As DataSet, ByVal FromDate As String, ByVal ToDate As String, ByVal SortOrder As String)
             Try
                 objError.Message = ""
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT x.*" & String.Format(EmployeeJoin, "ManualEntries") & " WHERE x.LogDate>=@p0 AND x.LogDate<@p1 ORDER BY x.LogDate",
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT x.*, e.EmployeeId, x.ManualEntryDate AS LogDate, x.EntryBy AS DC2, x.EntryStatus AS DC3" & String.Format(EmployeeJoin, "ManualEntries").Replace("e.EmployeeId=x.EmployeeId", "e.DeviceCode=x.UserId") &
+                                                                         " WHERE x.ManualEntryDate>=@p0 AND x.ManualEntryDate<@p1 ORDER BY x.ManualEntryDate",
                                                                          ToDay(FromDate), ToDay(ToDate).AddDays(1))
                 Fill(EntryDataSet, DatabaseConnection.FilterTable(Table, FilterExpression), "ManualEntries")
             Catch ex As Exception
