@@ -267,7 +267,7 @@ Public Class frmGenerateMemo
         GetMemoSubjectAndSignatue()
         ' Clears the list so employees shown for the previous status cannot be sent the new
         ' status's memo. "List Employees" must be pressed again.
-        dg_EmployeeList.DataSource = ""
+        dg_EmployeeList.DataSource = Nothing
         Chk_selectAll.Checked = False
     End Sub
 

@@ -352,10 +352,14 @@ Partial Public Class frmMain
         OpenReportFilter(New frmReportFilter3, "Employee Graph", "")
     End Sub
     Private Sub WorkingEmployeesReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkingEmployeesReportToolStripMenuItem.Click
-        OpenReportFilter(New frmReportFilter3, "Employee Details Report", "")
+        Dim frm As New frmReportFilter3
+        frm.drp_status.SelectedItem = "Working"
+        OpenReportFilter(frm, "Employee Details Report", "")
     End Sub
     Private Sub ResignedEmployeesReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResignedEmployeesReportToolStripMenuItem.Click
-        OpenReportFilter(New frmReportFilter3, "Employee Details Report", "")
+        Dim frm As New frmReportFilter3
+        frm.drp_status.SelectedItem = "Resigned"
+        OpenReportFilter(frm, "Employee Details Report", "")
     End Sub
     Private Sub DailyEmployeeWiseConsumptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailyEmployeeWiseConsumptionToolStripMenuItem.Click
         OpenReportFilter(New frmReportFilter3, "Daily Canteen Report", "")

@@ -370,6 +370,8 @@ Public Class frmReportFilterdaily
         predate = Now.Year.ToString & " " & Now.Month.ToString & " " & Main.ObjMasterSettings.AttendanceYearStartDate
         fromdate = DateAdd(DateInterval.Month, 1, predate)
         Todate = DateAdd(DateInterval.Day, -1, fromdate)
+        ' A status report (Present, Absent ...) filters on the status LoadDefaults preselects.
+        Chk_SelectStatus.Checked = Flag
     End Sub
     ''' <summary>
     ''' Builds the range bounds from the pickers and overwrites whatever the caller passed in. Month

@@ -194,8 +194,9 @@ Partial Public Class frmReportViewer
 
         While fday <= Days
 
-            ' Only dates before DOR are filled; later dates get no cell value from this row.
-            If CDate(objEmployee.DOR.ToString("yyyy-MM-dd")) > CDate(fDate.ToString("yyyy-MM-dd")) Then
+            ' Only dates before DOR are filled; later dates get no cell value from this row. A working
+            ' employee has no DOR (Nothing).
+            If objEmployee.DOR = Nothing OrElse CDate(objEmployee.DOR.ToString("yyyy-MM-dd")) > CDate(fDate.ToString("yyyy-MM-dd")) Then
                 Dim Shiftid As Integer = 0
                 If dsTarget.Tables("EmployeeAttendance").Columns(CStr(fday + 1) & "d6") Is Nothing Then
                     dsTarget.Tables("EmployeeAttendance").Columns.Add(CStr(fday + 1) & "d6")
@@ -331,7 +332,7 @@ Partial Public Class frmReportViewer
         End While
         ' This uses the form's ToDate field, not the FromDate parameter's range. Taken together,
         ' the row is kept when DOR is on or after FromDate.
-        If (FromDate <= CDate(objEmployee.DOR.ToString("yyyy-MM-dd"))) And (CDate(ToDate) >= CDate(objEmployee.DOR.ToString("yyyy-MM-dd"))) _
+        If objEmployee.DOR = Nothing OrElse (FromDate <= CDate(objEmployee.DOR.ToString("yyyy-MM-dd"))) And (CDate(ToDate) >= CDate(objEmployee.DOR.ToString("yyyy-MM-dd"))) _
         Or CDate(ToDate) <= CDate(objEmployee.DOR.ToString("yyyy-MM-dd")) Then
             dsTarget.Tables("EmployeeAttendance").Rows.Add(drow)
         End If

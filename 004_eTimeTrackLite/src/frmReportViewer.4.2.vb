@@ -53,7 +53,7 @@ Partial Public Class frmReportViewer
         drNewRow.Item("Company") = objEmployee.CompanySName
         drNewRow.Item("CompanyLogo") = objEmployee.CompanyLogo
 
-        strDOR = objEmployee.DOR.ToString("dd-MMM-yyyy")
+        strDOR = If(objEmployee.DOR = Nothing, Date.MaxValue, objEmployee.DOR).ToString("dd-MMM-yyyy") ' a working employee has no DOR: every day counts
         intDateCounter = 0
         intPresent = 0
         intAbsent = 0

@@ -20,7 +20,7 @@ Partial Public Class frmReportViewer
         ' File number 1 is opened in Output mode, which replaces any earlier file of this name.
         ' The name is relative to the current directory, while the file opened at the end is
         ' looked up in the application directory, so both must be the same folder.
-        FileOpen(1, "MonthlySummaryDetails.csv", OpenMode.Output)
+        FileOpen(1, My.Application.Info.DirectoryPath & "\MonthlySummaryDetails.csv", OpenMode.Output)
         Count = 0
         Dim objDateFormat As eTimeTrackLiteLibrary.Utilities.DateFormat = New eTimeTrackLiteLibrary.Utilities.DateFormat()
         Dim RowString As String = ""
@@ -203,7 +203,10 @@ Partial Public Class frmReportViewer
         ' free for the next export.
         FileClose(1)
 
-        Process.Start(FileName)
+        Try
+            Process.Start(FileName)
+        Catch ex As System.ComponentModel.Win32Exception ' no program opens .csv files here (Mono without a desktop): the file stays written
+        End Try
 
     End Sub
 
@@ -213,7 +216,7 @@ Partial Public Class frmReportViewer
         Dim FileName As String
         Dim BuilderString As String
         Dim Count As Integer
-        FileOpen(1, "MonthlyShortSummary.csv", OpenMode.Output)
+        FileOpen(1, My.Application.Info.DirectoryPath & "\MonthlyShortSummary.csv", OpenMode.Output)
         Count = 0
         Dim objDateFormat As eTimeTrackLiteLibrary.Utilities.DateFormat = New eTimeTrackLiteLibrary.Utilities.DateFormat()
         Dim RowString As String = ""
@@ -348,7 +351,10 @@ Partial Public Class frmReportViewer
         FileName = My.Application.Info.DirectoryPath & "\MonthlyShortSummary.csv"
         FileClose(1)
 
-        Process.Start(FileName)
+        Try
+            Process.Start(FileName)
+        Catch ex As System.ComponentModel.Win32Exception ' no program opens .csv files here (Mono without a desktop): the file stays written
+        End Try
 
     End Sub
 
@@ -358,7 +364,7 @@ Partial Public Class frmReportViewer
         Dim FileName As String
         Dim BuilderString As String
         Dim Count As Integer
-        FileOpen(1, "MonthlySummaryCSVExport.csv", OpenMode.Output)
+        FileOpen(1, My.Application.Info.DirectoryPath & "\MonthlySummaryCSVExport.csv", OpenMode.Output)
         Count = 0
         Dim objDateFormat As eTimeTrackLiteLibrary.Utilities.DateFormat = New eTimeTrackLiteLibrary.Utilities.DateFormat()
         Dim RowString As String = ""
@@ -486,7 +492,10 @@ Partial Public Class frmReportViewer
         FileName = My.Application.Info.DirectoryPath & "\MonthlySummaryCSVExport.csv"
         FileClose(1)
 
-        Process.Start(FileName)
+        Try
+            Process.Start(FileName)
+        Catch ex As System.ComponentModel.Win32Exception ' no program opens .csv files here (Mono without a desktop): the file stays written
+        End Try
 
     End Sub
 

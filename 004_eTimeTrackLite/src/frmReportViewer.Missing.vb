@@ -45,7 +45,13 @@ Partial Public Class frmReportViewer
                 Generate_Yearly_Status_Report()
             Case "Random Check Report", "Daily Log Report", "Log Records Report"
                 Generate_LogRecords_Report()
-            Case "Monthly Status Report", "MUSTER ROLL CUM WAGES REGISTER", "FORM J", "Detailed FORM J", "Employee Shift Scheduler",
+            Case "Company Graph", "Department Graph", "Employee Graph", "Company Employement Type Matrix", "Department Employement Type Matrix", "Department Summary Report"
+                Generate_Summary_Report()
+            Case "Employee Details Report"
+                Generate_Employee_Details_Report()
+            Case "Leave Summary Report"
+                Generate_Leave_Summary_Report()
+            Case "Daily Sheet Designation", "Monthly Status Report", "MUSTER ROLL CUM WAGES REGISTER", "FORM J", "Detailed FORM J", "Employee Shift Scheduler",
                  "Monthly Late Arrival/Early Departure Report", "Custom Monthly Status Report", "Monthly First In Report",
                  "Monthly Duration Summary Report", "Monthly CSV Export Report", "Custom OT Report"
                 Generate_Monthly_Report()
@@ -75,9 +81,9 @@ Partial Public Class frmReportViewer
             Exit Sub
         End If
         getAttendanceDates(DayFrom, ToDay(ToDate), Target)
-        If ReportType = "Monthly Sheet Designation" AndAlso dtEmpCountWithDesignation IsNot Nothing Then
+        If (ReportType = "Monthly Sheet Designation" Or ReportType = "Daily Sheet Designation") AndAlso dtEmpCountWithDesignation IsNot Nothing Then
             For Each Row As DataRow In dtEmpCountWithDesignation.Rows
-                CalculateMonthlySheetDesignationSummary(CStr(Row(0)), CStr(Row(1)), CStr(Row(2)), Days, DayFrom, ObjSourceDataset, Target)
+                CalculateMonthlySheetDesignationSummary(CStr(Row("CompanyId")), CStr(Row("Designation")), CStr(Row("EmployeeCount")), Days, DayFrom, ObjSourceDataset, Target)
             Next
         Else
             For Each objEmployee As Employee In objEmployeeList
@@ -227,6 +233,10 @@ Partial Public Class frmReportViewer
     ''' terms are already in the source); a short-worked report keeps the days worked less than the
     ''' shift's duration.</summary>
     Private Sub Calculate_Daily_Attendance(ByVal SourceDataset As DataSet, ByRef TargetDataset As AttendanceDetails, ByVal FromDate As String, ByVal ToDate As String, ByVal objEmployee As Employee, ByVal IsShortWorkedReport As Boolean)
+        If ReportName = "Continous Abnormally Report" Then
+            Calculate_Continous_Abnormal(SourceDataset, TargetDataset, objEmployee)
+            Exit Sub
+        End If
         For Each Day As DataRowView In EmployeeDays(SourceDataset, objEmployee, ToDay(FromDate), ToDay(ToDate))
             If IsShortWorkedReport AndAlso Day.DataView.Table.Columns.Contains("ShiftDuration") Then
                 If Val(Day("Duration").ToString()) >= Val(Day("ShiftDuration").ToString()) Then Continue For
@@ -323,6 +333,113 @@ Partial Public Class frmReportViewer
             Dim IsIn As Boolean = (Punches.Count Mod 2 = 1)
             If (String.Compare(ReportType, "in", True) = 0) = IsIn Then AddPunchRow(Punches(Punches.Count - 1), TargetDataset)
         Next
+    End Sub
+
+    ''' <summary>The days that end a run of ContiousAbnormallydays calendar days in a row matching the
+    ''' filter (absent, late or early on working days); the run's earlier days come with its first full
+    ''' length. The filter form moved FromDate back so that a run may begin before the chosen day.</summary>
+    Private Sub Calculate_Continous_Abnormal(ByVal SourceDataset As DataSet, ByRef TargetDataset As AttendanceDetails, ByVal objEmployee As Employee)
+        Dim Run As New List(Of DataRowView)
+        For Each Day As DataRowView In EmployeeDays(SourceDataset, objEmployee, ToDay(FromDate), ToDay(ToDate))
+            If Run.Count > 0 AndAlso CDate(Day("AttendanceDate")).Date <> CDate(Run(Run.Count - 1)("AttendanceDate")).Date.AddDays(1) Then Run.Clear()
+            Run.Add(Day)
+            If Run.Count = ContiousAbnormallydays Then
+                For Each RunDay As DataRowView In Run
+                    AddAttendanceLogRow(RunDay, TargetDataset, objEmployee)
+                Next
+            ElseIf Run.Count > ContiousAbnormallydays Then
+                AddAttendanceLogRow(Day, TargetDataset, objEmployee)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The graphs, the employment type matrices and the department summary: one EmployeeAttendance
+    ''' row per company, department, employee or employment type (as the report's name says) over the
+    ''' calculated days of the period: its employees (EmployeeCode), days (TotalDays), present, absent,
+    ''' leave, weekly off and holiday days, and its late and early days.</summary>
+    Private Sub Generate_Summary_Report()
+        Dim Target As New AttendanceDetails
+        Dim Keys() As String = {"CompanyId", "DepartmentId"}
+        If ReportName = "Company Graph" Then Keys = {"CompanyId"}
+        If ReportName = "Employee Graph" Then Keys = {"EmployeeId"}
+        If ReportName = "Company Employement Type Matrix" Then Keys = {"CompanyId", "EmployementType"}
+        If ReportName = "Department Employement Type Matrix" Then Keys = {"CompanyId", "DepartmentId", "EmployementType"}
+        LoadReportData(FilterExpression, FromDate, ToDate, ObjSourceDataset)
+        For Each Group In ObjSourceDataset.Tables(0).AsEnumerable().GroupBy(Function(r) String.Join("|", Keys.Select(Function(k) r(k).ToString())))
+            Dim First As DataRow = Group.First(), Row As DataRow = Target.Tables("EmployeeAttendance").NewRow()
+            Row("Company") = First("CompanySName")
+            If Keys.Contains("DepartmentId") Or Keys.Contains("EmployeeId") Then Row("Department") = First("DepartmentSName")
+            If Keys.Contains("EmployementType") Then Row("EmployementType") = First("EmployementType")
+            If Keys.Contains("EmployeeId") Then
+                Row("EmployeeId") = First("EmployeeId")
+                Row("EmployeeCode") = First("EmployeeCode")
+                Row("EmployeeName") = First("EmployeeName")
+            Else
+                Row("EmployeeCode") = Group.Select(Function(r) r("EmployeeId")).Distinct().Count()
+            End If
+            Row("TotalDays") = Group.Count()
+            Row("PresentDays") = Group.Sum(Function(r) CDbl(r("Present")))
+            Row("AbsentDays") = Group.Sum(Function(r) CDbl(r("Absent")))
+            Row("LeaveDays") = Group.Sum(Function(r) CDbl(r("LeaveDuration")))
+            Row("WeeklyOff") = Group.Count(Function(r) CInt(r("WeeklyOff")) <> 0)
+            Row("Holidays") = Group.Count(Function(r) CInt(r("Holiday")) <> 0)
+            Row("LateBy") = Group.Count(Function(r) CInt(r("LateBy")) > 0)
+            Row("EarlyBy") = Group.Count(Function(r) CInt(r("EarlyBy")) > 0)
+            Target.Tables("EmployeeAttendance").Rows.Add(Row)
+        Next
+        ShowReport(Target, "EmployeeAttendance", "No AttendanceLog exists .")
+    End Sub
+
+    ''' <summary>The working or resigned employees the filter chose, one EmployeeDetails row each.</summary>
+    Private Sub Generate_Employee_Details_Report()
+        Dim Target As New AttendanceDetails
+        For Each objEmployee As Employee In objEmployeeList
+            Dim Row As DataRow = Target.Tables("EmployeeDetails").NewRow()
+            For Each Column As DataColumn In Row.Table.Columns
+                Dim Prop As Reflection.PropertyInfo = GetType(Employee).GetProperty(Column.ColumnName)
+                If Prop Is Nothing OrElse Prop.PropertyType Is GetType(Byte()) Then Continue For
+                Dim Value As Object = Prop.GetValue(objEmployee, Nothing)
+                Row(Column) = If(TypeOf Value Is Date, CDate(Value).ToString("dd-MMM-yyyy"), Value)
+            Next
+            Row("Company") = objEmployee.CompanySName
+            Row("Department") = objEmployee.DepartmentSName
+            Row("Category") = objEmployee.CategorySName
+            Row("ContactNumber") = objEmployee.ContactNo
+            Row("BirthPlace") = objEmployee.PlaceOfBirth
+            Row("CompanyLogo") = ShowCompanyLogo
+            Target.Tables("EmployeeDetails").Rows.Add(Row)
+        Next
+        ShowReport(Target, "EmployeeDetails", "No Employee Exists.")
+    End Sub
+
+    ''' <summary>Per employee and leave type: the leaves allowed in the attendance year, taken and left.</summary>
+    Private Sub Generate_Leave_Summary_Report()
+        Dim Target As New AttendanceDetails, objError As New ErrorObj
+        For Each objEmployee As Employee In objEmployeeList
+            Dim Leaves As DataView = Nothing
+            Manage.EmployeeLeaveManagement.GetEmployeeLeaveSummary(objEmployee.EmployeeId, ToDay(FromDate).Year, Leaves, objError, "")
+            If objError.Message <> "" Then Exit For
+            For Each Leave As DataRowView In Leaves
+                Target.Tables("LeaveSummary").Rows.Add(objEmployee.EmployeeCode, objEmployee.EmployeeName, objEmployee.CompanySName, objEmployee.DepartmentSName,
+                                                       Leave("LeaveTaken"), Leave("AllowedLeaves"), Leave("LeaveBalance"), Leave("LeaveTypeSName"), ShowCompanyLogo)
+            Next
+        Next
+        ShowReport(Target, "LeaveSummary", "No Leave Type exists.")
+    End Sub
+
+    ''' <summary>Shows a table of the report with its heading, or says there is nothing and closes.</summary>
+    Private Sub ShowReport(ByVal Target As AttendanceDetails, ByVal TableName As String, ByVal NothingMessage As String)
+        GetReportDetails(Target)
+        rptViewer = New ReportViewer
+        rptViewer.LocalReport.DataSources.Add(New ReportDataSource("AttendanceDetails_" & TableName, Target.Tables(TableName)))
+        rptViewer.LocalReport.DataSources.Add(New ReportDataSource("AttendanceDetails_ReportDetails", Target.Tables("ReportDetails")))
+        rptViewer.LocalReport.DisplayName = ReportName
+        If Target.Tables(TableName).Rows.Count > 0 Then
+            GenerateReport()
+        Else
+            MessageBox.Show(NothingMessage, "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        End If
     End Sub
 
 End Class

@@ -289,8 +289,12 @@ Public Class frm_customReport
                 PrintLine(1, Line)
             Next
             FileClose(1)
-            ' Opens the file with whatever program Windows associates with .csv.
-            System.Diagnostics.Process.Start(Filename)
+            ' Opens the file with whatever program Windows associates with .csv (none under Mono without a
+            ' desktop: the file stays written).
+            Try
+                System.Diagnostics.Process.Start(Filename)
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
         End If
     End Sub
 

@@ -73,15 +73,17 @@ Namespace Manage
             End Try
         End Sub
 
-        ''' <summary>Number of employees per designation: Designation, EmployeeCount.</summary>
+        ''' <summary>Number of employees per company and designation: CompanyId, Designation, EmployeeCount
+        ''' (the designation sheets count each company's designations apart).</summary>
         Public Shared Sub GetEmployeesDesignationGroupwise(ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef Result As DataTable, ByRef ErrObj As ErrorObj)
             Try
                 Dim Table As DataTable = LoadEmployees(CompanyIdList, AccessInvisible, FilterExpression)
                 Result = New DataTable
+                Result.Columns.Add("CompanyId")
                 Result.Columns.Add("Designation")
                 Result.Columns.Add("EmployeeCount", GetType(Integer))
-                For Each Designation As String In Table.AsEnumerable().Select(Function(r) CStr(If(IsDBNull(r("Designation")), "", r("Designation")))).Distinct().OrderBy(Function(s) s)
-                    Result.Rows.Add(Designation, Table.Select("Designation = '" & Designation.Replace("'", "''") & "'").Length)
+                For Each Group In Table.AsEnumerable().GroupBy(Function(r) r("CompanyId").ToString() & "|" & CStr(If(IsDBNull(r("Designation")), "", r("Designation")))).OrderBy(Function(g) g.Key)
+                    Result.Rows.Add(Group.First()("CompanyId"), Group.Key.Substring(Group.Key.IndexOf("|") + 1), Group.Count())
                 Next
             Catch ex As Exception
                 ErrObj.Message = ex.Message

@@ -8,11 +8,13 @@ Namespace Manage
     Partial Public Class ReportManagement
 
         ' Calculated attendance days with the employee, company, department, category and shift names.
-        Private Const AttendanceSql As String = "SELECT a.*, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, e.Designation, " &
+        Private Const AttendanceSql As String = "SELECT a.*, a.ShiftBeginTime AS BeginTime, a.ShiftEndTime AS EndTime, s.Break1BeginTime, s.Break1EndTime, a.LeaveTypeSName AS LeaveType, " &
+            "IFNULL(CASE WHEN s.Break1<>0 THEN (strftime('%s', s.Break1EndTime) - strftime('%s', s.Break1BeginTime)) / 60 END, 0) AS Break1Duration, " &
+            "IFNULL(CASE WHEN s.Break2<>0 THEN (strftime('%s', s.Break2EndTime) - strftime('%s', s.Break2BeginTime)) / 60 END, 0) AS Break2Duration, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, e.Designation, " &
             "e.EmployementType, e.Location, e.Grade, e.Team, e.Gender, e.DOJ, e.ContactNo, e.Email, e.RecordStatus, e.Status AS EmployeeStatus, " &
             "e.DeviceCode AS EmployeeCodeInDevice, c.CompanyFName, c.CompanySName, d.DepartmentFName, d.DepartmentSName, g.CategoryFName, g.CategorySName " &
             "FROM AttendanceLogs a JOIN Employees e ON e.EmployeeId=a.EmployeeId LEFT JOIN Companies c ON c.CompanyId=e.CompanyId " &
-            "LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories g ON g.CategoryId=e.CategoryId"
+            "LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories g ON g.CategoryId=e.CategoryId LEFT JOIN Shifts s ON s.ShiftId=a.ShiftId"
 
         ' Device punches with the employee (matched on the code the terminal knows) and the device.
         Private Const LogSql As String = "SELECT l.*, e.EmployeeId, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, " &
@@ -39,12 +41,44 @@ Namespace Manage
         Public Shared Sub LoadReportData(ByVal FilterExpression As String, ByRef objError As ErrorObj, ByRef AttDataSet As DataSet)
             Try
                 objError.Message = ""
-                Fill(AttDataSet, DatabaseConnection.FilterTable(DatabaseConnection.GetDataTable(AttendanceSql & " ORDER BY e.EmployeeCode, a.AttendanceDate"), FilterExpression), "AttendanceLogs")
+                Fill(AttDataSet, AddPeriodStatus(DatabaseConnection.FilterTable(DatabaseConnection.GetDataTable(AttendanceSql & " ORDER BY e.EmployeeCode, a.AttendanceDate"), FilterExpression)), "AttendanceLogs")
                 Fill(AttDataSet, DatabaseConnection.GetDataTable("SELECT e.EmployeeId, e.EmployeeCode, g.* FROM Employees e LEFT JOIN Categories g ON g.CategoryId=e.CategoryId"), "Employee&CategoryDetails")
+                ' The shift scheduler reads the shift assignments, the shifts and the holidays beside the days.
+                For Each Source As String() In {({"EmployeeShift", "EmployeeShifts"}), ({"Departmentshift", "CompanyDepartmentShifts"}), ({"EmployeeShiftSchedule", "EmployeeShiftSchedule"}),
+                                                ({"ShiftCalendershift", "ShiftCalendarShifts"}), ({"HolidayDetails", "Holidays"})}
+                    Fill(AttDataSet, DatabaseConnection.GetDataTable("SELECT * FROM " & Source(1)), Source(0))
+                Next
+                Fill(AttDataSet, DatabaseConnection.GetDataTable("SELECT *, ShiftShortName AS ShiftSName FROM Shifts"), "ShiftDetails")
             Catch ex As Exception
                 objError.Message = ex.Message
             End Try
         End Sub
+
+        ''' <summary>P1Status to P3Status of the period-wise report: the shift cut in three equal periods,
+        ''' each P when the day's in and out punches cover at least half of it, else A; a day that is not
+        ''' a working day (weekly off, holiday, leave, absent) keeps its status code in all three.</summary>
+        Private Shared Function AddPeriodStatus(ByVal Table As DataTable) As DataTable
+            For p As Integer = 1 To 3
+                Table.Columns.Add("P" & p & "Status", GetType(String))
+            Next
+            For Each Row As DataRow In Table.Rows
+                Dim Begin, Finish As Date
+                Dim Worked As Boolean = CDbl(Row("Present")) > 0 AndAlso Not IsDBNull(Row("InTime")) AndAlso Not IsDBNull(Row("OutTime")) AndAlso
+                    Date.TryParse(CDate(Row("AttendanceDate")).ToString("yyyy-MM-dd ") & Row("ShiftBeginTime").ToString(), Begin) AndAlso
+                    Date.TryParse(CDate(Row("AttendanceDate")).ToString("yyyy-MM-dd ") & Row("ShiftEndTime").ToString(), Finish)
+                If Worked AndAlso Finish <= Begin Then Finish = Finish.AddDays(1)
+                For p As Integer = 1 To 3
+                    If Not Worked Then
+                        Row("P" & p & "Status") = Row("StatusCode").ToString()
+                        Continue For
+                    End If
+                    Dim PFrom As Date = Begin.AddTicks((Finish - Begin).Ticks * (p - 1) \ 3), PTo As Date = Begin.AddTicks((Finish - Begin).Ticks * p \ 3)
+                    Dim Covered As Double = (If(CDate(Row("OutTime")) < PTo, CDate(Row("OutTime")), PTo) - If(CDate(Row("InTime")) > PFrom, CDate(Row("InTime")), PFrom)).TotalMinutes
+                    Row("P" & p & "Status") = If(Covered * 2 >= (PTo - PFrom).TotalMinutes, "P", "A")
+                Next
+            Next
+            Return Table
+        End Function
 
         ''' <summary>The yearly summary reads the same calculated days as the other reports.</summary>
         Public Shared Sub LoadReportDataForYearlySummary(ByVal FilterExpression As String, ByRef objError As ErrorObj, ByRef AttDataSet As DataSet)
