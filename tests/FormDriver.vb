@@ -23,6 +23,8 @@ Public Class FormDriver
         AddHandler Ticker.Tick, Sub()
                                     For Each Opened As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If Opened Is Target OrElse Before.Contains(Opened) OrElse Not Opened.Visible Then Continue For
+                                        ' A form still in its Load (a report viewer calls DoEvents while it computes) is left until shown.
+                                        If Not CBool(GetType(Form).GetField("shown_raised", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Opened)) Then Continue For
                                         Dim Text As FieldInfo = Opened.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                         Forms.Add(Opened)
                                         Shown.Add(If(Text IsNot Nothing, Opened.Text & "|" & CStr(Text.GetValue(Opened)), Opened.Name & "|" & Opened.Text))

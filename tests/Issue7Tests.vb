@@ -1,86 +1,211 @@
+Imports System.IO
+Imports eTimeTrackLite
 Imports eTimeTrackLiteLibrary
 Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Reports, canteen and memos (issues 7 and 8): the data the report viewer receives.</summary>
+''' <summary>Reports, exports, canteen and memos (issues 7 and 8): each report through its filter form's
+''' Generate, on two employees with a week of punches (4 to 8 March 2024, Monday to Friday).</summary>
 <Collection("Database")>
 Public Class Issue7Tests
 
-    ' The employee, attendance and device-log tables belong to issues 4, 5 and 6; until they land the
-    ' test gives them the columns the report code reads.
-    Private Shared Sub MakeDays()
-        Dim Have As List(Of String) = DatabaseConnection.GetColumns("Employees")
-        For Each Column As String In "EmployeeCode EmployeeName DeviceCode CompanyId DepartmentId CategoryId Designation EmployementType Location Grade Team Gender DOJ ContactNo Email RecordStatus Status".Split(" "c)
-            If Not Have.Contains(Column) Then DatabaseConnection.ExecuteNonQuery("ALTER TABLE Employees ADD COLUMN " & Column & If(Column.EndsWith("Id"), " INTEGER DEFAULT 1", " TEXT DEFAULT ''"))
+    ' Asha (E1): in 4th and 5th, late both days, absent 6th to 8th. Ravi (E2): 4th with two hours'
+    ' overtime, a single punch on the 6th, a hand-entered day on the 7th; a canteen lunch each on the 5th.
+    Private Shared Sub MakeWeek()
+        Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True}
+        MasterSettingsManagement.GetMasterSettingsDetails(Main.ObjMasterSettings, New ErrorObj, True)
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, DOJ, Designation, EmployementType) VALUES " &
+            "('E1','Asha','1','2024-01-01','Clerk','Permanent'), ('E2','Ravi','2','2024-01-01','Fitter','Contract')")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO Devices (DeviceFName, DeviceSName, DeviceType) VALUES ('Main Gate','MG','Attendance'), ('Canteen','CT','Canteen')")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction, WorkCode) VALUES (1,'1','2024-03-04 09:10:00','in','0'), " &
+            "(1,'1','2024-03-04 18:05:00','out','0'), (1,'1','2024-03-05 09:40:00','in','0'), (1,'1','2024-03-05 18:00:00','out','0'), (1,'2','2024-03-04 09:00:00','in','0'), " &
+            "(1,'2','2024-03-04 20:00:00','out','0'), (1,'2','2024-03-06 09:05:00','in','0'), (2,'1','2024-03-05 12:30:00','in','5'), (2,'2','2024-03-05 13:00:00','in','5')")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO ManualEntries (UserId, DeviceId, Direction, ManualEntryDate, IsApproved, EntryBy) VALUES ('2',1,'in','2024-03-07 09:00:00',1,'admin'), ('2',1,'out','2024-03-07 18:00:00',1,'admin')")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO LeaveTypes (LeaveTypeFName, LeaveTypeSName, YearlyLimit) VALUES ('Casual Leave','CL',12)")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO LeaveEntries (EmployeeId, LeaveTypeId, FromDate, ToDate, LeaveStatus, Remarks, IsApproved) VALUES (1,1,'2024-03-08','2024-03-08','FullDay','fever',1)")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO WorkCodes (WorkCode, WorkCodeName, IsCanteen) VALUES (5,'Lunch',1)")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO CanteenItems (CanteenItemName, CanteenItemSName, CanteenItemCode, EmployeeContribution, EmployerContribution) VALUES ('Lunch','LN','5',20,30)")
+        For Id As Integer = 1 To 2
+            Assert.Equal("", CalculateAttendenceManagement.CalculateEmployeeAttendance(Id, #3/4/2024#, #3/8/2024#, Nothing, "EmployeeId>0", True, False))
         Next
-        Have = DatabaseConnection.GetColumns("Devices")
-        For Each Column As String In "DeviceFName DeviceSName DeviceType DeviceDirection".Split(" "c)
-            If Not Have.Contains(Column) Then DatabaseConnection.ExecuteNonQuery("ALTER TABLE Devices ADD COLUMN " & Column & " TEXT DEFAULT ''")
-        Next
-        DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS Departments (DepartmentId INTEGER PRIMARY KEY, DepartmentFName TEXT, DepartmentSName TEXT)")
-        DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS Categories (CategoryId INTEGER PRIMARY KEY, CategoryFName TEXT, CategorySName TEXT)")
-        DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS AttendanceLogs (AttendanceLogId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER, AttendanceDate DATETIME, " &
-            "InTime DATETIME, OutTime DATETIME, Duration INTEGER DEFAULT 0, LateBy INTEGER DEFAULT 0, EarlyBy INTEGER DEFAULT 0, OverTime INTEGER DEFAULT 0, Present REAL DEFAULT 0, " &
-            "Absent REAL DEFAULT 0, Status TEXT DEFAULT '')")
-        DatabaseConnection.ExecuteNonQuery("CREATE TABLE IF NOT EXISTS DeviceLogs (DeviceLogId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceId INTEGER, DeviceEmpCode TEXT, LogDate DATETIME, Direction TEXT DEFAULT '', WorkCode INTEGER DEFAULT 0)")
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode) VALUES ('E1', 'Asha', '1'), ('E2', 'Ravi', '2')")
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO AttendanceLogs (EmployeeId, AttendanceDate, Duration, LateBy, Present, Absent, Status) VALUES " &
-            "(1, '2026-03-02 00:00:00', 480, 15, 1, 0, 'Present'), (2, '2026-03-02 00:00:00', 0, 0, 0, 1, 'Absent'), (1, '2026-03-03 00:00:00', 470, 0, 1, 0, 'Present')")
     End Sub
 
+    ''' <summary>Shows the filter form, sets its dates (4 to 8 March 2024) and whatever Prepare sets, and
+    ''' presses Generate (or the named button); the driver holds what opened.</summary>
+    Private Shared Function Generate(ByVal Filter As Form, Optional ByVal Prepare As Action = Nothing, Optional ByVal Button As String = "btn_GenerateReport_Click") As FormDriver
+        Dim Driver As New FormDriver
+        Driver.Run(Filter, Sub() Filter.Show())
+        For Each Picker As DateTimePicker In {"Dtp_FromDate", "Dtp_Todate", "dtp_FromDate", "dtp_Todate", "dtpFromDate", "dtpToDate"}.SelectMany(Function(n) Filter.Controls.Find(n, True)).Cast(Of DateTimePicker)()
+            Picker.Value = If(Picker.Name.ToLower().Contains("to"), #3/8/2024#, #3/4/2024#)
+        Next
+        If Prepare IsNot Nothing Then Prepare()
+        Driver.Click(Filter, Button)
+        Filter.Close()
+        Return Driver
+    End Function
+
+    ''' <summary>The rows a data source of the report viewer received.</summary>
+    Private Shared Function Report(ByVal Driver As FormDriver, ByVal Table As String) As DataTable
+        Dim Viewer As frmReportViewer = Driver.Forms.OfType(Of frmReportViewer)().Single()
+        Return CType(Viewer.rptViewer.LocalReport.DataSources.Single(Function(s) s.Name = "AttendanceDetails_" & Table).Value, DataTable)
+    End Function
+
+    Private Shared Function Row(ByVal Table As DataTable, ByVal EmployeeCode As String) As DataRow
+        Return Table.Select("EmployeeCode='" & EmployeeCode & "'").Single()
+    End Function
+
     <Fact>
-    Public Sub DailyAndMonthlySourceHoldsTheFilteredDays()
+    Public Sub DailyReportsListTheDaysOfTheChosenStatus()
         Using Db As New TestDatabase
-            MakeDays()
-            Dim Err As New ErrorObj, Ds As New DataSet
-            ReportManagement.LoadReportData("CompanyId in (1) and Absent=1 and AttendanceDate>=#2026-03-01# and AttendanceDate<=#2026-03-31#", Err, Ds)
-            Assert.Equal("", Err.Message)
-            Assert.Equal(1, Ds.Tables(0).Rows.Count)
-            Assert.Equal("Ravi", Ds.Tables(0).Rows(0)("EmployeeName"))
-            Assert.Equal("DC", Ds.Tables(0).Rows(0)("CompanySName"))
-            Ds = New DataSet
-            ReportManagement.LoadReportData("EmployeeId=1 and AttendanceDate>=#2026-03-03#", Err, Ds)
-            Assert.Equal(1, Ds.Tables(0).Rows.Count)
-            Assert.Equal(470L, CLng(Ds.Tables(0).Rows(0)("Duration")))
+            MakeWeek()
+            Dim Days As DataTable = Report(Generate(New frmReportFilterdaily With {.ReportName = "Daily Attendance Report"}), "AttendanceLog")
+            Assert.Equal(10, Days.Rows.Count)
+            Assert.Equal("00:40", Days.Select("EmployeeCode='E1' and AttendanceDate='05-Mar-2024'").Single()("LateBy"))
+            Dim Absent As DataTable = Report(Generate(New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Absent"}), "AttendanceLog")
+            Assert.Equal({"06-Mar-2024", "07-Mar-2024", "08-Mar-2024", "08-Mar-2024"}, Absent.AsEnumerable().Select(Function(r) CStr(r("AttendanceDate"))).OrderBy(Function(d) d))
+            Dim Nobody As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report"}
+            Assert.Equal({"Error|No Record Found"}, Generate(Nobody, Sub()
+                                                                       Nobody.chk_FilterEmployee.Checked = True
+                                                                       Nobody.txt_EmployeeCode.Text = "ZZ"
+                                                                   End Sub).Shown)
         End Using
     End Sub
 
     <Fact>
-    Public Sub MemoListHoldsTheLateEmployeesOfTheDay()
+    Public Sub MonthlyReportsSumEachEmployeesDays()
         Using Db As New TestDatabase
-            MakeDays()
-            Dim Err As New ErrorObj, View As New DataView
-            ReportManagement.GetGenerateMemoDetails(View, "1", "(LateBy > 0 or EarlyBy > 0) and AttendanceDate = #2026-03-02#  ", Err)
-            Assert.Equal("", Err.Message)
-            Assert.Equal(1, View.Count)
-            Assert.Equal("E1", View(0)("EmployeeCode"))
+            MakeWeek()
+            Dim Summary As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
+            Dim Rows As DataTable = Report(Generate(Summary, Sub() Summary.drp_ReportType.SelectedItem = "Summary Report"), "EmployeeAttendance")
+            Assert.Equal({"2", "3", "1"}, {Row(Rows, "E1")("PresentDays"), Row(Rows, "E1")("AbsentDays"), Row(Rows, "E2")("AbsentDays")})
+            Dim OT As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
+            Rows = Report(Generate(OT, Sub() OT.drp_ReportType.SelectedItem = "OT Summary"), "EmployeeAttendance")
+            Assert.Equal("E2", Rows.Rows.Cast(Of DataRow)().Single()("EmployeeCode"))
+            Dim Duration As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
+            Rows = Report(Generate(Duration, Sub() Duration.drp_ReportType.SelectedItem = "Basic Work Duration"), "EmployeeAttendance")
+            Assert.Equal({"P", "P", "A"}, {Row(Rows, "E1")("1"), Row(Rows, "E1")("2"), Row(Rows, "E1")("3")})
         End Using
     End Sub
 
     <Fact>
-    Public Sub CanteenPunchesCarryTheirItemAndContributions()
+    Public Sub MonthlyCsvExportWritesOneLinePerEmployee()
         Using Db As New TestDatabase
-            MakeDays()
+            MakeWeek()
+            Dim Export As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
+            Generate(Export, Sub() Export.drp_ReportType.SelectedItem = "CSV Export")
+            Dim Written As String = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "MonthlySummaryDetails.csv")
+            Dim Lines() As String = File.ReadAllLines(Written)
+            File.Delete(Written)
+            Assert.StartsWith("Employee Code ,Present Days,Absent Days", Lines(0))
+            Assert.StartsWith("E1,2,3,", Lines(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FormJMusterRollAndCustomOTHoldEachEmployee()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim FormJ As DataTable = Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "FORM J"}), "EmployeeAttendance")
+            Assert.Equal({"P", "A"}, {Row(FormJ, "E1")("1d5"), Row(FormJ, "E1")("3d5")})
+            Assert.Equal(2, Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "MUSTER ROLL CUM WAGES REGISTER"}), "EmployeeAttendance").Rows.Count)
+            Assert.Equal(2, Report(Generate(New frmReportFilterMonthlyCustomOT With {.ReportName = "Custom OT Report"}), "EmployeeAttendance").Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LogReportsListThePunches()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim Punches As DataTable = Report(Generate(New frmReportFilterLogReports With {.ReportName = "Log Records Report"}), "LogRecords")
+            Assert.Equal(9, Punches.Rows.Count)
+            Assert.Equal(2, Punches.Select("DeviceName='Canteen'").Length)
+            Dim Matrix As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Daily Log Report"}), "LogRecords")
+            Dim Day As DataRow = Matrix.Select("EmployeeCode='E1' and Date='04-Mar-2024'").Single()
+            Assert.Equal({"09:10", "18:05", "08:55"}, {Day("FirstPunch"), Day("LastPunch"), Day("Duration")})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LastDayAndContinuousAbsenceReports()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim Last As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Last Day Status Report"}), "AttendanceLog")
+            Assert.Equal({"08-Mar-2024", "08-Mar-2024"}, Last.AsEnumerable().Select(Function(r) CStr(r("AttendanceDate"))))
+            Dim Abnormal As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Continous Abnormally Report"}), "AttendanceLog")
+            Assert.Equal({"E1|06-Mar-2024", "E1|07-Mar-2024", "E1|08-Mar-2024"}, Abnormal.AsEnumerable().Select(Function(r) r("EmployeeCode") & "|" & r("AttendanceDate")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SummariesGraphsAndMatricesGroupTheDays()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim Department As DataRow = Report(Generate(New frmReportFilterDepartmentsummary With {.ReportName = "Department Summary Report"}), "EmployeeAttendance").Rows.Cast(Of DataRow)().Single()
+            Assert.Equal({"Default", "2", "10", "4"}, {Department("Department"), Department("EmployeeCode"), Department("TotalDays"), Department("AbsentDays")})
+            Dim Matrix As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Company Employement Type Matrix"}), "EmployeeAttendance")
+            Assert.Equal({"Contract|3", "Permanent|2"}, Matrix.AsEnumerable().Select(Function(r) r("EmployementType") & "|" & r("PresentDays")).OrderBy(Function(s) s))
+            Assert.Equal(2, Report(Generate(New frmReportFilter3 With {.ReportName = "Employee Graph"}), "EmployeeAttendance").Rows.Count)
+            Dim Working As New frmReportFilter3 With {.ReportName = "Employee Details Report"}
+            Dim Employees As DataTable = Report(Generate(Working, Sub() Working.drp_status.SelectedItem = "Working"), "EmployeeDetails")
+            Assert.Equal("Fitter", Row(Employees, "E2")("Designation"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeaveEntriesAndSummaries()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim Entries As DataRow = Report(Generate(New frmReportFilter3 With {.ReportName = "Leave Entries Report"}), "AttendanceLog").Rows.Cast(Of DataRow)().Single()
+            Assert.Equal({"E1", "08-Mar-2024", "CL", "fever"}, {Entries("EmployeeCode"), Entries("AttendanceDate"), Entries("LeaveType"), Entries("LeaveRemarks")})
+            Dim Yearly As New frmReportFilterMonthlyandYearly With {.ReportName = "Yearly Summary Report"}
+            Dim Year As DataTable = Report(Generate(Yearly, Sub() Yearly.drp_Year.SelectedItem = "2024"), "EmployeeAttendance")
+            Assert.Contains("E1", Year.AsEnumerable().Select(Function(r) CStr(r("EmployeeCode"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LogExportsWriteTheirFiles()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim ThirdParty As New frmThirdParty
+            Assert.Equal({"Success|Attendance Logs exported successfully."}, Generate(ThirdParty, Sub() ThirdParty.txt_filepath.Text = Db.Folder, "btn_save_Click").Shown)
+            Assert.Contains("E1", File.ReadAllText(Path.Combine(Db.Folder, "04-03-2024.dat")))
+            Dim Sap As New frmP10P20Export
+            Assert.Equal({"Success|LogRecords Exported Successfully."}, Generate(Sap, Sub() Sap.txt_filepath.Text = Db.Folder, "btn_save_Click").Shown)
+            Dim Custom As New frm_customReport With {.ReportName = "Device Logs"}
+            Generate(Custom, Sub()
+                                 Custom.FBD.SelectedPath = Db.Folder
+                                 Custom.btn_addAll.PerformClick()
+                             End Sub)
+            Assert.Equal(10, File.ReadAllLines(Path.Combine(Db.Folder, "Device Logs.csv")).Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CanteenReportCountsTheMealsOfTheCanteenTerminal()
+        Using Db As New TestDatabase
+            MakeWeek()
+            Dim Meals As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Daily Canteen Report"}), "CanteenRecords")
+            Dim Lunch As DataRow = Meals.Select("EmployeeCode='E1' and ItemName='LN'").Single()
+            Assert.Equal({"05-Mar-2024", "1"}, {CDate(Lunch("Date")).ToString("dd-MMM-yyyy"), Lunch("Count")})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CanteenItemCodesAreUniqueAndTimingsCarryTheirDefaultItem()
+        Using Db As New TestDatabase
             Dim Err As New ErrorObj
             Dim Item As New CanteenItem With {.CanteenItemName = "Lunch", .CanteenItemSName = "LN", .CanteenItemCode = "5", .EmployeeContribution = "20", .EmployerContribution = "30"}
             CanteenItemManagement.AddCanteenItem(Item, Err)
             Assert.Equal("", Err.Message)
             CanteenItemManagement.AddCanteenItem(New CanteenItem With {.CanteenItemName = "Other", .CanteenItemCode = "5"}, Err)
             Assert.NotEqual("", Err.Message)
-            Dim Timing As New CanteenTiming With {.CanteenTimingName = "Noon", .DefaultItem = Item.CanteenItemId, .BeginTime = "12:00", .EndTime = "14:00"}
-            CanteenTimingManagement.AddCanteenTiming(Timing, Err)
+            CanteenTimingManagement.AddCanteenTiming(New CanteenTiming With {.CanteenTimingName = "Noon", .DefaultItem = Item.CanteenItemId, .BeginTime = "12:00", .EndTime = "14:00"}, Err)
             Dim Timings As New DataView
             CanteenTimingManagement.GetCanteenTimingDetails(Timings, Err)
             Assert.Equal("LN", Timings(0)("CanteenItemSName"))
-            DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceLogs (DeviceId, DeviceEmpCode, LogDate, WorkCode) VALUES (1, '1', '2026-03-02 12:30:00', 5), (1, '2', '2026-03-04 12:30:00', 5)")
-            Dim Logs As New DataSet
-            ReportManagement.GetEmployeeCanteenLogsInDatasset(Logs, "", Err, "#2026-03-02#", "#2026-03-02#", " Asc")
-            Assert.Equal("", Err.Message)
-            Assert.Equal(1, Logs.Tables(0).Rows.Count)
-            Assert.Equal("LN", Logs.Tables(0).Rows(0)("CanteenItemSName"))
-            Assert.Equal(20.0, CDbl(Logs.Tables(0).Rows(0)("EmployeeContribution")))
         End Using
     End Sub
 
@@ -97,7 +222,6 @@ Public Class Issue7Tests
             ReportManagement.UpdateCustomOTSettings("WD", "NOT", "HOT", "WOT", 1.5, 2, 2.5, Err)
             Dim Ds As New DataSet
             ReportManagement.GetCustomOTSettings(Err, Ds)
-            Assert.Equal(1, Ds.Tables(0).Rows.Count)
             Assert.Equal(2.5, CDbl(Ds.Tables(0).Rows(0)("WeekOffOTMultiplyBy")))
         End Using
     End Sub

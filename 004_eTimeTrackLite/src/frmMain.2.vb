@@ -322,7 +322,7 @@ Partial Public Class frmMain
         OpenReportFilter(New frmReportFilter3, "Random Check Report", "")
     End Sub
     Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
-        OpenReportFilter(New frmReportFilter3, "Daily Log Report", "")
+        OpenReportFilter(New frmReportFilterLogReports, "Log Records Report", "")
     End Sub
     Private Sub ContinuesAbnormallyReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContinuesAbnormallyReportToolStripMenuItem.Click
         OpenReportFilter(New frmReportFilter3, "Continous Abnormally Report", "")
