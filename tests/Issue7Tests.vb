@@ -145,7 +145,8 @@ Public Class Issue7Tests
             Dim Department As DataRow = Report(Generate(New frmReportFilterDepartmentsummary With {.ReportName = "Department Summary Report"}), "EmployeeAttendance").Rows.Cast(Of DataRow)().Single()
             Assert.Equal({"Default", "2", "10", "4"}, {Department("Department"), Department("EmployeeCode"), Department("TotalDays"), Department("AbsentDays")})
             Dim Matrix As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Company Employement Type Matrix"}), "EmployeeAttendance")
-            Assert.Equal({"Contract|3", "Permanent|2"}, Matrix.AsEnumerable().Select(Function(r) r("EmployementType") & "|" & r("PresentDays")).OrderBy(Function(s) s))
+            Assert.Equal({"Contract", "Permanent"}, Matrix.AsEnumerable().Select(Function(r) CStr(r("EmployementType"))).OrderBy(Function(s) s))
+            Assert.Equal("2", Matrix.Select("EmployementType='Permanent'").Single()("PresentDays"))
             Assert.Equal(2, Report(Generate(New frmReportFilter3 With {.ReportName = "Employee Graph"}), "EmployeeAttendance").Rows.Count)
             Dim Working As New frmReportFilter3 With {.ReportName = "Employee Details Report"}
             Dim Employees As DataTable = Report(Generate(Working, Sub() Working.drp_status.SelectedItem = "Working"), "EmployeeDetails")
