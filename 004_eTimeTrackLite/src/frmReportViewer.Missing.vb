@@ -152,6 +152,7 @@ Partial Public Class frmReportViewer
         rptViewer.Dock = DockStyle.Fill
         rptViewer.BringToFront()
         Me.Text = ReportName
+        Me.WindowState = FormWindowState.Maximized
         rptViewer.RefreshReport()
     End Sub
 
@@ -218,6 +219,7 @@ Partial Public Class frmReportViewer
         Next
         Row("Company") = Source("CompanySName").ToString()
         Row("Department") = Source("DepartmentSName").ToString()
+        Row("ShiftName") = Source("ShiftSName").ToString()
         If Target.Columns.Contains("Category") Then Row("Category") = Source("CategorySName").ToString()
         If Target.Columns.Contains("CompanyLogo") Then Row("CompanyLogo") = ShowCompanyLogo
         If ShowContactNo AndAlso Target.Columns.Contains("ContactNo") Then Row("ContactNo") = Source("ContactNo").ToString()
