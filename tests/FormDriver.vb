@@ -9,6 +9,8 @@ Public Class FormDriver
     Public Answer As DialogResult = DialogResult.OK
     ''' <summary>The folder a folder browser dialog answers with.</summary>
     Public Folder As String
+    ''' <summary>The forms that opened, in order (a closed dialog keeps its controls).</summary>
+    Public ReadOnly Forms As New List(Of Form)
 
     ''' <summary>Calls the named handler of the form with (sender, EventArgs.Empty).</summary>
     Public Sub Click(ByVal Target As Form, ByVal Handler As String, Optional ByVal Args As EventArgs = Nothing)
@@ -23,10 +25,13 @@ Public Class FormDriver
         AddHandler Ticker.Tick, Sub()
                                     For Each Opened As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                         If Opened Is Target OrElse Before.Contains(Opened) OrElse Not Opened.Visible Then Continue For
+                                        ' A form still in its Load (a report viewer calls DoEvents while it computes) is left until shown.
+                                        If Not CBool(GetType(Form).GetField("shown_raised", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Opened)) Then Continue For
                                         Dim Owner As FieldInfo = Opened.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
                                         Dim Browser As FolderBrowserDialog = If(Owner Is Nothing, Nothing, TryCast(Owner.GetValue(Opened), FolderBrowserDialog))
                                         If Browser IsNot Nothing Then Browser.SelectedPath = Folder
                                         Dim Text As FieldInfo = Opened.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        Forms.Add(Opened)
                                         Shown.Add(If(Text IsNot Nothing, Opened.Text & "|" & CStr(Text.GetValue(Opened)), Opened.Name & "|" & Opened.Text))
                                         Opened.DialogResult = Answer
                                         Opened.Close()
