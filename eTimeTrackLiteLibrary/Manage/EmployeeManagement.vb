@@ -17,7 +17,7 @@ Namespace Manage
 
         ''' <summary>The employee rows with the names of their company, department and category, as the
         ''' employee grids and filters read them (EmployeeCodeInDevice, EmployeesStatus ...).</summary>
-        Private Const EmployeeView As String = "SELECT e.*, e.DeviceCode AS EmployeeCodeInDevice, e.Status AS EmployeesStatus, c.CompanyFName, c.CompanySName, c.Address AS CompanyAddress, c.IsVisible AS CompanyIsVisible, d.DepartmentFName, d.DepartmentSName, t.CategoryFName, t.CategorySName FROM Employees e LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories t ON t.CategoryId=e.CategoryId"
+        Private Const EmployeeView As String = "SELECT e.*, e.DeviceCode AS EmployeeCodeInDevice, e.Status AS EmployeesStatus, e.EmployeeExtensionNo AS ExtensionNo, e.EmployeeWorkPlace AS WorkPlace, c.CompanyFName, c.CompanySName, c.Address AS CompanyAddress, c.IsVisible AS CompanyIsVisible, d.DepartmentFName, d.DepartmentSName, t.CategoryFName, t.CategorySName FROM Employees e LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories t ON t.CategoryId=e.CategoryId"
 
         ''' <summary>The employees of the user's companies (invisible companies only with AccessInvisible),
         ''' filtered by the form's DataColumn expression and sorted by employee code.</summary>
@@ -250,7 +250,7 @@ Namespace Manage
             End Try
         End Sub
 
-        Private Shared ReadOnly MultipleUpdateColumns() As String = {"DepartmentId", "CompanyId", "HolidayGroup", "ShiftGroupId", "CategoryId", "Status", "Designation", "Location", "Grade", "Team", "EmployementType"}
+        Private Shared ReadOnly MultipleUpdateColumns() As String = {"DepartmentId", "CompanyId", "HolidayGroup", "ShiftGroupId", "CategoryId", "Status", "Designation", "Location", "Grade", "Team", "EmployementType", "ContactNo", "ExtensionNo", "WorkPlace"}
 
         ''' <summary>Sets one field (named as in MultipleUpdateColumns) of the listed employees.</summary>
         Public Shared Sub UpdateMultipleEmployee(ByVal EmployeeList As ArrayList, ByVal FieldName As String, ByVal Value As String, ByVal UserName As String, ByRef ErrObj As ErrorObj)
@@ -259,6 +259,8 @@ Namespace Manage
                     ErrObj.Message = "Unknown employee field " & FieldName & "."
                     Exit Sub
                 End If
+                ' 003's screen names the extension and workplace as its grid shows them.
+                If FieldName = "ExtensionNo" OrElse FieldName = "WorkPlace" Then FieldName = "Employee" & FieldName
                 For Each EmployeeId As Object In EmployeeList
                     DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET " & FieldName & "=@p0, LastModifiedBy=@p1 WHERE EmployeeId=@p2", Value, UserName, CInt(EmployeeId))
                 Next
