@@ -214,8 +214,8 @@ Public Class Issue11Tests
     Private Shared Function ReportRows(ByVal Viewer As eVisitorTrack.frmrptViewer) As DataTable
         eVisitorTrack.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1"}
         eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings
-        Viewer.FromDate = Date.Today.ToString("yyyy-MM-dd")
-        Viewer.ToDate = Date.Today.ToString("yyyy-MM-dd")
+        If Viewer.FromDate = "" Then Viewer.FromDate = Date.Today.ToString("yyyy-MM-dd")
+        If Viewer.ToDate = "" Then Viewer.ToDate = Date.Today.ToString("yyyy-MM-dd")
         Dim Driver As New FormDriver
         Driver.Click(Viewer, "frmrptViewer_Shown")
         Dim Report = CType(GetType(eVisitorTrack.frmrptViewer).GetField("rptViewer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Viewer), Microsoft.Reporting.WinForms.ReportViewer)
@@ -235,6 +235,76 @@ Public Class Issue11Tests
             Assert.Equal("150", CStr(Visits.Rows(0)("Duration1")))
             Dim Badge As DataTable = ReportRows(New eVisitorTrack.frmrptViewer With {.ReportName = "Generate Badge", .objVisitorLogs = Log})
             Assert.Equal({"Gus", "Meeting"}, {CStr(Badge.Rows(0)("VisitorName")), CStr(Badge.Rows(0)("Purpose"))})
+        End Using
+    End Sub
+
+    ''' <summary>A vehicle comes in and leaves through frmVehicleLogDetails (add, then edit to "Arrived &amp; Left").</summary>
+    Private Shared Function VehicleInAndOut(ByVal Driver As FormDriver) As eVisitorTrack.frmVehicleLogDetails
+        eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings
+        Dim Vehicle As New Vehicle With {.VehicleNumber = "KA05 MN 7", .VehicleType = "4 Wheeler", .VehicleOwnerName = "Hal"}
+        VehicleManagement.AddVehicle(Vehicle, New ErrorObj)
+        Dim Entry As New eVisitorTrack.frmVehicleLogDetails With {.VehicleId = Vehicle.VehicleId}
+        Driver.Click(Entry, "frmVehicleLogDetails_Load")
+        Entry.drp_PurposeOfEntry.Text = "Delivery"
+        Entry.dtp_Intime.Value = CDate(Today("08:00:00"))
+        Driver.Click(Entry, "btn_Save_Click")
+        Dim Leave As New eVisitorTrack.frmVehicleLogDetails
+        Leave.objVehicleLogs.VehicleLogId = Entry.objVehicleLogs.VehicleLogId
+        Driver.Click(Leave, "frmVehicleLogDetails_Load")
+        Leave.drp_Status.Text = "Arrived & Left"
+        Leave.dtp_OutTime.Value = CDate(Today("09:30:00"))
+        Driver.Click(Leave, "btn_Save_Click")
+        Return Leave
+    End Function
+
+    <Fact>
+    Public Sub VehicleLogsInAndOutThroughItsFormAndGetsItsBadge()
+        Using Db As New TestDatabase
+            Dim Driver As New FormDriver
+            Dim Leave As eVisitorTrack.frmVehicleLogDetails = VehicleInAndOut(Driver)
+            Assert.Equal({"Success|Vehicle Log Added Successfully", "Success|Vehicle Log Updated Successfully"}, Driver.Shown)
+            Assert.Equal("KA05 MN 7", Leave.txt_VehicleNumber.Text)
+            Dim Row As DataRow = DatabaseConnection.GetDataTable("SELECT * FROM VehicleLogs").Rows(0)
+            Assert.Equal({"Arrived & Left", "Delivery"}, {CStr(Row("Status")), CStr(Row("Purpose"))})
+            Assert.Equal(90L, DateDiff(DateInterval.Minute, CDate(Row("VehicleInTime")), CDate(Row("VehicleOutTime"))))
+            Dim Badge As DataTable = ReportRows(New eVisitorTrack.frmrptViewer With {.ReportName = "Generate Vehicle Badge", .objVehicleLogs = Leave.objVehicleLogs})
+            Assert.Equal("KA05 MN 7", Badge.Rows(0)("VehicleNumber"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VehicleReportFamiliesShowTheirRowsInTheViewer()
+        Using Db As New TestDatabase
+            VehicleInAndOut(New FormDriver)
+            Dim Vehicles As New ArrayList
+            VehicleManagement.GetVehicleDetailsInArraylist(" Vehicles.VehicleId>0", Vehicles, New ErrorObj)
+            Dim Range = Function(Name As String) New eVisitorTrack.frmrptViewer With {.ReportName = Name, .ReportType = "Datewise", .objVehiclelist = Vehicles,
+                .FilterExpression = " Vehicles.VehicleId>0", .VehicleFilterExpression = " Vehicles.VehicleId>0", .VisitorFilterExpression = DayFilter(),
+                .FromDate = "#" & Today("00:00:00").Replace(" ", "T") & ".000#", .ToDate = "#" & Today("23:59:59").Replace(" ", "T") & ".000#"}
+            For Each Name As String In {"Vehicle Logs Report Without Photo", "Vehicle Logs Report With Photo"}
+                Dim Logs As DataTable = ReportRows(Range(Name))
+                Assert.Equal({"KA05 MN 7", "90"}, {CStr(Logs.Rows(0)("VehicleNumber")), CStr(Logs.Rows(0)("Duration1"))})
+            Next
+            Dim Frequency As DataTable = ReportRows(Range("Frequency of Visit Report Vehiclewise"))
+            Assert.Equal({"KA05 MN 7", "1"}, {CStr(Frequency.Rows(0)("VehicleNumber")), CStr(Frequency.Rows(0)("VehicleLogCount"))})
+            Dim Entries As DataTable = ReportRows(Range("No Of Log Entries"))
+            Assert.Equal({"1", "0"}, {CStr(Entries.Rows(0)("VehicleLogCount")), CStr(Entries.Rows(0)("VisitorLogCount"))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeExtensionIsUpdatedFromTheEmployeeList()
+        Using Db As New TestDatabase
+            eVisitorTrack.Main.objLoginUser = New Data.Admin.User With {.Login = "admin"}
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO Employees (EmployeeCode, EmployeeName) VALUES ('E7', 'Ivy')")
+            Dim Form As New eVisitorTrack.FrmUpdateEmployeeDetails With {.UpdateName = "ExtensionNo", .EmployeeList = New ArrayList From {DatabaseConnection.ExecuteScalar("SELECT EmployeeId FROM Employees WHERE EmployeeCode='E7'")}}
+            Form.TextBox1.Text = "4455"
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "btn_update_Click")
+            Assert.Single(Driver.Shown)
+            Dim View As New DataView
+            EmployeeManagement.GetEmployeeDetailsWithFilterExperession(View, "", True, "EmployeeCode = 'E7'", New ErrorObj)
+            Assert.Equal("4455", View(0)("ExtensionNo"))
         End Using
     End Sub
 End Class

@@ -159,6 +159,7 @@ Public Class frmMain
         DatabaseConnection.UnloadDB(True)
         objLoginUser = Nothing
         Dim LoginForm As New frmLogin
+        LoginForm.IsVisitorTrack = True
         LoginForm.Owner = Me
         ' The login dialog is owned by this form, so it stays above the main window while shown.
         LoginForm.ShowDialog()
