@@ -155,7 +155,8 @@ CREATE TABLE Categories (CategoryId INTEGER PRIMARY KEY AUTOINCREMENT, CategoryF
   DeductBreakHours INTEGER DEFAULT 0, SaturdayWeeklyOff INTEGER DEFAULT 0, SundayWeeklyOff INTEGER DEFAULT 0, WeeklyOff1 INTEGER DEFAULT 0, WeeklyOff2 INTEGER DEFAULT 0,
   WhichSaturday TEXT DEFAULT '', TransferHPintoCompOff INTEGER DEFAULT 0, TransferWOPintoCompOff INTEGER DEFAULT 0, ForMissedPunch INTEGER DEFAULT 0, MarkWOandHAsAbsent INTEGER DEFAULT 0,
   MarkWOandHAsPreDayAbsent INTEGER DEFAULT 0, MarkWOandHAsBothDayAbsent INTEGER DEFAULT 0, MarkAsAbsentForLate INTEGER DEFAULT 0, ContiousLateDay INTEGER DEFAULT 0, AbsentDayType TEXT DEFAULT '');
-INSERT INTO Categories (CategoryFName, CategorySName) VALUES ('Default', 'Default');
+-- The default category counts overtime by the formula the category form proposes for a new category.
+INSERT INTO Categories (CategoryFName, CategorySName, OvertimeFormula) VALUES ('Default', 'Default', 'Out Punch - Shift End Time');
 CREATE TABLE MailDetails (SMTPHost TEXT DEFAULT '', Port INTEGER DEFAULT 25, email TEXT DEFAULT '', SMTPUserName TEXT DEFAULT '', SMTPPassword TEXT DEFAULT '', EnableSSL INTEGER DEFAULT 0);
 CREATE TABLE SMSDetails (SMSURL TEXT DEFAULT '', SMSEnable INTEGER DEFAULT 0, SMSTextFormat TEXT DEFAULT '', SMSForAbsentees INTEGER DEFAULT 0, SMSForSinglePunch INTEGER DEFAULT 0,
   AbsentTextFormat TEXT DEFAULT '', AbsentBeginTime TEXT DEFAULT '00:00', AbsentEndTime TEXT DEFAULT '00:00', NewLogDiffTimeinHr INTEGER DEFAULT 0, LastRunDate TEXT DEFAULT '');

@@ -29,7 +29,7 @@ Public Class FormDriver
                                         If Not CBool(GetType(Form).GetField("shown_raised", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Opened)) Then Continue For
                                         Dim Owner As FieldInfo = Opened.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
                                         Dim Browser As FolderBrowserDialog = If(Owner Is Nothing, Nothing, TryCast(Owner.GetValue(Opened), FolderBrowserDialog))
-                                        If Browser IsNot Nothing Then Browser.SelectedPath = Folder
+                                        If Browser IsNot Nothing AndAlso Folder IsNot Nothing Then Browser.SelectedPath = Folder
                                         Dim Text As FieldInfo = Opened.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                         Forms.Add(Opened)
                                         Shown.Add(If(Text IsNot Nothing, Opened.Text & "|" & CStr(Text.GetValue(Opened)), Opened.Name & "|" & Opened.Text))

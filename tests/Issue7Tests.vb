@@ -82,7 +82,7 @@ Public Class Issue7Tests
             Assert.Equal({"2", "3", "1"}, {Row(Rows, "E1")("PresentDays"), Row(Rows, "E1")("AbsentDays"), Row(Rows, "E2")("AbsentDays")})
             Dim OT As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
             Rows = Report(Generate(OT, Sub() OT.drp_ReportType.SelectedItem = "OT Summary"), "EmployeeAttendance")
-            Assert.Equal("E2", Rows.Rows.Cast(Of DataRow)().Single()("EmployeeCode"))
+            Assert.Equal({"00:05", "02:00"}, {Row(Rows, "E1")("LogRecords"), Row(Rows, "E2")("LogRecords")})
             Dim Duration As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
             Rows = Report(Generate(Duration, Sub() Duration.drp_ReportType.SelectedItem = "Basic Work Duration"), "EmployeeAttendance")
             Assert.Equal({"P", "P", "A"}, {Row(Rows, "E1")("1"), Row(Rows, "E1")("2"), Row(Rows, "E1")("3")})
@@ -161,7 +161,7 @@ Public Class Issue7Tests
             Dim Entries As DataRow = Report(Generate(New frmReportFilter3 With {.ReportName = "Leave Entries Report"}), "AttendanceLog").Rows.Cast(Of DataRow)().Single()
             Assert.Equal({"E1", "08-Mar-2024", "CL", "fever"}, {Entries("EmployeeCode"), Entries("AttendanceDate"), Entries("LeaveType"), Entries("LeaveRemarks")})
             Dim Yearly As New frmReportFilterMonthlyandYearly With {.ReportName = "Yearly Summary Report"}
-            Dim Year As DataTable = Report(Generate(Yearly, Sub() Yearly.drp_Year.SelectedItem = "2024"), "EmployeeAttendance")
+            Dim Year As DataTable = Report(Generate(Yearly, Sub() Yearly.drp_Year.SelectedValue = 2024), "EmployeeAttendance")
             Assert.Contains("E1", Year.AsEnumerable().Select(Function(r) CStr(r("EmployeeCode"))))
         End Using
     End Sub

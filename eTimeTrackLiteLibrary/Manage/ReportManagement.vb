@@ -12,7 +12,7 @@ Namespace Manage
             "IFNULL(CASE WHEN s.Break1<>0 THEN (strftime('%s', s.Break1EndTime) - strftime('%s', s.Break1BeginTime)) / 60 END, 0) AS Break1Duration, " &
             "IFNULL(CASE WHEN s.Break2<>0 THEN (strftime('%s', s.Break2EndTime) - strftime('%s', s.Break2BeginTime)) / 60 END, 0) AS Break2Duration, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, e.Designation, " &
             "e.EmployementType, e.Location, e.Grade, e.Team, e.Gender, e.DOJ, e.ContactNo, e.Email, e.RecordStatus, e.Status AS EmployeeStatus, " &
-            "e.DeviceCode AS EmployeeCodeInDevice, c.CompanyFName, c.CompanySName, d.DepartmentFName, d.DepartmentSName, g.CategoryFName, g.CategorySName, a.LeaveTypeSName AS LeaveType " &
+            "e.DeviceCode AS EmployeeCodeInDevice, c.CompanyFName, c.CompanySName, d.DepartmentFName, d.DepartmentSName, g.CategoryFName, g.CategorySName " &
             "FROM AttendanceLogs a JOIN Employees e ON e.EmployeeId=a.EmployeeId LEFT JOIN Companies c ON c.CompanyId=e.CompanyId " &
             "LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories g ON g.CategoryId=e.CategoryId LEFT JOIN Shifts s ON s.ShiftId=a.ShiftId"
 
