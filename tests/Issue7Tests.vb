@@ -227,4 +227,44 @@ Public Class Issue7Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MemoForAnAbsentEmployeeReachesTheSmtpServer()
+        Using Db As New TestDatabase
+            MakeWeek()
+            DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET Email='asha@example.com' WHERE EmployeeCode='E1'")
+            Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            Probe.Start()
+            Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
+            Probe.Stop()
+            Dim Sink As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Try
+                For Attempt As Integer = 1 To 100
+                    Try
+                        Using Client As New Net.Sockets.TcpClient("127.0.0.1", Port)
+                        End Using
+                        Exit For
+                    Catch ex As Exception
+                        Threading.Thread.Sleep(100)
+                    End Try
+                Next
+                DatabaseConnection.ExecuteNonQuery("INSERT INTO MailDetails (SMTPHost, Port, email) VALUES ('127.0.0.1', @p0, 'hr@example.com')", Port)
+                Dim Memo As New frmGenerateMemo
+                Dim Driver As New FormDriver With {.Answer = DialogResult.Yes}
+                Driver.Run(Memo, Sub() Memo.Show())
+                Memo.dtp_Date.Value = #3/6/2024#
+                Driver.Click(Memo, "btn_show_Click")
+                Memo.dg_EmployeeList.Rows(0).Cells("Check").Value = 1
+                Driver.Click(Memo, "btn_sendEmail_Click")
+                Memo.Close()
+                Assert.Contains("Info|eMail Sent to 1 Employees successfully and 0 Employess Unsuccessfully.", Driver.Shown)
+            Finally
+                Threading.Thread.Sleep(500)
+                Sink.Kill()
+            End Try
+            Dim Received As String = Sink.StandardOutput.ReadToEnd()
+            Assert.Contains("To: asha@example.com", Received)
+            Assert.Contains("Employee Code : E1", Received)
+        End Using
+    End Sub
+
 End Class
