@@ -15,7 +15,7 @@ status=0
 xvfb-run -a mono "$runner" Enterprise.Tests.dll -noappdomain -parallel none -xml results.xml | tee output.txt || status=$?
 summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' output.txt | tail -1 || true)
 if [ -n "$summary" ]; then
-  read -r total errors failed skipped < <(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')
+  read -r total errors failed skipped <<< "$(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')"
   echo "tests: $((total - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"
 fi
 exit $status
