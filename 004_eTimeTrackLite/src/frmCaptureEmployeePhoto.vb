@@ -6,7 +6,12 @@ Public Class frmCaptureEmployeePhoto
     Public IsDirty As Boolean = False
 
     Private Sub frmCapture_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        OpenPreviewWindow()
+        Try
+            OpenPreviewWindow()
+        Catch ex As Exception
+            ' No capture driver (avicap32) on this system: the photo can still be browsed.
+            MessageBox.Show(ex.Message)
+        End Try
         btn_SavePhoto.Enabled = False
     End Sub
 
@@ -103,7 +108,10 @@ Public Class frmCaptureEmployeePhoto
             End If
 
             Dim tempImg As Image = pcb_Photo.Image
-            tempImg.Save(strPath)
+            ' Through a stream, so the path's separators are mapped as for any other file.
+            Using ImageFile As IO.Stream = IO.File.Create(strPath)
+                tempImg.Save(ImageFile, tempImg.RawFormat)
+            End Using
             Dim imageBytes As Byte() = Nothing
 
             If (pcb_Photo.Image IsNot Nothing) Then

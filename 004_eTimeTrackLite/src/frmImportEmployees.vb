@@ -98,18 +98,10 @@ Public Class frmImportEmployees
             ' Excel 8.0 targets the .xls format; Imex=1 reads mixed-type columns as text. The
             ' first sheet row becomes the column names used by the header check.
             strPathx = "provider=" & strProvider & ";Data Source='" & txt_Path.Text & "';Extended Properties='Excel 8.0;Imex=1;';"
-            cnn = New OleDb.OleDbConnection(strPathx)
-            If ImportOtherDetails = True Then
-                ' The workbook must contain a sheet with exactly this name.
-                adaptera = New OleDb.OleDbDataAdapter("select * from [Employeelistotherdetails$]", cnn)
-            Else
-                adaptera = New OleDb.OleDbDataAdapter("select * from [EmployeeList$]", cnn)
-            End If
-
-            adaptera.TableMappings.Add("Table", "Net-informations.com")
+            ' Jet/ACE can't be had and Mono's OleDb classes throw (even from their finalizer), so the
+            ' Excel stand-in reads the sheet. The workbook must contain a sheet with exactly this name.
             tablex = New DataTable
             tablex = ExcelStandIn.ExcelSheetReader.ReadSheet(txt_Path.Text, If(ImportOtherDetails, "Employeelistotherdetails$", "EmployeeList$"))
-            cnn.Close()
             aArray = New String(tablex.Columns.Count - 1) {}
             Dim co As Integer = 0
             For Each column As DataColumn In tablex.Columns

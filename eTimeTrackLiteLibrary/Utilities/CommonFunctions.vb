@@ -41,10 +41,11 @@ Namespace Utilities
             Return Value <> "" AndAlso Value.All(Function(c) Char.IsDigit(c))
         End Function
 
-        ''' <summary>True for a time of day written HH:mm (00:00 to 23:59).</summary>
+        ''' <summary>True for a time of day written HH:mm (00:00 to 23:59), or a date and time as Date.ToString
+        ''' writes it (frmSMSSettings checks its last-run picker's value).</summary>
         Public Shared Function ValidateTime(ByVal Value As String) As Boolean
             Dim Result As Date
-            Return Date.TryParseExact(Trim(Value), {"HH:mm", "H:mm"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Result)
+            Return Date.TryParseExact(Trim(Value), {"HH:mm", "H:mm"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, Result) OrElse Date.TryParseExact(Trim(Value), "G", Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, Result)
         End Function
 
         Public Shared Function IsValidEMailAddress(ByVal Address As String) As Boolean
