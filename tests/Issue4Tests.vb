@@ -299,4 +299,72 @@ Public Class Issue4Tests
             Assert.Equal("/send?to=98765&text=7%20absent%202026-03-02", Asked.Single())
         End Using
     End Sub
+
+    ' == Third wave: backup, employee import and export through their forms
+
+    <Fact>
+    Public Sub BackupWritesNumberedCopiesOfTheDatabase()
+        Using Db As New TestDatabase
+            Dim Err As New ErrorObj
+            SettingsManagement.SaveDBSettings("Access", "", Path.Combine(Db.Folder, "eTimeTrackLite1.mdb"), "", False, "", "", "", "", Err)
+            DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM Companies")
+            DatabaseConnection.UnloadDB(True)
+            Dim Target As String = Directory.CreateDirectory(Path.Combine(Db.Folder, "backup")).FullName
+            Dim Form As New eTimeTrackLite.frmBackupDB, Driver As New FormDriver
+            Form.txt_filepath.Text = Target
+            Driver.Click(Form, "btn_save_Click")
+            Driver.Click(Form, "btn_save_Click")
+            Assert.Equal({"Success|Backup Created Successfully.", "Success|Backup Created Successfully."}, Driver.Shown.ToArray())
+            Assert.Equal(File.ReadAllBytes(DatabaseConnection.DatabasePath()), File.ReadAllBytes(Path.Combine(Target, "eTimeTrackLite1.mdb")))
+            Assert.True(File.Exists(Path.Combine(Target, "eTimeTrackLite2.mdb")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeSheetImportedAndItsBadRowReported()
+        Using Db As New TestDatabase
+            eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .CompanyIdList = "1"}
+            Dim Excel As New Microsoft.Office.Interop.Excel.Application
+            Dim Book As Microsoft.Office.Interop.Excel.Workbook = Excel.Workbooks.Add()
+            Dim Sheet As Microsoft.Office.Interop.Excel.Worksheet = Book.ActiveSheet
+            Sheet.Name = "EmployeeList"
+            Dim Rows()() As String = {"EmployeeCode,EmployeeName,DeviceCode,Company,Department,Location,Designation,Grade,Team,Category,EmploymentType,Gender,DOJ,DOC,CardNumber,ShiftRoaster,Status,DOR".Split(","c),
+                                      "301,Asha,,DC,Default,Pune,,,,,,female,2026-01-05,2026-01-05,9001,,Working,".Split(","c),
+                                      "302,Bad,,NOPE,Default,,,,,,,,,,,,,".Split(","c)}
+            For R As Integer = 0 To Rows.Length - 1
+                For C As Integer = 0 To Rows(R).Length - 1
+                    Excel.Cells(R + 1, C + 1) = Rows(R)(C)
+                Next
+            Next
+            Dim FileName As String = Path.Combine(Db.Folder, "EmployeeList.xls")
+            Book.SaveAs(FileName, Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8)
+            Dim Form As New eTimeTrackLite.frmImportEmployees, Driver As New FormDriver
+            Form.txt_Path.Text = FileName
+            Form.chkValidateCompanyDepartment.Checked = True
+            Driver.Click(Form, "btn_Import_Click")
+            Assert.StartsWith("Success|Total 1 Employee Imported Successfully.Some error occured", Driver.Shown.Single())
+            Dim Row As DataRow = DatabaseConnection.GetDataTable("SELECT * FROM Employees").Rows.Cast(Of DataRow)().Single()
+            Assert.Equal({"301", "Female", "9001", "Pune"}, {Row("EmployeeCode"), Row("Gender"), Row("EmployeeRFIDNumber"), Row("Location")})
+            Driver.Click(Form, "lbl_DisplayError_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+            Assert.Equal("frmDisplayError|Display Error", Driver.Shown.Last())
+            Assert.Contains("Rownumber 2  Company NOPE does not exist.", CStr(GetType(eTimeTrackLite.frmImportEmployees).GetField("msgstr", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Form)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmployeesExportedToAWorkbook()
+        Using Db As New TestDatabase
+            eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .CompanyIdList = "1", .AccessInvisible = True}
+            Dim Err As New ErrorObj
+            EmployeeManagement.AddEmployee(NewEmployee("77"), Err)
+            Dim Form As New eTimeTrackLite.frmExportEmployees, Driver As New FormDriver
+            Form.FBD.SelectedPath = Db.Folder
+            Form.txt_Path.Text = Db.Folder
+            Form.rdo_Excel.Checked = True
+            Driver.Click(Form, "btn_Export_Click")
+            Assert.StartsWith("Success|Employee details exported sucessfully", Driver.Shown.Single())
+            Dim Sheet As DataTable = ExcelStandIn.ExcelSheetReader.ReadSheet(Path.Combine(Db.Folder, "Employeelist.xls"), "EmployeeList$")
+            Assert.Equal({"77", "Name 77", "77", "DC", "2026-01-02"}, {Sheet.Rows(0)("EmployeeCode"), Sheet.Rows(0)("EmployeeName"), Sheet.Rows(0)("DeviceCode"), Sheet.Rows(0)("Company"), Sheet.Rows(0)("DOJ")})
+        End Using
+    End Sub
 End Class
