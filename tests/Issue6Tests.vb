@@ -285,7 +285,7 @@ Public Class Issue6Tests
     End Sub
 
     <Fact>
-    Public Sub LogsAreClearedAfterTheirBackup()
+    Public Sub LogsAreClearedAfterTheirBackupAndRestoredFromIt()
         Using Db As New TestDatabase
             Dim Id As Integer = AddDevice("Gate", "inout")
             Punch(Id, "7", "2026-01-05 09:00:00")
@@ -300,7 +300,12 @@ Public Class Issue6Tests
             Driver.Click(Backup, "btn_save_Click")
             Assert.Equal({"Success|Backup of LogRecords created Successfully."}, Driver.Shown)
             Assert.Equal(0L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM DeviceLogs"))
-            Assert.Equal(2, System.IO.File.ReadAllLines(System.IO.Path.Combine(Db.Folder, "FromDate_2026-01-01ToDate_2026-01-31.bck")).Length)
+            Dim Restore As New eTimeTrackLite.frmRestore
+            Driver.Run(Restore, Sub() Restore.Show())
+            Restore.txt_filepath.Text = System.IO.Path.Combine(Db.Folder, "FromDate_2026-01-01ToDate_2026-01-31.bck")
+            Driver.Click(Restore, "btn_save_Click")
+            Assert.Equal("Success|Log Records Restore Successfully", Driver.Shown.Last())
+            Assert.Equal({"7|2026-01-05 09:00|in", "7|2026-01-05 18:00|out"}, DatabaseConnection.GetDataTable("SELECT UserId, LogDate, Direction FROM DeviceLogs ORDER BY LogDate").AsEnumerable().Select(Function(r) r("UserId") & "|" & CDate(r("LogDate")).ToString("yyyy-MM-dd HH:mm") & "|" & r("Direction")))
         End Using
     End Sub
 

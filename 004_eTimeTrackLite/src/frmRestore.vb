@@ -35,7 +35,7 @@ Public Class frmRestore
             ProgressBarIncrementValue = 100 / (lines.Length + 1)
             lineno = 0
             For Each line In lines
-                Dim decrypted = Utilities.Encryption64.Decrypt(line, "ENCRYPTION_KEY_PLACEHOLDER")
+                Dim decrypted = Utilities.Encryption64.Decrypt(line, "<backup-encryption-key>")
                 Dim data As String()
                 ' Fields are user id, date, direction and work code. Fewer than four fields, or a
                 ' date CDate cannot parse, throws.
