@@ -309,6 +309,57 @@ Public Class Issue6Tests
         End Using
     End Sub
 
+    ''' <summary>A MariaDB server of the test's own in Folder, on a free port, with a database "att" that user "exp" may write.</summary>
+    Private Shared Function StartMariaDb(ByVal Folder As String, ByRef Server As Process) As Integer
+        Dim Probe As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
+        Probe.Start()
+        Dim Port As Integer = CType(Probe.LocalEndpoint, System.Net.IPEndPoint).Port
+        Probe.Stop()
+        Dim Data As String = System.IO.Path.Combine(Folder, "mariadb"), Socket As String = System.IO.Path.Combine(Folder, "mariadb.sock")
+        Process.Start(New ProcessStartInfo("mariadb-install-db", "--no-defaults --user=root --auth-root-authentication-method=normal --datadir=" & Data) With {.UseShellExecute = False, .RedirectStandardOutput = True}).WaitForExit()
+        Server = Process.Start(New ProcessStartInfo("mariadbd", String.Format("--no-defaults --user=root --datadir={0} --socket={1} --port={2} --bind-address=127.0.0.1", Data, Socket, Port)) With {.UseShellExecute = False, .RedirectStandardError = True})
+        For Attempt As Integer = 1 To 100
+            If System.IO.File.Exists(Socket) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Process.Start(New ProcessStartInfo("mariadb", "--no-defaults -u root -S " & Socket & " -e ""CREATE DATABASE att; CREATE USER 'exp'@'localhost'; GRANT ALL ON att.* TO 'exp'@'localhost'; CREATE TABLE att.punches (emp VARCHAR(20), logtime DATETIME, dir CHAR(1), device VARCHAR(30))""") With {.UseShellExecute = False}).WaitForExit()
+        Return Port
+    End Function
+
+    <Fact>
+    Public Sub LogsAreExportedToAParallelMySqlDatabaseOnce()
+        Dim Server As Process = Nothing
+        Using Db As New TestDatabase
+            Try
+                Dim Port As Integer = StartMariaDb(Db.Folder, Server)
+                Dim Id As Integer = AddDevice("Gate", "inout")
+                Punch(Id, "7", "2026-01-05 09:00:00")
+                Punch(Id, "7", "2026-01-05 18:00:00", "out")
+                DatabaseConnection.ExecuteNonQuery("INSERT INTO ParallelDatabaseDetails (DatabaseType, ServerName, Port, DatabaseName, DatabaseUserName, TableName, EmployeeCode, LogDateTime, LogDateTimeFormat, Direction, InValue, OutValue, DeviceShortName) VALUES ('My Sql','127.0.0.1',@p0,'att','exp','punches','emp','logtime','yyyy-MM-dd HH:mm:ss','dir','I','O','device')", Port.ToString())
+                Dim Driver As New FormDriver
+                Dim Form As New eTimeTrackLite.frmManuallyExportToParallelDB
+                Driver.Run(Form, Sub() Form.Show())
+                Form.dtp_FromDate.Value = #1/1/2026#
+                Form.dtp_ToDate.Value = #1/20/2026#
+                Driver.Click(Form, "btn_Export_Click")
+                Driver.Click(Form, "btn_Export_Click")
+                Assert.Equal({"Success|Exported Successfully ", "Success|Exported Successfully "}, Driver.Shown)
+                Dim Rows As New List(Of String)
+                Using Connection As New System.Data.Odbc.OdbcConnection("DRIVER={MySQL ODBC 5.1 Driver};SERVER=127.0.0.1;Port=" & Port & ";DATABASE=att;UID=exp;PASSWORD=;"), Command As New System.Data.Odbc.OdbcCommand("SELECT emp, logtime, dir, device FROM punches ORDER BY logtime", Connection)
+                    Connection.Open()
+                    Using Reader = Command.ExecuteReader()
+                        While Reader.Read()
+                            Rows.Add(Reader(0) & "|" & CDate(Reader(1)).ToString("yyyy-MM-dd HH:mm") & "|" & Reader(2) & "|" & Reader(3))
+                        End While
+                    End Using
+                End Using
+                Assert.Equal({"7|2026-01-05 09:00|I|Gate", "7|2026-01-05 18:00|O|Gate"}, Rows)
+            Finally
+                If Server IsNot Nothing Then Server.Kill()
+            End Try
+        End Using
+    End Sub
+
     Private Shared Function AddEmployee() As Integer
         Return DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, EmployeeRFIDNumber) VALUES ('E1','Asha','101','998877')")
     End Function

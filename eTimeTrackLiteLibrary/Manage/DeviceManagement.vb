@@ -249,10 +249,10 @@ Namespace Manage
             End Try
         End Sub
 
-        ''' <summary>Runs the insert on a SQL Server database unless the check query finds the row there.</summary>
+        ''' <summary>Runs the insert on a SQL Server or Oracle database through the OLE DB provider the connection string names, unless the check query finds the row there.</summary>
         Public Shared Sub AddDeviceLogsToParallelDatabase(ByVal InsertQuery As String, ByVal CheckQuery As String, ByVal ConnectionString As String, ByRef ErrObj As ErrorObj)
             Try
-                Using Connection As New SqlConnection(ConnectionString)
+                Using Connection As New OleDb.OleDbConnection(ConnectionString)
                     Connection.Open()
                     RunParallelInsert(Connection, InsertQuery, CheckQuery)
                 End Using
@@ -290,7 +290,7 @@ Namespace Manage
                 If Trim(Details.AttPhoto) = "" OrElse Trim(Details.EmployeeCode) = "" OrElse Trim(Details.LogDateTime) = "" Then Exit Sub
                 Dim Sql As String = "UPDATE " & Details.TableName & " SET " & Details.AttPhoto & "=? WHERE " & Details.EmployeeCode & "=? AND " & Details.LogDateTime & "=?"
                 Dim LogTime As String = CDate(Log.LogDateInString).ToString(If(Details.LogDateTimeFormat = "", "yyyy-MM-dd HH:mm:ss", Details.LogDateTimeFormat))
-                If Details.DatabaseType = "MySql" OrElse Details.DatabaseType = "MySQL" Then
+                If Details.DatabaseType = "My Sql" Then
                     Using Connection As New OdbcConnection(GetParallelConnectionString(Details)), Command As New OdbcCommand(Sql, Connection)
                         Command.Parameters.AddWithValue("@p0", Photo) : Command.Parameters.AddWithValue("@p1", Log.DeviceEmpCode) : Command.Parameters.AddWithValue("@p2", LogTime)
                         Connection.Open() : Command.ExecuteNonQuery()
@@ -307,7 +307,7 @@ Namespace Manage
         End Sub
 
         Private Shared Function GetParallelConnectionString(ByVal Details As ParallelDatabaseDetails) As String
-            If Details.DatabaseType = "MySql" OrElse Details.DatabaseType = "MySQL" Then
+            If Details.DatabaseType = "My Sql" Then
                 Return "Driver={MySQL ODBC 5.1 Driver};Server=" & Details.ServerName & ";Port=" & Details.Port & ";Database=" & Details.DatabaseName & ";User=" & Details.DatabaseUserName & ";Password=" & Details.DatabasePassword & ";Option=3;"
             End If
             Return "Data Source=" & Details.ServerName & ";Initial Catalog=" & Details.DatabaseName & ";User Id=" & Details.DatabaseUserName & ";Password=" & Details.DatabasePassword & ";"
