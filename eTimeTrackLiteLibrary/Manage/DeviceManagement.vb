@@ -252,8 +252,7 @@ Namespace Manage
         ''' <summary>Runs the insert on a SQL Server or Oracle database through the OLE DB provider the connection string names, unless the check query finds the row there.</summary>
         Public Shared Sub AddDeviceLogsToParallelDatabase(ByVal InsertQuery As String, ByVal CheckQuery As String, ByVal ConnectionString As String, ByRef ErrObj As ErrorObj)
             Try
-                Using Connection As New OleDb.OleDbConnection(ConnectionString)
-                    Connection.Open()
+                Using Connection As Common.DbConnection = DatabaseConnection.OpenOtherDB(ConnectionString)
                     RunParallelInsert(Connection, InsertQuery, CheckQuery)
                 End Using
             Catch ex As Exception
