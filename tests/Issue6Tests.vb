@@ -318,7 +318,7 @@ Public Class Issue6Tests
         Dim Data As String = System.IO.Path.Combine(Folder, "mariadb"), Socket As String = System.IO.Path.Combine(Folder, "mariadb.sock")
         Process.Start(New ProcessStartInfo("mariadb-install-db", "--no-defaults --user=root --auth-root-authentication-method=normal --datadir=" & Data) With {.UseShellExecute = False, .RedirectStandardOutput = True}).WaitForExit()
         Server = Process.Start(New ProcessStartInfo("mariadbd", String.Format("--no-defaults --user=root --datadir={0} --socket={1} --port={2} --bind-address=127.0.0.1", Data, Socket, Port)) With {.UseShellExecute = False, .RedirectStandardError = True})
-        For Attempt As Integer = 1 To 100
+        For Attempt As Integer = 1 To 300
             If System.IO.File.Exists(Socket) Then Exit For
             Threading.Thread.Sleep(100)
         Next
