@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Net
 Imports eTimeTrackLiteLibrary
 Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Manage
@@ -42,25 +41,6 @@ Public Class Issue10Tests
             Db.Dispose()
         End Sub
     End Class
-
-    ''' <summary>Starts a program on a free local port from a copy in Folder; returns the port.</summary>
-    Private Shared Function StartLocal(ByVal Folder As String, ByVal Program As String, ByVal Arguments As String, ByRef Process As Process) As Integer
-        Dim Probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        Probe.Start()
-        Dim Port As Integer = CType(Probe.LocalEndpoint, IPEndPoint).Port
-        Probe.Stop()
-        Process = Process.Start(New ProcessStartInfo(Program, String.Format(Arguments, Port)) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardOutput = True})
-        For Attempt As Integer = 1 To 100
-            Try
-                Using Client As New Sockets.TcpClient("127.0.0.1", Port)
-                End Using
-                Exit For
-            Catch ex As Exception
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        Return Port
-    End Function
 
     <Fact>
     Public Sub DownloadTickSavesTheNewPunchesOnce()

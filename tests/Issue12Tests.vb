@@ -64,26 +64,6 @@ Public Class Issue12Tests
         DatabaseConnection.Insert("INSERT INTO Devices (DeviceFName, DeviceSName, IpAddress, SerialNumber, DeviceActivationCode) VALUES ('Gate','G1','127.0.0.1','T100','A-100')")
     End Sub
 
-    ''' <summary>Starts one of Debian's Python servers on a free local port (the port fills {0} in
-    ''' Arguments); the caller kills it.</summary>
-    Private Shared Function StartServer(ByVal Folder As String, ByVal Arguments As String, ByRef Server As Process) As Integer
-        Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        Probe.Start()
-        Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
-        Probe.Stop()
-        Server = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format(Arguments, Port)) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardOutput = True})
-        For Attempt As Integer = 1 To 100
-            Try
-                Using Client As New Net.Sockets.TcpClient("127.0.0.1", Port)
-                End Using
-                Exit For
-            Catch ex As Exception
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        Return Port
-    End Function
-
     <Fact>
     Public Sub DueDeviceLogsJobRunsOnceWritesItsDayFileAndStampsItsLastRun()
         Using S As New Scheduler
@@ -163,7 +143,7 @@ Public Class Issue12Tests
     Public Sub EmployeeAbsentMailReachesTheSmtpServer()
         Using S As New Scheduler
             Dim Sink As Process = Nothing
-            Dim Port As Integer = StartServer(S.Db.Folder, "-m aiosmtpd -n -l 127.0.0.1:{0}", Sink)
+            Dim Port As Integer = StartLocal(S.Db.Folder, "/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:{0}", Sink)
             Try
                 DatabaseConnection.ExecuteNonQuery("INSERT INTO MailDetails (SMTPHost, Port, email) VALUES ('127.0.0.1', @p0, 'scheduler@example.com')", Port)
                 DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ, Email) VALUES ('E-9','Vijay','9',1,'2020-01-01','vijay@example.com')")
@@ -189,7 +169,7 @@ Public Class Issue12Tests
             Dim Root As String = Path.Combine(S.Db.Folder, "ftp")
             Directory.CreateDirectory(Path.Combine(Root, "devlogs"))
             Dim Server As Process = Nothing
-            Dim Port As Integer = StartServer(S.Db.Folder, "-m pyftpdlib -i 127.0.0.1 -p {0} -w -d ftp", Server)
+            Dim Port As Integer = StartLocal(S.Db.Folder, "/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p {0} -w -d ftp", Server)
             Try
                 For Each Setting As String() In {({"IsFTPUpload", "True"}), ({"FtpServer", "127.0.0.1:" & Port}), ({"FtpUserName", "anonymous"}), ({"FtpPassword", "guest"}), ({"FtpDeviceLogsDirectory", "devlogs"})}
                     S.Form.UpdateConfigFile(Setting(0), Setting(1))

@@ -277,10 +277,7 @@ Public Class Issue4Tests
             EmployeeManagement.AddEmployee(E, Err)
             DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET ContactNo='98765'")
             DatabaseConnection.ExecuteNonQuery("INSERT INTO AttendanceLogs (AttendanceDate, EmployeeId, Absent) VALUES (@p0, @p1, 1), (@p2, @p1, 0)", #3/2/2026#, E.EmployeeId, #3/3/2026#)
-            Dim Free As New TcpListener(IPAddress.Loopback, 0)
-            Free.Start()
-            Dim Port As Integer = CType(Free.LocalEndpoint, IPEndPoint).Port
-            Free.Stop()
+            Dim Port As Integer = FreePort()
             Dim Gateway As New HttpListener
             Gateway.Prefixes.Add("http://127.0.0.1:" & Port & "/")
             Gateway.Start()

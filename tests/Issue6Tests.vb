@@ -311,10 +311,7 @@ Public Class Issue6Tests
 
     ''' <summary>A MariaDB server of the test's own in Folder, on a free port, with a database "att" that user "exp" may write.</summary>
     Private Shared Function StartMariaDb(ByVal Folder As String, ByRef Server As Process) As Integer
-        Dim Probe As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
-        Probe.Start()
-        Dim Port As Integer = CType(Probe.LocalEndpoint, System.Net.IPEndPoint).Port
-        Probe.Stop()
+        Dim Port As Integer = FreePort()
         Dim Data As String = System.IO.Path.Combine(Folder, "mariadb"), Socket As String = System.IO.Path.Combine(Folder, "mariadb.sock")
         Process.Start(New ProcessStartInfo("mariadb-install-db", "--no-defaults --user=root --auth-root-authentication-method=normal --datadir=" & Data) With {.UseShellExecute = False, .RedirectStandardOutput = True}).WaitForExit()
         Server = Process.Start(New ProcessStartInfo("mariadbd", String.Format("--no-defaults --user=root --datadir={0} --socket={1} --port={2} --bind-address=127.0.0.1", Data, Socket, Port)) With {.UseShellExecute = False, .RedirectStandardError = True})

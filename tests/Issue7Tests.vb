@@ -232,21 +232,9 @@ Public Class Issue7Tests
         Using Db As New TestDatabase
             MakeWeek()
             DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET Email='asha@example.com' WHERE EmployeeCode='E1'")
-            Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            Probe.Start()
-            Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
-            Probe.Stop()
-            Dim Sink As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim Sink As Process = Nothing
+            Dim Port As Integer = StartLocal(Db.Folder, "/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:{0}", Sink)
             Try
-                For Attempt As Integer = 1 To 100
-                    Try
-                        Using Client As New Net.Sockets.TcpClient("127.0.0.1", Port)
-                        End Using
-                        Exit For
-                    Catch ex As Exception
-                        Threading.Thread.Sleep(100)
-                    End Try
-                Next
                 DatabaseConnection.ExecuteNonQuery("INSERT INTO MailDetails (SMTPHost, Port, email) VALUES ('127.0.0.1', @p0, 'hr@example.com')", Port)
                 Dim Memo As New frmGenerateMemo
                 Dim Driver As New FormDriver With {.Answer = DialogResult.Yes}
