@@ -311,15 +311,10 @@ Public Class Issue6Tests
 
     ''' <summary>A MariaDB server of the test's own in Folder, on a free port, with a database "att" that user "exp" may write.</summary>
     Private Shared Function StartMariaDb(ByVal Folder As String, ByRef Server As Process) As Integer
-        Dim Port As Integer = FreePort()
-        Dim Data As String = System.IO.Path.Combine(Folder, "mariadb"), Socket As String = System.IO.Path.Combine(Folder, "mariadb.sock")
+        Dim Data As String = System.IO.Path.Combine(Folder, "mariadb")
         Process.Start(New ProcessStartInfo("mariadb-install-db", "--no-defaults --user=root --auth-root-authentication-method=normal --datadir=" & Data) With {.UseShellExecute = False, .RedirectStandardOutput = True}).WaitForExit()
-        Server = Process.Start(New ProcessStartInfo("mariadbd", String.Format("--no-defaults --user=root --datadir={0} --socket={1} --port={2} --bind-address=127.0.0.1", Data, Socket, Port)) With {.UseShellExecute = False, .RedirectStandardError = True})
-        For Attempt As Integer = 1 To 300
-            If System.IO.File.Exists(Socket) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Process.Start(New ProcessStartInfo("mariadb", "--no-defaults -u root -S " & Socket & " -e ""CREATE DATABASE att; CREATE USER 'exp'@'localhost'; GRANT ALL ON att.* TO 'exp'@'localhost'; CREATE TABLE att.punches (emp VARCHAR(20), logtime DATETIME, dir CHAR(1), device VARCHAR(30))""") With {.UseShellExecute = False}).WaitForExit()
+        Dim Port As Integer = StartLocal(Folder, "mariadbd", "--no-defaults --user=root --datadir=" & Data & " --socket=" & Data & ".sock --port={0} --bind-address=127.0.0.1", Server)
+        Process.Start(New ProcessStartInfo("mariadb", "--no-defaults -u root -h 127.0.0.1 -P " & Port & " -e ""CREATE DATABASE att; CREATE USER 'exp'@'localhost'; GRANT ALL ON att.* TO 'exp'@'localhost'; CREATE TABLE att.punches (emp VARCHAR(20), logtime DATETIME, dir CHAR(1), device VARCHAR(30))""") With {.UseShellExecute = False}).WaitForExit()
         Return Port
     End Function
 
