@@ -632,6 +632,7 @@ Public Class frmPayrollReportViewer
                 objPaySlip.HRA = CDbl(objView(RowIndex).Item("HRA"))
                 objPaySlip.DA = CDbl(objView(RowIndex).Item("DA"))
                 objPaySlip.Conveyance = CDbl(objView(RowIndex).Item("Conveyance"))
+                objPaySlip.TDS = CDbl(objView(RowIndex).Item("TDS"))
                 objPaySlip.ESIC = CDbl(objView(RowIndex).Item("ESIC"))
                 objPaySlip.PF = CDbl(objView(RowIndex).Item("PF"))
                 objPaySlip.PT = CDbl(objView(RowIndex).Item("PT"))

@@ -129,6 +129,7 @@ Namespace Manage
                     Exit Sub
                 End If
                 DatabaseConnection.FillEntity(Employee, Table.Rows(0))
+                If Employee.DOR = NoResignDate Then Employee.DOR = Nothing
                 Dim Logo As Object = DatabaseConnection.ExecuteScalar("SELECT Logo FROM Companies WHERE CompanyId=@p0", Employee.CompanyId)
                 Employee.CompanyLogo = If(Logo Is Nothing, Nothing, CType(Logo, Byte()))
             Catch ex As Exception
@@ -149,8 +150,12 @@ Namespace Manage
         Private Shared ReadOnly RecordColumns() As String = {"EmployeeCode", "EmployeeName", "CompanyId", "DepartmentId", "CategoryId", "Status", "DOJ", "DOC", "DOR", "Designation", "EmployementType", "Location", "Grade", "Team", "ShiftGroupId", "ShiftRosterId", "HolidayGroup", "Gender", "AadhaarNumber", "DeviceCode", "EmployeeRFIDNumber", "DeviceExpiryRule", "DeviceExpirySartDate", "DeviceExpiryEndDate", "LastModifiedBy", "RecordStatus"}
         Private Shared ReadOnly OtherColumns() As String = {"FatherName", "MotherName", "Nomenee1", "Nomenee2", "PermanentAddress", "ResidentialAddress", "PlaceOfBirth", "DOB", "ContactNo", "Email", "Remarks", "BloodGroup", "MaritalStatus", "Nationality", "OverallExperience", "Qualifications", "ReferenceDetail", "EmergencyContact", "PassportNumber", "LastModifiedBy"}
 
+        Private Shared ReadOnly NoResignDate As New Date(3000, 1, 1)
+
         Private Shared Function ValueOf(ByVal Employee As Employee, ByVal Column As String) As Object
             Dim Value As Object = GetType(Employee).GetProperty(Column).GetValue(Employee, Nothing)
+            ' No resign date is stored as the employee import stores it, 3000-01-01.
+            If Column = "DOR" AndAlso CDate(Value) = Date.MinValue Then Return NoResignDate
             If TypeOf Value Is Date AndAlso CDate(Value) = Date.MinValue Then Return Nothing
             Return Value
         End Function
