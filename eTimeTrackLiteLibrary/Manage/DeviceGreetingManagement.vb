@@ -48,12 +48,13 @@ Namespace Manage
             End Try
         End Sub
 
-        ''' <summary>Assigns the greeting to the employees of EmployeeList (ids), once each.</summary>
+        ''' <summary>Assigns the greeting to the employees whose codes in the devices EmployeeList holds, once each.</summary>
         Public Shared Sub AddEmployeeGreeting(ByVal Greeting As EmployeeGreeting, ByRef ErrObj As ErrorObj)
             Try
-                For Each Id As Object In Greeting.EmployeeList
-                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM EmployeeGreetings WHERE DeviceGreetingId=@p0 AND EmployeeId=@p1", Greeting.DeviceGreetingId, CInt(Id))) = 0 Then
-                        DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeeGreetings (DeviceGreetingId, EmployeeId) VALUES (@p0,@p1)", Greeting.DeviceGreetingId, CInt(Id))
+                For Each Code As Object In Greeting.EmployeeList
+                    Dim Id As Integer = CInt(DatabaseConnection.ExecuteScalar("SELECT EmployeeId FROM Employees WHERE DeviceCode=@p0", CStr(Code)))
+                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM EmployeeGreetings WHERE DeviceGreetingId=@p0 AND EmployeeId=@p1", Greeting.DeviceGreetingId, Id)) = 0 Then
+                        DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeeGreetings (DeviceGreetingId, EmployeeId) VALUES (@p0,@p1)", Greeting.DeviceGreetingId, Id)
                     End If
                 Next
             Catch ex As Exception
@@ -84,7 +85,7 @@ Namespace Manage
 
         Public Shared Sub GetEmployeeDeviceGreetingDetailsWithFilterExperession(ByRef GreetingView As DataView, ByVal CompanyIdList As String, ByVal AccessInvisible As Boolean, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj, Optional ByVal SortOrder As String = "")
             Try
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT g.EmployeeGreetingId AS EmployeesGreetingId, e.EmployeeId, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, c.CompanySName, d.DepartmentSName, e.Location, k.CategorySName, e.Status AS EmployeesStatus, e.EmployementType, s.StartTime, v.DeviceSName, s.Content FROM EmployeeGreetings g JOIN Employees e ON e.EmployeeId=g.EmployeeId JOIN DeviceGreetings s ON s.DeviceGreetingId=g.DeviceGreetingId LEFT JOIN Devices v ON v.DeviceId=s.DeviceId LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories k ON k.CategoryId=e.CategoryId")
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT g.EmployeeGreetingId AS EmployeesGreetingId, e.EmployeeId, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, c.CompanySName, d.DepartmentSName, e.Location, k.CategorySName, e.Status, e.Status AS EmployeesStatus, e.Designation, e.EmployementType, s.StartTime, v.DeviceSName, s.Content FROM EmployeeGreetings g JOIN Employees e ON e.EmployeeId=g.EmployeeId JOIN DeviceGreetings s ON s.DeviceGreetingId=g.DeviceGreetingId LEFT JOIN Devices v ON v.DeviceId=s.DeviceId LEFT JOIN Companies c ON c.CompanyId=e.CompanyId LEFT JOIN Departments d ON d.DepartmentId=e.DepartmentId LEFT JOIN Categories k ON k.CategoryId=e.CategoryId")
                 Dim Filter As String = FilterExpression
                 If Trim(CompanyIdList) <> "" Then Filter = "CompanyId in (" & CompanyIdList & ")" & If(Trim(Filter) = "", "", " and " & Filter)
                 GreetingView = DatabaseConnection.FilterTable(Table, Filter, If(Trim(SortOrder) = "" OrElse Trim(SortOrder).Contains(" "), Trim(SortOrder), "EmployeeCode " & Trim(SortOrder))).DefaultView

@@ -10,6 +10,9 @@ Namespace Manage
 
         Private Shared Function Query(ByVal ConnectionString As String, ByVal Sql As String) As DataTable
             Dim Table As New DataTable
+            ' The key a joined table's columns bring along (the Devices key of the logs) is not enforced.
+            Dim Holder As New DataSet With {.EnforceConstraints = False}
+            Holder.Tables.Add(Table)
             Using Connection As Common.DbConnection = DatabaseConnection.OpenOtherDB(ConnectionString)
                 Using Command As Common.DbCommand = Connection.CreateCommand()
                     Command.CommandText = Sql

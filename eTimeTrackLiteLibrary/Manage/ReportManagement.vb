@@ -7,8 +7,11 @@ Namespace Manage
     ''' filter expression to the rows it loaded.</summary>
     Partial Public Class ReportManagement
 
-        ' Calculated attendance days with the employee, company, department, category and shift names.
+        ' Calculated attendance days with the employee, company, department, category and shift names; the
+        ' in and out punches' date and time, and the loss of shift hours: the minutes of the shift not worked
+        ' on a day present.
         Private Const AttendanceSql As String = "SELECT a.*, a.ShiftBeginTime AS BeginTime, a.ShiftEndTime AS EndTime, s.Break1BeginTime, s.Break1EndTime, a.LeaveTypeSName AS LeaveType, " &
+            "a.InTime AS InDateTime, a.OutTime AS OutDateTime, CASE WHEN a.Present>0 AND a.ShiftDuration>a.Duration THEN a.ShiftDuration-a.Duration ELSE 0 END AS LossOfHours, " &
             "IFNULL(CASE WHEN s.Break1<>0 THEN (strftime('%s', s.Break1EndTime) - strftime('%s', s.Break1BeginTime)) / 60 END, 0) AS Break1Duration, " &
             "IFNULL(CASE WHEN s.Break2<>0 THEN (strftime('%s', s.Break2EndTime) - strftime('%s', s.Break2BeginTime)) / 60 END, 0) AS Break2Duration, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, e.Designation, " &
             "e.EmployementType, e.Location, e.Grade, e.Team, e.Gender, e.DOJ, e.ContactNo, e.Email, e.RecordStatus, e.Status AS EmployeeStatus, " &
