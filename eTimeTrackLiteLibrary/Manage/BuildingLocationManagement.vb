@@ -35,7 +35,7 @@ Namespace Manage
 
         Public Shared Sub GetBuildingLocationDetails(ByRef LocationView As DataView, ByRef ErrObj As ErrorObj)
             Try
-                LocationView = DatabaseConnection.GetDataTable("SELECT b.BuildingLocationId AS Id, b.*, IFNULL(p.BuildingLocationName,'') AS ParentBuildingLocationName FROM BuildingLocations b LEFT JOIN BuildingLocations p ON p.BuildingLocationId=b.ParentBuildingLocationId ORDER BY b.BuildingLocationId").DefaultView
+                LocationView = DatabaseConnection.GetDataTable("SELECT b.BuildingLocationId AS Id, b.*, b.ParentBuildingLocationId AS ParentId, b.BuildingLocationType AS Type, IFNULL(p.BuildingLocationName,'') AS ParentBuildingLocationName FROM BuildingLocations b LEFT JOIN BuildingLocations p ON p.BuildingLocationId=b.ParentBuildingLocationId ORDER BY b.BuildingLocationId").DefaultView
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try

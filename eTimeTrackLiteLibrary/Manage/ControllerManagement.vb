@@ -60,7 +60,7 @@ Namespace Manage
         ''' <summary>Every controller with each of its doors, one row a door.</summary>
         Public Shared Sub GetControllerDoorsByControllerId(ByRef ControllerDoorView As DataView, ByRef ErrObj As ErrorObj)
             Try
-                ControllerDoorView = DatabaseConnection.GetDataTable("SELECT c.ControllerId, c.ControllerName, c.Type, c.IPAddress, c.IsTCTIP, c.IPPortNo, c.SerialPortNo, d.ControllerDoorId, d.DoorNumber, d.DoorName FROM Controllers c LEFT JOIN Doors d ON d.ControllerId=c.ControllerId ORDER BY c.ControllerId, d.DoorNumber").DefaultView
+                ControllerDoorView = DatabaseConnection.GetDataTable("SELECT c.ControllerId, c.ControllerName, c.Type, c.IPAddress, c.IsTCTIP, c.IPPortNo, c.IPPortNo AS PortNumber, c.SerialPortNo, d.ControllerDoorId, d.DoorNumber, d.DoorName FROM Controllers c LEFT JOIN Doors d ON d.ControllerId=c.ControllerId ORDER BY c.ControllerId, d.DoorNumber").DefaultView
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try

@@ -7,7 +7,7 @@ Namespace Data.Master
         Public Property DoorNumber As Integer
         Public Property DoorName As String = ""
         Public Property AllPanel As Boolean
-        Public Property CurrentPanel As String = ""
+        Public Property CurrentPanel As Boolean
         Public Property IsAttendance As Boolean
         Public Property VerifyMode As String = ""
         Public Property LockDriveDuration As Integer
