@@ -155,7 +155,7 @@ Public Class Issue12Tests
                 Threading.Thread.Sleep(500)
                 Sink.Kill()
             End Try
-            Dim Received As String = Sink.StandardOutput.ReadToEnd()
+            Dim Received As String = DecodeBodies(Sink.StandardOutput.ReadToEnd())
             Assert.Contains("Subject: Absentees Notification", Received)
             Assert.Contains("To: vijay@example.com", Received)
             Assert.Contains("Attendance date : " & Today.AddDays(-1).ToString("dd-MMM-yyyy"), Received)

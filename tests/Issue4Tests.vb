@@ -196,7 +196,7 @@ Public Class Issue4Tests
             Assert.Equal("", MailManagement.Sendmail("to@example.com", "Hi", "Hi,This is test Mail.", True, False))
             Server.Join(5000)
             Listener.Stop()
-            Assert.Contains("This is test Mail.", Received)
+            Assert.Contains("This is test Mail.", DecodeBodies(Received))
         End Using
     End Sub
 

@@ -249,7 +249,7 @@ Public Class Issue7Tests
                 Threading.Thread.Sleep(500)
                 Sink.Kill()
             End Try
-            Dim Received As String = Sink.StandardOutput.ReadToEnd()
+            Dim Received As String = DecodeBodies(Sink.StandardOutput.ReadToEnd())
             Assert.Contains("To: asha@example.com", Received)
             Assert.Contains("Employee Code : E1", Received)
         End Using

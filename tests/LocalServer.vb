@@ -1,4 +1,5 @@
 Imports System.Net
+Imports System.Text.RegularExpressions
 
 ''' <summary>Local servers the tests start on this machine: a free port, and a program started on one.</summary>
 Public Module LocalServer
@@ -25,5 +26,10 @@ Public Module LocalServer
             End Try
         Next
         Return Port
+    End Function
+
+    ''' <summary>Mail as an SMTP sink received it (python3 -m aiosmtpd prints it), each base64 body decoded.</summary>
+    Public Function DecodeBodies(ByVal Mail As String) As String
+        Return Regex.Replace(Mail, "(?<=Content-Transfer-Encoding: base64\n(?:.+\n)*\n)[A-Za-z0-9+/=\n]+", Function(Body) Text.Encoding.UTF8.GetString(Convert.FromBase64String(Body.Value)))
     End Function
 End Module

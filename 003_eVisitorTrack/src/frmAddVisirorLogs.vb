@@ -355,6 +355,7 @@ Public Class frmAddVisirorLogs
         objVisitorLogs.VisitorStatus = drp_status.Text
         objVisitorLogs.BadgeValidity = txt_BadgeValidity.Text
         objVisitorLogs.MaterialCarried = txt_MaterialCarried.Text
+        objVisitorLogs.VisitorCompany = txt_VisitorCompany.Text
         objVisitorLogs.VisitorAddress = txt_VisitorAddress.Text
         objVisitorLogs.VisitorMobileNo = txt_MobileNo.Text
         objVisitorLogs.AccessCardId = drp_AccessCard.SelectedValue

@@ -44,6 +44,9 @@ Namespace Manage
                     Message.Subject = Subject
                     Message.Body = Body
                     Message.IsBodyHtml = IsBodyHtml
+                    ' A UTF-8 body goes out base64 in lines of 76 characters: SMTP servers refuse lines
+                    ' over 1,000, and the HTML tables the programs build are one line.
+                    Message.BodyEncoding = System.Text.Encoding.UTF8
                     If HighPriority Then Message.Priority = MailPriority.High
                     Dim Client As New SmtpClient(Settings.SMTPHost, If(Settings.Port > 0, Settings.Port, 25))
                     Client.EnableSsl = Settings.EnableSSL
