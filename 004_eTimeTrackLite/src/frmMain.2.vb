@@ -111,6 +111,8 @@ Partial Public Class frmMain
     End Sub
     Private Sub AttendanceLogsEmployeeWiseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AttendanceLogsEmployeeWiseToolStripMenuItem.Click
         Dim frm As New frmReportFilterLogReports With {.ReportName = "Log Records Report"}
+        ' The filter's own Load presets "Device Wise"; this runs after it.
+        AddHandler frm.Load, Sub() frm.drp_ReportType.Text = "Employee Wise"
         frm.Owner = Me
         frm.ShowDialog()
     End Sub

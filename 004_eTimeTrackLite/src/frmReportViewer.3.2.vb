@@ -173,6 +173,10 @@ Partial Public Class frmReportViewer
                 ' LateBy minutes are summed over every day with a single record, whether or not
                 ' the day was late.
                 LateByMinuteinPeriod = LateByMinuteinPeriod + CInt(dvColumn(0)("LateBy"))
+                OverTotalDurationinPeriod = OverTotalDurationinPeriod + CInt(dvColumn(0)("Duration"))
+                TotalLateByMin = TotalLateByMin + CInt(dvColumn(0)("OverTime"))
+                If CInt(dvColumn(0)("LateBy")) > 0 Then LateByDaysinPeriod = LateByDaysinPeriod + 1
+                If CInt(dvColumn(0)("EarlyBy")) > 0 Then earlygoingvalue = earlygoingvalue + 1
                 dr(CStr(i + 1)) = CStr(dvColumn(0)("StatusCode"))
 
                 PresentDays = PresentDays + CDbl(dvColumn(0)("Present"))
@@ -378,6 +382,16 @@ Partial Public Class frmReportViewer
                 dsTarget.Tables("EmployeeAttendance").Columns.Add((i + 1) & "d3")
             End If
             If dvColumn.Count = 1 Then
+                LateByMinuteinPeriod = LateByMinuteinPeriod + CInt(dvColumn(0)("LateBy"))
+                OverTotalDurationinPeriod = OverTotalDurationinPeriod + CInt(dvColumn(0)("Duration"))
+                TotalLateByMin = TotalLateByMin + CInt(dvColumn(0)("OverTime"))
+                If CInt(dvColumn(0)("LateBy")) > 0 Then LateByDaysinPeriod = LateByDaysinPeriod + 1
+                If CInt(dvColumn(0)("EarlyBy")) > 0 Then earlygoingvalue = earlygoingvalue + 1
+                PresentDays = PresentDays + CDbl(dvColumn(0)("Present"))
+                AbsentDays = AbsentDays + CDbl(dvColumn(0)("Absent"))
+                WeeklyOff = WeeklyOff + CInt(dvColumn(0)("WeeklyOff"))
+                LeaveDays = LeaveDays + CDbl(dvColumn(0)("LeaveDuration"))
+                Holidays = Holidays + CInt(dvColumn(0)("Holiday"))
                 dr(CStr(i + 1)) = CStr(dvColumn(0)("StatusCode"))
                 dr((i + 1) & "d1") = CStr(dvColumn(0)("P1Status"))
                 dr((i + 1) & "d2") = CStr(dvColumn(0)("P2Status"))

@@ -55,6 +55,8 @@ Partial Public Class frmReportViewer
                  "Monthly Late Arrival/Early Departure Report", "Custom Monthly Status Report", "Monthly First In Report",
                  "Monthly Duration Summary Report", "Monthly CSV Export Report", "Custom OT Report"
                 Generate_Monthly_Report()
+            Case " Memo "
+                ' frmGenerateMemo has built the memo's report and placed it on this form.
             Case Else
                 Generate_Daily_Exception_Attendence()
         End Select
@@ -322,18 +324,22 @@ Partial Public Class frmReportViewer
         End While
     End Sub
 
-    ''' <summary>The employees whose punches of the period leave them in (an odd count) or out (an
-    ''' even count, at least one), as ReportType "In" or "Out" asks, with their last punch.</summary>
+    ''' <summary>Each day of the period, the employees whose punches of that day up to CheckTime leave
+    ''' them in (an odd count) or out (an even count, at least one), as ReportType "In" or "Out" asks,
+    ''' with their last punch up to then.</summary>
     Private Sub Calculate_Random_Check(ByRef TargetDataset As AttendanceDetails, ByVal FromDate As Date, ByVal ToDate As Date, ByVal EmployeeList As ArrayList)
         Dim objError As New ErrorObj
         Dim Logs As New DataSet
         Manage.ReportManagement.GetEmployeeLogDetailsByDatasset(Logs, "", objError, FromDate.ToString("yyyy-MM-dd"), ToDate.ToString("yyyy-MM-dd"), " Asc")
         If objError.Message <> "" Then Exit Sub
         For Each objEmployee As Employee In EmployeeList
-            Dim Punches As New DataView(Logs.Tables(0), "EmployeeId=" & objEmployee.EmployeeId, "LogDate", DataViewRowState.CurrentRows)
-            If Punches.Count = 0 Then Continue For
-            Dim IsIn As Boolean = (Punches.Count Mod 2 = 1)
-            If (String.Compare(ReportType, "in", True) = 0) = IsIn Then AddPunchRow(Punches(Punches.Count - 1), TargetDataset)
+            For Each Day As Date In Enumerable.Range(0, CInt(ToDate.Date.Subtract(FromDate.Date).TotalDays) + 1).Select(Function(n) FromDate.Date.AddDays(n))
+                Dim Punches As New DataView(Logs.Tables(0), "EmployeeId=" & objEmployee.EmployeeId & " and LogDate>=#" & Day.ToString("yyyy-MM-dd") &
+                                            "# and LogDate<=#" & Day.ToString("yyyy-MM-dd ") & CheckTime & "#", "LogDate", DataViewRowState.CurrentRows)
+                If Punches.Count = 0 Then Continue For
+                Dim IsIn As Boolean = (Punches.Count Mod 2 = 1)
+                If (String.Compare(ReportType, "in", True) = 0) = IsIn Then AddPunchRow(Punches(Punches.Count - 1), TargetDataset)
+            Next
         Next
     End Sub
 
