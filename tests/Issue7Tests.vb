@@ -12,7 +12,7 @@ Imports Xunit
 Public Class Issue7Tests
 
     ' Asha (E1): in 4th and 5th, late both days, absent 6th to 8th. Ravi (E2): 4th with two hours'
-    ' overtime, a single punch on the 6th, a hand-entered day on the 7th; a canteen lunch each on the 5th.
+    ' overtime, a single punch on the 6th, a hand-entered day on the 7th; a canteen lunch each on the 5th (Ravi absent).
     Private Shared Sub MakeWeek()
         Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True}
         MasterSettingsManagement.GetMasterSettingsDetails(Main.ObjMasterSettings, New ErrorObj, True)
@@ -64,7 +64,7 @@ Public Class Issue7Tests
             Assert.Equal(10, Days.Rows.Count)
             Assert.Equal("00:40", Days.Select("EmployeeCode='E1' and AttendanceDate='05-Mar-2024'").Single()("LateBy"))
             Dim Absent As DataTable = Report(Generate(New frmReportFilterdaily With {.ReportName = "Daily Attendance Report", .ReportFlag = True, .SelectStatus = "Absent"}), "AttendanceLog")
-            Assert.Equal({"06-Mar-2024", "07-Mar-2024", "08-Mar-2024", "08-Mar-2024"}, Absent.AsEnumerable().Select(Function(r) CStr(r("AttendanceDate"))).OrderBy(Function(d) d))
+            Assert.Equal({"05-Mar-2024", "06-Mar-2024", "07-Mar-2024", "08-Mar-2024", "08-Mar-2024"}, Absent.AsEnumerable().Select(Function(r) CStr(r("AttendanceDate"))).OrderBy(Function(d) d))
             Dim Nobody As New frmReportFilterdaily With {.ReportName = "Daily Attendance Report"}
             Assert.Equal({"Error|No Record Found"}, Generate(Nobody, Sub()
                                                                        Nobody.chk_FilterEmployee.Checked = True
@@ -79,7 +79,7 @@ Public Class Issue7Tests
             MakeWeek()
             Dim Summary As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
             Dim Rows As DataTable = Report(Generate(Summary, Sub() Summary.drp_ReportType.SelectedItem = "Summary Report"), "EmployeeAttendance")
-            Assert.Equal({"2", "3", "1"}, {Row(Rows, "E1")("PresentDays"), Row(Rows, "E1")("AbsentDays"), Row(Rows, "E2")("AbsentDays")})
+            Assert.Equal({"2", "3", "2"}, {Row(Rows, "E1")("PresentDays"), Row(Rows, "E1")("AbsentDays"), Row(Rows, "E2")("AbsentDays")})
             Dim OT As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
             Rows = Report(Generate(OT, Sub() OT.drp_ReportType.SelectedItem = "OT Summary"), "EmployeeAttendance")
             Assert.Equal({"00:05", "02:00"}, {Row(Rows, "E1")("LogRecords"), Row(Rows, "E2")("LogRecords")})
@@ -143,7 +143,7 @@ Public Class Issue7Tests
         Using Db As New TestDatabase
             MakeWeek()
             Dim Department As DataRow = Report(Generate(New frmReportFilterDepartmentsummary With {.ReportName = "Department Summary Report"}), "EmployeeAttendance").Rows.Cast(Of DataRow)().Single()
-            Assert.Equal({"Default", "2", "10", "4"}, {Department("Department"), Department("EmployeeCode"), Department("TotalDays"), Department("AbsentDays")})
+            Assert.Equal({"Default", "2", "10", "5"}, {Department("Department"), Department("EmployeeCode"), Department("TotalDays"), Department("AbsentDays")})
             Dim Matrix As DataTable = Report(Generate(New frmReportFilter3 With {.ReportName = "Company Employement Type Matrix"}), "EmployeeAttendance")
             Assert.Equal({"Contract", "Permanent"}, Matrix.AsEnumerable().Select(Function(r) CStr(r("EmployementType"))).OrderBy(Function(s) s))
             Assert.Equal("2", Matrix.Select("EmployementType='Permanent'").Single()("PresentDays"))

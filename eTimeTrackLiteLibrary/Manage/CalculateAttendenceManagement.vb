@@ -39,7 +39,7 @@ Namespace Manage
 
                 Dim Code As String = Convert.ToString(Field(Employee, "DeviceCode"))
                 If Code = "" Then Code = Convert.ToString(Field(Employee, "EmployeeCode"))
-                Dim Punches As DataTable = DatabaseConnection.GetDataTable("SELECT LogDate, Direction, DeviceId FROM DeviceLogs WHERE UserId=@p0 AND LogDate>=@p1 AND LogDate<@p2 UNION ALL SELECT ManualEntryDate, Direction, DeviceId FROM ManualEntries WHERE UserId=@p0 AND ManualEntryDate>=@p1 AND ManualEntryDate<@p2 ORDER BY 1", Code, FromDate.Date.AddDays(-1), ToDate.Date.AddDays(2))
+                Dim Punches As DataTable = DatabaseConnection.GetDataTable("SELECT LogDate, Direction, DeviceId FROM DeviceLogs WHERE UserId=@p0 AND LogDate>=@p1 AND LogDate<@p2 AND DeviceId NOT IN (SELECT DeviceId FROM Devices WHERE DeviceType='Canteen') UNION ALL SELECT ManualEntryDate, Direction, DeviceId FROM ManualEntries WHERE UserId=@p0 AND ManualEntryDate>=@p1 AND ManualEntryDate<@p2 ORDER BY 1", Code, FromDate.Date.AddDays(-1), ToDate.Date.AddDays(2))
 
                 If Result Is Nothing Then Result = New DataSet
                 ' No days are calculated before the employee joined.
@@ -97,8 +97,8 @@ Namespace Manage
 
         ''' <summary>The shift of the employee's day and whether it came from the day's own schedule:
         ''' the schedule (or roster) day, else the employee's shift range, else the department's, else
-        ''' the general shift 2 (always, with the fixed shift of the master settings). A shift calendar
-        ''' gives the shift it lists for the day.</summary>
+        ''' 0: none fixes it (always the general shift 2 with the fixed shift of the master settings). A
+        ''' shift calendar gives the shift it lists for the day.</summary>
         Friend Shared Function ShiftOfDay(ByVal EmployeeId As Integer, ByVal CompanyId As Object, ByVal DepartmentId As Object, ByVal Day As Date, ByVal IsFixedShift As Boolean, ByRef FromSchedule As Boolean) As Integer
             FromSchedule = False
             If IsFixedShift Then Return 2
@@ -109,13 +109,26 @@ Namespace Manage
             End If
             Id = DatabaseConnection.ExecuteScalar("SELECT ShiftId FROM EmployeeShifts WHERE EmployeeId=@p0 AND FromDate<=@p1 AND ToDate>=@p1 ORDER BY EmployeeShiftId DESC", EmployeeId, Day)
             If Id Is Nothing Then Id = DatabaseConnection.ExecuteScalar("SELECT ShiftId FROM CompanyDepartmentShifts WHERE CompanyId=@p0 AND DepartmentId=@p1 AND FromDate<=@p2 AND ToDate>=@p2", CInt(Val(Convert.ToString(CompanyId))), CInt(Val(Convert.ToString(DepartmentId))), Day)
-            If Id Is Nothing Then Return 2
+            If Id Is Nothing Then Return 0
             If CStr(DatabaseConnection.ExecuteScalar("SELECT ShiftType FROM Shifts WHERE ShiftId=@p0", CInt(Id))) = "ShiftCalendar" Then
                 Id = DatabaseConnection.ExecuteScalar("SELECT ShiftId FROM ShiftCalendarShifts WHERE ShiftCalendarId=@p0 AND ShiftDate=@p1", CInt(Id), Day)
                 If Id Is Nothing Then Return 2
                 FromSchedule = True
             End If
             Return CInt(Id)
+        End Function
+
+        ''' <summary>ShiftOfDay's shift, else for an employee of a shift group with Auto Shift the group's shift
+        ''' whose begin is nearest the day's first punch after Taken, under Previous Day Shift the shift of the
+        ''' day before; else the general shift 2.</summary>
+        Private Shared Function DayShiftId(ByVal Employee As DataRow, ByVal Settings As MasterSettings, ByVal Punches As DataTable, ByVal Day As Date, ByVal Taken As Date, ByVal PreviousShiftId As Integer, ByRef FromSchedule As Boolean) As Integer
+            Dim Id As Integer = ShiftOfDay(CInt(Employee("EmployeeId")), Field(Employee, "CompanyId"), Field(Employee, "DepartmentId"), Day, Settings.IsFixedShift, FromSchedule)
+            If Id <> 0 OrElse Number(Employee, "ShiftGroupId") = 0 Then Return If(Id = 0, 2, Id)
+            If Not Settings.IsAutoShift Then Return If(PreviousShiftId > 1, PreviousShiftId, 2)
+            Dim First As DataRow = Punches.Rows.Cast(Of DataRow)().FirstOrDefault(Function(p) CDate(p(0)) >= Day AndAlso CDate(p(0)) > Taken AndAlso CDate(p(0)) < Day.AddDays(1))
+            Dim Group As DataTable = DatabaseConnection.GetDataTable("SELECT s.ShiftId, s.ShiftBeginTime FROM ShiftGroupShifts g JOIN Shifts s ON s.ShiftId=g.ShiftId WHERE g.ShiftGroupId=@p0", Number(Employee, "ShiftGroupId"))
+            If First Is Nothing OrElse Group.Rows.Count = 0 Then Return 2
+            Return CInt(Group.Rows.Cast(Of DataRow)().OrderBy(Function(s) Math.Abs((TimeOn(Day, CStr(s(1))) - CDate(First(0))).TotalMinutes)).First()(0))
         End Function
 
         Private Shared Function TimeOn(ByVal Day As Date, ByVal Time As String) As Date
@@ -154,7 +167,10 @@ Namespace Manage
 
             ' The shift and the kind of day.
             Dim FromSchedule As Boolean
-            Dim Shift As New Shift With {.ShiftId = ShiftOfDay(EmployeeId, Field(Employee, "CompanyId"), Field(Employee, "DepartmentId"), Day, Settings.IsFixedShift, FromSchedule)}
+            ' The day before and the last punch that it took: a punch counts on one day only.
+            Dim Before As DataRow = DatabaseConnection.GetDataTable("SELECT ShiftId, InTime, OutTime FROM AttendanceLogs WHERE EmployeeId=@p0 AND AttendanceDate=@p1", EmployeeId, Day.AddDays(-1)).Rows.Cast(Of DataRow)().FirstOrDefault()
+            Dim Taken As Date = {CDate(If(Field(Before, "InTime"), NoTime)), CDate(If(Field(Before, "OutTime"), NoTime))}.Max()
+            Dim Shift As New Shift With {.ShiftId = DayShiftId(Employee, Settings, Punches, Day, Taken, Number(Before, "ShiftId"), FromSchedule)}
             ShiftManagement.GetShiftDetailsById(Shift, New ErrorObj)
             Dim IsWeeklyOff As Boolean = Shift.ShiftId = 1
             If Not IsWeeklyOff AndAlso Not FromSchedule Then
@@ -178,14 +194,22 @@ Namespace Manage
             Log("ShiftDuration") = ShiftMinutes
 
             ' The day's punches: those from PunchBeginDuration minutes before the shift begins, for 24
-            ' hours; punches closer than MinDiffBetweenTwoPunch minutes to the previous one are repeats.
+            ' hours, but none that the day before took and none from where the next day's window begins
+            ' (where that is within this day's shift, from halfway between its end and the next begin);
+            ' punches closer than MinDiffBetweenTwoPunch minutes to the previous one are repeats.
             Dim BeforeBegin As Integer = If(Shift.PunchBeginDuration > 0, Shift.PunchBeginDuration, CInt(Val(Settings.PunchBeginDuration)))
             If Shift.ShiftId = 1 Then BeforeBegin = 0
             Dim WindowStart As Date = ShiftBegin.AddMinutes(-BeforeBegin)
+            Dim NextShift As New Shift With {.ShiftId = DayShiftId(Employee, Settings, Punches, Day.AddDays(1), ShiftEnd, Shift.ShiftId, False)}
+            ShiftManagement.GetShiftDetailsById(NextShift, New ErrorObj)
+            Dim NextBegin As Date = TimeOn(Day.AddDays(1), NextShift.ShiftBeginTime)
+            Dim WindowEnd As Date = If(NextShift.ShiftId = 1, WindowStart.AddDays(1), NextBegin.AddMinutes(-If(NextShift.PunchBeginDuration > 0, NextShift.PunchBeginDuration, CInt(Val(Settings.PunchBeginDuration)))))
+            If WindowEnd < ShiftEnd Then WindowEnd = ShiftEnd.AddMinutes(Math.Max(0, (NextBegin - ShiftEnd).TotalMinutes) / 2)
+            If WindowEnd > WindowStart.AddDays(1) Then WindowEnd = WindowStart.AddDays(1)
             Dim DayPunches As New List(Of DataRow)
             For Each Punch As DataRow In Punches.Rows
                 Dim At As Date = CDate(Punch(0))
-                If At < WindowStart OrElse At >= WindowStart.AddDays(1) Then Continue For
+                If At < WindowStart OrElse At >= WindowEnd OrElse At <= Taken Then Continue For
                 If DayPunches.Count > 0 AndAlso (At - CDate(DayPunches(DayPunches.Count - 1)(0))).TotalMinutes < Math.Max(Settings.MinDiffBetweenTwoPunch, 1) Then Continue For
                 DayPunches.Add(Punch)
             Next
