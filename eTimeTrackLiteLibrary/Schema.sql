@@ -1,6 +1,6 @@
 -- The shared database of the five programs (SQLite). Made by DatabaseConnection when the file
 -- is missing, with the rows a fresh install needs: one company, the administrator (login admin,
--- password admin) and one master-settings row with no licence key.
+-- password admin), one master-settings row with no licence key and the built-in leave types.
 -- Each area keeps its tables in its own section below.
 
 -- == Foundation: settings, users, permissions, audit trail
@@ -191,6 +191,8 @@ CREATE TABLE Holidays (HolidayId INTEGER PRIMARY KEY AUTOINCREMENT, HolidayName 
 CREATE TABLE LeaveTypes (LeaveTypeId INTEGER PRIMARY KEY AUTOINCREMENT, LeaveTypeFName TEXT NOT NULL, LeaveTypeSName TEXT NOT NULL, Description TEXT DEFAULT '',
   YearlyLimit REAL DEFAULT 0, CarryforwardLimit REAL DEFAULT 0, ConsiderHoliday INTEGER DEFAULT 0, ConsiderWeeklyOff INTEGER DEFAULT 0,
   IsAllowNegativeBalance INTEGER DEFAULT 0, Gender TEXT DEFAULT 'All', MarkedAs TEXT DEFAULT 'Leave');
+-- The built-in leave types 1, 2 and 3 (the screens lock their names and refuse their delete; the reports count PL, CL and SL).
+INSERT INTO LeaveTypes (LeaveTypeId, LeaveTypeFName, LeaveTypeSName) VALUES (1, 'Privilege Leave', 'PL'), (2, 'Casual Leave', 'CL'), (3, 'Sick Leave', 'SL');
 CREATE TABLE LeaveEntries (LeaveEntryId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, LeaveTypeId INTEGER NOT NULL, FromDate DATETIME, ToDate DATETIME,
   LeaveStatus TEXT DEFAULT 'FullDay', LeaveDuration TEXT DEFAULT '', Remarks TEXT DEFAULT '', ApprovedBy TEXT DEFAULT '', IsApproved INTEGER DEFAULT 0,
   CreatedDate DATETIME, LastModifiedBy TEXT DEFAULT '', LastModifiedDate DATETIME);

@@ -108,11 +108,12 @@ Public Class Issue5Tests
     Public Sub LeaveTypeAddedIsListed()
         Using Db As New TestDatabase
             Dim Err As New ErrorObj
-            LeaveTypeManagement.AddLeaveType(New LeaveType With {.LeaveTypeFName = "Casual Leave", .LeaveTypeSName = "CL", .YearlyLimit = 12, .MarkedAs = "Leave"}, Err)
+            LeaveTypeManagement.AddLeaveType(New LeaveType With {.LeaveTypeFName = "Maternity Leave", .LeaveTypeSName = "ML", .YearlyLimit = 12, .MarkedAs = "Leave"}, Err)
             Dim Names As New ArrayList
             LeaveTypeManagement.GetLeaveTypeNamesList(Names, Err)
             Assert.Equal("", Err.Message)
-            Assert.Equal("CL", CType(Names(0), RecordList).Name)
+            ' After the built-in PL, CL and SL.
+            Assert.Equal("ML", CType(Names(3), RecordList).Name)
         End Using
     End Sub
 
@@ -121,7 +122,7 @@ Public Class Issue5Tests
         Using Db As New TestDatabase
             Dim EmployeeId As Integer = NewEmployee()
             Dim Err As New ErrorObj
-            Dim LeaveType As New LeaveType With {.LeaveTypeFName = "Casual Leave", .LeaveTypeSName = "CL", .YearlyLimit = 2, .MarkedAs = "Leave"}
+            Dim LeaveType As New LeaveType With {.LeaveTypeFName = "Maternity Leave", .LeaveTypeSName = "ML", .YearlyLimit = 2, .MarkedAs = "Leave"}
             LeaveTypeManagement.AddLeaveType(LeaveType, Err)
             Dim Negative As New ArrayList
             LeaveEntryManagement.AddLeaveEntry(New LeaveEntry With {.EmployeeList = New ArrayList From {EmployeeId}, .LeaveTypeId = LeaveType.LeaveTypeId, .FromDate = Monday, .ToDate = Monday.AddDays(1), .LeaveStatus = "FullDay", .IsApproved = "-1"}, Negative, Err, False)
@@ -243,11 +244,11 @@ Public Class Issue5Tests
     Public Sub LeaveDayTakesTheLeaveCode()
         Using Db As New TestDatabase
             Dim EmployeeId As Integer = NewEmployee()
-            Dim LeaveType As New LeaveType With {.LeaveTypeFName = "Sick Leave", .LeaveTypeSName = "SL", .YearlyLimit = 5, .MarkedAs = "Leave"}
+            Dim LeaveType As New LeaveType With {.LeaveTypeFName = "Maternity Leave", .LeaveTypeSName = "ML", .YearlyLimit = 5, .MarkedAs = "Leave"}
             LeaveTypeManagement.AddLeaveType(LeaveType, New ErrorObj)
             LeaveEntryManagement.AddLeaveEntry(New LeaveEntry With {.EmployeeList = New ArrayList From {EmployeeId}, .LeaveTypeId = LeaveType.LeaveTypeId, .FromDate = Monday, .ToDate = Monday, .LeaveStatus = "FullDay"}, New ArrayList, New ErrorObj, False)
             Dim Row As DataRow = Calculate(EmployeeId, Monday)
-            Assert.Equal({"SL", "-1"}, {Row("StatusCode"), Row("IsOnLeave").ToString()})
+            Assert.Equal({"ML", "-1"}, {Row("StatusCode"), Row("IsOnLeave").ToString()})
         End Using
     End Sub
 

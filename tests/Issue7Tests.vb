@@ -23,8 +23,8 @@ Public Class Issue7Tests
             "(1,'1','2024-03-04 18:05:00','out','0'), (1,'1','2024-03-05 09:40:00','in','0'), (1,'1','2024-03-05 18:00:00','out','0'), (1,'2','2024-03-04 09:00:00','in','0'), " &
             "(1,'2','2024-03-04 20:00:00','out','0'), (1,'2','2024-03-06 09:05:00','in','0'), (2,'1','2024-03-05 12:30:00','in','5'), (2,'2','2024-03-05 13:00:00','in','5')")
         DatabaseConnection.ExecuteNonQuery("INSERT INTO ManualEntries (UserId, DeviceId, Direction, ManualEntryDate, IsApproved, EntryBy) VALUES ('2',1,'in','2024-03-07 09:00:00',1,'admin'), ('2',1,'out','2024-03-07 18:00:00',1,'admin')")
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO LeaveTypes (LeaveTypeFName, LeaveTypeSName, YearlyLimit) VALUES ('Casual Leave','CL',12)")
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO LeaveEntries (EmployeeId, LeaveTypeId, FromDate, ToDate, LeaveStatus, Remarks, IsApproved) VALUES (1,1,'2024-03-08','2024-03-08','FullDay','fever',1)")
+        DatabaseConnection.ExecuteNonQuery("UPDATE LeaveTypes SET YearlyLimit=12 WHERE LeaveTypeSName='CL'")
+        DatabaseConnection.ExecuteNonQuery("INSERT INTO LeaveEntries (EmployeeId, LeaveTypeId, FromDate, ToDate, LeaveStatus, Remarks, IsApproved) VALUES (1,2,'2024-03-08','2024-03-08','FullDay','fever',1)")
         DatabaseConnection.ExecuteNonQuery("INSERT INTO WorkCodes (WorkCode, WorkCodeName, IsCanteen) VALUES (5,'Lunch',1)")
         DatabaseConnection.ExecuteNonQuery("INSERT INTO CanteenItems (CanteenItemName, CanteenItemSName, CanteenItemCode, EmployeeContribution, EmployerContribution) VALUES ('Lunch','LN','5',20,30)")
         For Id As Integer = 1 To 2

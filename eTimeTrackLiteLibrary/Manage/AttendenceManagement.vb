@@ -27,11 +27,12 @@ Namespace Manage
             Return Column & " " & AscDesc.Trim()
         End Function
 
-        ''' <summary>The attendance rows of the dates with the employee columns, filtered as the forms ask.
+        ''' <summary>The attendance rows of the dates with the employee columns, filtered as the forms ask;
+        ''' Remarks and Status are the attendance row's (the employee's come as Remarks1, Status1).
         ''' InTime / OutTime come as text (1900-01-01 for a missing punch) so the grids may rewrite them.</summary>
         Public Shared Sub GetEmployeeAttendenceDetails(ByVal FromDate As Date, ByVal ToDate As Date, ByRef AttendanceView As DataView, ByVal CompanyIdList As String, ByVal FilterExpression As String, ByVal AccessInvisible As Boolean, ByRef ErrObj As ErrorObj)
             Try
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT v.*, a.* FROM AttendanceLogs a JOIN (" & EmployeeViewSql & ") v ON v.EmployeeId=a.EmployeeId WHERE a.AttendanceDate>=@p0 AND a.AttendanceDate<=@p1 ORDER BY v.EmployeeCode, a.AttendanceDate", FromDate.Date, ToDate.Date)
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT a.*, v.* FROM AttendanceLogs a JOIN (" & EmployeeViewSql & ") v ON v.EmployeeId=a.EmployeeId WHERE a.AttendanceDate>=@p0 AND a.AttendanceDate<=@p1 ORDER BY v.EmployeeCode, a.AttendanceDate", FromDate.Date, ToDate.Date)
                 Dim Result As DataTable = Table.Clone()
                 Result.Columns("InTime").DataType = GetType(String)
                 Result.Columns("OutTime").DataType = GetType(String)

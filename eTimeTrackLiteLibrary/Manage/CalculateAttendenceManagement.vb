@@ -8,13 +8,14 @@ Namespace Manage
     ''' with its grace, overtime and the status with its code, written to AttendanceLogs.</summary>
     Public Class CalculateAttendenceManagement
 
-        ''' <summary>Deletes the calculated days of the period of the employees in the filter (employee
-        ''' columns); rows whose overtime was preserved by hand stay.</summary>
+        ''' <summary>Deletes the calculated days of the period that the filter keeps (attendance and
+        ''' employee columns); rows whose overtime was preserved by hand stay.</summary>
         Public Shared Sub DeleteAttendanceLogByFilter(ByVal CompanyIdList As String, ByVal FilterExpression As String, ByVal FromDate As Date, ByVal ToDate As Date, ByRef ErrObj As ErrorObj)
             Try
-                Dim Employees As DataTable = AttendenceManagement.Scope(DatabaseConnection.GetDataTable(AttendenceManagement.EmployeeViewSql), CompanyIdList, True, FilterExpression)
-                For Each Employee As DataRow In Employees.Rows
-                    DatabaseConnection.ExecuteNonQuery("DELETE FROM AttendanceLogs WHERE EmployeeId=@p0 AND AttendanceDate>=@p1 AND AttendanceDate<=@p2 AND IsOTPreserved=0", Employee("EmployeeId"), FromDate.Date, ToDate.Date)
+                Dim Logs As New DataView
+                AttendenceManagement.GetEmployeeAttendenceDetails(FromDate, ToDate, Logs, CompanyIdList, FilterExpression, True, ErrObj)
+                For Each Log As DataRowView In Logs
+                    DatabaseConnection.ExecuteNonQuery("DELETE FROM AttendanceLogs WHERE AttendanceLogId=@p0 AND IsOTPreserved=0", Log("AttendanceLogId"))
                 Next
             Catch ex As Exception
                 ErrObj.Message = ex.Message

@@ -131,9 +131,10 @@ Namespace Manage
             End Try
         End Sub
 
+        ''' <summary>The status logs with their device, under the names the status log screen filters on (DeviceStatusId, Devices.DeviceId).</summary>
         Public Shared Sub GetDeviceStatusLogsWithFilterExpression(ByRef StatusView As DataView, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj)
             Try
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT s.DeviceStatusLogId, s.DeviceId, d.DeviceSName, d.DeviceFName, d.IpAddress, d.SerialNumber, d.DeviceLocation, s.DeviceStatus, s.LastDeviceStatusOn FROM DeviceStatusLogs s LEFT JOIN Devices d ON d.DeviceId=s.DeviceId ORDER BY s.LastDeviceStatusOn DESC, s.DeviceStatusLogId DESC")
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT s.DeviceStatusLogId AS DeviceStatusId, s.DeviceId, s.DeviceId AS [Devices.DeviceId], d.DeviceSName, d.DeviceFName, d.ConnectionType, d.IpAddress, d.DeviceType, d.SerialNumber, d.DeviceLocation, s.DeviceStatus, s.LastDeviceStatusOn FROM DeviceStatusLogs s LEFT JOIN Devices d ON d.DeviceId=s.DeviceId ORDER BY s.LastDeviceStatusOn DESC, s.DeviceStatusLogId DESC")
                 StatusView = DatabaseConnection.FilterTable(Table, FilterExpression).DefaultView
             Catch ex As Exception
                 ErrObj.Message = ex.Message

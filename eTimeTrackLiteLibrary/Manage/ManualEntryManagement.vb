@@ -68,11 +68,11 @@ Namespace Manage
             End Try
         End Sub
 
-        ''' <summary>Device logs and manual entries of a period, with TableName, device and approval.</summary>
+        ''' <summary>Device logs and manual entries of a period, with TableName, device, approval (-1 or 0, as the forms filter it), attendance state (C4), verify mode (C5) and photo (FileName).</summary>
         Friend Shared Function PunchTable(ByVal FromDate As Date, ByVal ToDate As Date) As DataTable
             Return DatabaseConnection.GetDataTable("SELECT p.*, CASE WHEN p.IsApproved<>0 THEN 'Approved' ELSE 'Not Approved' END AS ApprovedStatus, d.DeviceSName, d.DeviceFName FROM (" &
-                "SELECT DeviceLogId, DeviceId, UserId, LogDate, IFNULL(DownloadDate, LogDate) AS DownLoadDate, Direction, AttDirection, WorkCode, -1 AS IsApproved, 'DeviceLogs' AS TableName FROM DeviceLogs WHERE LogDate>=@p0 AND LogDate<@p1 UNION ALL " &
-                "SELECT ManualEntryId, DeviceId, UserId, ManualEntryDate, IFNULL(CreatedDate, ManualEntryDate), Direction, '', WorkCode, IsApproved, 'ManualEntries' FROM ManualEntries WHERE ManualEntryDate>=@p0 AND ManualEntryDate<@p1) p LEFT JOIN Devices d ON d.DeviceId=p.DeviceId ORDER BY p.LogDate", FromDate.Date, ToDate.Date.AddDays(1))
+                "SELECT DeviceLogId, DeviceId, UserId, LogDate, IFNULL(DownloadDate, LogDate) AS DownLoadDate, Direction, AttDirection, WorkCode, C4, C5, FileName, -1 AS IsApproved, 'DeviceLogs' AS TableName FROM DeviceLogs WHERE LogDate>=@p0 AND LogDate<@p1 UNION ALL " &
+                "SELECT ManualEntryId, DeviceId, UserId, ManualEntryDate, IFNULL(CreatedDate, ManualEntryDate), Direction, '', WorkCode, '', '', '', CASE WHEN IsApproved<>0 THEN -1 ELSE 0 END, 'ManualEntries' FROM ManualEntries WHERE ManualEntryDate>=@p0 AND ManualEntryDate<@p1) p LEFT JOIN Devices d ON d.DeviceId=p.DeviceId ORDER BY p.LogDate", FromDate.Date, ToDate.Date.AddDays(1))
         End Function
 
         ''' <summary>The punches with the employee columns (matched by the employee's code in devices).</summary>
