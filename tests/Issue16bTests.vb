@@ -47,31 +47,6 @@ Public Class Issue16bTests
     End Sub
 
     <Fact>
-    Public Sub LogsOfAnotherDatabaseComeInOnceEach()
-        Using Db As New TestDatabase
-            Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin"}
-            Dim Other As String = Path.Combine(Db.Folder, "other.mdb")
-            Using Connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Other & ";Version=3;"), Command As Mono.Data.Sqlite.SqliteCommand = Connection.CreateCommand()
-                Connection.Open()
-                Command.CommandText = "CREATE TABLE Employees (EmployeeCode, EmployeeName, Gender, Status, DOJ DATETIME, DOC DATETIME, DOR DATETIME, DOB DATETIME, EmployeeCodeInDevice, EmployeeDeviceGroup, BioPassword, CardNumber);" &
-                    "INSERT INTO Employees VALUES ('E8', 'Ravi', 'Male', 'Working', '2025-01-02', '2025-01-02', '2030-01-01', '1990-05-06', '8', 1, '', ''), ('E9', 'Mia', 'Female', 'Working', '2025-01-02', '2025-01-02', '2030-01-01', '1991-05-06', '9', 1, '', '');" &
-                    "CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceFName, DeviceSName, ConnectionType, IpAddress, SerialNumber, DeviceLocation, TimeZone);" &
-                    "INSERT INTO Devices VALUES (4, 'Gate', 'G1', 'Tcp/IP', '10.0.0.9', 'SN9', 'Gate', '330');" &
-                    "CREATE TABLE DeviceLogs (DeviceLogId INTEGER PRIMARY KEY AUTOINCREMENT, DeviceId INTEGER, UserId, LogDate DATETIME);" &
-                    "INSERT INTO DeviceLogs (DeviceId, UserId, LogDate) VALUES (4, '8', '2026-03-02 09:01:00'), (4, '9', '2026-03-02 09:05:00');"
-                Command.ExecuteNonQuery()
-            End Using
-            Dim Form As New frmImportFromOtherDatabase, Driver As New FormDriver
-            Form.drp_dataType.SelectedItem = "MS Access"
-            Form.txt_filepath.Text = Other
-            Driver.Click(Form, "btn_TestConnection_Click")
-            Driver.Click(Form, "btnImport_Click")
-            Assert.Equal("Success|2 Employees imported. 2 Logs imported.", Driver.Shown.Last())
-            Assert.Equal("8 2026-03-02 09:01:00,9 2026-03-02 09:05:00", DatabaseConnection.ExecuteScalar("SELECT GROUP_CONCAT(UserId || ' ' || strftime('%Y-%m-%d %H:%M:%S', LogDate)) FROM (SELECT * FROM DeviceLogs ORDER BY LogDate)"))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub AttendanceLogsExportHoldsOneLineADay()
         Using Db As New TestDatabase
             TwoEmployeesAndAGreeting()

@@ -37,12 +37,6 @@ Public Class Issue19Tests
         Return Driver
     End Function
 
-    ''' <summary>The rows a data source of the report viewer that opened received.</summary>
-    Private Shared Function Report(ByVal Driver As FormDriver, ByVal Table As String) As DataTable
-        Dim Viewer As frmReportViewer = Driver.Forms.OfType(Of frmReportViewer)().Single()
-        Return CType(Viewer.rptViewer.LocalReport.DataSources.Single(Function(s) s.Name = "AttendanceDetails_" & Table).Value, DataTable)
-    End Function
-
     Private Shared Function Codes(ByVal Table As DataTable) As String()
         Return Table.AsEnumerable().Select(Function(r) CStr(r("EmployeeCode"))).OrderBy(Function(c) c).ToArray()
     End Function
@@ -52,9 +46,9 @@ Public Class Issue19Tests
         Using Db As New TestDatabase
             MakeWeek()
             Dim AtTen As New frmReportFilter3 With {.ReportName = "Random Check Report"}
-            Assert.Equal({"E1", "E2", "E3"}, Codes(Report(Generate(AtTen, #3/4/2024#, #3/4/2024#, Sub() AtTen.msktxt_BeginTime.Text = "10:00"), "LogRecords")))
+            Assert.Equal({"E1", "E2", "E3"}, Codes(Issue7Tests.Report(Generate(AtTen, #3/4/2024#, #3/4/2024#, Sub() AtTen.msktxt_BeginTime.Text = "10:00"), "LogRecords")))
             Dim AtLunch As New frmReportFilter3 With {.ReportName = "Random Check Report"}
-            Dim Out As DataTable = Report(Generate(AtLunch, #3/4/2024#, #3/4/2024#, Sub()
+            Dim Out As DataTable = Issue7Tests.Report(Generate(AtLunch, #3/4/2024#, #3/4/2024#, Sub()
                                                                                        AtLunch.msktxt_BeginTime.Text = "13:15"
                                                                                        AtLunch.drp_ReportType.Text = "out"
                                                                                    End Sub), "LogRecords")
@@ -75,8 +69,8 @@ Public Class Issue19Tests
             Memo.txt_subject.Text = "Absence"
             Driver.Click(Memo, "btn_GenerateReport_Click")
             Memo.Close()
-            Assert.Equal({"E1", "E3"}, Codes(Report(Driver, "AttendanceLog")))
-            Assert.Equal("Sub: Absence", Report(Driver, "MemoDetails").Rows(0)("MemoSubject"))
+            Assert.Equal({"E1", "E3"}, Codes(Issue7Tests.Report(Driver, "AttendanceLog")))
+            Assert.Equal("Sub: Absence", Issue7Tests.Report(Driver, "MemoDetails").Rows(0)("MemoSubject"))
         End Using
     End Sub
 
@@ -97,13 +91,13 @@ Public Class Issue19Tests
     Public Sub CustomMonthlyStatusSummaryAddsUpTheDays()
         Using Db As New TestDatabase
             MakeWeek()
-            Dim Rows As DataTable = Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Custom Monthly Status Report"}, #3/4/2024#, #3/8/2024#), "EmployeeAttendance")
+            Dim Rows As DataTable = Issue7Tests.Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Custom Monthly Status Report"}, #3/4/2024#, #3/8/2024#), "EmployeeAttendance")
             Dim Bob As String = CStr(Rows.Select("EmployeeCode='E2'").Single()("LogRecords"))
             Assert.StartsWith(" Total Duration: 18:30 Hrs. Total OT: 01:30 Hrs. Present: 2 Absent: 3", Bob)
             Assert.EndsWith("Late By Days: 0 Early going By Days: 1", Bob)
             Assert.Contains("Late By Days: 1 ", CStr(Rows.Select("EmployeeCode='E3'").Single()("LogRecords")))
             Dim Periodwise As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-            Rows = Report(Generate(Periodwise, #3/4/2024#, #3/8/2024#, Sub() Periodwise.drp_ReportType.SelectedItem = "Periodwise Report"), "EmployeeAttendance")
+            Rows = Issue7Tests.Report(Generate(Periodwise, #3/4/2024#, #3/8/2024#, Sub() Periodwise.drp_ReportType.SelectedItem = "Periodwise Report"), "EmployeeAttendance")
             Assert.Equal(Bob, Rows.Select("EmployeeCode='E2'").Single()("LogRecords"))
         End Using
     End Sub

@@ -211,10 +211,10 @@ Public Class Issue4Tests
                 Connection.Open()
                 Command.CommandText = "CREATE TABLE Employees (EmployeeCode, EmployeeName, Gender, Status, DOJ DATETIME, DOC DATETIME, DOR DATETIME, DOB DATETIME, EmployeeCodeInDevice, EmployeeDeviceGroup, BioPassword, CardNumber);" &
                     "INSERT INTO Employees VALUES ('E9', 'Ravi', 'Male', 'Left', '2025-01-02', '2025-01-02', '2030-01-01', '1990-05-06', '9', 2, '1234', '5555');" &
-                    "CREATE TABLE Devices (DeviceId INTEGER, DeviceFName, DeviceSName, ConnectionType, IpAddress, SerialNumber, DeviceLocation, TimeZone);" &
+                    "CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY, DeviceFName, DeviceSName, ConnectionType, IpAddress, SerialNumber, DeviceLocation, TimeZone);" &
                     "INSERT INTO Devices VALUES (4, 'Gate', 'G1', 'Tcp\IP', '10.0.0.9', 'SN9', 'Gate', '330');" &
                     "CREATE TABLE DeviceLogs_3_2026 (DeviceLogId INTEGER, DeviceId INTEGER, UserId, LogDate DATETIME);" &
-                    "INSERT INTO DeviceLogs_3_2026 VALUES (1, 4, '9', '2026-03-02 09:01:00'), (2, 4, '0', '2026-03-02 09:02:00');"
+                    "INSERT INTO DeviceLogs_3_2026 VALUES (1, 4, '9', '2026-03-02 09:01:00'), (2, 4, '0', '2026-03-02 09:02:00'), (3, 4, '9', '2026-03-02 18:01:00');"
                 Command.ExecuteNonQuery()
             End Using
             Dim Form As New eTimeTrackLite.frmImportFromOtherDatabase, Driver As New FormDriver
@@ -222,10 +222,10 @@ Public Class Issue4Tests
             Form.txt_filepath.Text = Other
             Driver.Click(Form, "btn_TestConnection_Click")
             Driver.Click(Form, "btnImport_Click")
-            Assert.Equal({"Success|Connection established Successfully.", "Success|1 Employees imported. 1 Logs imported."}, Driver.Shown.ToArray())
+            Assert.Equal({"Success|Connection established Successfully.", "Success|1 Employees imported. 2 Logs imported."}, Driver.Shown.ToArray())
             Dim Row As DataRow = DatabaseConnection.GetDataTable("SELECT * FROM Employees WHERE EmployeeCode='E9'").Rows(0)
             Assert.Equal({"9", "Working", "5555", "1234", "2"}, {Row("DeviceCode"), Row("Status"), Row("EmployeeRFIDNumber"), Row("EmployeeDevicePassword"), Row("EmployeeDeviceGroup")})
-            Assert.Equal("10.0.0.9", DatabaseConnection.ExecuteScalar("SELECT d.IpAddress FROM DeviceLogs l JOIN Devices d ON d.DeviceId=l.DeviceId WHERE l.UserId='9'"))
+            Assert.Equal("10.0.0.9,10.0.0.9", DatabaseConnection.ExecuteScalar("SELECT GROUP_CONCAT(d.IpAddress) FROM DeviceLogs l JOIN Devices d ON d.DeviceId=l.DeviceId WHERE l.UserId='9'"))
             Form.txt_filepath.Text = Path.Combine(Db.Folder, "missing.mdb")
             Driver.Click(Form, "btn_TestConnection_Click")
             Assert.StartsWith("Error|Error: The file ", Driver.Shown.Last())

@@ -47,7 +47,7 @@ Public Class Issue7Tests
     End Function
 
     ''' <summary>The rows a data source of the report viewer received.</summary>
-    Private Shared Function Report(ByVal Driver As FormDriver, ByVal Table As String) As DataTable
+    Friend Shared Function Report(ByVal Driver As FormDriver, ByVal Table As String) As DataTable
         Dim Viewer As frmReportViewer = Driver.Forms.OfType(Of frmReportViewer)().Single()
         Return CType(Viewer.rptViewer.LocalReport.DataSources.Single(Function(s) s.Name = "AttendanceDetails_" & Table).Value, DataTable)
     End Function

@@ -10,17 +10,23 @@ Namespace Manage
 
         Private Shared Function Query(ByVal ConnectionString As String, ByVal Sql As String) As DataTable
             Dim Table As New DataTable
-            ' The key a joined table's columns bring along (the Devices key of the logs) is not enforced.
-            Dim Holder As New DataSet With {.EnforceConstraints = False}
-            Holder.Tables.Add(Table)
             Using Connection As Common.DbConnection = DatabaseConnection.OpenOtherDB(ConnectionString)
                 Using Command As Common.DbCommand = Connection.CreateCommand()
                     Command.CommandText = Sql
-                    Table.Load(Command.ExecuteReader())
+                    Call New ReaderAdapter().Load(Table, Command.ExecuteReader())
                 End Using
             End Using
             Return Table
         End Function
+
+        ''' <summary>Fills a table from a reader without the key a joined table's columns bring along (the
+        ''' Devices key of the logs), so that every row stays.</summary>
+        Private Class ReaderAdapter
+            Inherits Common.DataAdapter
+            Public Function Load(ByVal Table As DataTable, ByVal Reader As IDataReader) As Integer
+                Return Fill(Table, Reader)
+            End Function
+        End Class
 
         ''' <summary>The employees of the other database; the second view gives their device details
         ''' (EmployeeCodeInDevice, BioPassword, CardNumber), held in the same rows.</summary>
