@@ -132,6 +132,13 @@ Namespace Manage
             Return CInt(Group.Rows.Cast(Of DataRow)().OrderBy(Function(s) Math.Abs((TimeOn(Day, CStr(s(1))) - CDate(First(0))).TotalMinutes)).First()(0))
         End Function
 
+        ''' <summary>How many minutes before its begin a shift's punches count: the shift's own
+        ''' PunchBeginDuration, else the master settings'; none on a weekly off.</summary>
+        Private Shared Function MinutesBeforeBegin(ByVal Shift As Shift, ByVal Settings As MasterSettings) As Integer
+            If Shift.ShiftId = 1 Then Return 0
+            Return If(Shift.PunchBeginDuration > 0, Shift.PunchBeginDuration, CInt(Val(Settings.PunchBeginDuration)))
+        End Function
+
         Private Shared Function TimeOn(ByVal Day As Date, ByVal Time As String) As Date
             Dim Parsed As Date
             If Not Date.TryParse("2000-01-01 " & Time.Trim(), Parsed) Then Return Day
@@ -198,13 +205,11 @@ Namespace Manage
             ' hours, but none that the day before took and none from where the next day's window begins
             ' (where that is within this day's shift, from halfway between its end and the next begin);
             ' punches closer than MinDiffBetweenTwoPunch minutes to the previous one are repeats.
-            Dim BeforeBegin As Integer = If(Shift.PunchBeginDuration > 0, Shift.PunchBeginDuration, CInt(Val(Settings.PunchBeginDuration)))
-            If Shift.ShiftId = 1 Then BeforeBegin = 0
-            Dim WindowStart As Date = ShiftBegin.AddMinutes(-BeforeBegin)
+            Dim WindowStart As Date = ShiftBegin.AddMinutes(-MinutesBeforeBegin(Shift, Settings))
             Dim NextShift As New Shift With {.ShiftId = DayShiftId(Employee, Settings, Punches, Day.AddDays(1), ShiftEnd, Shift.ShiftId, False)}
             ShiftManagement.GetShiftDetailsById(NextShift, New ErrorObj)
             Dim NextBegin As Date = TimeOn(Day.AddDays(1), NextShift.ShiftBeginTime)
-            Dim WindowEnd As Date = If(NextShift.ShiftId = 1, WindowStart.AddDays(1), NextBegin.AddMinutes(-If(NextShift.PunchBeginDuration > 0, NextShift.PunchBeginDuration, CInt(Val(Settings.PunchBeginDuration)))))
+            Dim WindowEnd As Date = If(NextShift.ShiftId = 1, WindowStart.AddDays(1), NextBegin.AddMinutes(-MinutesBeforeBegin(NextShift, Settings)))
             If WindowEnd < ShiftEnd Then WindowEnd = ShiftEnd.AddMinutes(Math.Max(0, (NextBegin - ShiftEnd).TotalMinutes) / 2)
             If WindowEnd > WindowStart.AddDays(1) Then WindowEnd = WindowStart.AddDays(1)
             Dim DayPunches As New List(Of DataRow)
