@@ -266,7 +266,8 @@ CREATE TABLE Doors (ControllerDoorId INTEGER PRIMARY KEY AUTOINCREMENT, Controll
   EmergencyPassword TEXT DEFAULT '');
 CREATE TABLE ControllerCommands (ControllerCommandId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerId INTEGER NOT NULL, ControllerCommandContent TEXT DEFAULT '',
   CreatedDate DATETIME, ExecutionDate DATETIME, Status TEXT DEFAULT 'Pending');
-CREATE TABLE ControllerLogs (ControllerLogId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerId INTEGER, DoorNumber INTEGER, CardNo TEXT DEFAULT '', EventType TEXT DEFAULT '', LogDate DATETIME);
+CREATE TABLE ControllerLogs (ControllerLogId INTEGER PRIMARY KEY AUTOINCREMENT, ControllerId INTEGER, DoorNumber INTEGER, CardNo TEXT DEFAULT '', UserId TEXT DEFAULT '',
+  InOutState TEXT DEFAULT '', EventType TEXT DEFAULT '', VerifyType TEXT DEFAULT '', LogDate DATETIME, DownloadDate DATETIME);
 CREATE TABLE ControllerHolidays (HolidayId INTEGER PRIMARY KEY AUTOINCREMENT, HolidayName TEXT NOT NULL, HolidayDate DATETIME, HolidayTypeId INTEGER DEFAULT 1, IsAnnualCycle INTEGER DEFAULT 0);
 CREATE TABLE TimeZones (TimeZoneId INTEGER PRIMARY KEY AUTOINCREMENT, TimeZoneName TEXT NOT NULL, Description TEXT DEFAULT '', SundayTiming TEXT DEFAULT '', MondayTiming TEXT DEFAULT '',
   TuesdayTiming TEXT DEFAULT '', WeddayTiming TEXT DEFAULT '', ThursdayTiming TEXT DEFAULT '', FridayTiming TEXT DEFAULT '', SatdayTiming TEXT DEFAULT '',

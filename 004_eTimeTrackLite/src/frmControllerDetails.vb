@@ -604,6 +604,12 @@ Public Class frmControllerDetails
 
             End If
 
+            ' The interlock boxes from the stored code, the reverse of GetInterLock.
+            chk_Door12InterLock.Checked = (objController.InterLock = 1 Or objController.InterLock = 4)
+            chk_Door34InterLock.Checked = (objController.InterLock = 2 Or objController.InterLock = 4)
+            chk_Door123InterLock.Checked = (objController.InterLock = 3)
+            chk_Door1234InterLock.Checked = (objController.InterLock = 5)
+
         Else
             MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If

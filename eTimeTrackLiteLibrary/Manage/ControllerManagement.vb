@@ -88,9 +88,11 @@ Namespace Manage
             End Try
         End Sub
 
+        ''' <summary>The controllers' logs with the controller's name; the filter may name ControllerLogs.ControllerLogId
+        ''' and Controllers.ControllerId.</summary>
         Public Shared Sub GetControllerLogs(ByRef LogView As DataView, ByVal Sort As String, ByVal FilterExpression As String, ByRef ErrObj As ErrorObj)
             Try
-                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT l.*, c.ControllerName FROM ControllerLogs l LEFT JOIN Controllers c ON c.ControllerId=l.ControllerId")
+                Dim Table As DataTable = DatabaseConnection.GetDataTable("SELECT l.*, l.ControllerLogId AS [ControllerLogs.ControllerLogId], l.ControllerId AS [Controllers.ControllerId], c.ControllerName FROM ControllerLogs l LEFT JOIN Controllers c ON c.ControllerId=l.ControllerId")
                 LogView = DatabaseConnection.FilterTable(Table, FilterExpression, Sort).DefaultView
             Catch ex As Exception
                 ErrObj.Message = ex.Message
