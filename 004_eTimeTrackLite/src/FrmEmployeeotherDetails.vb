@@ -67,7 +67,7 @@ Public Class FrmEmployeeotherDetails
         txt_PermanentAddress.Text = objEmployee.PermanentAddress
         txt_placeofBirth.Text = objEmployee.PlaceOfBirth
         txt_ResidentailAddress.Text = objEmployee.ResidentialAddress
-        dtp_DateofBirth.Text = CStr(objEmployee.DOB)
+        dtp_DateofBirth.Value = objEmployee.DOB
         txt_ContactNo.Text = objEmployee.ContactNo
         txt_EmailId.Text = objEmployee.Email
         txt_Remarks.Text = objEmployee.Remarks

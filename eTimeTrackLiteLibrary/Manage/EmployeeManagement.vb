@@ -208,6 +208,8 @@ Namespace Manage
                     Exit Sub
                 End If
                 DatabaseConnection.FillEntity(Employee, Table.Rows(0))
+                ' No date of birth is read as the employee import stores it, 1900-01-01.
+                If Employee.DOB = Nothing Then Employee.DOB = New Date(1900, 1, 1)
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
