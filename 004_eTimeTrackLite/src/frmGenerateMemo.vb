@@ -280,10 +280,10 @@ Public Class frmGenerateMemo
         TargetDataset = New AttendanceDetails
         Dim i As Integer = 0
         Do While dg_EmployeeList.Rows.Count <> i
-            ' A click stores the column's TrueValue "1", while Select All stores the number 1. The
-            ' loose comparison matches both. Cells never touched hold Nothing and count as
+            ' A click stores the Boolean True (-1), while Select All stores the number 1. The loose
+            ' comparison with 0 matches both. Cells never touched hold Nothing and count as
             ' unticked.
-            If dg_EmployeeList.Rows(i).Cells("Check").Value = 1 Then
+            If dg_EmployeeList.Rows(i).Cells("Check").Value <> 0 Then
                 Dim row As DataRow = TargetDataset.Tables("AttendanceLog").NewRow()
                 row("EmployeeCode") = dg_EmployeeList.Rows(i).Cells("EmployeeCode").Value
                 row("EmployeeName") = dg_EmployeeList.Rows(i).Cells("EmployeeName").Value

@@ -67,7 +67,7 @@ Partial Public Class frmReportViewer
     Private Sub Generate_Monthly_Report()
         Dim Target As New AttendanceDetails
         Dim DayFrom As Date = ToDay(FromDate)
-        Dim Days As Integer = CInt(ToDay(ToDate).Subtract(DayFrom).TotalDays) + 1
+        Dim Days As Integer = CInt(ToDay(ToDate).Subtract(DayFrom).TotalDays)
         LoadReportData(FilterExpression, FromDate, ToDate, ObjSourceDataset)
         If ReportName = "Monthly CSV Export Report" Then
             ExportToExcelMonthlySummaryDetailsForSpine(ObjSourceDataset.Tables(0), objEmployeeList)
