@@ -93,7 +93,7 @@ Public Class Issue19Tests
             MakeWeek()
             Dim Rows As DataTable = Issue7Tests.Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Custom Monthly Status Report"}, #3/4/2024#, #3/8/2024#), "EmployeeAttendance")
             Dim Bob As String = CStr(Rows.Select("EmployeeCode='E2'").Single()("LogRecords"))
-            Assert.StartsWith(" Total Duration: 18:30 Hrs. Total OT: 01:30 Hrs. Present: 2 Absent: 3", Bob)
+            Assert.StartsWith(" Total Duration: 17:00 Hrs. Total OT: 01:30 Hrs. Present: 2 Absent: 3", Bob)
             Assert.EndsWith("Late By Days: 0 Early going By Days: 1", Bob)
             Assert.Contains("Late By Days: 1 ", CStr(Rows.Select("EmployeeCode='E3'").Single()("LogRecords")))
             Dim Periodwise As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}

@@ -301,7 +301,7 @@ Public Class Issue5Tests
             Punch(Monday.AddHours(21).AddMinutes(55), "in")
             Punch(Monday.AddDays(1).AddHours(6).AddMinutes(10), "out")
             Dim Row As DataRow = Calculate(EmployeeId, Monday)
-            Assert.Equal({"P", "N", "495", "15"}, {Row("StatusCode"), Row("ShiftSName"), Row("Duration").ToString(), Row("OverTime").ToString()})
+            Assert.Equal({"P", "N", "480", "15"}, {Row("StatusCode"), Row("ShiftSName"), Row("Duration").ToString(), Row("OverTime").ToString()})
             Assert.Equal(Monday.AddDays(1).AddHours(6).AddMinutes(10), CDate(Row("OutTime")))
         End Using
     End Sub

@@ -246,7 +246,6 @@ Namespace Manage
             End If
             If InPunch IsNot Nothing AndAlso OutPunch IsNot Nothing Then
                 Worked = WorkedMinutes(Shift, ShiftBegin, CDate(InPunch(0)), CDate(OutPunch(0)))
-                Log("Duration") = Worked
             End If
 
             ' Late coming and early going against the shift, nothing within the grace minutes.
@@ -271,6 +270,8 @@ Namespace Manage
             If OverTime < Math.Max(Number(Category, "MinOT"), 1) Then OverTime = 0
             If Number(Category, "MaxOT") > 0 Then OverTime = Math.Min(OverTime, Number(Category, "MaxOT"))
             Log("OverTime") = OverTime
+            ' The stored Duration is the time worked less the overtime: the reports add OverTime to it.
+            Log("Duration") = Worked - OverTime
 
             ' Leave and outdoor duty of the day.
             Dim Leaves As DataTable = DatabaseConnection.GetDataTable("SELECT l.*, t.LeaveTypeSName, t.MarkedAs, t.ConsiderHoliday, t.ConsiderWeeklyOff FROM LeaveEntries l JOIN LeaveTypes t ON t.LeaveTypeId=l.LeaveTypeId WHERE l.EmployeeId=@p0 AND l.FromDate<=@p1 AND l.ToDate>=@p1 ORDER BY l.LeaveEntryId DESC", EmployeeId, Day)

@@ -11,7 +11,7 @@ Namespace Manage
         ' in and out punches' date and time, and the loss of shift hours: the minutes of the shift not worked
         ' on a day present.
         Private Const AttendanceSql As String = "SELECT a.*, a.ShiftBeginTime AS BeginTime, a.ShiftEndTime AS EndTime, s.Break1BeginTime, s.Break1EndTime, a.LeaveTypeSName AS LeaveType, " &
-            "a.InTime AS InDateTime, a.OutTime AS OutDateTime, CASE WHEN a.Present>0 AND a.ShiftDuration>a.Duration THEN a.ShiftDuration-a.Duration ELSE 0 END AS LossOfHours, " &
+            "a.InTime AS InDateTime, a.OutTime AS OutDateTime, CASE WHEN a.Present>0 AND a.ShiftDuration>a.Duration+a.OverTime THEN a.ShiftDuration-a.Duration-a.OverTime ELSE 0 END AS LossOfHours, " &
             "IFNULL(CASE WHEN s.Break1<>0 THEN (strftime('%s', s.Break1EndTime) - strftime('%s', s.Break1BeginTime)) / 60 END, 0) AS Break1Duration, " &
             "IFNULL(CASE WHEN s.Break2<>0 THEN (strftime('%s', s.Break2EndTime) - strftime('%s', s.Break2BeginTime)) / 60 END, 0) AS Break2Duration, e.EmployeeCode, e.EmployeeName, e.CompanyId, e.DepartmentId, e.CategoryId, e.Designation, " &
             "e.EmployementType, e.Location, e.Grade, e.Team, e.Gender, e.DOJ, e.ContactNo, e.Email, e.RecordStatus, e.Status AS EmployeeStatus, " &
@@ -59,14 +59,15 @@ Namespace Manage
 
         ''' <summary>P1Status to P3Status of the period-wise report: the shift cut in three equal periods,
         ''' each P when the day's in and out punches cover at least half of it, else A; a day that is not
-        ''' a working day (weekly off, holiday, leave, absent) keeps its status code in all three.</summary>
+        ''' a working day (weekly off, holiday, leave, absent) or misses a punch (1900-01-01) keeps its
+        ''' status code in all three.</summary>
         Private Shared Function AddPeriodStatus(ByVal Table As DataTable) As DataTable
             For p As Integer = 1 To 3
                 Table.Columns.Add("P" & p & "Status", GetType(String))
             Next
             For Each Row As DataRow In Table.Rows
                 Dim Begin, Finish As Date
-                Dim Worked As Boolean = CDbl(Row("Present")) > 0 AndAlso Not IsDBNull(Row("InTime")) AndAlso Not IsDBNull(Row("OutTime")) AndAlso
+                Dim Worked As Boolean = CDbl(Row("Present")) > 0 AndAlso CDate(Row("InTime")).Year > 1900 AndAlso CDate(Row("OutTime")).Year > 1900 AndAlso
                     Date.TryParse(CDate(Row("AttendanceDate")).ToString("yyyy-MM-dd ") & Row("ShiftBeginTime").ToString(), Begin) AndAlso
                     Date.TryParse(CDate(Row("AttendanceDate")).ToString("yyyy-MM-dd ") & Row("ShiftEndTime").ToString(), Finish)
                 If Worked AndAlso Finish <= Begin Then Finish = Finish.AddDays(1)
