@@ -11,7 +11,7 @@ Public Class Issue19Tests
 
     ' Asha (E1) in 09:00, out for lunch 13:00 to 13:30, out 18:00 on the 4th. Bob (E2) 09:00 to 19:30 on
     ' the 4th (1:30 overtime), 09:00 to 17:00 on the 5th (early). Chen (E3) 09:40 (late) to 18:00 on the 4th.
-    Private Shared Sub MakeWeek()
+    Friend Shared Sub MakeWeek()
         Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True}
         MasterSettingsManagement.GetMasterSettingsDetails(Main.ObjMasterSettings, New ErrorObj, True)
         DatabaseConnection.ExecuteNonQuery("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, DOJ) VALUES ('E1','Asha','1','2024-01-01'), ('E2','Bob','2','2024-01-01'), ('E3','Chen','3','2024-01-01')")
@@ -25,7 +25,7 @@ Public Class Issue19Tests
     End Sub
 
     ''' <summary>Shows the filter form, sets its dates and whatever Prepare sets, and presses Generate.</summary>
-    Private Shared Function Generate(ByVal Filter As Form, ByVal FromDate As Date, ByVal ToDate As Date, Optional ByVal Prepare As Action = Nothing) As FormDriver
+    Friend Shared Function Generate(ByVal Filter As Form, ByVal FromDate As Date, ByVal ToDate As Date, Optional ByVal Prepare As Action = Nothing) As FormDriver
         Dim Driver As New FormDriver
         Driver.Run(Filter, Sub() Filter.Show())
         For Each Picker As DateTimePicker In {"Dtp_FromDate", "Dtp_Todate", "dtp_FromDate", "dtp_Todate"}.SelectMany(Function(n) Filter.Controls.Find(n, True)).Cast(Of DateTimePicker)()

@@ -22,13 +22,7 @@ Public Class Issue24aTests
             Assert.Equal("", CalculateAttendenceManagement.CalculateEmployeeAttendance(Id, #12/7/2026#, #12/13/2026#, Nothing, "EmployeeId>0", True, False))
         Next
         Dim Filter As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-        Dim Driver As New FormDriver
-        Driver.Run(Filter, Sub() Filter.Show())
-        Filter.dtp_FromDate.Value = #12/7/2026#
-        Filter.dtp_Todate.Value = #12/13/2026#
-        Filter.drp_ReportType.SelectedItem = ReportType
-        Driver.Click(Filter, "btn_GenerateReport_Click")
-        Filter.Close()
+        Dim Driver As FormDriver = Issue19Tests.Generate(Filter, #12/7/2026#, #12/13/2026#, Sub() Filter.drp_ReportType.SelectedItem = ReportType)
         Return Issue7Tests.Report(Driver, "EmployeeAttendance")
     End Function
 

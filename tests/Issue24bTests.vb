@@ -9,31 +9,15 @@ Imports Xunit
 <Collection("Database")>
 Public Class Issue24bTests
 
-    ' Asha (E1) in on the 4th and on the last day, the 8th; Bob (E2) and Chen (E3) never.
-    Private Shared Sub MakeWeek()
-        Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True}
-        MasterSettingsManagement.GetMasterSettingsDetails(Main.ObjMasterSettings, New ErrorObj, True)
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, DOJ) VALUES ('E1','Asha','1','2024-01-01'), ('E2','Bob','2','2024-01-01'), ('E3','Chen','3','2024-01-01')")
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO Devices (DeviceFName, DeviceSName, DeviceType) VALUES ('Main Gate','MG','Attendance')")
-        DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (1,'1','2024-03-04 09:00:00','in'), (1,'1','2024-03-04 18:00:00','out'), " &
-            "(1,'1','2024-03-08 09:00:00','in'), (1,'1','2024-03-08 18:00:00','out')")
-        For Id As Integer = 1 To 3
-            Assert.Equal("", CalculateAttendenceManagement.CalculateEmployeeAttendance(Id, #3/4/2024#, #3/8/2024#, Nothing, "EmployeeId>0", True, False))
-        Next
-    End Sub
-
     <Fact>
     Public Sub MonthlySummaryPaysTheDaysOfThePeriodLessAbsences()
         Using Db As New TestDatabase
-            MakeWeek()
+            ' Issue 19's week, and Asha (E1) in on its last day, the 8th, too.
+            Issue19Tests.MakeWeek()
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (1,'1','2024-03-08 09:00:00','in'), (1,'1','2024-03-08 18:00:00','out')")
+            Assert.Equal("", CalculateAttendenceManagement.CalculateEmployeeAttendance(1, #3/4/2024#, #3/8/2024#, Nothing, "EmployeeId>0", True, False))
             Dim Filter As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-            Dim Driver As New FormDriver
-            Driver.Run(Filter, Sub() Filter.Show())
-            Filter.Dtp_FromDate.Value = #3/4/2024#
-            Filter.Dtp_Todate.Value = #3/8/2024#
-            Filter.drp_ReportType.SelectedItem = "Summary Report"
-            Driver.Click(Filter, "btn_GenerateReport_Click")
-            Filter.Close()
+            Dim Driver As FormDriver = Issue19Tests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub() Filter.drp_ReportType.SelectedItem = "Summary Report")
             Dim Asha As DataRow = Issue7Tests.Report(Driver, "EmployeeAttendance").Select("EmployeeCode='E1'").Single()
             Assert.Equal({"2", "3", "2"}, {Asha("PresentDays"), Asha("AbsentDays"), Asha("PayDays")})
         End Using
@@ -42,7 +26,7 @@ Public Class Issue24bTests
     <Fact>
     Public Sub MemoGoesToTheEmployeesTickedByAClick()
         Using Db As New TestDatabase
-            MakeWeek()
+            Issue19Tests.MakeWeek()
             Dim Memo As New frmGenerateMemo
             Dim Driver As New FormDriver
             Driver.Run(Memo, Sub() Memo.Show())
@@ -55,9 +39,9 @@ Public Class Issue24bTests
                                                    Return Issue7Tests.Report(Shown, "AttendanceLog").AsEnumerable().Select(Function(r) CStr(r("EmployeeCode"))).ToArray()
                                                End Function
             Memo.dg_EmployeeList.Rows(1).Cells("Check").Value = True
-            Assert.Equal({"E2"}, Preview())
-            Memo.dg_EmployeeList.Rows(2).Cells("Check").Value = True
-            Assert.Equal({"E2", "E3"}, Preview())
+            Assert.Equal({"E3"}, Preview())
+            Memo.dg_EmployeeList.Rows(0).Cells("Check").Value = True
+            Assert.Equal({"E1", "E3"}, Preview())
             Memo.Close()
         End Using
     End Sub
