@@ -17,11 +17,13 @@ Public Class Issue17Tests
         Return Location.BuildingLocationId
     End Function
 
-    Private Shared Sub AddPanel(ByVal Name As String)
+    Friend Shared Function AddPanel(ByVal Name As String, Optional ByVal InterLock As Integer = 0) As Integer
+        Dim Panel As New Controller With {.ControllerName = Name, .Type = "2 Door Panel", .DoorCount = 2, .IsTCTIP = True, .IPAddress = "127.0.0.1", .IPPortNo = "4370", .InterLock = InterLock}
         Dim ErrObj As New ErrorObj
-        ControllerManagement.AddController(New Controller With {.ControllerName = Name, .Type = "2 Door Panel", .DoorCount = 2, .IsTCTIP = True, .IPAddress = "127.0.0.1", .IPPortNo = "4370"}, ErrObj)
+        ControllerManagement.AddController(Panel, ErrObj)
         Assert.Equal("", ErrObj.Message)
-    End Sub
+        Return Panel.ControllerId
+    End Function
 
     ''' <summary>Opens the screen of the main window's handler; the driver closes it once it has shown.</summary>
     Private Shared Function Open(ByVal Driver As FormDriver, ByVal Handler As String) As Form

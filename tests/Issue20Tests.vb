@@ -21,16 +21,22 @@ Public Class Issue20Tests
         Return Form
     End Function
 
+    ''' <summary>Employee 101, Ravi, saved in 004's Employee Details by the administrator; the form stays open.</summary>
+    Friend Shared Function AddInDetails(ByVal Driver As FormDriver) As eTimeTrackLite.frmEmployeeDetails
+        eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .AccessInvisible = True}
+        MasterSettingsManagement.GetMasterSettingsDetails(eTimeTrackLite.Main.ObjMasterSettings, New ErrorObj)
+        Dim Details As New eTimeTrackLite.frmEmployeeDetails With {.objEmployee = New Employee}
+        Driver.Run(Details, Sub() Details.Show())
+        Details.txt_employeeName.Text = "Ravi" : Details.txt_Employeecode.Text = "101" : Details.dtp_DOJ.Value = #1/1/2020#
+        Driver.Click(Details, "btn_save_Click")
+        Return Details
+    End Function
+
     <Fact>
     Public Sub PayslipsAreMadeForEmployeesAddedInDetailsAndImported()
         Using Db As New TestDatabase
-            Dim Err As New ErrorObj, Driver As New FormDriver
-            eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .AccessInvisible = True}
-            MasterSettingsManagement.GetMasterSettingsDetails(eTimeTrackLite.Main.ObjMasterSettings, Err)
-            Dim Details As New eTimeTrackLite.frmEmployeeDetails With {.objEmployee = New Employee}
-            Driver.Run(Details, Sub() Details.Show())
-            Details.txt_employeeName.Text = "Ravi" : Details.txt_Employeecode.Text = "101" : Details.dtp_DOJ.Value = #1/1/2020#
-            Driver.Click(Details, "btn_save_Click")
+            Dim Driver As New FormDriver
+            Dim Details As eTimeTrackLite.frmEmployeeDetails = AddInDetails(Driver)
 
             Dim Excel As New Microsoft.Office.Interop.Excel.Application
             Dim Book As Microsoft.Office.Interop.Excel.Workbook = Excel.Workbooks.Add()

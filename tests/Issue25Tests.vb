@@ -8,14 +8,6 @@ Imports Xunit
 <Collection("Database")>
 Public Class Issue25Tests
 
-    Private Shared Function AddPanel(ByVal Name As String, Optional ByVal InterLock As Integer = 0) As Integer
-        Dim Panel As New Controller With {.ControllerName = Name, .Type = "2 Door Panel", .DoorCount = 2, .IsTCTIP = True, .IPAddress = "127.0.0.1", .IPPortNo = "4370", .InterLock = InterLock}
-        Dim ErrObj As New ErrorObj
-        ControllerManagement.AddController(Panel, ErrObj)
-        Assert.Equal("", ErrObj.Message)
-        Return Panel.ControllerId
-    End Function
-
     ''' <summary>A row as the controllers' own service writes it.</summary>
     Private Shared Sub AddLog(ByVal ControllerId As Integer, ByVal UserId As String, ByVal EventType As String)
         DatabaseConnection.ExecuteNonQuery("INSERT INTO ControllerLogs (ControllerId, DoorNumber, UserId, InOutState, EventType, VerifyType, LogDate, DownloadDate) VALUES (@p0,1,@p1,'In',@p2,'Card',@p3,@p4)",
@@ -25,8 +17,8 @@ Public Class Issue25Tests
     <Fact>
     Public Sub OnlineDownloaderListsTheTickedControllersLogs()
         Using Db As New TestDatabase
-            AddLog(AddPanel("Panel 1"), "7", "Normal Punch Open")
-            Dim Second As Integer = AddPanel("Panel 2")
+            AddLog(Issue17Tests.AddPanel("Panel 1"), "7", "Normal Punch Open")
+            Dim Second As Integer = Issue17Tests.AddPanel("Panel 2")
             AddLog(Second, "8", "Illegal access")
             AddLog(Second, "9", "Normal Punch Open")
             Dim Driver As New FormDriver
@@ -49,7 +41,7 @@ Public Class Issue25Tests
     <Fact>
     Public Sub EditedControllerKeepsItsInterlock()
         Using Db As New TestDatabase
-            AddPanel("Panel 1", 1)
+            Issue17Tests.AddPanel("Panel 1", 1)
             Dim Driver As New FormDriver
             Driver.Click(New eTimeTrackLite.frmMain, "ToolStripMenuItem15_Click")
             Dim Form As eTimeTrackLite.frmControllers = Driver.Forms(0)

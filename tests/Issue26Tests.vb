@@ -1,8 +1,5 @@
 Imports Xunit
-Imports eTimeTrackLiteLibrary.Data.Admin
-Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Data.Master
-Imports eTimeTrackLiteLibrary.Manage
 
 ''' <summary>Issue 26: Employee Details -> Other Details opens, saves and shows again.</summary>
 <Collection("Database")>
@@ -11,13 +8,8 @@ Public Class Issue26Tests
     <Fact>
     Public Sub OtherDetailsOpenSaveAndShowAgainForAnEmployeeMadeInDetails()
         Using Db As New TestDatabase
-            Dim Err As New ErrorObj, Driver As New FormDriver
-            eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .AccessInvisible = True}
-            MasterSettingsManagement.GetMasterSettingsDetails(eTimeTrackLite.Main.ObjMasterSettings, Err)
-            Dim Details As New eTimeTrackLite.frmEmployeeDetails With {.objEmployee = New Employee}
-            Driver.Run(Details, Sub() Details.Show())
-            Details.txt_employeeName.Text = "Ravi" : Details.txt_Employeecode.Text = "101" : Details.dtp_DOJ.Value = #1/1/2020#
-            Driver.Click(Details, "btn_save_Click")
+            Dim Driver As New FormDriver
+            Dim Details As eTimeTrackLite.frmEmployeeDetails = Issue20Tests.AddInDetails(Driver)
             Dim Edit As New eTimeTrackLite.frmEmployeeDetails With {.objEmployee = New Employee With {.EmployeeId = Details.objEmployee.EmployeeId}}
             Driver.Run(Edit, Sub() Edit.Show())
 
