@@ -45,6 +45,7 @@ Namespace Manage
                 For Each Row As DataRow In Table.Rows
                     Dim Employee As New Employee
                     DatabaseConnection.FillEntity(Employee, Row)
+                    If Employee.DOB = Nothing Then Employee.DOB = New Date(1900, 1, 1)
                     EmployeeIdList.Add(Employee)
                 Next
                 If EmployeeTable IsNot Nothing Then EmployeeTable.Merge(Table)
@@ -130,6 +131,7 @@ Namespace Manage
                 End If
                 DatabaseConnection.FillEntity(Employee, Table.Rows(0))
                 If Employee.DOR = NoResignDate Then Employee.DOR = Nothing
+                If Employee.DOB = Nothing Then Employee.DOB = New Date(1900, 1, 1)
                 Dim Logo As Object = DatabaseConnection.ExecuteScalar("SELECT Logo FROM Companies WHERE CompanyId=@p0", Employee.CompanyId)
                 Employee.CompanyLogo = If(Logo Is Nothing, Nothing, CType(Logo, Byte()))
             Catch ex As Exception
