@@ -61,6 +61,7 @@ Public Class frmAddLoanDetails
                 MessageBox.Show("Loan added Successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Auto repayment becomes available only after the loan has been added.
                 LinkLabel1.Visible = True
+                btn_add.Text = "Update"
                 IsDirty = True
 
 
@@ -248,13 +249,15 @@ Public Class frmAddLoanDetails
 
     End Sub
     Private Sub CalculateTotalAmount()
-        If (txt_LoanAmount.Text <> "" And txt_interest.Text <> "") Then
+        Dim amount As Double
+        Dim interest As Double
+        If (Double.TryParse(txt_LoanAmount.Text, amount) And Double.TryParse(txt_interest.Text, interest)) Then
 
             ' Interest is applied once to the amount, with no term. E.g. 10000 at 12 gives 10000 +
             ' 1200 = 11200.
-            txt_TotalAmount.Text = CDbl(txt_LoanAmount.Text) + (CDbl(txt_LoanAmount.Text) * CDbl(txt_interest.Text) / 100)
+            txt_TotalAmount.Text = amount + (amount * interest / 100)
         Else
-            ' If either field is blank, the total is 0 rather than a partial result.
+            ' If either field is blank or not a number, the total is 0 rather than a partial result.
             txt_TotalAmount.Text = 0
         End If
 
