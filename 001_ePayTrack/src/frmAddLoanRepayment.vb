@@ -42,6 +42,10 @@ Public Class frmAddLoanRepayment
     Private Sub btn_addRepayment_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_addRepayment.Click
 
         Dim objErr As New ErrorObj
+        If Not IsNumeric(txt_TotalAmount.Text) Then
+            MessageBox.Show("Please enter a valid amount.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         objLoanRepayment.TotalAmount = txt_TotalAmount.Text
         objLoanRepayment.IsAutoDeduct = Chk_AutoDeduct.Checked
         objLoanRepayment.Remarks = txt_RepaymentRemarks.Text
