@@ -78,48 +78,61 @@ Public Class frmAddPaySlip
         If Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Then e.Handled = False 'Allow Backspace and decimal point
     End Sub
 
-    Private Sub txt_basic_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_basic.KeyPress
+    Private Sub ValidateTextBoxForNumericValue(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ValidateTextBoxForNumericValue(e)
+        ' A '.' is let through only when the box holds no '.' yet.
+        Dim txt As TextBox = TryCast(sender, TextBox)
+        If txt Is Nothing OrElse e.KeyChar <> "."c Then Exit Sub
+        Dim rest As String = txt.Text.Remove(txt.SelectionStart, txt.SelectionLength)
+        If rest.Contains(".") Then e.Handled = True
+    End Sub
+
+    Private Sub txt_basic_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_basic.KeyPress
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_Conveyance_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Conveyance.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_DA_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_DA.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_HRA_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_HRA.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_absentdays_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_absentdays.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_ESIC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_ESIC.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_LopPerDay_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_LopPerDay.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_OtperHour_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_OtperHour.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_PF_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_PF.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_PT_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_PT.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub txt_TDS_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_TDS.KeyPress
-        ValidateTextBoxForNumericValue(e)
+        ValidateTextBoxForNumericValue(sender, e)
+    End Sub
+
+    Private Sub txt_LWOP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_LWOP.KeyPress
+        ValidateTextBoxForNumericValue(sender, e)
     End Sub
 
     Private Sub LoadDetails()
@@ -327,6 +340,9 @@ Public Class frmAddPaySlip
 
     Private Sub txt_OTHours_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_OTHours.KeyPress
         ValidateTextBoxForNumericValue(e)
+        ' Hours and minutes are typed as "h:mm", so ':' is let through and '.' is not.
+        If e.KeyChar = ":"c Then e.Handled = False
+        If e.KeyChar = "."c Then e.Handled = True
     End Sub
 
     Private Sub SelectrowinDeduction()
@@ -392,7 +408,7 @@ Public Class frmAddPaySlip
     End Sub
 
     Private Sub CalculateTotalLOP()
-        If txt_absentdays.Text <> "" And txt_LWOP.Text <> "" And txt_LopPerDay.Text <> "" Then
+        If IsNumeric(txt_absentdays.Text) And IsNumeric(txt_LWOP.Text) And IsNumeric(txt_LopPerDay.Text) Then
             ' Total LOP is (absent days + LWOP days) * LOP per day. For example, (2 + 1) * 500 =
             ' 1500.00. If any of the three is empty, the total is 0.
             txt_TotalLOP.Text = Math.Round((CType(txt_absentdays.Text, Double) + CType(txt_LWOP.Text, Double)) * CType(txt_LopPerDay.Text, Double), 2)
@@ -402,14 +418,14 @@ Public Class frmAddPaySlip
     End Sub
 
     Private Sub CalculateTotalEarning()
-        If txt_basic.Text <> "" And txt_HRA.Text <> "" And txt_DA.Text <> "" And txt_Conveyance.Text <> "" And txt_totalOT.Text <> "" Then
+        If IsNumeric(txt_basic.Text) And IsNumeric(txt_HRA.Text) And IsNumeric(txt_DA.Text) And IsNumeric(txt_Conveyance.Text) And IsNumeric(txt_totalOT.Text) Then
             ' This runs only when all five fields are non-empty. Otherwise the previous total
             ' stays on screen.
             txt_TotalEarning.Text = Math.Round(TotalGridEarning + CType(txt_basic.Text, Double) + CType(txt_HRA.Text, Double) + CType(txt_DA.Text, Double) + CType(txt_Conveyance.Text, Double) + CType(txt_totalOT.Text, Double), 2)
         End If
     End Sub
     Private Sub CalculateTotalDeduction()
-        If txt_TDS.Text <> "" And txt_ESIC.Text <> "" And txt_PF.Text <> "" And txt_PT.Text <> "" And txt_TotalLOP.Text <> "" Then
+        If IsNumeric(txt_TDS.Text) And IsNumeric(txt_ESIC.Text) And IsNumeric(txt_PF.Text) And IsNumeric(txt_PT.Text) And IsNumeric(txt_TotalLOP.Text) Then
             ' This runs only when all five fields are non-empty. Otherwise the previous total
             ' stays on screen.
             txt_TotalDeductions.Text = Math.Round(TotalGridDeduction + CType(txt_TDS.Text, Double) + CType(txt_ESIC.Text, Double) + CType(txt_PF.Text, Double) + CType(txt_PT.Text, Double) + CType(txt_TotalLOP.Text, Double), 2)
@@ -475,7 +491,7 @@ Public Class frmAddPaySlip
     End Sub
 
     Private Sub txt_NetSalary_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_NetSalary.TextChanged
-        If CType(txt_NetSalary.Text, Double) > 0 Then
+        If CType(txt_NetSalary.Text, Double) >= 0 Then
             lbl_NetSalary.Text = CommonFunctions.ConvertNumberInWords(CType(txt_NetSalary.Text, Double))
         Else
             ' The words helper always receives a non-negative amount. The sign is shown only
