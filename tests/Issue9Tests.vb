@@ -329,7 +329,7 @@ Public Class Issue9Tests
             Driver.Click(Form, "btn_addRepayment_Click")
             Assert.Equal({"Success|Loan Repayment Added Successfully."}, Driver.Shown)
             Dim Repayments As DataTable = DatabaseConnection.GetDataTable("SELECT RepaymentMonth, RepaymentYear, TotalAmount, IsAutoDeduct FROM LoanRepayments ORDER BY LoanRepaymentId")
-            Assert.Equal({"11/2025/333/1", "12/2025/333/1", "1/2026/333/1"}, Repayments.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1) & "/" & CDbl(r(2)) & "/" & r(3)).ToArray())
+            Assert.Equal({"11/2025/333/1", "12/2025/333/1", "1/2026/334/1"}, Repayments.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1) & "/" & CDbl(r(2)) & "/" & r(3)).ToArray())
 
             Dim Reversed As New ePayTrack.frmAutoRepaymentEntry
             Driver.Run(Reversed, Sub() Reversed.Show())

@@ -1,7 +1,8 @@
 Public Class frmAutoRepaymentEntry
 
     ''' <summary>
-    ''' Set only after every month is added with no error message.
+    ''' Set after every month is added with no error message, or when a later month fails after
+    ''' earlier months were added.
     ''' </summary>
     Public IsDirty As Boolean = False
     Public objLoanRepayment As eTimeTrackLiteLibrary.Data.Master.LoanRepayment = New eTimeTrackLiteLibrary.Data.Master.LoanRepayment()
@@ -30,18 +31,30 @@ Public Class frmAutoRepaymentEntry
             Exit Sub
         End If
 
-        ' "/" yields a Double that is rounded when stored in an Integer, so the monthly amounts
-        ' may not add up to the total: 1000 over 3 months gives 333 each, 999 overall.
-        amount = CInt(txt_TotalAmount.Text) / noOfMonths
-        objLoanRepayment.TotalAmount = amount
+        ' Each month takes an equal share of what remains, so the monthly amounts add up to the
+        ' total: 1000 over 3 months gives 333, 333 and 334.
+        Dim totalValue As Double
+        If Not Double.TryParse(txt_TotalAmount.Text, totalValue) Then
+            MessageBox.Show("Enter a valid total amount.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        Dim remainingAmount As Integer = CInt(totalValue)
+        Dim added As Boolean = False
         objLoanRepayment.IsAutoDeduct = True
         objLoanRepayment.Remarks = ""
-        ' The same object is sent for every month, with only its month and year changed.
+        ' The same object is sent for every month, with only its amount, month and year changed.
         While (noOfMonths <> 0)
+            amount = remainingAmount \ noOfMonths
+            objLoanRepayment.TotalAmount = amount
             objLoanRepayment.RepaymentMonth = sDate.Month
             objLoanRepayment.RepaymentYear = sDate.Year
 
             eTimeTrackLiteLibrary.Manage.LoanRepaymentManagement.AddLoanRepayment(objLoanRepayment, objError)
+            If objError.Message <> "" Then
+                Exit While
+            End If
+            added = True
+            remainingAmount -= amount
             noOfMonths -= 1
             sDate = DateAdd(DateInterval.Month, 1, sDate)
         End While
@@ -51,6 +64,7 @@ Public Class frmAutoRepaymentEntry
             IsDirty = True
             Me.Close()
         Else
+            IsDirty = added
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
