@@ -103,6 +103,11 @@ Public Class frmDeductableDetails
         Else
             SalaryStructureManagement.GetSalaryDeductableDetailsById(objDeductableDetails, objErr)
         End If
+        If objErr.Message <> "" Then
+            MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
         Chk_IsTaxable.Checked = objDeductableDetails.IsTaxable
         ' The amount passes through Double, so a stored 1500.50 is shown as "1500.5".
         txt_Amount.Text = CDbl(objDeductableDetails.Amount)
