@@ -29,6 +29,7 @@ Public Class frmEmployeePayDetails
 
     Private Sub LoadDetails()
         ''load the details based on employee id
+        objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeePayDetailsByEmployeeId(objEmployeePayDetails, objError)
 
         ' On failure the fields keep their designer defaults and the salary grid is not loaded.
@@ -81,6 +82,7 @@ Public Class frmEmployeePayDetails
 
         objEmployeePayDetails.PFNumber = txt_PFno.Text
         objEmployeePayDetails.PFScheme = drp_PFScheme.Text
+        objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
 
         ' A zero EmployeePayDetailId means no pay record exists yet, so one is added instead of
         ' updated.
