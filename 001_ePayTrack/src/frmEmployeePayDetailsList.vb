@@ -154,5 +154,6 @@ Public Class frmEmployeePayDetailsList
             SelectItemRowInDatagrid(Dg_SalaryStructure, obj.objEmployeePayDetails.EmployeeId)
             Dg_SalaryStructure.Select()
         End If
+        obj.Dispose()
     End Sub
 End Class
