@@ -12,6 +12,7 @@ Public Class frmEmployeePayslip
     Dim InitialgridCallFlag As Boolean = False
     Dim FilterFlag As Boolean = False
     Dim AscDssc As String = " Asc"
+    Dim AttendanceErrorFlag As Boolean = False
     Dim objdataview As New DataView
 
 #Region "Form Events"
@@ -208,12 +209,12 @@ Public Class frmEmployeePayslip
         ' always ends with "EmployeeId >0 ", so the added " and" joins cleanly.
         filterExperession = FilterExpression & " and PayslipDate = #" & dateStrings.ToString("yyyy-MM-dd") & "# "
         PayslipManagement.GetPayslipListwithFilterExpression(PayslipDatatable, filterExperession, objLoginUser.CompanyIdList, objError)
-        PayslipDatatable.Table.PrimaryKey = New DataColumn() {PayslipDatatable.Table.Columns("EmployeeId,PayslipRecordId,PayslipDate")}
 
         If objError.Message <> "" Then
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        PayslipDatatable.Table.PrimaryKey = New DataColumn() {PayslipDatatable.Table.Columns("EmployeeId,PayslipRecordId,PayslipDate")}
         ' These columns must match the DataPropertyName values set on the grid columns. TotalOT
         ' feeds the OT column and TotalLOP feeds the LOP column.
         ObjDataView.Table.Columns.Add("Basic")
@@ -354,6 +355,9 @@ Public Class frmEmployeePayslip
         End If
 
         getAttendancedata(EmployeeId, AbsentDays, OTDuration, LWoPDays)
+        If AttendanceErrorFlag Then
+            Exit Sub
+        End If
         If SalaryStructuredv.Count > 0 Then
 
             ' Proration applies only when a salary structure was found and at least part of a day
@@ -411,6 +415,10 @@ Public Class frmEmployeePayslip
             If SalaryStructureId <> 0 Then
                 SalaryStructureManagement.GetSalaryEarningListBySalaryStructureId(SalaryStructureearningdv, SalaryStructureId, objError)
                 SalaryStructureManagement.GetSalaryDeductableListBySalaryStructureId(SalaryStructuredeductabledv, SalaryStructureId, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
 
 
                 While SalaryStructureearningdv.Count > Index
@@ -421,6 +429,10 @@ Public Class frmEmployeePayslip
                     objEarning.EarningType = CType(SalaryStructureearningdv.Item(Index)("EarningType"), String)
                     objEarning.IsTaxable = CType(CType(SalaryStructureearningdv.Item(Index)("IsTaxable"), Integer), String)
                     PayslipManagement.AddPaySlipEarning(objEarning, objError)
+                    If objError.Message <> "" Then
+                        MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     ObjDataView.Item(RowIndex)("TotalEarning") = CType(ObjDataView.Item(RowIndex)("TotalEarning"), Double) + CType(SalaryStructureearningdv.Item(Index)("Amount"), Double)
                     Index += 1
                 End While
@@ -433,6 +445,10 @@ Public Class frmEmployeePayslip
                     objEarning.DeductionType = CType(SalaryStructuredeductabledv.Item(Index)("DeductionType"), String)
                     objEarning.IsTaxable = CType(CType(SalaryStructuredeductabledv.Item(Index)("IsTaxable"), Integer), String)
                     PayslipManagement.AddPaySlipDeductable(objEarning, objError)
+                    If objError.Message <> "" Then
+                        MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     ObjDataView.Item(RowIndex)("TotalDeduction") = CType(ObjDataView.Item(RowIndex)("TotalDeduction"), Double) + CType(SalaryStructuredeductabledv.Item(Index)("Amount"), Double)
                     Index += 1
                 End While
@@ -549,7 +565,7 @@ Public Class frmEmployeePayslip
             FilterExpression = FilterExpression & " EmployeesStatus = '" & drp_status.SelectedItem & "' And "
         End If
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" + drp_EmploymentType.SelectedItem + "' And "
+            FilterExpression = FilterExpression & " EmployementType = '" & Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") & "' And "
         End If
         If drp_designation.Text <> "All" Then
             FilterExpression = FilterExpression + " Designation = '" & drp_designation.Text.Replace("'", "''") & "' And "
@@ -595,6 +611,9 @@ Public Class frmEmployeePayslip
 #End Region
 
     Private Sub EditToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
+        If dg_EmployeePayslip.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
         Dim objPayslip As New frmAddPaySlip
 
         ' MultiSelect is False on the grid, so SelectedRows(0) is the only selected row.
@@ -682,8 +701,8 @@ Public Class frmEmployeePayslip
             Me.UnFreezedToolStripMenuItem.Enabled = False
         Else
             Me.EditToolStripMenuItem.Enabled = False
-            Me.FreezedToolStripMenuItem.Enabled = True
-            Me.UnFreezedToolStripMenuItem.Enabled = True
+            Me.FreezedToolStripMenuItem.Enabled = (IsCheckValue <> 0)
+            Me.UnFreezedToolStripMenuItem.Enabled = (IsCheckValue <> 0)
         End If
 
     End Sub
@@ -720,7 +739,11 @@ Public Class frmEmployeePayslip
             End If
             Index += 1
         End While
+        objError = New Data.Common.ErrorObj
         PayslipManagement.UpdatePayslipStatus(Status, PayslipRecordId, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
     End Sub
     ''' <summary>
@@ -733,6 +756,7 @@ Public Class frmEmployeePayslip
         Dim objError As New Data.Common.ErrorObj
         Dim todate As Date
         Dim filterExpressionAttendence As String
+        AttendanceErrorFlag = False
         Absentdays = 0
         OTDuration = 0
         LWoPDays = 0
@@ -749,6 +773,11 @@ Public Class frmEmployeePayslip
         filterExpressionAttendence = ""
         filterExpressionAttendence = "EmployeeId=" & EmployeeId
         AttendenceManagement.GetEmployeeAttendenceDetails(FromDate, todate, AttendanceDetailTable, objLoginUser.CompanyIdList, filterExpressionAttendence, objLoginUser.AccessInvisible, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            AttendanceErrorFlag = True
+            Exit Sub
+        End If
         While AttendanceDetailTable.Count <> Index
 
             ' A leave day counts as leave without pay only when its leave type is marked "Absent".
@@ -758,6 +787,11 @@ Public Class frmEmployeePayslip
                 objleavetype = New Data.Master.LeaveType
                 objleavetype.LeaveTypeId = CType(AttendanceDetailTable.Item(Index)("LeaveTypeId"), Integer)
                 LeaveTypeManagement.GetLeaveTypeDetailsById(objleavetype, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    AttendanceErrorFlag = True
+                    Exit Sub
+                End If
                 If objleavetype.MarkedAs = "Absent" Then
                     LWoPDays = LWoPDays + CType(AttendanceDetailTable.Item(Index)("LeaveDuration"), Double)
                 End If
@@ -790,6 +824,10 @@ Public Class frmEmployeePayslip
                 Dim PayslipRecordId As Integer = CType(dg_EmployeePayslip.Rows(Index).Cells("PaySlipRecordId").Value, Integer)
                 Dim EmployeeId As Integer = CType(dg_EmployeePayslip.Rows(Index).Cells("Id").Value, Integer)
                 PayslipManagement.DeletePayslip(PayslipRecordId, obejErr)
+                If obejErr.Message <> "" Then
+                    MessageBox.Show(obejErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit While
+                End If
                 ' This writes into objdataview at the grid row index, so it relies on grid rows
                 ' and view rows being in the same order.
                 CreatePayslipRecord(objdataview, EmployeeId, Index)
@@ -797,7 +835,9 @@ Public Class frmEmployeePayslip
             Index += 1
         End While
         chk_CheckAll.Checked = False
-        MessageBox.Show("Payslip details Recalculated successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If obejErr.Message = "" Then
+            MessageBox.Show("Payslip details Recalculated successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
         ' The grid is reloaded so it shows the stored records after the rebuild.
         PopulateDataGrid()
     End Sub
