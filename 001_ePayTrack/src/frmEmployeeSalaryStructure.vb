@@ -299,6 +299,7 @@ Public Class frmEmployeeSalaryStructure
         objSalaryStructure.IsESICFloating = Me.Chk_IsFloatingESIC.Checked
 
         ' Update versus add is decided only by whether SalaryStructureId is 0.
+        objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         If objSalaryStructure.SalaryStructureId <> 0 Then
 
             eTimeTrackLiteLibrary.Manage.SalaryStructureManagement.UpdateSalaryStructure(objSalaryStructure, objError)
@@ -462,6 +463,7 @@ Public Class frmEmployeeSalaryStructure
     Private Sub PopulateDeductableDatagrid()
         ' A local view is used so the formula list held in the field objDataView is not replaced.
         Dim objDataView As New DataView
+        objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         eTimeTrackLiteLibrary.Manage.SalaryStructureManagement.GetSalaryDeductableListBySalaryStructureId(objDataView, objSalaryStructure.SalaryStructureId, objError)
         If objError.Message <> "" Then
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -482,6 +484,7 @@ Public Class frmEmployeeSalaryStructure
 
     Private Sub PopulateEarningDatagrid()
         Dim objDataView As New DataView
+        objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         eTimeTrackLiteLibrary.Manage.SalaryStructureManagement.GetSalaryEarningListBySalaryStructureId(objDataView, objSalaryStructure.SalaryStructureId, objError)
         If objError.Message <> "" Then
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
