@@ -26,6 +26,10 @@ Public Class frmPayrollFormulasettings
     ''' Rows added while this window is open are not in it.
     ''' </summary>
     Dim objDataView As New DataView
+    ''' <summary>
+    ''' Names of rows added while this window is open.
+    ''' </summary>
+    Dim AddedFormulaNames As New System.Collections.Generic.List(Of String)
     Private Sub frmPayrollsettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Setting every dropdown to Manual first selects an item, which raises
         ' SelectedIndexChanged and disables the "..." buttons. The designer leaves those buttons
@@ -42,6 +46,11 @@ Public Class frmPayrollFormulasettings
         drp_LOPPerDaySettingType.Text = "Manual"
         ObjError = New Data.Common.ErrorObj
         Manage.PayrollFormulaManagement.GetPayrollFormulaList(objDataView, ObjError)
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK)
+            Button10.Enabled = False
+            Exit Sub
+        End If
 
         ' An empty view leaves every component on Manual. If two rows share a name, the later one
         ' wins.
@@ -355,14 +364,16 @@ Public Class frmPayrollFormulasettings
         Return False
     End Function
     ''' <summary>
-    ''' Updates a row if the name was present when the window loaded, and adds one otherwise.
+    ''' Updates a row if the name was present when the window loaded or was added since, and adds
+    ''' one otherwise.
     ''' </summary>
-    Private Sub SaveFormula(objPayrollFormula As Data.Master.PayrollFormula, ObjError As Data.Common.ErrorObj)
+    Private Sub SaveFormula(objPayrollFormula As Data.Master.PayrollFormula, ByRef ObjError As Data.Common.ErrorObj)
         ObjError = New Data.Common.ErrorObj
-        If CheckFormulaExistsOrNot(objPayrollFormula.FormulaName) Then
+        If CheckFormulaExistsOrNot(objPayrollFormula.FormulaName) OrElse AddedFormulaNames.Contains(objPayrollFormula.FormulaName) Then
             Manage.PayrollFormulaManagement.UpdatePayrollFormula(objPayrollFormula, ObjError)
         Else
             Manage.PayrollFormulaManagement.AddPayrollFormula(objPayrollFormula, ObjError)
+            If ObjError.Message = "" Then AddedFormulaNames.Add(objPayrollFormula.FormulaName)
         End If
     End Sub
 
@@ -370,7 +381,7 @@ Public Class frmPayrollFormulasettings
     ''' Only the name is passed to the delete call, so FormulaValue has no effect here. The delete
     ''' runs even if no row of that name exists.
     ''' </summary>
-    Private Sub DeleteFormula(objPayrollFormula As Data.Master.PayrollFormula, ObjError As Data.Common.ErrorObj)
+    Private Sub DeleteFormula(objPayrollFormula As Data.Master.PayrollFormula, ByRef ObjError As Data.Common.ErrorObj)
         ObjError = New Data.Common.ErrorObj
         Manage.PayrollFormulaManagement.DeletePayrollFormula(objPayrollFormula.FormulaName, ObjError)
     End Sub
