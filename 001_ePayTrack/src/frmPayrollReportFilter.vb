@@ -517,6 +517,7 @@ Public Class frmPayrollReportFilter
             objReport.ShowCompanyLogo = strShowLogo
             objReport.BringToFront()
             objReport.ShowDialog()
+            objReport.Dispose()
         Else
             btn_GenerateReport.Enabled = True
             Exit Sub
