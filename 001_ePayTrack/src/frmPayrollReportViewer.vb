@@ -408,7 +408,7 @@ Public Class frmPayrollReportViewer
             ' 300 = 1700, give a net salary of 14800.
             NetSalary = Earning - Deduction
 
-            If NetSalary > 0 Then
+            If NetSalary >= 0 Then
                 strNetsalaryInWords = eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(NetSalary)
             Else
                 strNetsalaryInWords = "Negative " & eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(Math.Abs(NetSalary))
@@ -509,7 +509,7 @@ Public Class frmPayrollReportViewer
             End While
             NetSalary = Earning - Deduction
 
-            If NetSalary > 0 Then
+            If NetSalary >= 0 Then
                 strNetsalaryInWords = eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(NetSalary)
             Else
                 strNetsalaryInWords = "Negative " & eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(Math.Abs(NetSalary))
@@ -618,7 +618,7 @@ Public Class frmPayrollReportViewer
                 End While
                 NetSalary = Earning - Deduction
 
-                If NetSalary > RowIndex Then
+                If NetSalary >= 0 Then
                     strNetsalaryInWords = eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(NetSalary)
                 Else
                     strNetsalaryInWords = "Negative " & eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(Math.Abs(NetSalary))
@@ -678,7 +678,7 @@ Public Class frmPayrollReportViewer
 
                         Index += 1
                     End While
-                Else
+                ElseIf Index = 0 Then
                     CreateRowsForYearlyPayDetails(TargetDataset, ObjEmployee, PayDetails, objPaySlip, "", "", "", "", "", "", 0)
                 End If
                 RowIndex += 1
@@ -742,7 +742,7 @@ Public Class frmPayrollReportViewer
             End While
             NetSalary = Earning - Deduction
 
-            If NetSalary > 0 Then
+            If NetSalary >= 0 Then
                 strNetsalaryInWords = eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(NetSalary)
             Else
                 strNetsalaryInWords = "Negative " & eTimeTrackLiteLibrary.Utilities.CommonFunctions.ConvertNumberInWords(Math.Abs(NetSalary))
@@ -1011,14 +1011,14 @@ Public Class frmPayrollReportViewer
 
 
             Dim objEmpLeaveListView As New DataView
-            ' This is today's date with no time part. It decides whether the attendance year
-            ' starting in FromDate's year has begun yet.
-            Dim AttDate As Date = CDate(Now().Year & "-" & Now().Month & "-" & Now().Day)
+            ' This is the report's FromDate with no time part. It decides whether the attendance
+            ' year starting in FromDate's year has begun yet.
+            Dim AttDate As Date = CDate(FromDate).Date
             Dim WhereClause As String = ""
             Dim AttYearStartDate As Date = CDate(CDate(FromDate).Year & "-" & Main.ObjMasterSettings.AttendanceYearStartMonth & "-" & Main.ObjMasterSettings.AttendanceYearStartDate)
             Dim StartYear As String = ""
-            ' If today is before this year's start, the window moves back one year. For example,
-            ' with the start set to month 4 day 1 and today in month 2, the window starts on day 1
+            ' If FromDate is before this year's start, the window moves back one year. For example,
+            ' with the start set to month 4 day 1 and FromDate in month 2, the window starts on day 1
             ' of month 4 of FromDate's year minus one.
             If AttDate < AttYearStartDate Then
                 AttYearStartDate = CDate(CDate(FromDate).Year - 1 & "-" & Main.ObjMasterSettings.AttendanceYearStartMonth & "-" & Main.ObjMasterSettings.AttendanceYearStartDate)
