@@ -62,6 +62,7 @@ Public Class frmPayrollYearlySummaryReport
     End Sub
 
     Private Sub LoadDepartment()
+        objError = New Data.Common.ErrorObj
         Dim ArrayListDepartments As New ArrayList
 
         Manage.DepartmentManagement.GetDepartmentNamesList(ArrayListDepartments, objError)
@@ -403,12 +404,14 @@ Public Class frmPayrollYearlySummaryReport
             If objError.Message <> "" Then
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 btn_GenerateReport.Enabled = True
+                PayrollReportViewer.Dispose()
                 Exit Sub
             Else
                 ' An empty result stops here, so the viewer never opens with no employees.
                 If arlEmployeeList.Count <= 0 Then
                     MessageBox.Show("No Record Found", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     btn_GenerateReport.Enabled = True
+                    PayrollReportViewer.Dispose()
                     Exit Sub
                 End If
             End If
@@ -426,8 +429,10 @@ Public Class frmPayrollYearlySummaryReport
             PayrollReportViewer.BringToFront()
             ' Modal, so the button is re-enabled only after the viewer closes.
             PayrollReportViewer.ShowDialog()
+            PayrollReportViewer.Dispose()
         Else
             btn_GenerateReport.Enabled = True
+            PayrollReportViewer.Dispose()
             Exit Sub
         End If
         btn_GenerateReport.Enabled = True
