@@ -62,7 +62,7 @@ Public Class Frm_MailSettings
             Main.MailSettings_ForDeviceStatus_Hour_Interval = NUD_DeviceStatus.Value
             Main.MailSettings_ForDeviceLogCount = Chk_LogCountStatusMail.CheckState
             Main.MailSettings_ForDeviceLogCount_Hour_Interval = NUD_LogRecordCount.Value
-            Main.MailSettings_ForDeviceRecordCount = CInt(Msk_Txt_LogRecordCount.Text)
+            Main.MailSettings_ForDeviceRecordCount = CInt(Val(Msk_Txt_LogRecordCount.Text))
             Main.MailSettings_ToEmail = txt_ToMail.Text
 
             MessageBox.Show("Mailer Settings Saved Sucessfully", "Sucess", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -183,7 +183,7 @@ Public Class Frm_MailSettings
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Mail Sending Failed", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub

@@ -72,7 +72,7 @@ Public Module Main
             MailSettings_ForDeviceStatus_Hour_Interval = CInt(Lines(1))
             MailSettings_ForDeviceLogCount = (CInt(Lines(2)) = CheckState.Checked)
             MailSettings_ForDeviceLogCount_Hour_Interval = CInt(Lines(3))
-            MailSettings_ForDeviceRecordCount = CInt(Lines(4))
+            MailSettings_ForDeviceRecordCount = CInt(Val(Lines(4)))
             MailSettings_ToEmail = Lines(5)
         Catch ex As Exception
         End Try
