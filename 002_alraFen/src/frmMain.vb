@@ -80,7 +80,7 @@ Public Class frmMain
 
         StopFlag = True
         StopDownloadingAttLogs()
-        CheckStopDownloading()
+        If UploadLogsrunningTest1 = False Then CheckStopDownloading()
         DatabaseConnection.UnloadDB(True)
         If Not Me.WindowState = FormWindowState.Minimized Then
             e.Cancel = True
@@ -195,6 +195,7 @@ Public Class frmMain
         Dim IsTftMachine As Boolean
         Dim arrMachineLastLogDownloadDateTime As New ArrayList
         Dim LastLogDeleteDate As String = "1900-01-01"
+        Dim LogSaveFailed As Boolean = False
         Dim AnyNewLog As String = ""
         Dim Year, Month, Day, Hour, Minute, Second, Workcode As Integer
         Dim LogCount, AttState, VerifyMode, VerifyMethod As Integer
@@ -205,6 +206,8 @@ Public Class frmMain
 
         Do While LogPart < eDataTransfer1.Length
             Dim RowIndex As Integer = eDataTransfer1(LogPart).AccessibleName
+            LastLogDeleteDate = "1900-01-01"
+            LogSaveFailed = False
 
             Call DisplayMessage(RowIndex, "Status", "Connecting...")
 
@@ -397,8 +400,12 @@ Public Class frmMain
                                                         If obj_DeviceLogs.DeviceEmpCode = "0" Then
 
                                                         Else
-                                                            LastLogDeleteDate = obj_DeviceLogs.LogDateInString
                                                             Call eTimeTrackLiteLibrary.Manage.DeviceManagement.AddDeviceLogs(obj_DeviceLogs, objError1)
+                                                            If objError1.Message = "" Then
+                                                                LastLogDeleteDate = obj_DeviceLogs.LogDateInString
+                                                            Else
+                                                                LogSaveFailed = True
+                                                            End If
 
                                                             Dim EmployeeId As Integer = 0
                                                             Manage.EmployeeManagement.getEmployeeIdbyDeviceCode(EmpID, Main.objLoginUser.UserId, EmpCompanyId, objError1, 0, "", EmployeeId)
@@ -431,10 +438,10 @@ Public Class frmMain
                                                                 If eDataTransfer1(LogPart).GetPhotoByName(1, FileName, binImage(0), Length) Then
                                                                     Call eTimeTrackLiteLibrary.Manage.DeviceManagement.UpdateAttendancePhoto(obj_DeviceLogs, binImage, objParallelDatabaseDetails, objError1)
                                                                 End If
-                                                                Me.Cursor = Cursors.Default
-
                                                             Catch ex As Exception
-
+                                                                Call DisplayMessage(RowIndex, "Status", ex.Message)
+                                                            Finally
+                                                                Me.Cursor = Cursors.Default
                                                             End Try
                                                         End If
 
@@ -487,7 +494,7 @@ Public Class frmMain
                                 End If
                             Loop
 
-                            If CDate(str_attlog_lastdate) <= CDate(LastLogDeleteDate) Then
+                            If LogSaveFailed = False And CDate(str_attlog_lastdate) <= CDate(LastLogDeleteDate) Then
                                 eDataTransfer1(LogPart).ClearGLog(1)
                                 eDataTransfer1(LogPart).RefreshData(1)
                             End If
@@ -533,6 +540,7 @@ Public Class frmMain
                 For Each eDataTransfer As Axzkemkeeper.AxCZKEM In eDataTransfer1
                     eDataTransfer.Disconnect()
                     Me.Controls.Remove(eDataTransfer)
+                    eDataTransfer.Dispose()
                 Next
             End If
             eDataTransfer1 = Nothing
@@ -729,14 +737,14 @@ Public Class frmMain
             Manage.DeviceManagement.GetDeviceDetailsById(Device, objError)
             attendance_LogQuery = ""
             attendance_LogQuery += "Insert Into " & objParallelDatabaseDetails.TableName & "("
-            strSelectCheck = "Select 1 from " & objParallelDatabaseDetails.TableName
+            strSelectCheck = "Select 1 from " & objParallelDatabaseDetails.TableName & " where 1=1"
 
 
             Dim objErrorCheck As New ErrorObj
 
             If objParallelDatabaseDetails.EmployeeCode <> "" And objParallelDatabaseDetails.EmployeeCode <> " " Then
                 attendance_LogQuery += objParallelDatabaseDetails.EmployeeCode & ","
-                strSelectCheck += " where " & objParallelDatabaseDetails.EmployeeCode & "='" & EscapeSqlText(objDeviceLogs.DeviceEmpCode) & "' "
+                strSelectCheck += " and " & objParallelDatabaseDetails.EmployeeCode & "='" & EscapeSqlText(objDeviceLogs.DeviceEmpCode) & "' "
             End If
 
             ' date field
