@@ -460,7 +460,7 @@ Partial Class frmOnlineDownloader
         '
         Me.DownloadDate.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         Me.DownloadDate.DataPropertyName = "DownloadDate"
-        DataGridViewCellStyle11.Format = "yyyy-MM-dd hh:mm"
+        DataGridViewCellStyle11.Format = "yyyy-MM-dd HH:mm"
         Me.DownloadDate.DefaultCellStyle = DataGridViewCellStyle11
         Me.DownloadDate.HeaderText = "Download Date"
         Me.DownloadDate.Name = "DownloadDate"
