@@ -84,6 +84,7 @@ Friend Class frmOnlineDownloader
     Dim objSendDeviceStatusThread As Threading.Thread
     Dim objSendDeviceLogFullThread As Threading.Thread
     Dim objParallelDatabaseDetails As New eTimeTrackLiteLibrary.Data.Master.ParallelDatabaseDetails
+    Dim CloseAfterRun As Boolean = False
 #End Region
 
 #Region "Events"
@@ -91,6 +92,13 @@ Friend Class frmOnlineDownloader
 
     Private Sub frmOnlineDownloader_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         StopFlag = True
+        ' A download running inside DoEvents must not resume on a closed form: it stops at its next
+        ' check, and the form closes when the timer's run has ended.
+        If UploadLogsrunning Then
+            e.Cancel = True
+            CloseAfterRun = True
+            Exit Sub
+        End If
         CheckStopDownloading()
         UnloadDB(True)
     End Sub
@@ -140,6 +148,7 @@ Friend Class frmOnlineDownloader
     End Sub
 
     Private Sub btn_Stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_StopDownload.Click
+        Timer1.Stop()
         StopDownloadingAttLogs()
     End Sub
 
@@ -260,6 +269,7 @@ Friend Class frmOnlineDownloader
 
 
             Application.DoEvents()
+            LastDownloadDate = "1900-01-01"
             Dim AccessibleName As Integer = eDataTransfer1(Rowindex).AccessibleName
 
             DisplayMessage(AccessibleName, "Status", "Connecting...")
@@ -541,7 +551,8 @@ UploadLogtoDB:
 
 
                                 Catch ex As Exception
-
+                                    DisplayMessage(AccessibleName, "Status", ex.Message)
+                                    Sucess1 = False
                                 End Try
 
                             End If
@@ -745,7 +756,7 @@ UploadLogtoDB:
         ' The file name is the punch time formatted with Main.FileName as a pattern plus the
         ' extension, so a pattern such as yyyyMMdd gives one file per punch day. The line is
         ' written only if the check does not find an identical line.
-        b = CheckAndGenerateStaffStatus(FinalFileFormat, CDate(PunchDateTime).ToString(Main.FileName) + "." + Main.FileExtension)
+        b = CheckAndGenerateStaffStatus(FinalFileFormat, Main.PrefixFileName + CDate(PunchDateTime).ToString(Main.FileName) + "." + Main.FileExtension)
         If b = False Then
             ExportToFile(FinalFileFormat, Main.PrefixFileName + CDate(PunchDateTime).ToString(Main.FileName) + "." + Main.FileExtension)
         End If
@@ -1020,6 +1031,7 @@ UploadLogtoDB:
                     Try
                         CType(eDataTransfer1.GetValue(Index), AxCZKEM).Disconnect()
                         Me.Controls.Remove(eDataTransfer1.GetValue(Index))
+                        CType(eDataTransfer1.GetValue(Index), AxCZKEM).Dispose()
                     Catch ex As Exception
                     End Try
                     Index = Index + 1
@@ -1192,6 +1204,7 @@ UploadLogtoDB:
             ' Every cycle ends by disconnecting all devices and re-enabling the controls, so each
             ' tick connects to the clocks afresh.
             StopDownloadingAttLogs()
+            If CloseAfterRun Then Close()
         End If
 
     End Sub
@@ -1497,11 +1510,11 @@ UploadLogtoDB:
             Dim DatabasePassword As String
             Dim DataBaseQuery As String = "Insert Into "
             DataBaseQuery += objParallelDatabaseDetails.TableName + "("
-            Dim CheckDuplicate As String = "Select 1 from " + objParallelDatabaseDetails.TableName
+            Dim CheckDuplicate As String = "Select 1 from " + objParallelDatabaseDetails.TableName + " where 1=1"
             Dim objError As New Data.Common.ErrorObj
             If objParallelDatabaseDetails.EmployeeCode <> "" Then
                 DataBaseQuery += objParallelDatabaseDetails.EmployeeCode + ","
-                CheckDuplicate += " where " + objParallelDatabaseDetails.EmployeeCode + "=" + objDeviceLogs.DeviceEmpCode
+                CheckDuplicate += " and " + objParallelDatabaseDetails.EmployeeCode + "=" + objDeviceLogs.DeviceEmpCode
             End If
             If objParallelDatabaseDetails.LogDateTime <> "" Then
                 DataBaseQuery += objParallelDatabaseDetails.LogDateTime + ","
