@@ -34,6 +34,8 @@ Public Class FrmUpdateEmployeeDetails
             ' Lets the caller refresh after the dialog closes.
             Me.IsDirty = True
             Me.Close()
+        Else
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
