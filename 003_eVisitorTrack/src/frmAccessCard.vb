@@ -136,7 +136,7 @@ Public Class frmAccessCard
     'Date                   : 23 March 2007
     '****************************************************************************************************
     Private Sub btn_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Edit.Click
-        If Not IsNothing(Dg_AccessCard.SelectedRows) Then
+        If Dg_AccessCard.SelectedRows.Count > 0 Then
             Dim frmAccessCardDetailsobj As New frmAccessCardDetails()
             frmAccessCardDetailsobj.Owner = Me
             frmAccessCardDetailsobj.objAccessCard.AccessCardId = CInt(Dg_AccessCard.SelectedRows(0).Cells("Id").Value)
@@ -162,7 +162,7 @@ Public Class frmAccessCard
         ' This local ErrorObj shadows the form's field, so a delete error never reaches the field
         ' used by PopulateDatagrid.
         Dim objError As New ErrorObj()
-        If Not IsNothing(Dg_AccessCard.SelectedRows) Then
+        If Dg_AccessCard.SelectedCells.Count > 0 Then
             If MessageBox.Show("Are you sure you want to delete?", "Delete Access Card", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' The row is found from the first selected cell. With FullRowSelect and
                 ' MultiSelect off, that is the single selected row.
