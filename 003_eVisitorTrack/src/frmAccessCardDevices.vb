@@ -91,8 +91,9 @@ Public Class frmAccessCardDevices
                     eTimeTrackLiteLibrary.Manage.AccessCardManagement.DeleteAssignAccessCard(cardDeviceId, ObjErobj)
                     If Not ObjErobj.Message = "" Then
                         MessageBox.Show(ObjErobj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                        ' Rows deleted before the failing one stay deleted, and the grid is not
-                        ' reloaded.
+                        ' Rows deleted before the failing one stay deleted, so the grid is
+                        ' reloaded to show them gone.
+                        PopulateDatagrid()
                         Exit Sub
                     End If
                 Next
