@@ -283,7 +283,9 @@ Public Class frmAddVisirorLogs
             ' same visitor overwrites this one.
             Dim empCode As Integer = objVisitors.VisitorId
             Dim name As String = objVisitors.VisitorName
+            Dim isConnected As Boolean = False
             objxzkemkeeper = New Axzkemkeeper.AxCZKEM
+            Try
             ' The ActiveX wrapper is not placed on a form, so its control is created here; SDK
             ' calls would fail on an uncreated control.
             objxzkemkeeper.CreateControl()
@@ -300,6 +302,7 @@ Public Class frmAddVisirorLogs
                     Continue For
                 End If
             End If
+            isConnected = True
             ' Only the time of day is kept from these columns, as HHmm. For example, 07:30 becomes
             ' "0730".
             beginTime = CDate(drr("BeginTime").ToString()).ToString("HHmm")
@@ -325,7 +328,12 @@ Public Class frmAddVisirorLogs
             objxzkemkeeper.SetUserTZStr(1, empCode, TimeZoneIndex)
             ' Makes the terminal apply the changes above before the connection is closed.
             objxzkemkeeper.RefreshData(1)
-            objxzkemkeeper.Disconnect()
+            Finally
+                If isConnected Then
+                    objxzkemkeeper.Disconnect()
+                End If
+                objxzkemkeeper.Dispose()
+            End Try
 
         Next
 
