@@ -97,8 +97,13 @@ Public Class frmAssignCardDevices
                         End If
                         index += 1
                     End While
+                    If index > 50 Then
+                        MessageBox.Show("No free time zone index is available for the selected device", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End Try
 
             End If
@@ -112,6 +117,10 @@ Public Class frmAssignCardDevices
         Dim objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         Dim AllAccessCard = New ArrayList
         eTimeTrackLiteLibrary.Manage.AccessCardManagement.GetAccessCardList(AllAccessCard, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         If AllAccessCard.Count > 0 Then
             drp_AccessCard.DataSource = AllAccessCard
