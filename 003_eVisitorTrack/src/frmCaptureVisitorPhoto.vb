@@ -125,11 +125,15 @@ Public Class frmCaptureVisitorPhoto
             ' FilterIndex is 1-based, so 2 selects the image filter.
             .FilterIndex = 2
             If .ShowDialog() = DialogResult.OK Then
-                ' Image.FromFile keeps the source file locked while the image is in use.
-                pcb_Photo.Image = System.Drawing.Image.FromFile(.FileName)
+                ' Image.FromFile keeps the source file locked while the image is in use, so the
+                ' image is read from a copy of the file's bytes: the file is released and the image
+                ' keeps its own format for the save.
+                Dim oldImage As Image = pcb_Photo.Image
+                pcb_Photo.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(.FileName)))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         End With
-        btn_SavePhoto.Enabled = True
+        btn_SavePhoto.Enabled = pcb_Photo.Image IsNot Nothing
     End Sub
 
 End Class
