@@ -252,6 +252,7 @@ Public Class frmDeviceDetails
         End If
 
         If (conSuccess) Then
+            eDataTransfer.Disconnect()
             MessageBox.Show("Connected to device successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("Unable to connect the device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
