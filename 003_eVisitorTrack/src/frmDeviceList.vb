@@ -126,7 +126,7 @@ Public Class frmDeviceList
             ' expression. Single quotes are doubled to keep them literal. For example, name "ab"
             ' and location "Gate" give " DeviceSName Like '%ab%' and  DeviceLocation = 'Gate' And
             ' DeviceId >0 ".
-            FilterExpression += " DeviceSName Like '%" & txt_DeviceName.Text.Replace("'", "''") & "%' and "
+            FilterExpression += " DeviceSName Like '%" & EscapeLikeValue(txt_DeviceName.Text) & "%' and "
         End If
         If Me.drp_FilterLocation.SelectedItem <> "All" Then
             FilterExpression += " DeviceLocation = '" + Replace(CStr(drp_FilterLocation.SelectedItem), "'", "''") + "' And "
@@ -134,6 +134,23 @@ Public Class frmDeviceList
         ' This clause is always present, so rows with DeviceId of 0 or less are never listed.
         FilterExpression += "  DeviceId >0 "
         Return FilterExpression
+    End Function
+
+    ' Encloses the Like wildcards and brackets in brackets and doubles single quotes, so that the
+    ' typed text is matched literally.
+    Private Function EscapeLikeValue(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In value
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
     End Function
 
     Private Sub btn_filter_Click(sender As Object, e As EventArgs) Handles btn_filter.Click
