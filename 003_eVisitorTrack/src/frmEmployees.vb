@@ -284,14 +284,14 @@ Public Class frmEmployees
         ' SortMode is Programmatic for this column, so the grid never sorts itself. The order
         ' comes only from the AscDssc value passed to the query.
         If (Dg_Employee.Columns(e.ColumnIndex).Name = "EmployeeCode") Then
-            PopulateDatagrid()
-            ' The grid is filled before the order is flipped. Each click queries with the order
-            ' that was held before the click, and the new value is only used on the next click.
-            If AscDssc = " ASC" Then
+            ' The order is flipped before the grid is filled, so each click queries with the new
+            ' order.
+            If String.Equals(AscDssc, " ASC", StringComparison.OrdinalIgnoreCase) Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
     End Sub
 
