@@ -33,7 +33,7 @@ Public Class frmFrequencyofvisit
         Dim ToDate As String = ""
         Dim FilterExpression As String = ""
         Dim objUserList As New ArrayList
-        Dim objviewer As New frmrptViewer
+        Dim objviewer As frmrptViewer
         Dim FinalFromDate As String
         Dim FinalToDate As String
         FinalFromDate = Dtp_FromDate.Value.ToString("yyyy-MM-dd")
@@ -66,11 +66,13 @@ Public Class frmFrequencyofvisit
                     MessageBox.Show("No Record Found", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
-                If (objErrorObj.Message <> "") Then        'a message indicates an error
-                    Exit Sub
-                End If
+            End If
+            If (objErrorObj.Message <> "") Then        'a message indicates an error
+                MessageBox.Show(objErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End If
 
+            objviewer = New frmrptViewer
             objviewer.ReportName = Me.Text
             objviewer.ReportType = drp_ReportType.Text
             objviewer.objVehiclelist = objUserList
@@ -80,6 +82,7 @@ Public Class frmFrequencyofvisit
             objviewer.Owner = Me
             objviewer.BringToFront()
             objviewer.ShowDialog()
+            objviewer.Dispose()
 
         End If
     End Sub
@@ -129,7 +132,7 @@ Public Class frmFrequencyofvisit
             End If
 
             ' "All" is the first item added in LoadVehicleType and means no type filter.
-            If (Me.drp_Vehicletype.Text <> "All") Then
+            If (Me.drp_Vehicletype.Text <> "" AndAlso Me.drp_Vehicletype.Text <> "All") Then
                 FilterExpression += " VehicleType='" + Me.drp_Vehicletype.Text.Replace("'", "''") + "' and "
             End If
 
