@@ -14,11 +14,13 @@ Public Class frmIdentifyVisitor
     Dim arrVisitorFP As New ArrayList()
 
     Public IsDirty As Boolean = False
+    Private isEngineEnded As Boolean = False
 
 #Region " Form Closing"
     Private Sub frmIdentifyVisitor_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         AxZKFPEngX1.FreeFPCacheDB(fpcHandle)
         AxZKFPEngX1.EndEngine()
+        isEngineEnded = True
     End Sub
 #End Region
 
@@ -27,6 +29,9 @@ Public Class frmIdentifyVisitor
 
         If IsSensorConnected() Then  'Start Sensor
             GetStaffFingerprintsFromDB(arrVisitorFP)
+            If isEngineEnded Then
+                Exit Sub
+            End If
             lblStatus.Text = "Please Place Finger on sensor .."
 
             ' Any pending enrollment is cancelled before capture starts, so scans are used for
@@ -132,6 +137,7 @@ Public Class frmIdentifyVisitor
         If Error_Message.Message <> "" Then
             MessageBox.Show(Error_Message.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
+            Exit Sub
         End If
 
         Dim iNumberOfSlaps As Integer
