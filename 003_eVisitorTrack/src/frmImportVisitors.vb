@@ -61,9 +61,15 @@ Public Class frmImportVisitors
         NoofImportedVisitors = 0
         filepath = txt_Path.Text
         strDateFormat = CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
-        lines = System.IO.File.ReadAllLines(filepath)
+        Try
+            lines = System.IO.File.ReadAllLines(filepath)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         Dim k As Integer
         k = lines.Length - 1
+        btn_Import.Enabled = False
         For Each line As String In lines
             objVisitor = New Visitors
             ' k counts every line after the header, blank ones included, so each row is worth 100
@@ -79,6 +85,7 @@ Public Class frmImportVisitors
             If FirstLine = 0 Then
                 CheckHeader(cols, objError)
                 If objError.Message <> "" Then
+                    btn_Import.Enabled = True
                     MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Exit Sub
                 End If
@@ -119,6 +126,7 @@ Public Class frmImportVisitors
         ' Only successful rows advance the bar, so it is forced to 100 once the loop ends.
         Progressbar_ImportEmployee.Value = 100
         lbl_percantage.Text = Progressbar_ImportEmployee.Value & " %"
+        btn_Import.Enabled = True
         If (msgstr = "") Then
             MessageBox.Show("Total " & NoofImportedVisitors.ToString() & " Visitor Imported Successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         Else
@@ -133,7 +141,11 @@ Public Class frmImportVisitors
     End Sub
     Public Sub GetVisitorvalueFromCSVFile(ByVal Str() As String, ByRef objVisitor As Visitors, ByRef ObjError As ErrorObj)
         objVisitor.VisitorName = CType(Str.GetValue(0), String)
-        objVisitor.VisitorCompany = CType(Str.GetValue(1), String)
+        Try
+            objVisitor.VisitorCompany = CType(Str.GetValue(1), String)
+        Catch ex As Exception
+            objVisitor.VisitorCompany = ""
+        End Try
         ' A missing column, or text that CBool cannot convert, leaves the flag False.
         Try
             objVisitor.IsRegularVisitor = CBool(Str.GetValue(2))
