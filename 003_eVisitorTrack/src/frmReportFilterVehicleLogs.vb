@@ -104,6 +104,9 @@ Public Class frmReportFilterVehicleLogs
                         Exit Sub
                     End If
                 End If
+            Else
+                MessageBox.Show(clsError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End If
             frmrptVehicleLogs.ReportName = Me.Text
             frmrptVehicleLogs.ReportType = drp_ReportType.Text
@@ -117,6 +120,7 @@ Public Class frmReportFilterVehicleLogs
             frmrptVehicleLogs.Owner = Me
             frmrptVehicleLogs.BringToFront()
             frmrptVehicleLogs.ShowDialog()
+            frmrptVehicleLogs.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -151,7 +155,7 @@ Public Class frmReportFilterVehicleLogs
                 ' exactly.
                 FilterExpression &= " VehicleNumber Like '%" & txt_VehicleNumber.Text.Replace("'", "''") & "%' and "
             End If
-            If drp_Vehicletype.Text <> "All" Then
+            If drp_Vehicletype.Text <> "" AndAlso drp_Vehicletype.Text <> "All" Then
                 FilterExpression &= " VehicleType='" & drp_Vehicletype.Text.Replace("'", "''") & "' and "
             End If
             If txt_VehicleOwnerName.Text <> "" Then
