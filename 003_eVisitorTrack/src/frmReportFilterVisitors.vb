@@ -229,6 +229,9 @@ Public Class frmReportFilterVisitors
         End If
 
         GenerateFilterExpression(FilterExpression)
+        If CDate(dtp_fromDate.Text).ToString("yyyy-MM-dd") > CDate(dtp_todate.Text).ToString("yyyy-MM-dd") Then
+            Exit Sub
+        End If
         Dim ViewerObj As New frmrptViewer
         ViewerObj.ReportName = Me.Text
         ViewerObj.arrVisitors = arrVisitors
@@ -242,6 +245,7 @@ Public Class frmReportFilterVisitors
         ViewerObj.ToDate = dtp_todate.Value.ToString("yyyy-MM-dd")
         ViewerObj.FilterExpression = FilterExpression
         ViewerObj.ShowDialog()
+        ViewerObj.Dispose()
     End Sub
 
 
