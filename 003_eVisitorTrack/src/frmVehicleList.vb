@@ -90,7 +90,7 @@ Public Class frmVehicleList
 
         ' "All" is the first entry added in LoadVehicleType; picking it adds no vehicle type
         ' condition to the filter.
-        If drp_VehicleType.SelectedItem <> "All" Then
+        If drp_VehicleType.SelectedItem IsNot Nothing AndAlso drp_VehicleType.SelectedItem <> "All" Then
             FilterExpression = FilterExpression + " VehicleType = '" + Replace(CStr(drp_VehicleType.SelectedItem), "'", "''") + "' And "
         End If
 
@@ -128,7 +128,7 @@ Public Class frmVehicleList
     End Sub
 
     Private Sub btn_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Edit.Click
-        If Dg_Vehicle.SelectedRows.Count > 1 Then
+        If Dg_Vehicle.SelectedRows.Count <> 1 Then
             MessageBox.Show("Please select one Vehicle for update. ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -150,7 +150,7 @@ Public Class frmVehicleList
     Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Delete.Click
 
         Dim objErr As New ErrorObj
-        If Dg_Vehicle.SelectedRows.Count > 1 Then
+        If Dg_Vehicle.SelectedRows.Count <> 1 Then
             MessageBox.Show("Please select one Vehicle for delete. ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
