@@ -55,7 +55,7 @@ Public Class frmVehicleLogList
     End Sub
 
     Private Sub btn_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Edit.Click
-        If Dg_VehicleLogList.SelectedRows.Count > 1 Then
+        If Dg_VehicleLogList.SelectedRows.Count <> 1 Then
             MessageBox.Show("Please select one Vehicle Log for update. ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
 
@@ -78,7 +78,7 @@ Public Class frmVehicleLogList
 
     Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Delete.Click
         Dim objError As New eTimeTrackLiteLibrary.Data.Common.ErrorObj()
-        If Dg_VehicleLogList.SelectedRows.Count > 1 Then
+        If Dg_VehicleLogList.SelectedRows.Count <> 1 Then
             MessageBox.Show("Please select one Vehicle for delete. ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -168,9 +168,8 @@ Public Class frmVehicleLogList
         End If
 
         If Trim(txt_concernPerson.Text) <> "" Then
-            ' The typed text is matched against EmployeeCode, not the EmployeeName shown in the
-            ' Concern Person column.
-            FilterExpression += " EmployeeCode Like '%" & Replace(txt_concernPerson.Text, "'", "''") & "%' And "
+            ' The typed text is matched against the EmployeeName shown in the Concern Person column.
+            FilterExpression += " EmployeeName Like '%" & Replace(txt_concernPerson.Text, "'", "''") & "%' And "
         End If
 
         If drp_Status.Text <> "All" Then
