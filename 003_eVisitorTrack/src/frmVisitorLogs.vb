@@ -303,6 +303,7 @@ Public Class frmVisitorLogs
         ' AxCZKEM is an ActiveX control, and CreateControl on it needs a single-threaded
         ' apartment, so the worker thread is set to STA before it starts.
         objThread.SetApartmentState(Threading.ApartmentState.STA)
+        IsThreadRunning = True
         objThread.Start()
     End Sub
 
@@ -311,6 +312,7 @@ Public Class frmVisitorLogs
     ''' </summary>
     Public Sub CheckCardValidity()
         IsThreadRunning = True
+        Try
         Dim CZKEM1 As Axzkemkeeper.AxCZKEM
         Dim AccessCardDevicesToDelete As New DataView
         Dim iresult As Integer
@@ -329,39 +331,50 @@ Public Class frmVisitorLogs
                 Dim AccessCardId As String = AccessCardDeviceRow.Item("AccessCardId").ToString
                 Dim AccessCardDeviceId As String = AccessCardDeviceRow.Item("AccessCardDeviceId").ToString
                 objerr = New Data.Common.ErrorObj
-                ' The assignment is removed before the terminal is contacted, so when a connection
-                ' fails only the terminal step is skipped for that row.
-                AccessCardManagement.DeleteAssignAccessCard(AccessCardDeviceId, objerr)
+                ' The assignment is removed only after the terminal step, so a row whose connection
+                ' fails stays and is tried again on a later check.
                 CZKEM1 = New Axzkemkeeper.AxCZKEM
                 CZKEM1.CreateControl()
 
                 If ConnectionType = "Tcp/IP" Then
                     ' 4370 is the standard network port of these terminals.
                     If Not CZKEM1.Connect_Net(IpAddress, 4370) Then
+                        CZKEM1.Dispose()
                         Continue For
                     End If
                 Else
                     If Not CZKEM1.Connect_USB(1) Then
+                        CZKEM1.Dispose()
                         Continue For
                     End If
                 End If
 
                 objerr = New Data.Common.ErrorObj
-                Dim VisitorId As Integer
+                Dim VisitorId As Integer = 0
                 VisitorManagement.GetVisitorIdByAccessCaerdId(VisitorId, AccessCardId, objerr)
-                ' TFT terminals take the SSR_ delete call; other models take the older one.
-                If CZKEM1.IsTFTMachine(1) Then
+                If objerr.Message <> "" Then
+                    CZKEM1.Disconnect()
+                    CZKEM1.Dispose()
+                    Continue For
+                End If
+                ' TFT terminals take the SSR_ delete call; other models take the older one. A card
+                ' that no visitor holds has no user on the terminal.
+                If VisitorId <> 0 AndAlso CZKEM1.IsTFTMachine(1) Then
                     CZKEM1.SSR_DeleteEnrollData(1, VisitorId, 12)
-                Else
+                ElseIf VisitorId <> 0 Then
                     CZKEM1.DeleteEnrollData(1, VisitorId, 1, 12)
                 End If
                 ' Each row opens its own connection, so it is closed before the next row.
                 CZKEM1.Disconnect()
+                CZKEM1.Dispose()
+                objerr = New Data.Common.ErrorObj
+                AccessCardManagement.DeleteAssignAccessCard(AccessCardDeviceId, objerr)
             Next
         End If
-        ' Cleared only at the end; if anything above throws, the flag stays True and later ticks
-        ' start no further checks.
+        Finally
+        ' Cleared in Finally, so even when anything above throws, later ticks start new checks.
         IsThreadRunning = False
+        End Try
     End Sub
 
 End Class
