@@ -23,6 +23,7 @@ Public Class frmrptViewer
     ''' Filled by LoadReportData and read by the vehicle report methods.
     ''' </summary>
     Dim objSourceDataset As New DataSet
+    Dim blnLoadFailed As Boolean = False
     Public VehicleFilterExpression As String
     Public VisitorFilterExpression As String
     Public objVehicleLogs As New eTimeTrackLiteLibrary.Data.Master.VehicleLogs
@@ -395,6 +396,7 @@ Public Class frmrptViewer
         Dim objEmployeeManagement As New eTimeTrackLiteLibrary.Data.Master.Employee
 
         LoadReportData(FilterExpression, FromDate, ToDate, objSourceDataset)
+        If blnLoadFailed Then Exit Sub
         Do While intCount < objVehiclelist.Count
             Call CalculateVehiclewiseFrequencyOfVisit(objSourceDataset, TargetDataset, FromDate, ToDate, objVehiclelist(intCount))
             ' Lets the window repaint between vehicles on long runs. Other UI events can also run
@@ -477,6 +479,7 @@ Public Class frmrptViewer
         Dim objEmployeeManagement As New eTimeTrackLiteLibrary.Data.Master.Employee
 
         LoadReportData(FilterExpression, FromDate, ToDate, objSourceDataset)
+        If blnLoadFailed Then Exit Sub
         Do While intCount < objVehiclelist.Count
             Call CalculateVehicleLogs(objSourceDataset, TargetDataset, FromDate, ToDate, objVehiclelist(intCount))
             System.Windows.Forms.Application.DoEvents()
@@ -603,6 +606,7 @@ Public Class frmrptViewer
         Dim TargetDataset As New LogDetails
         Dim VisitorLogsDataSet As New DataSet
         LoadReportData(VehicleFilterExpression, FromDate, ToDate, objSourceDataset)
+        If blnLoadFailed Then Exit Sub
         eTimeTrackLiteLibrary.Manage.VisitorManagement.GetVisitorDetailsInDataSetWithFilterExperession(VisitorLogsDataSet, Main.objLoginUser.CompanyIdList, VisitorFilterExpression, objCommon)
         ' A failed visitor query ends the method before any report is built.
         If objCommon.Message <> "" Then
@@ -680,6 +684,7 @@ Public Class frmrptViewer
         eTimeTrackLiteLibrary.Manage.ReportManagement.LoadReportDataForVehicleLogs(FilterExpression, objcommon, ObjSourceDataset)
         If objcommon.Message <> "" Then
             MessageBox.Show(objcommon.Message, "Error", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
+            blnLoadFailed = True
             Me.Close()
             Exit Sub
         End If
