@@ -58,6 +58,7 @@ Public Class FrmEmployeeotherDetails
         ' On failure the boxes stay empty and nothing below is copied in.
         If objError.Message <> "" Then
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Update.Enabled = False
             Exit Sub
         End If
         txt_fatherName.Text = objEmployee.FatherName
