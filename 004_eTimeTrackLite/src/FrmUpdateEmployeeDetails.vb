@@ -236,11 +236,13 @@ Public Class FrmUpdateEmployeeDetails
         UserName = Main.objLoginUser.Login
         eTimeTrackLiteLibrary.Manage.EmployeeManagement.UpdateMultipleEmployee(EmployeeList, UpdateName, Value, UserName, ObjError)
         ' In Visual Basic an empty Message also equals Nothing, so both count as success; on
-        ' failure no message is shown and the form stays open.
+        ' failure the message is shown and the form stays open.
         If ObjError.Message = Nothing Then
             MessageBox.Show("Employee  " + MessageName + "  Updated Sucessfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             IsDirty = True
             Me.Close()
+        Else
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
