@@ -19,6 +19,11 @@ Public Class FrmupdateEmployeeShift
         objerror = New ErrorObj()
 
         eTimeTrackLiteLibrary.Manage.EmployeeShiftManagement.GetEmployeeShiftDetailsById(objEmployeeShift, objerror)
+        If objerror.Message <> "" Then
+            MessageBox.Show(objerror.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_update.Enabled = False
+            Exit Sub
+        End If
 
         ' These strings must match those written in btn_update_Click and passed in LoadShift. Any
         ' other value leaves the radio buttons unchanged.
@@ -51,8 +56,7 @@ Public Class FrmupdateEmployeeShift
             ShiftType = "ShiftCalendar"
             ShiftManagement.GetShiftNamesListByShiftType(ShiftType, Shift, objerror)
         End If
-        ' If the lookup fails or returns no shifts, the combo keeps the list from the previous
-        ' shift type.
+        ' If the lookup fails, the combo keeps the list from the previous shift type.
         If objerror.Message <> "" Then
             MessageBox.Show(objerror.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -62,6 +66,8 @@ Public Class FrmupdateEmployeeShift
             ' ShiftId.
             drp_ShiftName.ValueMember = "Id"
             drp_ShiftName.DisplayMember = "Name"
+        Else
+            drp_ShiftName.DataSource = Nothing
         End If
 
     End Sub
@@ -89,10 +95,10 @@ Public Class FrmupdateEmployeeShift
             MessageBox.Show(objerror.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             MessageBox.Show("EmployeeShift Updated Successfully. ", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            IsDirty = True
+            Main.LastAddedId = objEmployeeShift.EmployeeShiftId
             Me.Close()
         End If
-        IsDirty = True
-        Main.LastAddedId = objEmployeeShift.EmployeeShiftId
     End Sub
 
     Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
