@@ -7,6 +7,7 @@ Public Class TestAttendance
     ''' leaving i at the number finished.
     ''' </summary>
     Private Sub btn_Generate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Generate.Click
+        btn_Generate.Enabled = False
         Timer1.Enabled = True
         Timer1.Start()
         dt = Now
@@ -28,6 +29,7 @@ Public Class TestAttendance
             i += 1
         End While
         Timer1.Stop()
+        btn_Generate.Enabled = True
         lbl_i.Text = i
         lbl_Time.Text = DateDiff(DateInterval.Second, dt, Now)
     End Sub
