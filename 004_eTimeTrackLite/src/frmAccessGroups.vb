@@ -63,7 +63,9 @@ Public Class frmAccessGroups
             ' Keep this before DeleteAccessGroup, so the controller list is read while the group
             ' still exists.
             AccessGroupManagement.GetAccessGroupControllerlistInArraylist(arraylist, AccessGroupId, objError)
-            AccessGroupManagement.DeleteAccessGroup(AccessGroupId, objError)
+            If objError.Message = "" Then
+                AccessGroupManagement.DeleteAccessGroup(AccessGroupId, objError)
+            End If
             If objError.Message <> "" Then
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
