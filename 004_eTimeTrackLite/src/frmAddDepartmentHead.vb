@@ -44,19 +44,18 @@ Public Class frmAddDepartmentHead
         ' This is the first real load, after all combos hold their "All" entries.
         LoadEmployee()
         If EmployeeList.Count > 0 Then
-            ' When the preset list is as long as the grid, ticking Chk_selectAll lets its handler
-            ' tick every row and set the count. Otherwise rows are matched one by one.
-            If EmployeeList.Count = dg_EmployeeList.Rows.Count Then
+            ' Rows are matched one by one. When every row matched, ticking Chk_selectAll lets its
+            ' handler tick every row and set the count.
+            For i As Integer = 0 To dg_EmployeeList.Rows.Count - 1 Step 1
+                ' ArrayList.Contains compares with Equals, so the preset entries must have the
+                ' same type as the Id cell value, or nothing will match.
+                If EmployeeList.Contains(dg_EmployeeList.Rows(i).Cells("Id").Value) Then
+                    dg_EmployeeList.Rows(i).Cells("Check").Value = 1
+                    TotalSelectedEmployee = TotalSelectedEmployee + 1
+                End If
+            Next
+            If TotalSelectedEmployee > 0 AndAlso TotalSelectedEmployee = dg_EmployeeList.Rows.Count Then
                 Chk_selectAll.Checked = True
-            Else
-                For i As Integer = 0 To dg_EmployeeList.Rows.Count - 1 Step 1
-                    ' ArrayList.Contains compares with Equals, so the preset entries must have the
-                    ' same type as the Id cell value, or nothing will match.
-                    If EmployeeList.Contains(dg_EmployeeList.Rows(i).Cells("Id").Value) Then
-                        dg_EmployeeList.Rows(i).Cells("Check").Value = 1
-                        TotalSelectedEmployee = TotalSelectedEmployee + 1
-                    End If
-                Next
             End If
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
         End If
@@ -150,7 +149,7 @@ Public Class frmAddDepartmentHead
 
     Private Sub btn_reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_reset.Click
         ' Setting SelectedValue raises SelectedIndexChanged, and each of those reloads the grid
-        ' before this final reload. Designation and employment type are not reset.
+        ' before this final reload.
         loadDefaults()
         LoadEmployee()
     End Sub
@@ -249,6 +248,8 @@ Public Class frmAddDepartmentHead
         drp_Company.SelectedValue = 0
         drp_Department.SelectedValue = 0
         drp_status.SelectedItem = "All"
+        drp_designation.SelectedItem = "All"
+        drp_EmployementType.SelectedItem = "All"
     End Sub
 
     Private Sub LoadEmployementType()
@@ -361,6 +362,7 @@ Public Class frmAddDepartmentHead
         ' each of those events would query with half-built filters.
         If InitialgridCallFlag = True Then
             Dim oDt As New DataView
+            Chk_selectAll.Checked = False
             TotalSelectedEmployee = 0
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
 
@@ -383,14 +385,13 @@ Public Class frmAddDepartmentHead
     ' Ascending and descending order by employeecode 
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_EmployeeList.ColumnHeaderMouseClick
         If dg_EmployeeList.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            LoadEmployee()
-            ' The list is reloaded before the direction flips, so each click sorts by the
-            ' direction the previous click chose.
-            If AscDssc = " ASC" Then
+            ' The direction flips first, then the list is reloaded with the new direction.
+            If AscDssc.Trim().ToUpper() = "ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            LoadEmployee()
         End If
     End Sub
 #End Region
