@@ -42,21 +42,20 @@ Public Class frmAddManualEntry
         LoadDevice()
         LoadDirection()
         If EmployeeList.Count > 0 Then
-            ' Only the counts are compared. Setting Chk_selectAll fires its CheckedChanged
-            ' handler, which ticks every row and sets the total.
-            If EmployeeList.Count = dg_EmployeeList.Rows.Count Then
+            ' Rows are matched one by one. When every row matched, setting Chk_selectAll fires its
+            ' CheckedChanged handler, which ticks every row and sets the total.
+            Dim i As Integer = 0
+            While dg_EmployeeList.Rows.Count > i
+                ' The caller's list is matched against the hidden Id column, which holds
+                ' EmployeeId.
+                If EmployeeList.Contains(dg_EmployeeList.Rows(i).Cells("Id").Value) Then
+                    dg_EmployeeList.Rows(i).Cells("Check").Value = 1
+                    TotalSelectedEmployee += 1
+                End If
+                i = i + 1
+            End While
+            If TotalSelectedEmployee > 0 AndAlso TotalSelectedEmployee = dg_EmployeeList.Rows.Count Then
                 Chk_selectAll.Checked = True
-            Else
-                Dim i As Integer = 0
-                While dg_EmployeeList.Rows.Count > i
-                    ' The caller's list is matched against the hidden Id column, which holds
-                    ' EmployeeId.
-                    If EmployeeList.Contains(dg_EmployeeList.Rows(i).Cells("Id").Value) Then
-                        dg_EmployeeList.Rows(i).Cells("Check").Value = 1
-                        TotalSelectedEmployee += 1
-                    End If
-                    i = i + 1
-                End While
             End If
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
         End If
@@ -200,8 +199,8 @@ Public Class frmAddManualEntry
     ''' <summary>
     ''' Every clause ends in "and", and the closing " EmployeeId &gt;0 " ends that chain, so the
     ''' result is never empty. With code A1 and company 3 it reads " EmployeeCode Like '%A1%' and
-    ''' CompanyId=3 and  EmployeeId &gt;0 ". Quotes are doubled only in the code and name text.
-    ''' Combo values go in as they are.
+    ''' CompanyId=3 and  EmployeeId &gt;0 ". Quotes are doubled in the code, name, category,
+    ''' designation and employment type text. Other combo values go in as they are.
     ''' </summary>
     Private Function GenerateFilterExpression() As String
 
@@ -220,7 +219,7 @@ Public Class frmAddManualEntry
 
         If drp_category.SelectedValue <> 0 Then
             ' Category is matched by its display text against CategorySName, not by its Id.
-            FilterExpression = FilterExpression & "  CategorySName= '" & drp_category.Text.ToString() & "' and "
+            FilterExpression = FilterExpression & "  CategorySName= '" & drp_category.Text.ToString().Replace("'", "''") & "' and "
         End If
 
         If drp_Department.SelectedValue <> 0 Then
@@ -234,10 +233,10 @@ Public Class frmAddManualEntry
         End If
 
         If Not drp_designation.Text = "All" Then
-            FilterExpression = FilterExpression & " Designation = '" + drp_designation.Text + "'And "
+            FilterExpression = FilterExpression & " Designation = '" + drp_designation.Text.Replace("'", "''") + "'And "
         End If
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" + drp_EmployementType.SelectedItem + "'And "
+            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'And "
         End If
 
         FilterExpression = FilterExpression & " EmployeeId >0 "
@@ -246,7 +245,7 @@ Public Class frmAddManualEntry
     End Function
     ''' <summary>
     ''' Each assignment fires SelectedIndexChanged, so a reset reloads the grid several times.
-    ''' Designation and employment type keep their selection.
+    ''' Designation and employment type return to "All" as well.
     ''' </summary>
     Public Sub loadDefaults()
         txt_EmployeeCode.Text = ""
@@ -256,6 +255,8 @@ Public Class frmAddManualEntry
         drp_Company.SelectedValue = 0
         drp_Department.SelectedValue = 0
         drp_status.SelectedItem = "All"
+        drp_designation.SelectedItem = "All"
+        drp_EmployementType.SelectedItem = "All"
 
 
     End Sub
@@ -378,6 +379,7 @@ Public Class frmAddManualEntry
         If InitialgridCallFlag = True Then
             Dim dv As New DataView
             ' A fresh DataView has no ticked rows, so the count restarts at 0.
+            Chk_selectAll.Checked = False
             TotalSelectedEmployee = 0
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
             ' GenerateFilterExpression appends to this field, so it must be cleared first or the
@@ -410,20 +412,20 @@ Public Class frmAddManualEntry
 
     End Sub
     ''' <summary>
-    ''' The grid reloads with the current order before the order flips, so each click shows the
-    ''' order chosen on the click before.
+    ''' The order flips first and the grid then reloads with it, so each click shows the new
+    ''' order.
     ''' </summary>
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_EmployeeList.ColumnHeaderMouseClick
 
         If dg_EmployeeList.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            LoadEmployee()
-            If AscDssc = " ASC" Then
+            If UCase(AscDssc) = " ASC" Then
                 AscDssc = " DESC"
 
             Else
                 AscDssc = " ASC"
 
             End If
+            LoadEmployee()
         End If
     End Sub
 
