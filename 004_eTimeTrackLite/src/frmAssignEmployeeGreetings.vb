@@ -13,7 +13,7 @@ Public Class frmAssignEmployeeGreetings
     Dim InitialgridCallFlag As Boolean = False
     Dim TotalSelectedEmployee As Integer = 0
     Public IsDirty As Boolean = False
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
 
     Private Sub frmEmployeeShiftDetails_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dg_EmployeeList.AutoGenerateColumns = False
@@ -270,6 +270,7 @@ Public Class frmAssignEmployeeGreetings
         If InitialgridCallFlag = True Then
             Dim dataview As New DataView()
             ' A reload binds a fresh view with no ticks, so the selected count restarts at 0.
+            chk_CheckAll.Checked = False
             TotalSelectedEmployee = 0
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
             FilterExpression = GenerateFilterExpression()
@@ -315,14 +316,13 @@ Public Class frmAssignEmployeeGreetings
 
     Private Sub dg_EmployeeList_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dg_EmployeeList.ColumnHeaderMouseClick
         If dg_EmployeeList.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            LoadEmployee()
-            ' The direction flips after loading, so each click sorts by the direction set on the
-            ' previous click.
+            ' The direction flips first, so each click sorts by the new direction.
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            LoadEmployee()
         End If
     End Sub
 
