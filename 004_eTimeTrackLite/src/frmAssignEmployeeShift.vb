@@ -255,6 +255,8 @@ Public Class frmAssignEmployeeShift
             drp_ShiftName.DataSource = shift
             drp_ShiftName.ValueMember = "Id"
             drp_ShiftName.DisplayMember = "Name"
+        Else
+            drp_ShiftName.DataSource = Nothing
         End If
     End Sub
 
@@ -335,6 +337,7 @@ Public Class frmAssignEmployeeShift
             Dim dt As New DataView
             ' A new DataSource builds new rows without the unbound Check values. The count
             ' therefore starts again at 0.
+            chk_CheckAll.Checked = False
             TotalSelectedEmployee = 0
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & CStr(TotalSelectedEmployee)
             FilterExpression = GenerateFilterExpression()
@@ -384,15 +387,14 @@ Public Class frmAssignEmployeeShift
 
     Private Sub dg_EmployeeList_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_EmployeeList.ColumnHeaderMouseClick
         If dg_EmployeeList.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            LoadEmployee()
-            ' The direction is switched after the reload, so each click loads with the value the
-            ' previous click left. From " Asc", the first click loads with " Asc" and then stores
-            ' " ASC"; the second loads with " ASC" and stores " DESC".
-            If (AscDssc = " ASC") Then
+            ' The direction is switched before the reload, so each click loads with the new value.
+            ' From " Asc", the first click stores and loads " DESC"; the second stores and loads " ASC".
+            If String.Equals(AscDssc, " ASC", StringComparison.OrdinalIgnoreCase) Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            LoadEmployee()
         End If
     End Sub
 
