@@ -139,6 +139,7 @@ Public Class frmAssignLeave
             Dim objEmpList As New DataView
             ' A reload replaces the rows and clears every tick, so the counter must return to 0
             ' with it.
+            Chk_selectAll.Checked = False
             TotalSelectedEmployee = 0
 
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
@@ -364,7 +365,7 @@ Public Class frmAssignLeave
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
         End If
     End Sub
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     Private Function GenerateFilterExpression() As String
         If txt_EmployeeCode.Text <> "" Then
             ' Quotes are doubled so the typed text stays inside the filter's string literal.
@@ -436,14 +437,14 @@ Public Class frmAssignLeave
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_EmployeeList.ColumnHeaderMouseClick
 
         If dg_EmployeeList.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            LoadEmployee()
-            ' The toggle runs after LoadEmployee, so each load uses the direction left by the
-            ' previous header click. Filter reloads also keep whatever direction is current.
+            ' The toggle runs before LoadEmployee, so each load uses the new direction. Filter
+            ' reloads also keep whatever direction is current.
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            LoadEmployee()
         End If
 
     End Sub
