@@ -15,7 +15,7 @@ Public Class frmAssignSpecialOff
     Dim FilterExpression As String = ""
     Dim InitialgridCallFlag As Boolean = False
     Dim TotalSelectedEmployee As Integer = 0
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
 #End Region
 
     Private Sub frmAssignSpecialOff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -219,7 +219,7 @@ Public Class frmAssignSpecialOff
         End If
 
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression &= " EmployementType = '" + drp_EmployementType.SelectedItem + "'" + "And "
+            FilterExpression &= " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'" + "And "
         End If
 
         ' Every condition above ends in "and", so this always-present term closes the expression.
@@ -362,6 +362,7 @@ Public Class frmAssignSpecialOff
             Dim dataset As New DataView
             ' A rebind brings back rows with empty Check cells, so the selection count starts
             ' again from 0.
+            Chk_selectAll.Checked = False
             TotalSelectedEmployee = 0
             lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
             ' GenerateFilterExpression appends to this field with &=, so it must be cleared first.
@@ -382,14 +383,13 @@ Public Class frmAssignSpecialOff
 
     Private Sub dg_EmployeeList_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_EmployeeList.ColumnHeaderMouseClick
         If dg_EmployeeList.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            LoadEmployee()
-            ' The order is switched after loading, so the new direction applies on the next header
-            ' click.
+            ' The order is switched before loading, so the new direction applies on this click.
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            LoadEmployee()
         End If
     End Sub
 
