@@ -75,6 +75,9 @@ Public Class frmAttLogs
             'setting the grid data source to disply data.
             dg_EmployeeAttendeanceLogs.DataSource = dv
             lbl_TotalRecords.Text = "Total Records :  " & dv.Count
+            chk_CheckAll.Checked = False
+            TotalSelectedEmployee = 0
+            lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
         End If
 
 
@@ -137,7 +140,7 @@ Public Class frmAttLogs
             FilterExpression = FilterExpression & " EmployeeName Like '%" & Replace(txt_EmployeeName.Text, "'", "''") & "%' and "
         End If
 
-        If drp_AttStatus.SelectedItem <> "All" Then
+        If drp_AttStatus.SelectedItem IsNot Nothing AndAlso drp_AttStatus.SelectedItem <> "All" Then
 
 
             If drp_AttStatus.SelectedItem.ToString() = "Present" Then
@@ -255,17 +258,22 @@ Public Class frmAttLogs
         Dim Data As String = ""
 
 
-        ' FilterExpression is whatever the last PopulateDataGrid built, so the on-screen filters
-        ' decide which logs are deleted before recalculation.
-        Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objCommonError)
+        ' FilterExpression is whatever the last PopulateDataGrid built, so the on-screen filters,
+        ' narrowed to the selected employees, decide which logs are deleted before recalculation.
+        Dim EmployeeIdFilter As String = ""
+        For Each EmpId As Object In arrEmployees
+            If EmployeeIdFilter <> "" Then EmployeeIdFilter &= ","
+            EmployeeIdFilter &= CInt(EmpId).ToString()
+        Next
+        Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression & " and EmployeeId in (" & EmployeeIdFilter & ") ", FromDate, Todate, objCommonError)
 
         If objCommonError.Message <> "" Then
             MessageBox.Show("Error: " & objCommonError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
 
-        ' Stops at the first employee whose calculation returns a message, and the rest of the
-        ' list is not recalculated.
+        ' An employee whose calculation returns a message is reported, and the rest of the
+        ' list is still recalculated.
         While i < arrEmployees.Count
 
             Data = ""
@@ -274,7 +282,6 @@ Public Class frmAttLogs
 
             If Data <> "" Then
                 MessageBox.Show("Error: " & Data)
-                Exit While
             End If
 
             i = i + 1
@@ -326,12 +333,14 @@ Public Class frmAttLogs
             PopulateDataGrid()
 
             Counter = 0
-            ' TotalSelectedEmployee is not touched when the ticks are restored.
+            ' TotalSelectedEmployee is set back to the number of restored ticks.
             dg_EmployeeAttendeanceLogs.ClearSelection()
             While Not SelectcellsrowIndex.Count = Counter
                 dg_EmployeeAttendeanceLogs.Rows(SelectcellsrowIndex(Counter)).Cells("Check").Value = 1
                 Counter += 1
             End While
+            TotalSelectedEmployee = SelectcellsrowIndex.Count
+            lbl_tolatSelectedEmployee.Text = "Total Selected Employee: " & TotalSelectedEmployee
 
         End If
 
