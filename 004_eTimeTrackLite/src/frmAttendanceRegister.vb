@@ -13,7 +13,7 @@ Public Class frmAttendanceRegister
     ''' </summary>
     Dim InitialgridCallFlag As Boolean = False
     Dim FilterFlag As Boolean = False
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
 
 
     Private Sub frmAttendanceRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -479,7 +479,7 @@ Public Class frmAttendanceRegister
                 ' Write(Object), so a DBNull cell is written as an empty field.
                 If TypeOf item Is String Then
                     writer.Write(""""c)
-                    writer.Write(item)
+                    writer.Write(CStr(item).Replace("""", """"""))
                     writer.Write(""""c)
                 Else
                     writer.Write(item)
@@ -495,14 +495,14 @@ Public Class frmAttendanceRegister
         If dg_EmployeeAttendeanceRegister.Columns.Item(e.ColumnIndex).Name = "EmployeeCode" Then
 
 
-            ' The refresh uses the current direction in AscDssc, and the value is then flipped for
-            ' the next header click. Only the EmployeeCode header triggers a sort.
-            PopulateDataGrid()
+            ' The value in AscDssc is flipped first, and the refresh then uses the new direction.
+            ' Only the EmployeeCode header triggers a sort.
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDataGrid()
 
         End If
     End Sub
