@@ -27,32 +27,43 @@ Public Class frmAutoRepaymentEntry
             MessageBox.Show("End Month must not be before Begin Month.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        ' Integer assignment rounds the quotient, so 1000 over 3 months gives 333 each. CInt
-        ' throws on empty or non-numeric text.
-        payableAmount = CInt(txt_TotalAmount.Text) / monthDiff
-        ' TotalAmount receives the per-month share, not the entered total.
-        objLoanRepayment.TotalAmount = payableAmount
+        ' Each month takes an equal share of what remains, so 1000 over 3 months gives 333, 333
+        ' and 334.
+        Dim totalValue As Double
+        If Not Double.TryParse(txt_TotalAmount.Text, totalValue) Then
+            MessageBox.Show("Please Enter Valid Total Amount.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        Dim remainingAmount As Integer = CInt(totalValue)
+        Dim added As Boolean = False
         objLoanRepayment.IsAutoDeduct = True
         objLoanRepayment.Remarks = ""
         While monthDiff <> 0
+            payableAmount = remainingAmount \ monthDiff
+            ' TotalAmount receives the per-month share, not the entered total.
+            objLoanRepayment.TotalAmount = payableAmount
             objLoanRepayment.RepaymentMonth = flag.Month
             objLoanRepayment.RepaymentYear = flag.Year
 
             eTimeTrackLiteLibrary.Manage.LoanRepaymentManagement.AddLoanRepayment(
             objLoanRepayment,
             objError)
+            If objError.Message <> "" Then Exit While
+            added = True
+            remainingAmount -= payableAmount
             monthDiff -= 1
             flag = DateAdd(DateInterval.Month, 1, flag)
         End While
 
-        ' objError is checked only after every month has been attempted.
+        ' The loop stops at the first month that fails.
         If (objError.Message = "") Then
 
             MessageBox.Show("Loan Repayment Added Successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' IsDirty is set only on success.
+            ' IsDirty is set on success, or on failure when earlier months were saved.
             IsDirty = True
             Me.Close()
         Else
+            IsDirty = added
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
