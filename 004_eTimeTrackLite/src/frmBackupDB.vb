@@ -74,6 +74,11 @@ Public Class frmBackupDB
                 Try
                     Using proc As Process = Process.Start(psi)
                         proc.WaitForExit()
+                        If proc.ExitCode <> 0 Then
+                            lbl_message.Visible = False
+                            MessageBox.Show("Error:" & "Export failed with exit code " & CStr(proc.ExitCode))
+                            Exit Sub
+                        End If
                     End Using
                 Catch ex As Exception
                     lbl_message.Visible = False
