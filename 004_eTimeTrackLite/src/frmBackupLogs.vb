@@ -37,7 +37,7 @@ Public Class frmBackupLogs
             ProgressBarIncrementValue = 100 / (dvDeviceLogs.Count + 1)
             Dim Path As String = txt_filepath.Text & "\FromDate_" & FromDate & "ToDate_" & ToDate
             ' Re-running the same date range overwrites the earlier file.
-            Dim FS = System.IO.File.CreateText(Path + ".bck")
+            Using FS As System.IO.StreamWriter = System.IO.File.CreateText(Path + ".bck")
             Dim EncryptedLogs As String
             While (dvDeviceLogs.Count > LogCount)
                 ' Each line holds UserId;LogDate;Direction;WorkCode, and restoring must split the
@@ -50,6 +50,10 @@ Public Class frmBackupLogs
                     ' zero padding. A March log goes to DeviceLogs_3_<year>.
                     Dim currenctablename As String = "DeviceLogs_" & CDate(dvDeviceLogs(LogCount)("LogDate")).Month.ToString & "_" & CDate(dvDeviceLogs(LogCount)("LogDate")).Year.ToString
                     eTimeTrackLiteLibrary.Manage.ManualEntryManagement.DeleteManualEntryById(CInt(dvDeviceLogs(LogCount)("DeviceLogId")), err, currenctablename)
+                    If err.Message <> "" Then
+                        MessageBox.Show(err.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                 End If
                 LogCount += 1
 
@@ -66,6 +70,7 @@ Public Class frmBackupLogs
             lbl_message.Text = ProgressBar_Calculate.Value & "%"
             MessageBox.Show("Backup of LogRecords created Successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             FS.Close()
+            End Using
         Else
             MessageBox.Show("No Logs exists.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
