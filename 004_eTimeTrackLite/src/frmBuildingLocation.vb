@@ -22,6 +22,7 @@ Public Class frmBuildingLocation
             PopulateDatagrid(treevw_BuildingLocation.Nodes)
             treevw_BuildingLocation.Select()
         End If
+        dtl.Dispose()
     End Sub
     Private Sub btn_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Edit.Click
         Dim dtl As New frmBuildingLocationDetails
@@ -44,6 +45,7 @@ Public Class frmBuildingLocation
             treevw_BuildingLocation.Select()
         End If
         treevw_BuildingLocation.Select()
+        dtl.Dispose()
     End Sub
     Private Sub btn_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Delete.Click
         ' A fresh ErrorObj makes sure an earlier message is not read as a failed delete.
@@ -114,8 +116,8 @@ Public Class frmBuildingLocation
                         NewNode.ImageIndex = 5
                         NewNode.SelectedImageIndex = 5
                     End If
-                    If NewNode.Tag = CStr(Main.LastAddedId) Then treevw_BuildingLocation.SelectedNode = NewNode
                     myTreeNode.Nodes.Add(NewNode)
+                    If NewNode.Tag = CStr(Main.LastAddedId) Then treevw_BuildingLocation.SelectedNode = NewNode
                     myTreeNode.Expand()
                     If NewNode.Tag = CStr(mCurrentId) Then NewNode.EnsureVisible()
                     ' Marks the row as placed so no later pass or recursion adds it a second time.
