@@ -89,12 +89,13 @@ Public Class frmBuildingLocationDetails
 
 
     Private Sub btn_ParentBuildingLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ParentBuildingLocation.Click
-        Dim loclookup As New frmBuildingLocationList
-        loclookup.Location = MousePosition
-        loclookup.ShowDialog()
-        ' Both values are copied whatever state the lookup closes in.
-        txt_ParentBuildingLocation.Text = loclookup.mPassParentName
-        ParentBuildingLocationId = loclookup.mPassParentId
+        Using loclookup As New frmBuildingLocationList
+            loclookup.Location = MousePosition
+            loclookup.ShowDialog()
+            ' Both values are copied whatever state the lookup closes in.
+            txt_ParentBuildingLocation.Text = loclookup.mPassParentName
+            ParentBuildingLocationId = loclookup.mPassParentId
+        End Using
     End Sub
 
     Private Sub LoadBuildingLocationType()
