@@ -68,24 +68,21 @@ Public Class frmCalculateAttendance
         ' An empty Message on the error object means success. Any text is shown to the user.
         If Not objError.Message = "" Then
             MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Calculate.Enabled = True
             Exit Sub
         End If
 
         Dim tmp1 = Now
+        Dim CalculationFailed As Boolean = False
 
-        ' The loop stops at the first employee whose calculation returns a non-empty error string,
-        ' so no further employees are processed.
+        ' An employee whose calculation returns a non-empty error string is reported, and the
+        ' rest, whose logs were deleted above, are still calculated.
         While (Count < employees_IdList.Count)
             Dim errorStr As String = ""
             errorStr = eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(CInt(employees_IdList.Item(Count)), FromDate, ToDate, dsEmployees, filterExpression, True, False)
             If Not errorStr = "" Then
                 MessageBox.Show("Error: " & errorStr, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ProgressBar_Calculate.Value = 0
-                lbl_percantage.Text = ProgressBar_Calculate.Value & " %"
-                lbl_percantage.Refresh()
-                btn_Calculate.Enabled = True
-
-                Exit Sub
+                CalculationFailed = True
             End If
             'Max Progresbar Value
             If Math.Round((ProgressBarValue + ProgressBarIncrementValue)) <= 100 Then
@@ -110,7 +107,7 @@ Public Class frmCalculateAttendance
         lbl_percantage.Text = ProgressBar_Calculate.Value & " %"
         lbl_percantage.Refresh()
 
-        MessageBox.Show("Attendance Calculated Successfully ", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If Not CalculationFailed Then MessageBox.Show("Attendance Calculated Successfully ", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         btn_Calculate.Enabled = True
     End Sub
