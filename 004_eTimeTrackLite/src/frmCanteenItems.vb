@@ -33,6 +33,7 @@ Public Class frmCanteenItems
             eTimeTrackLiteLibrary.Utilities.CommonFunctions.SelectItemRowInDatagrid(Dg_CanteenItem, Main.LastAddedId)
             Dg_CanteenItem.Select()
         End If
+        CanteenItemForm.Dispose()
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Edit.Click
@@ -49,6 +50,7 @@ Public Class frmCanteenItems
             eTimeTrackLiteLibrary.Utilities.CommonFunctions.SelectItemRowInDatagrid(Dg_CanteenItem, Main.LastAddedId)
             Dg_CanteenItem.Select()
         End If
+        CanteenItemForm.Dispose()
     End Sub
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Delete.Click
         objError = New ErrorObj()
