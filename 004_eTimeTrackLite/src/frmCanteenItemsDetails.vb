@@ -68,6 +68,11 @@ Public Class frmCanteenItemsDetails
     Private Sub LoadDetails()
         Dim objError As New Data.Common.ErrorObj
         Manage.CanteenItemManagement.GetCanteenItemDetailsById(objCanteenItem, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
         txt_itemName.Text = objCanteenItem.CanteenItemName
         txt_ItemCode.Text = objCanteenItem.CanteenItemCode
         txt_EmployeeContriBution.Text = objCanteenItem.EmployeeContribution
