@@ -67,6 +67,12 @@ Public Class frmCanteenTimingsDetails
         Dim objError As New Data.Common.ErrorObj
         ' Fills the shared object in place, keyed by its current CanteenTimingId.
         Manage.CanteenTimingManagement.GetCanteenTimingDetailsById(objCanteenTiming, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' The record could not be read, so it must not be saved from this form.
+            btn_Add.Enabled = False
+            Exit Sub
+        End If
         txt_CanteenTimingName.Text = objCanteenTiming.CanteenTimingName
         Txt_timingCode.Text = objCanteenTiming.CanteenTimingCode
         objLastId = objCanteenTiming.DefaultItem
