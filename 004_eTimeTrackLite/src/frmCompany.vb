@@ -99,7 +99,7 @@ Public Class frmCompany
                 End If
                 ' Company id 1 is never deletable. After rebinding, the grid's first selected row
                 ' is checked here, so the button state matches the row that is shown as selected.
-                If Dg_Company.SelectedRows(0).Cells("id").Value = 1 Then
+                If Dg_Company.SelectedRows.Count = 0 OrElse Dg_Company.SelectedRows(0).Cells("id").Value = 1 Then
                     'Company id "1" is only for software purpose. 
                     btn_Delete.Enabled = False
                 Else
