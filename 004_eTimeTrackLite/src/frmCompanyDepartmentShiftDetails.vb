@@ -155,6 +155,8 @@ Public Class frmCompanyDepartmentShiftDetails
                 drp_Shift.DataSource = ShiftList
                 drp_Shift.ValueMember = "Id"
                 drp_Shift.DisplayMember = "Name"
+            Else
+                drp_Shift.DataSource = Nothing
             End If
         End If
     End Sub
@@ -168,6 +170,11 @@ Public Class frmCompanyDepartmentShiftDetails
     Private Sub LoadDetails()
         ObjError = New ErrorObj
         CompanyDepartmentShiftManagement.GetCompanyDepartmentShiftDetailsById(ObjCompanyDepartmentShift, ObjError)
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Add.Enabled = False
+            Return
+        End If
         drp_Department.SelectedValue = ObjCompanyDepartmentShift.DepartmentId
         dtp_FromDate.Value = (ObjCompanyDepartmentShift.FromDate)
         dtp_ToDate.Value = (ObjCompanyDepartmentShift.ToDate)
