@@ -80,6 +80,11 @@ Public Class frmCompanyDetails
         Dim objErr As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         Dim b As Byte() = Nothing
         eTimeTrackLiteLibrary.Manage.CompanyManagement.GetCompanyDetailsById(objCompany, objErr)
+        If objErr.Message <> "" Then
+            MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
 
         txt_companyFName.Text = objCompany.CompanyFName
         txt_companySName.Text = objCompany.CompanySName
@@ -109,18 +114,20 @@ Public Class frmCompanyDetails
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        Dim dlg As New OpenFileDialog()
-        dlg.ShowDialog()
-        ' A cancelled dialog leaves FileName empty, so the current logo is kept.
-        If dlg.FileName <> "" Then
-            Try
-                PictureBox1.Image = Image.FromFile(dlg.FileName)
-                btn_ClearLogo.Visible = True
-            Catch ex As Exception
-                PictureBox1.Image = Nothing
-                btn_ClearLogo.Visible = False
-            End Try
-        End If
+        Using dlg As New OpenFileDialog()
+            dlg.ShowDialog()
+            ' A cancelled dialog leaves FileName empty, so the current logo is kept.
+            If dlg.FileName <> "" Then
+                Try
+                    Dim oldImage As Image = PictureBox1.Image
+                    PictureBox1.Image = Image.FromFile(dlg.FileName)
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
+                    btn_ClearLogo.Visible = True
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End Try
+            End If
+        End Using
     End Sub
 
     Private Sub btn_ClearLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ClearLogo.Click
