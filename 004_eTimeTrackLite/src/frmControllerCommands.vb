@@ -31,7 +31,7 @@ Public Class frmControllerCommands
     Dim Hol3Time1, Hol3Time2, Hol3Time3 As String
     ''' <summary>
     ''' These arrays are filled by GetAllTimeZones and read by GetTimeZoneCommandsTime. An empty
-    ''' column leaves the array from the previous time zone row in place. Each array needs at least
+    ''' column gives three unused "00:00" slots for that day. Each array needs at least
     ''' six entries (three start/end pairs) before it is read.
     ''' </summary>
     Private SunTimeArrStr() As String
@@ -82,7 +82,12 @@ Public Class frmControllerCommands
         ' Both lists must be built before a panel method runs, because those methods splice
         ' TimeZoneStr and Holiadystr into the script.
         GetAllHolidays()
-        GetAllTimeZones()
+        If ObjError.Message = "" Then GetAllTimeZones()
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
 
         If PanelType = "1 Door Panel" Then
             OneDoorPanelCommands()
@@ -141,6 +146,16 @@ Public Class frmControllerCommands
         Dim TimeZoneDays As String = ""
         eTimeTrackLiteLibrary.Manage.TimeZoneManagement.GetTimeZones(objview, ObjError)
         For i = 0 To objview.Count - 1
+            SunTimeArrStr = GetEmptyTimingArr()
+            MonTimeArrStr = GetEmptyTimingArr()
+            TueTimeArrStr = GetEmptyTimingArr()
+            WedTimeArrStr = GetEmptyTimingArr()
+            ThuTimeArrStr = GetEmptyTimingArr()
+            FriTimeArrStr = GetEmptyTimingArr()
+            SatTimeArrStr = GetEmptyTimingArr()
+            Hol1TimeArrStr = GetEmptyTimingArr()
+            Hol2TimeArrStr = GetEmptyTimingArr()
+            Hol3TimeArrStr = GetEmptyTimingArr()
             ' Each timing column is a ";"-separated list read in start/end pairs, for example
             ' "08:00;12:00;13:00;17:00;00:00;00:00".
             If objview(i)("SundayTiming") <> "" Then
@@ -186,6 +201,10 @@ Public Class frmControllerCommands
 
         Next
     End Sub
+
+    Private Function GetEmptyTimingArr() As String()
+        Return New String() {"00:00", "00:00", "00:00", "00:00", "00:00", "00:00"}
+    End Function
 
     ''' <summary>
     ''' Turns array entries 0/1, 2/3 and 4/5 into slots 1, 2 and 3. Any array with fewer than six
@@ -240,8 +259,7 @@ Public Class frmControllerCommands
     ''' for example "08:30" gives 830. That integer is written in hex, and the hex strings are
     ''' joined with a "0" between them, then read back as one hex number. Example: 08:30 and 17:45
     ''' give 830 = 33E and 1745 = 6D1, joined as "33E06D1" = 54396625, which is 830 * 65536 + 1745.
-    ''' The result equals start * 65536 + end only when the end value has three hex digits (HHMM 256
-    ''' to 2359). For an end of "00:00" the end hex is "0", and the result is start * 256.
+    ''' The end hex is padded to three digits, so the result always equals start * 65536 + end.
     ''' </summary>
     Public Function SetDateTimingCommand(ByVal input1 As String, ByVal input2 As String) As String
         Dim i As Integer = 0
@@ -278,7 +296,7 @@ Public Class frmControllerCommands
         Loop
         resultant2 = hour2 + min2
         stgResultant1 = Convert.ToString(resultant1, 16)
-        stgResultant2 = Convert.ToString(resultant2, 16)
+        stgResultant2 = Convert.ToString(resultant2, 16).PadLeft(3, "0"c)
         stgResultantHex = stgResultant1 & "0" & stgResultant2
         ' At most 3 + 1 + 3 = 7 hex digits, since 2359 is 937 in hex, so the value always fits in
         ' a Long.
