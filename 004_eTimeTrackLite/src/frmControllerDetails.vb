@@ -714,6 +714,7 @@ Public Class frmControllerDetails
                 objController.AntiPassBackSettingsInfo = chk_Door1and234AntiPassback.Text
             Else
                 objController.AntiPassBack = 0
+                objController.AntiPassBackSettingsInfo = ""
             End If
         Else
             objController.AntiPassBack = 0
