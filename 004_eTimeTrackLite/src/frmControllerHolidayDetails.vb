@@ -77,6 +77,10 @@ Public Class frmControllerHolidayDetails
         ' Every stored holiday is sent, not just this one, so this must run after the add or
         ' update succeeds for the saved row to be included.
         ControllerHolidayManagement.GetControllerHolidays(objdataview, ObjError)
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            Exit Sub
+        End If
         Dim i As Integer = 0
         Dim Loop1 As Integer = 0
         ''Insert Command to the controller
@@ -95,6 +99,10 @@ Public Class frmControllerHolidayDetails
 
         'Fill the Controller List
         ControllerManagement.GetControllerList(objControllerList, ObjError)
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            Exit Sub
+        End If
         ' Reset so the message checked below comes only from queuing the command.
         ObjError = New ErrorObj
         ObjControllerCommand.ControllerCommandContent = InsertHolidayCommand
