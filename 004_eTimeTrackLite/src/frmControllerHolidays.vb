@@ -70,6 +70,10 @@ Public Class frmControllerHolidays
                 '----------- populate all controller add Holiday ------------
                 Dim objControllerList As New ArrayList
                 ControllerManagement.GetControllerList(objControllerList, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
 
                 Dim i As Integer
                 i = 0
