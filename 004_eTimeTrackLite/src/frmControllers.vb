@@ -211,10 +211,9 @@ Public Class frmControllers
                     objDoorNode.Name = "Door"
                     objDoorNode.ImageIndex = 1
                     objDoorNode.SelectedImageIndex = 1
-                    ' Door nodes are placed by looking up the controller node by name, so if two
-                    ' controllers share a name, all their doors go under the first node with that
-                    ' name.
-                    Treevw_Controller.Nodes(0).Nodes(objControllerName).Nodes.Add(objDoorNode)
+                    ' Door nodes are added directly under the controller node built above, so
+                    ' controllers that share a name each keep their own doors.
+                    objControllerNode.Nodes.Add(objDoorNode)
                 End If
 
                 j += 1
