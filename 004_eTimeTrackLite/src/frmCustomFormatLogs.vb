@@ -124,6 +124,16 @@ Public Class frmCustomFormatLogs
             Flag = True
             txt_OutDirSymbol7.Visible = True
             txt_OutDirSymbol7.Text = OutDir
+        ElseIf lbl1 = "lbl_Out_Dir8" Then
+            lbl_Out_Dir8.Visible = True
+            Flag = True
+            txt_OutDirSymbol8.Visible = True
+            txt_OutDirSymbol8.Text = OutDir
+        ElseIf lbl1 = "lbl_Out_Dir9" Then
+            lbl_Out_Dir9.Visible = True
+            Flag = True
+            txt_OutDirSymbol9.Visible = True
+            txt_OutDirSymbol9.Text = OutDir
         End If
         If Flag = True Then
             AdditionalDirection.Visible = True
@@ -202,7 +212,7 @@ Public Class frmCustomFormatLogs
         objFormatSettings.Field_7_Format = drp_Format7.Text
         objFormatSettings.Field_8_Format = drp_Format8.Text
         objFormatSettings.Field_9_Format = drp_Format9.Text
-        ' The first row, checked in order from 1 to 8, whose Out Dir label is visible supplies
+        ' The first row, checked in order from 1 to 9, whose Out Dir label is visible supplies
         ' both symbols. The in symbol is the text typed into that row's Format box, and the out
         ' symbol is its Out Dir box.
         If lbl_Out_Dir1.Visible = True Then
@@ -245,6 +255,11 @@ Public Class frmCustomFormatLogs
             objFormatSettings.Out_Dir_txtBox_name = "txt_OutDirSymbol8"
             objFormatSettings.Out_Dir_txtbox_Value = txt_OutDirSymbol8.Text
             objFormatSettings.In_Dir_txtbox_Value = drp_Format8.Text
+        ElseIf lbl_Out_Dir9.Visible = True Then
+            objFormatSettings.Out_Dir_lbl_Name = "lbl_Out_Dir9"
+            objFormatSettings.Out_Dir_txtBox_name = "txt_OutDirSymbol9"
+            objFormatSettings.Out_Dir_txtbox_Value = txt_OutDirSymbol9.Text
+            objFormatSettings.In_Dir_txtbox_Value = drp_Format9.Text
         End If
         ' Break symbols are stored only while the break labels are shown. Otherwise those settings
         ' are left unset on the new object.
