@@ -110,6 +110,11 @@ Public Class frmDeductableDetails
         Else 'Salary Structure Record
             eTimeTrackLiteLibrary.Manage.SalaryStructureManagement.GetSalaryDeductableDetailsById(objDeductableDetails, ObjError)
         End If
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
         ' CDbl then CStr shows the amount in plain numeric form, e.g. a stored 100.50 is shown as
         ' 100.5.
         txt_Amount.Text = CStr(CDbl(objDeductableDetails.Amount))
