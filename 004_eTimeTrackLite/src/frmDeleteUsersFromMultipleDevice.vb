@@ -6,7 +6,7 @@ Public Class frmDeleteUsersFromMultipleDevice
     Dim FilterExpression As String = ""
     Dim objError As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
     Dim InitialgridCallFlag As Boolean = False
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     Dim eDatatransferNumber As Integer = 0
     Dim TotalDownloadLogsCount As Integer = 0
     Dim TotalDLogsInMachine As Integer = 0
@@ -57,7 +57,7 @@ Public Class frmDeleteUsersFromMultipleDevice
         Try
             Dim dr As DataRow = dtDevices.Select("DeviceSName='Mobile'")(0)
             Dim index As Integer = dtDevices.Rows.IndexOf(dr)
-            If index > 0 Then
+            If index >= 0 Then
                 dtDevices.Rows.RemoveAt(index)
             End If
         Catch ex As Exception
@@ -187,7 +187,7 @@ Public Class frmDeleteUsersFromMultipleDevice
             FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text.Replace("'", "''") & "'And "
         End If
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + drp_EmployementType.SelectedItem + "'And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'And "
         End If
         If drp_Location.Text <> "All" Then
             FilterExpression = FilterExpression & " Location = '" & drp_Location.Text.Replace("'", "''") & "' And "
@@ -309,12 +309,12 @@ Public Class frmDeleteUsersFromMultipleDevice
     End Sub
     Private Sub dgEmployeeBiometricDetails_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgEmployeeBiometricDetails.ColumnHeaderMouseClick
         If dgEmployeeBiometricDetails.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
 
     End Sub
@@ -346,6 +346,15 @@ Public Class frmDeleteUsersFromMultipleDevice
         TotalDownloadLogsCount = 0
         AnyDeviceSelected = False
 
+        If eDataTransfer1 IsNot Nothing Then
+            For Each oldDevice As Axzkemkeeper.AxCZKEM In eDataTransfer1
+                If oldDevice IsNot Nothing Then
+                    Me.Controls.Remove(oldDevice)
+                    oldDevice.Dispose()
+                End If
+            Next
+            eDataTransfer1 = Nothing
+        End If
         eDatatransferNumber = -1
         For i As Integer = 0 To Dg_Devices.Rows.Count - 1
             If Dg_Devices.Item("Check1", i).Value = True And Dg_Devices.Item("ConnectionType", i).Value <> "" And StopFlag = False Then
@@ -511,6 +520,7 @@ Public Class frmDeleteUsersFromMultipleDevice
 
                         Else
                             MessageBox.Show("Please select any employee to delete.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            eDataTransfer1.GetValue(eDatatransfercount).Disconnect()
                             Exit Sub
                         End If
                         eDataTransfer1.GetValue(eDatatransfercount).Disconnect()
@@ -523,6 +533,12 @@ Public Class frmDeleteUsersFromMultipleDevice
                 Application.DoEvents()
             Catch ex As Exception
                 Application.DoEvents()
+                If blnconnected Then
+                    Try
+                        eDataTransfer1.GetValue(eDatatransfercount).Disconnect()
+                    Catch
+                    End Try
+                End If
                 AddDeviceStatus(DeviceId, "offline")
 
                 DisplayMessage(iRowIndex, "Status", "Unable to connect the device")
