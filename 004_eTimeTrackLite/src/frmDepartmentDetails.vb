@@ -91,6 +91,11 @@ Public Class frmDepartmentDetails
     Private Sub LoadDetails()
         Dim ObjError As New Data.Common.ErrorObj
         Manage.DepartmentManagement.GetDepartmentDetailsById(ObjDepartment, ObjError)
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Add.Enabled = False
+            Return
+        End If
         txt_DepartmentFullName.Text = ObjDepartment.DepartmentFullName
         txt_DepartmentShortName.Text = ObjDepartment.DepartmentShortName
         txt_Description.Text = ObjDepartment.Description
@@ -101,7 +106,7 @@ Public Class frmDepartmentDetails
         If ObjDepartment.DepartmentId <> 0 Then
             Dim objerror As New Data.Common.ErrorObj
             Dim frm_employees As New frmAddDepartmentHead
-            frmSelectEmployees.StartPosition = FormStartPosition.CenterScreen
+            frm_employees.StartPosition = FormStartPosition.CenterScreen
             frm_employees.DepartmentId = ObjDepartment.DepartmentId
             If frm_employees.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 EmployeeList = frm_employees.EmployeeList
@@ -132,6 +137,10 @@ Public Class frmDepartmentDetails
 
             i = i + 1
         End While
+
+        If objerror.Message <> "" Then
+            MessageBox.Show(objerror.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
         LoadDepartmentHeads()
         TabControl1.SelectedIndex = 1
