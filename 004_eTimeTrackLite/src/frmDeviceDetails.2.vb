@@ -1052,7 +1052,7 @@ Public Class frmDeviceDetails
 
                         dgEmployeeBiometricDetails.Rows(RowIndex).Cells("FaceServerCount").Value = FaceCount
 
-                        If PalmCount > 0 Then
+                        If Val(PalmCount) > 0 Then
                             PalmCount = 1
                         Else
                             PalmCount = 0
@@ -1185,7 +1185,9 @@ Public Class frmDeviceDetails
                                     Application.DoEvents()
                                     IsUserDeleted = eDataTransfer.DeleteEnrollData(1, StaffCodeInDevice, 1, 12)
                                 End If
-                                dsEmployeeBiometricDetails.Tables(0).Rows(RowIndex).Delete()
+                                If dsEmployeeBiometricDetails IsNot Nothing Then
+                                    dsEmployeeBiometricDetails.Tables(0).Rows(RowIndex).Delete()
+                                End If
                                 dgEmployeeBiometricDetails.Refresh()
 
                             End If
@@ -1213,10 +1215,10 @@ Public Class frmDeviceDetails
 
                 If NumberOfStaffSelected = 0 Then
                     MessageBox.Show("Please check atleast 1 user", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Return False
+                    DeleteOrModifyPrivilegeOfUsersFromDevice = False
+                Else
+                    DeleteOrModifyPrivilegeOfUsersFromDevice = True
                 End If
-
-                Return True
             Else
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -1267,6 +1269,7 @@ Public Class frmDeviceDetails
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
+        eDataTransfer.Disconnect()
 
 
     End Sub
@@ -1279,6 +1282,7 @@ Public Class frmDeviceDetails
                 txt_SerialNo.Text = serialnumber
             End If
         End If
+        eDataTransfer.Disconnect()
     End Sub
 
     ''' <summary>
@@ -1686,8 +1690,8 @@ Public Class frmDeviceDetails
                             Catch ex As Exception
                             End Try
 
-                            Dim sRevision As String = ""
-                            sRevision = Trim(FirmwareVersion.Substring(3, 6))
+                            Dim sRevision As String = "0"
+                            If FirmwareVersion IsNot Nothing AndAlso FirmwareVersion.Length >= 9 Then sRevision = Trim(FirmwareVersion.Substring(3, 6))
 
                             If sRevision.Contains("(") Then
                                 sRevision = Trim(FirmwareVersion.Substring(3, 4))
@@ -1819,14 +1823,16 @@ Public Class frmDeviceDetails
                         eTimeTrackLiteLibrary.Manage.EmployeeManagement.getEmployeeIdbyDeviceCode(UserId, Main.objLoginUser.UserId, EmployeeId1, ObjError, FingerIndex, DeviceStaffCode, "", IntDefaultDepartmentId)
 
 
-                        eTimeTrackLiteLibrary.Manage.DeviceManagement.SaveEmployeeBio(EmployeeId1, UserPassword, dwCardNumber, AccGroupId, FingerTemplates, FaceData, ZkFingerVersion, ObjError, IndexList, FacePhotoFlag, -1)
+                        If ObjError.Message = "" Then
+                            eTimeTrackLiteLibrary.Manage.DeviceManagement.SaveEmployeeBio(EmployeeId1, UserPassword, dwCardNumber, AccGroupId, FingerTemplates, FaceData, ZkFingerVersion, ObjError, IndexList, FacePhotoFlag, -1)
+                        End If
 
 
-                        If (FingerIndex <> UserPrivilegeCode) Then
+                        If ObjError.Message = "" AndAlso (FingerIndex <> UserPrivilegeCode) Then
                             FingerIndex = UserPrivilegeCode
                             eTimeTrackLiteLibrary.Manage.DeviceManagement.SaveEmployeePrivilege(EmployeeId1, FingerIndex.ToString(), ObjError)
                         End If
-                        UserCounter = UserCounter + 1
+                        If ObjError.Message = "" Then UserCounter = UserCounter + 1
                     End If
 
                 End If
@@ -1870,8 +1876,10 @@ Public Class frmDeviceDetails
                 Dim AclockFunction As Integer = 0
                 If Not eDataTransfer.GetACFun(AclockFunction) Then
                     MessageBox.Show("Only Access Control Device support this function.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    eDataTransfer.Disconnect()
                     Exit Sub
                 End If
+                eDataTransfer.Disconnect()
                 Dim frm As New frmUpdateTimeZones
                 frm.IpAddress = txt_IpAddress.Text
                 frm.ConnectionType = drp_ConnectionType.SelectedItem
@@ -1879,10 +1887,12 @@ Public Class frmDeviceDetails
                 frm.ShowDialog()
             Else
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                eDataTransfer.Disconnect()
                 Exit Sub
             End If
 
         End If
+        eDataTransfer.Disconnect()
     End Sub
 
 #End Region
@@ -1897,18 +1907,22 @@ Public Class frmDeviceDetails
                 Dim AclockFunction As Integer = 0
                 If Not eDataTransfer.GetACFun(AclockFunction) Then
                     MessageBox.Show("Only Access Control Device support this function.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    eDataTransfer.Disconnect()
                     Exit Sub
                 End If
             Else
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                eDataTransfer.Disconnect()
                 Exit Sub
             End If
+            eDataTransfer.Disconnect()
             Dim frm As New frmGrpTimeZone
             frm.IpAddress = txt_IpAddress.Text
             frm.ConnectionType = drp_ConnectionType.SelectedItem
             frm.CommKey = txt_CommKey.Text
             frm.ShowDialog()
         End If
+        eDataTransfer.Disconnect()
     End Sub
 
 #End Region
@@ -1943,6 +1957,7 @@ Public Class frmDeviceDetails
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
+        eDataTransfer.Disconnect()
     End Sub
 #End Region
 
