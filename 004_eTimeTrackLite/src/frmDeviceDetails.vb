@@ -737,7 +737,7 @@ Public Class frmDeviceDetails
 
                         dgEmployeeBiometricDetails.Rows(RowIndex).Cells("FpServerCount").Value = fpCount
                         dgEmployeeBiometricDetails.Rows(RowIndex).Cells("FaceServerCount").Value = FaceCount
-                        If PalmCount > 0 Then
+                        If Val(PalmCount) > 0 Then
                             PalmCount = 1
                         Else
                             PalmCount = 0
@@ -841,7 +841,9 @@ Public Class frmDeviceDetails
 
                                 End If
 
-                                dsEmployeeBiometricDetails.Tables(0).Rows(i).Delete()
+                                If dsEmployeeBiometricDetails IsNot Nothing Then
+                                    dsEmployeeBiometricDetails.Tables(0).Rows(i).Delete()
+                                End If
                                 dgEmployeeBiometricDetails.Refresh()
 
                             End If
@@ -870,9 +872,9 @@ Public Class frmDeviceDetails
 
                 If UserCount = 0 Then
                     MessageBox.Show("Please check atleast 1 user", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Return False
+                    DeleteOrModifyPrivilegeOfUsersFromDevice = False
                 Else
-                    Return True
+                    DeleteOrModifyPrivilegeOfUsersFromDevice = True
                 End If
 
 
@@ -915,16 +917,18 @@ Public Class frmDeviceDetails
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
+        eDataTransfer.Disconnect()
     End Sub
 
     Private Sub lnk_SerialNumber_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnk_SerialNumber.LinkClicked
         If CheckConnection() Then
             Dim sdwEnrollNumber As String = ""
             eDataTransfer.GetSerialNumber(1, sdwEnrollNumber)
-            If Not sdwEnrollNumber Is Nothing Or Not sdwEnrollNumber = "" Then
+            If Not sdwEnrollNumber Is Nothing AndAlso Not sdwEnrollNumber = "" Then
                 txt_SerialNo.Text = sdwEnrollNumber
             End If
         End If
+        eDataTransfer.Disconnect()
     End Sub
 
     Private Sub DownloadUsersToDBToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadUsersToDBToolStripMenuItem.Click
@@ -1288,9 +1292,9 @@ CONTINUE_HERE:
                             End Try
 
 
-                            Dim FirmwareVersion1 As String = ""
+                            Dim FirmwareVersion1 As String = "0"
 
-                            FirmwareVersion1 = Trim(ReaderVersion.Substring(3, 6))
+                            If ReaderVersion IsNot Nothing AndAlso ReaderVersion.Length >= 9 Then FirmwareVersion1 = Trim(ReaderVersion.Substring(3, 6))
                             If FirmwareVersion1.Contains("(") Then
                                 FirmwareVersion1 = Trim(ReaderVersion.Substring(3, 4))
                             End If
@@ -1425,16 +1429,20 @@ CONTINUE_HERE:
 
 
 
-                        DeviceManagement.SaveEmployeeBio(EmployeeId, sPassword, strCardnumber, gnum, FingerPrint, data, FpVersion, objErrorObj, FingerPrintNumber, IsBadImage, -1)
-
-                        If PreviousPrivilage <> iPrivilege Then
-                            iPrivilege = PreviousPrivilage
-                            DeviceManagement.SaveEmployeePrivilege(EmployeeId, iPrivilege.ToString(), objErrorObj)
-
+                        If objErrorObj.Message = "" Then
+                            DeviceManagement.SaveEmployeeBio(EmployeeId, sPassword, strCardnumber, gnum, FingerPrint, data, FpVersion, objErrorObj, FingerPrintNumber, IsBadImage, -1)
                         End If
 
+                        If objErrorObj.Message = "" Then
+                            If PreviousPrivilage <> iPrivilege Then
+                                iPrivilege = PreviousPrivilage
+                                DeviceManagement.SaveEmployeePrivilege(EmployeeId, iPrivilege.ToString(), objErrorObj)
 
-                        SavedUserCount = SavedUserCount + 1
+                            End If
+
+
+                            SavedUserCount = SavedUserCount + 1
+                        End If
                     End If
                 End If
 
@@ -1466,6 +1474,7 @@ CONTINUE_HERE:
             If Me.IsValidActivatedDevice = True Then
                 Dim errorCode As Integer = 0
                 Dim bSuccess As Boolean = eDataTransfer.GetACFun(errorCode)
+                eDataTransfer.Disconnect()
                 If Not bSuccess Then
                     MessageBox.Show("Only Access Control Device support this function.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return
@@ -1480,6 +1489,7 @@ CONTINUE_HERE:
 
             Else
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                eDataTransfer.Disconnect()
                 Exit Sub
 
             End If
@@ -1491,6 +1501,7 @@ CONTINUE_HERE:
             If Me.IsValidActivatedDevice = True Then
                 Dim errorCode As Integer = 0
                 Dim bSuccess As Boolean = eDataTransfer.GetACFun(errorCode)
+                eDataTransfer.Disconnect()
                 If Not bSuccess Then
                     MessageBox.Show("Only Access Control Device support this function.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return
@@ -1498,6 +1509,7 @@ CONTINUE_HERE:
 
             Else
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                eDataTransfer.Disconnect()
                 Exit Sub
             End If
 
@@ -1536,6 +1548,7 @@ CONTINUE_HERE:
                 MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
+        eDataTransfer.Disconnect()
     End Sub
 
     Private Sub TabPage2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage2.Click
