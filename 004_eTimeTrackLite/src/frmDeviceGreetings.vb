@@ -31,7 +31,7 @@ Public Class frmDeviceGreetings
         Else
             btn_Edit.Enabled = True
             btn_Delete.Enabled = True
-            btn_Assign.Enabled = True
+            btn_Assign.Enabled = Dg_DeviceGreetings.SelectedRows.Count > 0 AndAlso Dg_DeviceGreetings.SelectedRows(0).Cells("GreetingType").Value.ToString() = "Personal"
 
         End If
     End Sub
