@@ -12,9 +12,18 @@ Public Class frmDeviceList
 
     Private Sub btn_Save_Click(sender As System.Object, e As System.EventArgs) Handles btn_Save.Click
         Dim objError As New Data.Common.ErrorObj
+        If drp_Device.SelectedValue Is Nothing Then
+            objDevice = Nothing
+            Me.Close()
+            Return
+        End If
         objDevice = New Data.Master.Device
         objDevice.DeviceId = drp_Device.SelectedValue
         Manage.DeviceManagement.GetDeviceDetailsById(objDevice, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            objDevice = Nothing
+        End If
         Me.Close()
     End Sub
 
