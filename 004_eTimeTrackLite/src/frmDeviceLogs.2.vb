@@ -11,13 +11,13 @@ Public Class frmDeviceLogs
     ''' before every filter list is filled.
     ''' </summary>
     Dim InitialgridCallFlag As Boolean = False
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     ''' <summary>
-    ''' These fields are Shared, so every open instance of this form reads and writes the same month
+    ''' Each open instance of this form keeps its own month
     ''' bounds. btn_filter checks the pickers against them.
     ''' </summary>
-    Dim Shared dtFromDate As Date
-    Dim Shared dtToDate As Date
+    Dim dtFromDate As Date
+    Dim dtToDate As Date
     Dim EmployeeEnrtiesList As New ArrayList
     Dim RowSelect As New ArrayList
     Dim ApprovedStatusList As String
@@ -201,7 +201,7 @@ Public Class frmDeviceLogs
                 If Dv.Count = 0 Then
                     btn_Edit.Enabled = False
                     btn_Delete.Enabled = False
-                ElseIf Dg_DeviceLog.SelectedRows(0).Cells("DeviceId").Value = "1" Then
+                ElseIf Dg_DeviceLog.SelectedRows(0).Cells("DeviceId").Value = "1" Or Dg_DeviceLog.SelectedRows(0).Cells("DeviceId").Value = "2" Then
                     If objLoginUser.PermissionNameList.Contains("EditLogRecords") Then
                         btn_Edit.Enabled = True
                     End If
@@ -270,7 +270,7 @@ Public Class frmDeviceLogs
 
         If Not drp_category.SelectedValue = 0 Then
             ' Category is matched by its name, not by its id.
-            FilterExpression = FilterExpression & "  CategorySName= '" & drp_category.Text.ToString & "' and "
+            FilterExpression = FilterExpression & "  CategorySName= '" & drp_category.Text.ToString.Replace("'", "''") & "' and "
         End If
 
         ' LoadStatus binds only "Working" and "Resigned", so this clause is always added.
@@ -279,16 +279,16 @@ Public Class frmDeviceLogs
         End If
 
         If Not drp_designation.SelectedItem = "All" Then
-            FilterExpression = FilterExpression + " Designation = '" + drp_designation.SelectedItem + "' And "
+            FilterExpression = FilterExpression + " Designation = '" + Replace(CStr(drp_designation.SelectedItem), "\'", "\'\'") + "' And "
         End If
 
         If Not drp_EmploymentType.SelectedItem = "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + drp_EmploymentType.SelectedItem + "' And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' And "
         End If
 
         ' LoadLocation puts the string "All" first, and that is the value compared here.
         If drp_Location.Text <> "All" Then
-            FilterExpression = FilterExpression & " Location = '" + drp_Location.Text + "' And "
+            FilterExpression = FilterExpression & " Location = '" + drp_Location.Text.Replace("'", "''") + "' And "
         End If
 
         If drp_LogStatus.Text <> "All" Then
@@ -334,7 +334,7 @@ Public Class frmDeviceLogs
             I += 1
         End While
         txt_EmployeeCode.Text = ""
-        txt_EmployeeCode.Text = ""
+        txt_EmployeeName.Text = ""
         dtp_FromDate.Value = DateAdd(DateInterval.Day, -1, Now)
         dtp_ToDate.Value = Now
         drp_Month.Text = Now.Month
@@ -521,12 +521,12 @@ Public Class frmDeviceLogs
     ''' </summary>
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_DeviceLog.ColumnHeaderMouseClick
         If Dg_DeviceLog.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
     End Sub
 
