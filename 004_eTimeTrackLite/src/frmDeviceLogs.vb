@@ -6,9 +6,9 @@ Public Class frmDeviceLogs
     Private FilterExpression As String = ""
     Private objError As New Data.Common.ErrorObj()
     Dim InitialgridCallFlag As Boolean = False
-    Dim AscDssc As String = " Asc"
-    Private Shared dtFromDate As DateTime
-    Private Shared dtToDate As DateTime
+    Dim AscDssc As String = " ASC"
+    Private dtFromDate As DateTime
+    Private dtToDate As DateTime
     Dim EmployeeEnrtiesList As New ArrayList
 
     Dim RowSelect As New ArrayList
@@ -29,7 +29,7 @@ Public Class frmDeviceLogs
         dtpFrom.Value = CDate(txt_Year.Text & "-" & drp_Month.Text & "-" & "1")
         dtpTo.Value = CommonFunctions.LastDayOfMonth(dtpFrom.Value)
 
-        ' These shared fields hold the month window that btn_filter_Click checks the pickers
+        ' These fields hold the month window that btn_filter_Click checks the pickers
         ' against. They must be updated whenever the month or year changes.
         dtFromDate = dtpFrom.Value
         dtToDate = dtpTo.Value
@@ -193,12 +193,12 @@ Public Class frmDeviceLogs
                 lbl_TotalRecords.Text = "Total Records :  " & CStr(_dv.Count)
 
                 ' Edit and Delete are re-enabled only when the user holds the permission and the
-                ' first selected row is DeviceId 1 or the "Mobile" device. The selection handler
-                ' below also accepts DeviceId 2.
+                ' first selected row is DeviceId 1 or 2 or the "Mobile" device, as in the selection
+                ' handler below.
                 If _dv.Count = 0 Then
                     btn_Edit.Enabled = False
                     btn_Delete.Enabled = False
-                ElseIf (Dg_DeviceLog.SelectedRows(0).Cells("DeviceId").Value = "1") Then
+                ElseIf (Dg_DeviceLog.SelectedRows(0).Cells("DeviceId").Value = "1" Or Dg_DeviceLog.SelectedRows(0).Cells("DeviceId").Value = "2") Then
                     If Main.objLoginUser.PermissionNameList.Contains("EditLogRecords") Then btn_Edit.Enabled = True
                     If Main.objLoginUser.PermissionNameList.Contains("DeleteLogRecords") Then btn_Delete.Enabled = True
                 ElseIf (Dg_DeviceLog.SelectedRows(0).Cells("DeviceName").Value = "Mobile") Then
@@ -338,7 +338,7 @@ Public Class frmDeviceLogs
 
         ' The month is set before the year, for the same reason as in Load.
         txt_EmployeeCode.Text = ""
-        txt_EmployeeCode.Text = ""
+        txt_EmployeeName.Text = ""
 
         dtp_FromDate.Value = DateAdd(DateInterval.Day, -1, Now)
         dtp_ToDate.Value = Now
@@ -529,12 +529,12 @@ Public Class frmDeviceLogs
 
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_DeviceLog.ColumnHeaderMouseClick
         If Dg_DeviceLog.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
     End Sub
 
