@@ -176,7 +176,7 @@ Public Class frmDeviceStatusLogs
                 writer.Write(sep)
                 ' Cells were copied in as strings, so text values are written in double quotes.
                 If TypeOf (o) Is String Then
-                    writer.Write("""" & o & """")
+                    writer.Write("""" & CStr(o).Replace("""", """""") & """")
                 Else
                     writer.Write(o)
                 End If
