@@ -163,12 +163,13 @@ Public Class frmDoorDetails
             eTimeTrackLiteLibrary.Manage.MultiCardCombinationManagement.DeleteMultiCardCombination(MultiCardCombinationid, objError)
             If objError.Message <> "" Then
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
             Else
                 MessageBox.Show("Multi Card Combination Deleted Successfully. ", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 PopulateDatagridForMultiCardGroup()
             End If
             ' objError is reset so the queued command's result is kept apart from the delete
-            ' result. The command is queued whether or not the database delete succeeded.
+            ' result. The command is queued only when the database delete succeeded.
             objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
             ' For DoorNumber 2 this gives "data delete multimcard DoorId=2;option set
             ' Door2MultiCardOpenDoor=1;option set Door2MultiCardOpenDoor=0;".
@@ -177,6 +178,9 @@ Public Class frmDoorDetails
              ObjMultiCardCombination.DoorNumber & "MultiCardOpenDoor=0;"
             ObjControllerCommand.ControllerCommandContent = InsertMulticardCombinationCommand
             eTimeTrackLiteLibrary.Manage.ControllerCommandManagement.AddMultiCardCombinationCommand(ObjControllerCommand, ObjMultiCardCombination.ControllerId, objError)
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End If
     End Sub
     ''' <summary>
@@ -322,9 +326,9 @@ Public Class frmDoorDetails
                                                                                  chk_AllPanel.Checked = True) Then
             eTimeTrackLiteLibrary.Manage.ControllerManagement.GetControllerList(ControllerList, objError)
 
-            ' This branch appends to the DoorCommand field while the other branches overwrite it,
-            ' so text from an earlier Save in the same open dialog stays at the front of the
-            ' string.
+            ' This branch clears the DoorCommand field and then appends one block per controller,
+            ' while the other branches overwrite it.
+            DoorCommand = ""
             While y < ControllerList.Count()
                 Dim x As Integer = 0
                 ' DoorCount decides how many door blocks each controller gets: 1 gives Door1, 2
