@@ -26,6 +26,11 @@ Public Class frmEarningDetails
         Else
             eTimeTrackLiteLibrary.Manage.SalaryStructureManagement.GetSalaryEarningDetailsById(objEarningDetails, objErr)
         End If
+        If objErr.Message <> "" Then
+            MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
         ' Passing through Double drops trailing zeros, e.g. "1500.00" shows as "1500"; an empty or
         ' non-numeric Amount throws here.
         txt_amount.Text = CStr(CDbl(objEarningDetails.Amount))

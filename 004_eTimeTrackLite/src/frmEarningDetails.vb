@@ -27,6 +27,11 @@ Public Class frmEarningDetails
         Dim objError As New ErrorObj
         If IsPayslipRecord = True Then
             eTimeTrackLiteLibrary.Manage.PayslipManagement.GetPaySlipEarningDetailsById(objEarningDetails, objError)
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                btn_save.Enabled = False
+                Exit Sub
+            End If
 
             ' The amount is shown as a Double converted to text, so 1500.50 appears as "1500.5".
             txt_amount.Text = CDbl(objEarningDetails.Amount)
@@ -35,6 +40,11 @@ Public Class frmEarningDetails
 
         Else
             SalaryStructureManagement.GetSalaryEarningDetailsById(objEarningDetails, objError)
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                btn_save.Enabled = False
+                Exit Sub
+            End If
 
             txt_amount.Text = CDbl(objEarningDetails.Amount)
             drp_EarningType.Text = objEarningDetails.EarningType
