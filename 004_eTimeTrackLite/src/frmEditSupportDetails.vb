@@ -5,16 +5,16 @@ Public Class frmEditSupportDetails
     Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
         ' Length checks run first, so an overlong field is reported before a missing website.
         If LengthValidation() Then
-            SupportingCompanyName = txt_company.Text
-            Address1 = txt_address1.Text
-            Address2 = txt_address2.Text
-            CompanyContactNo = txt_ContactNo.Text
-            Website = txt_WebSite.Text
             ' Website is the only required field; the others may be left empty.
             If Trim(txt_WebSite.Text) = "" Then
                 MessageBox.Show("Please enter Website.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
+            SupportingCompanyName = txt_company.Text
+            Address1 = txt_address1.Text
+            Address2 = txt_address2.Text
+            CompanyContactNo = txt_ContactNo.Text
+            Website = txt_WebSite.Text
             Manage.MasterSettingsManagement.SaveCompanyDetails(SupportingCompanyName, Address1, Address2, CompanyContactNo, Website)
             MessageBox.Show("Support Details Updated successfully ", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
