@@ -54,45 +54,45 @@ Public Class frmEmployeeBiometricsDetails
             For Each FID As String In FIDS
 
                 If FID = CStr(0) Then
-                    pcbx_FID_1.Image = Nothing
+                    ReleaseImage(pcbx_FID_1)
                     pcbx_FID_1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     ' A Tag of "Image" marks an enrolled finger; ClearPictureBoxes sets it back to
                     ' "".
                     pcbx_FID_1.Tag = "Image"
                 ElseIf FID = CStr(1) Then
-                    pcbx_FID_2.Image = Nothing
+                    ReleaseImage(pcbx_FID_2)
                     pcbx_FID_2.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_2.Tag = "Image"
                 ElseIf FID = CStr(2) Then
-                    pcbx_FID_3.Image = Nothing
+                    ReleaseImage(pcbx_FID_3)
                     pcbx_FID_3.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_3.Tag = "Image"
                 ElseIf FID = CStr(3) Then
-                    pcbx_FID_4.Image = Nothing
+                    ReleaseImage(pcbx_FID_4)
                     pcbx_FID_4.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_4.Tag = "Image"
                 ElseIf FID = CStr(4) Then
-                    pcbx_FID_5.Image = Nothing
+                    ReleaseImage(pcbx_FID_5)
                     pcbx_FID_5.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_5.Tag = "Image"
                 ElseIf FID = CStr(5) Then
-                    pcbx_FID_6.Image = Nothing
+                    ReleaseImage(pcbx_FID_6)
                     pcbx_FID_6.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_6.Tag = "Image"
                 ElseIf FID = CStr(6) Then
-                    pcbx_FID_7.Image = Nothing
+                    ReleaseImage(pcbx_FID_7)
                     pcbx_FID_7.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_7.Tag = "Image"
                 ElseIf FID = CStr(7) Then
-                    pcbx_FID_8.Image = Nothing
+                    ReleaseImage(pcbx_FID_8)
                     pcbx_FID_8.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_8.Tag = "Image"
                 ElseIf FID = CStr(8) Then
-                    pcbx_FID_9.Image = Nothing
+                    ReleaseImage(pcbx_FID_9)
                     pcbx_FID_9.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_9.Tag = "Image"
                 ElseIf FID = CStr(9) Then
-                    pcbx_FID_10.Image = Nothing
+                    ReleaseImage(pcbx_FID_10)
                     pcbx_FID_10.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\FingerPrint.jpg")
                     pcbx_FID_10.Tag = "Image"
                 End If
@@ -163,6 +163,10 @@ Public Class frmEmployeeBiometricsDetails
         Dim ErrObj As Object = New Data.Common.ErrorObj
         Dim objDevice As Data.Master.Device
         Manage.DeviceManagement.GetEmpFPByEmpDeviceCode(lbl_EmpCode.Text, EmployeeFp, EmployeeFpId, ErrObj, cmVersion.Text)
+        If ErrObj.Message <> "" Then
+            MessageBox.Show(ErrObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         Dim frmObj As New frmUploadUserFIDAndCardDetailsToDevice
         Dim ErrorObj As Object = New Data.Common.ErrorObj
@@ -282,49 +286,55 @@ Public Class frmEmployeeBiometricsDetails
             ' CInt throws on a non-numeric entry. Numbers outside 1 to 10 are ignored.
             Select Case CInt(FID)
                 Case 1
-                    pcbx_FID_1.Image = Nothing
+                    ReleaseImage(pcbx_FID_1)
                     ' Image.FromFile reads from the application folder and throws if the file is
                     ' missing.
                     pcbx_FID_1.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_1.Tag = ""
                 Case 2
-                    pcbx_FID_2.Image = Nothing
+                    ReleaseImage(pcbx_FID_2)
                     pcbx_FID_2.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_2.Tag = ""
                 Case 3
-                    pcbx_FID_3.Image = Nothing
+                    ReleaseImage(pcbx_FID_3)
                     pcbx_FID_3.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_3.Tag = ""
                 Case 4
-                    pcbx_FID_4.Image = Nothing
+                    ReleaseImage(pcbx_FID_4)
                     pcbx_FID_4.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_4.Tag = ""
                 Case 5
-                    pcbx_FID_5.Image = Nothing
+                    ReleaseImage(pcbx_FID_5)
                     pcbx_FID_5.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_5.Tag = ""
                 Case 6
-                    pcbx_FID_6.Image = Nothing
+                    ReleaseImage(pcbx_FID_6)
                     pcbx_FID_6.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_6.Tag = ""
                 Case 7
-                    pcbx_FID_7.Image = Nothing
+                    ReleaseImage(pcbx_FID_7)
                     pcbx_FID_7.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_7.Tag = ""
                 Case 8
-                    pcbx_FID_8.Image = Nothing
+                    ReleaseImage(pcbx_FID_8)
                     pcbx_FID_8.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_8.Tag = ""
                 Case 9
-                    pcbx_FID_9.Image = Nothing
+                    ReleaseImage(pcbx_FID_9)
                     pcbx_FID_9.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_9.Tag = ""
                 Case 10
-                    pcbx_FID_10.Image = Nothing
+                    ReleaseImage(pcbx_FID_10)
                     pcbx_FID_10.Image = Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "\No FingerPrint.bmp")
                     pcbx_FID_10.Tag = ""
             End Select
         Next
+    End Sub
+
+    Private Sub ReleaseImage(ByVal box As PictureBox)
+        Dim oldImage As Image = box.Image
+        box.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub btn_GroupEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_GroupEdit.Click
