@@ -26,9 +26,10 @@ Public Class frmEmployeeCardRegistration
 
     Public Function ValidateCardNo() As Boolean
         Try
-            ' Accepted only if the text converts to Decimal and then fits Int64; empty,
-            ' non-numeric or out-of-range text throws here. Fractions still pass.
-            Dim c As Int64 = CType(txt_CardNo.Text, Decimal)
+            ' Accepted only if the trimmed text is plain digits that fit Int64; empty,
+            ' non-numeric, signed, fractional or out-of-range text throws here.
+            Dim c As Int64
+            If Not Int64.TryParse(txt_CardNo.Text.Trim, Globalization.NumberStyles.None, Globalization.CultureInfo.InvariantCulture, c) Then Throw New FormatException()
             Return True
         Catch ex As Exception
             MessageBox.Show("Please Enter Valid Card Number. It Should be a Number only", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
