@@ -859,6 +859,10 @@ Public Class frmEmployeeDetails
         tmpstartdate = dtp_Month.Value.ToString("yyyy") + "-" + dtp_Month.Value.ToString("MM") + "-1"
         tmpenddate = DateAdd(DateInterval.Day, Date.DaysInMonth(dtp_Month.Value.Year, dtp_Month.Value.Month), CDate(tmpstartdate)).ToString("yyyy-MM-dd")
         Manage.EmployeeManagement.GetEmployeeShifts(ds, tmpstartdate, tmpenddate, objEmployee.EmployeeId, objEmployee.DepartmentId, objEmployee.CompanyId, ObjError)
+        If ObjError.Message <> "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
 
         ' An entry is added for every day, even with no shift. Such days show "dd-" with nothing
@@ -1133,7 +1137,7 @@ Public Class frmEmployeeDetails
         If dg_Schedular.SelectedCells.Count > 1 Then
             MessageBox.Show("You can't Delete multiple shift at a time.Please Select Single Cell.", "Select Single Shift", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
             Exit Sub
-        ElseIf dg_Schedular.SelectedCells(0).Value <> Nothing Then
+        ElseIf dg_Schedular.SelectedCells.Count = 1 AndAlso dg_Schedular.SelectedCells(0).Value <> Nothing Then
             str = CStr(dg_Schedular.SelectedCells(0).Value)
             ' Days without a shift show "dd-", so an empty part after the hyphen means there is
             ' nothing to delete.
@@ -1183,7 +1187,7 @@ Public Class frmEmployeeDetails
                 str = CStr(DataGridView1.SelectedCells(0).Value)
                 ' A cell with leave text after the hyphen identifies the day to delete. The day is
                 ' taken from the text before the hyphen.
-                If str.Split("-")(1) <> "" Then
+                If str.Split("-").Length > 1 AndAlso str.Split("-")(1) <> "" Then
                     tempdate = CDate(dtp_Leavemonth.Value.ToString("yyyy-MM") & "-" & str.Split("-")(0) & ",")
                 Else
                     MessageBox.Show("No Leave Exists no Selected Cell.", "Select Single Shift", MessageBoxButtons.OK, MessageBoxIcon.Information)
