@@ -12,7 +12,7 @@ Public Class frmEmployeeLeaveDetails
         Dim objErr As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
 
         ' Must run before the CDbl calls, which throw on text they cannot convert.
-        If Not eTimeTrackLiteLibrary.Utilities.CommonFunctions.ValidateInteger(txt_actualleave.Text) Then
+        If Not IsNumeric(txt_actualleave.Text) Then
             MessageBox.Show("Please enter actual leave as a numeric value.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
