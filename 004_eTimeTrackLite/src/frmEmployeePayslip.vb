@@ -10,6 +10,7 @@ Public Class frmEmployeePayslip
     Dim InitialgridCallFlag As Boolean = False
     Dim FilterFlag As Boolean = False
     Dim AscDssc As String = " Asc"
+    Dim AttendanceErrorFlag As Boolean = False
     Dim objGridDataview As DataView = New DataView()
 
     ''' <summary>
@@ -239,12 +240,12 @@ Public Class frmEmployeePayslip
         FilterExpression = Me.FilterExpression & " and PayslipDate = #" & PayslipDate.ToString("yyyy-MM-dd") & "# "
 
         Manage.PayslipManagement.GetPayslipListwithFilterExpression(objPayslipDataView, FilterExpression, objLoginUser.CompanyIdList, objError)
-        Dim dtPayslip As DataTable = objPayslipDataView.Table
-        dtPayslip.PrimaryKey = {objPayslipDataView.Table.Columns("EmployeeId,PayslipRecordId,PayslipDate")}
         If objError.Message <> "" Then
             MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        Dim dtPayslip As DataTable = objPayslipDataView.Table
+        dtPayslip.PrimaryKey = {objPayslipDataView.Table.Columns("EmployeeId,PayslipRecordId,PayslipDate")}
         ' Columns added without a type hold strings, so every sum goes through CDbl.
         ObjDataView.Table.Columns.Add("Basic")
         ObjDataView.Table.Columns.Add("HRA")
@@ -385,6 +386,9 @@ Public Class frmEmployeePayslip
         OTduration = 0
         Lwopdays = 0
         getAttendancedata(EmployeeId, Absentdays, OTduration, Lwopdays)
+        If AttendanceErrorFlag Then
+            Exit Sub
+        End If
         ObjDateFormat = New Utilities.DateFormat()
         objPayslip.OTHours = ObjDateFormat.ConvertMinuteToProperFormat(OTduration)
         objPayslip.IsFreezed = False
@@ -411,6 +415,10 @@ Public Class frmEmployeePayslip
             If SalaryStructureId <> 0 Then
                 Manage.SalaryStructureManagement.GetSalaryEarningListBySalaryStructureId(objEarningDataview, SalaryStructureId, objPayslipError)
                 Manage.SalaryStructureManagement.GetSalaryDeductableListBySalaryStructureId(objDeductableDataview, SalaryStructureId, objPayslipError)
+                If objPayslipError.Message <> "" Then
+                    MessageBox.Show(objPayslipError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
                 Dim i As Integer = 0
                 While (objEarningDataview.Count > i)
                     ObjEarningDetail = New eTimeTrackLiteLibrary.Data.Master.EarningDetails
@@ -419,6 +427,10 @@ Public Class frmEmployeePayslip
                     ObjEarningDetail.Remarks = objEarningDataview(i)("Remarks")
                     ObjEarningDetail.EarningType = objEarningDataview(i)("EarningType")
                     Manage.PayslipManagement.AddPaySlipEarning(ObjEarningDetail, objPayslipError)
+                    If objPayslipError.Message <> "" Then
+                        MessageBox.Show(objPayslipError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     ObjDataView(RowIndex)("TotalEarning") = CDbl(ObjDataView(RowIndex)("TotalEarning")) + CDbl(objEarningDataview(i)("Amount"))
                     i = i + 1
                 End While
@@ -430,6 +442,10 @@ Public Class frmEmployeePayslip
                     ObjDeductableDetail.Remarks = objDeductableDataview(i)("Remarks")
                     ObjDeductableDetail.DeductionType = objDeductableDataview(i)("DeductionType")
                     Manage.PayslipManagement.AddPaySlipDeductable(ObjDeductableDetail, objPayslipError)
+                    If objPayslipError.Message <> "" Then
+                        MessageBox.Show(objPayslipError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     ObjDataView(RowIndex)("TotalDeduction") = CDbl(ObjDataView(RowIndex)("TotalDeduction")) + CDbl(objDeductableDataview(i)("Amount"))
                     i = i + 1
                 End While
@@ -544,7 +560,7 @@ Public Class frmEmployeePayslip
         End If
 
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" + drp_EmploymentType.SelectedItem + "' And "
+            FilterExpression = FilterExpression & " EmployementType = '" & Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") & "' And "
         End If
 
         If drp_designation.Text <> "All" Then
@@ -596,6 +612,9 @@ Public Class frmEmployeePayslip
     ''' refreshes and the same employee is reselected only when the dialog reports IsDirty.
     ''' </summary>
     Private Sub EditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditToolStripMenuItem.Click
+        If dg_EmployeePayslip.SelectedRows.Count = 0 Then
+            Exit Sub
+        End If
         Dim objaddPayslipform As New frmAddPaySlip
         objaddPayslipform.objPayslip.PaySlipRecordId = dg_EmployeePayslip.SelectedRows(0).Cells("PaySlipRecordId").Value
         objaddPayslipform.objPayslip.EmployeeId = dg_EmployeePayslip.SelectedRows(0).Cells("Id").Value
@@ -716,7 +735,11 @@ Public Class frmEmployeePayslip
             End If
             i = i + 1
         End While
+        objError = New ErrorObj
         Manage.PayslipManagement.UpdatePayslipStatus(Status, Ids, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     ''' <summary>
@@ -731,6 +754,7 @@ Public Class frmEmployeePayslip
         Dim objLeaveType As eTimeTrackLiteLibrary.Data.Master.LeaveType
         Dim leavestartDate As DateTime
         Dim EndDate As DateTime
+        AttendanceErrorFlag = False
         Absentdays = 0
         OTDuration = 0
         LWoPDays = 0
@@ -744,6 +768,11 @@ Public Class frmEmployeePayslip
         DateExpression = ""
         DateExpression = "EmployeeId=" & EmployeeId
         Manage.AttendenceManagement.GetEmployeeAttendenceDetails(Fromdate, Todate, objdataview, objLoginUser.CompanyIdList, DateExpression, objLoginUser.AccessInvisible, objAttendanceError)
+        If objAttendanceError.Message <> "" Then
+            MessageBox.Show(objAttendanceError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            AttendanceErrorFlag = True
+            Exit Sub
+        End If
 
         While (objdataview.Count <> i)
             ' The leave type is looked up separately for each leave row.
@@ -751,6 +780,11 @@ Public Class frmEmployeePayslip
                 objLeaveType = New eTimeTrackLiteLibrary.Data.Master.LeaveType
                 objLeaveType.LeaveTypeId = objdataview(i)("LeaveTypeId")
                 Manage.LeaveTypeManagement.GetLeaveTypeDetailsById(objLeaveType, objAttendanceError)
+                If objAttendanceError.Message <> "" Then
+                    MessageBox.Show(objAttendanceError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    AttendanceErrorFlag = True
+                    Exit Sub
+                End If
                 If objLeaveType.MarkedAs = "Absent" Then
 
                     LWoPDays = LWoPDays + CDbl(objdataview(i)("LeaveDuration"))
@@ -792,6 +826,10 @@ Public Class frmEmployeePayslip
                 ' The old record is deleted before CreatePayslipRecord adds a fresh one, so the
                 ' month keeps one payslip per employee.
                 Manage.PayslipManagement.DeletePayslip(RecordId, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
                 CreatePayslipRecord(objGridDataview, EmployeeId, i)
             End If
             i = i + 1
