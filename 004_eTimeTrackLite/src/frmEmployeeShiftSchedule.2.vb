@@ -205,6 +205,10 @@ Public Class frmEmployeeShiftSchedule
         FilterExpression = GenerateFilterExpression()
 
         EmployeeShiftManagement.GetEmployeeShiftsSchedule(objdataset, Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, FilterExpression, objErrorObj, FromDate)
+        If objErrorObj.Message <> "" Then
+            MessageBox.Show(objErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         Dg_Employee.DataSource = objdataset.Tables(0)
         Dg_Employee.RowHeadersVisible = False
