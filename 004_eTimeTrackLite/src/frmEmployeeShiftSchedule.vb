@@ -204,6 +204,10 @@ Public Class frmEmployeeShiftSchedule
         FilterExpression = ""
         FilterExpression = GenerateFilterExpression()
         eTimeTrackLiteLibrary.Manage.EmployeeShiftManagement.GetEmployeeShiftsSchedule(ds, Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, FilterExpression, objError, strFrmDate)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         Dg_Employee.DataSource = ds.Tables(0)
         Dg_Employee.RowHeadersVisible = False
