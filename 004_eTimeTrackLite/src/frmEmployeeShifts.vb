@@ -425,15 +425,15 @@ Public Class frmEmployeeShifts
 
     Private Sub Dg_EmployeeShift_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_EmployeeShift.ColumnHeaderMouseClick
         If Dg_EmployeeShift.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
-            ' The grid is reloaded with the direction held before this click, and the flipped
-            ' value applies to the next reload. The comparison is case-sensitive, so the initial "
-            ' Asc" counts as not " ASC", and the first click sets " ASC".
-            If AscDssc = " ASC" Then
+            ' The direction is flipped first and the grid is reloaded with the new value. The
+            ' comparison ignores case, so the initial " Asc" counts as " ASC", and the first click
+            ' sets " DESC".
+            If AscDssc.ToUpper() = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
 
         End If
     End Sub
