@@ -16,8 +16,8 @@ Public Class frmEmployees
     Private FilterExpressionForFilter As String
     Private FilterFlag As Boolean = False
     ''' <summary>
-    ''' The header-click toggle compares against " ASC" exactly, so this initial " Asc" matches
-    ''' neither branch and the first click sets " ASC".
+    ''' The header-click toggle compares against " ASC" ignoring case, so the first click turns
+    ''' this initial " Asc" into " DESC".
     ''' </summary>
     Private AscDssc As String = " Asc"
     Private Sub frmEmployee_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -104,14 +104,16 @@ Public Class frmEmployees
                 Dim i As Int32 = 0
                 Dim Errormsg As String = ""
                 Dim DepartmentNames As String = ""
-                For i = 0 To EmployeeList.Count - 1
+                Dim DelEmployeeList As ArrayList = EmployeeList
+                Dim DelEmployeeCodeList As ArrayList = EmployeeCodeList
+                For i = 0 To DelEmployeeList.Count - 1
                     ' A fresh error object for each employee, so one failure is not carried into
                     ' the next check.
                     objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                     ' EmployeeList and EmployeeCodeList were filled in step, so index i pairs each
                     ' id with its code for the audit text.
-                    Dim EmpId As Integer = EmployeeList.Item(i)
-                    Dim EmpCode As String = EmployeeCodeList.Item(i)
+                    Dim EmpId As Integer = DelEmployeeList.Item(i)
+                    Dim EmpCode As String = DelEmployeeCodeList.Item(i)
                     Dim LastModifiedBy As String = Main.objLoginUser.Login                          '----Get the Last Modified By
                     eTimeTrackLiteLibrary.Manage.EmployeeManagement.DeleteEmployeeById(EmpId, LastModifiedBy, objError)             '----Method to delete Employee of given Employee Id
                     If objError.Message <> "" Then                      '----Check Error Object is empty or not
@@ -329,7 +331,7 @@ Public Class frmEmployees
         End If
 
         If (drp_EmploymentType.SelectedItem <> "All") Then
-            FilterExpression = FilterExpression + " EmployementType = '" + drp_EmploymentType.SelectedItem + "' And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' And "
         End If
         ' "All" is the first entry added by LoadDesignation and LoadLocation, and it means no
         ' clause.
@@ -487,9 +489,9 @@ Public Class frmEmployees
                 Dg_Employee.Rows(Dg_Employee.SelectedRows(0).Index).Selected = False
             End While
             Dim i As Int32 = 0
-            ' Stops early when the grid now has fewer rows than were saved.
-            While RowSelect.Count <> i And Dg_Employee.RowCount >= RowSelect.Count
-                Dg_Employee.Rows(RowSelect.Item(i)).Selected = True
+            ' Skips saved rows that lie past the end of the refreshed grid.
+            While RowSelect.Count <> i
+                If RowSelect.Item(i) < Dg_Employee.RowCount Then Dg_Employee.Rows(RowSelect.Item(i)).Selected = True
                 i = i + 1
             End While
             If (Dg_Employee.SelectedRows.Count > 0) Then Dg_Employee.FirstDisplayedScrollingRowIndex = Dg_Employee.SelectedRows(0).Index
@@ -498,15 +500,15 @@ Public Class frmEmployees
     End Sub
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_Employee.ColumnHeaderMouseClick
         If Dg_Employee.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            Me.PopulateDatagrid()
-            ' The grid is refreshed before the direction flips, so each click sorts with the
-            ' direction chosen by the previous click.
-            If AscDssc = " ASC" Then
+            ' The direction flips before the grid is refreshed, so each click sorts with the
+            ' direction it has just chosen.
+            If String.Equals(AscDssc, " ASC", StringComparison.OrdinalIgnoreCase) Then
                 AscDssc = " DESC"
 
             Else
                 AscDssc = " ASC"
             End If
+            Me.PopulateDatagrid()
         End If
     End Sub
     Private Sub drp_Location_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_Location.SelectedIndexChanged
