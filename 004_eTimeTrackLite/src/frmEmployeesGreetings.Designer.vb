@@ -485,7 +485,7 @@ Partial Class frmEmployeesGreetings
         'Validity
         '
         Me.Validity.DataPropertyName = "StartTime"
-        DataGridViewCellStyle7.Format = "dd-MMM-yyyy HH:mm tt"
+        DataGridViewCellStyle7.Format = "dd-MMM-yyyy hh:mm tt"
         Me.Validity.DefaultCellStyle = DataGridViewCellStyle7
         Me.Validity.HeaderText = "Greeting Date"
         Me.Validity.Name = "Validity"
