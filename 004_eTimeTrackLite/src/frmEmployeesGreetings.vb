@@ -273,14 +273,12 @@ Public Class frmEmployeesGreetings
     End Sub
     Private Sub Dg_EmployeeDeviceGreeting_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_EmployeeDeviceGreeting.ColumnHeaderMouseClick
         If Dg_EmployeeDeviceGreeting.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            Call PopulateDatagrid()
-
-            ' The order already passed to PopulateDatagrid is the one chosen before this click;
-            ' the flip only affects the next click on Emp Code.
-            If AscDssc = " ASC" Then
+            ' The order is flipped first, so the grid is refreshed in the order chosen by this click.
+            If AscDssc.ToUpper() = " ASC" Then
                 AscDssc = " DESC"
             Else : AscDssc = " ASC"
             End If
+            Call PopulateDatagrid()
         End If
     End Sub
 
