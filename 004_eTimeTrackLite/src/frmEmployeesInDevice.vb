@@ -149,6 +149,7 @@ Public Class frmEmployeesInDevice
                         ' later rows are not processed.
                         If objErrorObj.Message <> "" Then
                             MessageBox.Show(objErrorObj.Message)
+                            RemoveEdataTransferControl(eDataTransfer)
                             Exit Sub
                         Else
                             ' The user info is written back to the terminal only when UserId is
@@ -212,7 +213,7 @@ Public Class frmEmployeesInDevice
 
                         End If
                     Catch ex As Exception
-
+                        MessageBox.Show(keyCode & ": " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
 
                 Next
