@@ -31,7 +31,7 @@ Public Class frmExportEmployeeLeaveSummary
             Dim empID As Integer = dr("EmployeeId")
             Dim empCode As String = dr("EmployeeCode")
             Dim empName As String = dr("EmployeeName")
-            lineOut = lineOut & empCode & seperator1 & empName & seperator1
+            lineOut = lineOut & CsvValue(empCode) & seperator1 & CsvValue(empName) & seperator1
             ' This walks the same leave type rows as the header loop, so each employee's triples
             ' stay under their matching header columns.
             For Each drLeaveType As DataRow In dvLeaveType.Table.Rows
@@ -39,8 +39,8 @@ Public Class frmExportEmployeeLeaveSummary
                 Dim dv1 As New DataView
                 Dim LeaveType As Integer = drLeaveType("LeaveTypeId")
                 filterstring = " EmployeeId=" & empID & " and LeaveTypeId=" & LeaveType
-                Dim leaveTaken As Integer = 0
-                Dim leaveBalance As Integer = 0
+                Dim leaveTaken As Double = 0
+                Dim leaveBalance As Double = 0
                 Dim leaveAllowed As Integer = 0
                 leaveAllowed = drLeaveType("YearlyLimit")
                 ' This fetches only the current year's entries for this employee and leave type.
@@ -74,6 +74,12 @@ Public Class frmExportEmployeeLeaveSummary
         MessageBox.Show("Employee Leave Summary exported sucessfully to  " + file, "Success")
         Me.Close()
     End Sub
+
+    ''' <summary>A value holding the separator is quoted, so it stays in one column.</summary>
+    Private Function CsvValue(ByVal Value As String) As String
+        If Value.Contains(seperator1) Then Return """" & Value.Replace("""", """""") & """"
+        Return Value
+    End Function
 
     Private Sub btn_Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Browse.Click
         If (FBD.ShowDialog() = Windows.Forms.DialogResult.OK) Then
