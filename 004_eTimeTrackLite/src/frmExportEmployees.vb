@@ -95,6 +95,7 @@ Public Class frmExportEmployees
                 mysortDataTable = ds.Tables(0)
 
                 Dim xlApp As New Excel.Application
+                Try
                 xlApp.SheetsInNewWorkbook = 1
                 Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add(Type.Missing)
                 Dim xlWorkSheet1 As Excel.Worksheet = xlWorkBook.ActiveSheet
@@ -132,7 +133,9 @@ Public Class frmExportEmployees
                         ' Dates are written as ISO text here. The CSV branch uses the culture's
                         ' short date pattern instead.
                         If Col.DataType.Name.ToLower = "datetime" Then
-                            xlApp.Cells(i + 1, k) = CDate(row(Col.ColumnName)).ToString("yyyy-MM-dd")
+                            If Not IsDBNull(row(Col.ColumnName)) Then
+                                xlApp.Cells(i + 1, k) = CDate(row(Col.ColumnName)).ToString("yyyy-MM-dd")
+                            End If
                         Else
                             xlApp.Cells(i + 1, k) = row(Col.ColumnName)
                         End If
@@ -150,7 +153,10 @@ Public Class frmExportEmployees
                 ' xlExcel8 is the .xls format that matches the chosen extension.
                 xlWorkBook.SaveAs(FileName, Excel.XlFileFormat.xlExcel8, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Excel.XlSaveAsAccessMode.xlNoChange, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing)
                 xlWorkBook.Close(Type.Missing, Type.Missing, Type.Missing)
-                xlApp.Quit()
+                Finally
+                    xlApp.DisplayAlerts = False
+                    xlApp.Quit()
+                End Try
                 MessageBox.Show("Employee details exported sucessfully to  " + path1, "Success")
 
             End If

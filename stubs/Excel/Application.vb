@@ -19,6 +19,7 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Application
         Public Property SheetsInNewWorkbook As Integer = 1
+        Public Property DisplayAlerts As Boolean = True
         Public ReadOnly Property Workbooks As New Workbooks(Me)
         Friend ActiveWorkbook As Workbook
 
