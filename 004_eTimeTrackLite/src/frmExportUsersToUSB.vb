@@ -360,15 +360,19 @@ Public Class frmExportUsersToUSB
             If chk_Faces.Checked = True And chk_Fingerprints.Checked = True And chk_Palm.Checked = True Then
                 ExpressionString = ExpressionString & " and (BioType = 'Face' or BioType = 'Fingerprint' or BioType = 'Palm')"
             Else
+                Dim BioTypeExpression As String = ""
                 If chk_Faces.Checked = True Then
-                    ExpressionString = ExpressionString & " and BioType = 'Face'"
+                    BioTypeExpression = BioTypeExpression & " or BioType = 'Face'"
                 End If
 
                 If chk_Fingerprints.Checked = True Then
-                    ExpressionString = ExpressionString & " and BioType = 'Fingerprint'"
+                    BioTypeExpression = BioTypeExpression & " or BioType = 'Fingerprint'"
                 End If
                 If chk_Palm.Checked = True Then
-                    ExpressionString = ExpressionString & " and BioType = 'Palm'"
+                    BioTypeExpression = BioTypeExpression & " or BioType = 'Palm'"
+                End If
+                If BioTypeExpression <> "" Then
+                    ExpressionString = ExpressionString & " and (" & BioTypeExpression.Substring(4) & ")"
                 End If
             End If
 
@@ -443,10 +447,10 @@ Public Class frmExportUsersToUSB
             ldtBiometric.RowFilter = " BioType='Face' "
 
             Dim frowCnt As Integer = ldtBiometric.Count
-            ' The face buffer has a fixed size of 131072 bytes and holds 2576-byte records, so 50
-            ' faces fill 128800 bytes. The whole buffer is written to the file, and any slots not
-            ' filled stay zero.
-            Dim faceBuffer(131071) As Byte
+            ' The face buffer is at least 131072 bytes and holds 2576-byte records, so 50
+            ' faces fill 128800 bytes; it grows when there are more face rows. The whole buffer is
+            ' written to the file, and any slots not filled stay zero.
+            Dim faceBuffer(Math.Max(131071, frowCnt * 2576 - 1)) As Byte
             Dim Faceindex As Integer = 0
 
             Dim iRowIndex As Integer = 0
@@ -656,17 +660,16 @@ Public Class frmExportUsersToUSB
 
     Private Sub dgEmployeeBiometricDetails_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgEmployeeBiometricDetails.ColumnHeaderMouseClick
         If dgEmployeeBiometricDetails.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
-            ' The order is switched after the grid has been filled, so the new order takes effect
-            ' on the next click. The comparison is case-sensitive, so the starting " Asc" changes
-            ' to " ASC" first.
-            If AscDssc = " ASC" Then
+            ' The order is switched before the grid is filled, so this click's order is shown. The
+            ' comparison ignores case, so the starting " Asc" changes to " DESC".
+            If AscDssc.ToUpper() = " ASC" Then
                 AscDssc = " DESC"
 
             Else
                 AscDssc = " ASC"
 
             End If
+            PopulateDatagrid()
         End If
 
     End Sub
