@@ -127,6 +127,10 @@ Public Class frmFirstCardNormalOpenDetails
         Dim Count As Integer
 
         Manage.FirstCardManagement.GetFirstCardMembers(objFirstCard.FirstCardId, ds, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         ' The delete goes first so the controller drops every entry for this door before the
         ' stored list is sent again. For door 2, this gives "data delete firstcard DoorID=2;".
@@ -181,10 +185,10 @@ Public Class frmFirstCardNormalOpenDetails
                         MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
+                ' SError lists the chosen employees that were members already; the others are stored.
+                If objError.Message = "" Then FirstCardCommandForAddFirstCardMembers(objFirstCard, objError)
                 ' The grid is reloaded from the database whether or not the add reported an error.
                 PopulateDatagrid()
-
-                FirstCardCommandForAddFirstCardMembers(objFirstCard, objError)
             End If
         Else
             MessageBox.Show("Please First Add First Card.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -228,7 +232,7 @@ Public Class frmFirstCardNormalOpenDetails
         UpdateCommandFirstPart = ""
         UpdateCommandSecondPart = ""
 
-        DeleteCommand = "data delete firstcard DoorID=" & objFirstCard.DoorNumber & ";"
+        DeleteCommand = ""
 
         If objFirstCard.EmplyeeIdList.Count > 0 Then
             i = 0
@@ -246,6 +250,9 @@ Public Class frmFirstCardNormalOpenDetails
         ObjControllerCommand.ControllerId = objFirstCard.ControllerId
 
         Manage.ControllerCommandManagement.AddFirstCardCommand(ObjControllerCommand, objFirstCard.ControllerId, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
 
     End Sub
@@ -288,7 +295,19 @@ Public Class frmFirstCardNormalOpenDetails
     ''' </summary>
     Private Sub FirstCardCommandForDeleteMembers(ByRef ObjError As eTimeTrackLiteLibrary.Data.Common.ErrorObj, ByVal objFirstCard As eTimeTrackLiteLibrary.Data.Master.FirstCard)
         Dim alist As New ArrayList
-        ObjControllerCommand.ControllerCommandContent = "data delete firstcard DoorID=" & objFirstCard.DoorNumber & ";option set Door" & objFirstCard.DoorNumber & "FirstCardOpenDoor=1;"
+        Dim ds As New DataView
+        Dim UpdateCommand As String = ""
+        Manage.FirstCardManagement.GetFirstCardMembers(objFirstCard.FirstCardId, ds, ObjError)
+        If ObjError.Message <> "" Then
+            Exit Sub
+        End If
+        For Count As Integer = 0 To ds.Count - 1
+            UpdateCommand += "DoorID=" & objFirstCard.DoorNumber & vbTab & "TimezoneID=" & objFirstCard.TimeZoneId & vbTab & "Pin=" & ds.Item(Count).Item("EmployeeCodeInDevice") & vbNewLine
+        Next
+        If UpdateCommand <> "" Then
+            UpdateCommand = "data update firstcard " & UpdateCommand & ";"
+        End If
+        ObjControllerCommand.ControllerCommandContent = "data delete firstcard DoorID=" & objFirstCard.DoorNumber & ";" & UpdateCommand & "option set Door" & objFirstCard.DoorNumber & "FirstCardOpenDoor=1;"
         ObjControllerCommand.ControllerId = objFirstCard.ControllerId
         Manage.ControllerCommandManagement.AddFirstCardCommand(ObjControllerCommand, objFirstCard.ControllerId, ObjError)
     End Sub
