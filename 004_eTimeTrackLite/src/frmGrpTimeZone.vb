@@ -79,6 +79,7 @@ Public Class frmGrpTimeZone
                 Me.Close()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -100,14 +101,14 @@ Public Class frmGrpTimeZone
 
                 If eDataTransfer.GetGroupTZStr(1, GrpId, GrpTp) Then
                     ' An empty part leaves that slot at 0, which selects None.
-                    Dim GrpArr() As String = GrpTp.Split(":"c)
+                    Dim GrpArr() As String = GrpTp.Split(New String() {"::"}, StringSplitOptions.None)
                     If GrpArr(0) <> "" Then
                         G1 = CInt(GrpArr(0))
                     End If
-                    If GrpArr(1) <> "" Then
+                    If GrpArr.Length > 1 AndAlso GrpArr(1) <> "" Then
                         G2 = CInt(GrpArr(1))
                     End If
-                    If GrpArr(2) <> "" Then
+                    If GrpArr.Length > 2 AndAlso GrpArr(2) <> "" Then
                         G3 = CInt(GrpArr(2))
                     End If
                     drp_Tp1.SelectedValue = G1
@@ -119,6 +120,7 @@ Public Class frmGrpTimeZone
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
