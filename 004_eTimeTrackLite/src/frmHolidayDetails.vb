@@ -72,6 +72,11 @@ Public Class frmHolidayDetails
 
         objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         eTimeTrackLiteLibrary.Manage.HolidayManagement.GetHolidayDetailsById(objHoliday, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
 
 
         objHoliday.HolidayGroups = objHoliday.HolidayGroups.TrimEnd(","c)
