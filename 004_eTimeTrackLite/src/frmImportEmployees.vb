@@ -32,6 +32,7 @@ Public Class frmImportEmployees
         Dim objfrmDisplayError As New frmDisplayError
         objfrmDisplayError.Errormsg = msgstr
         objfrmDisplayError.ShowDialog()
+        objfrmDisplayError.Dispose()
     End Sub
     ''' <summary>
     ''' Opens the sample workbook in the application folder with the program associated with .xls.
@@ -76,10 +77,10 @@ Public Class frmImportEmployees
         Dim strInRecord() As String
         Dim strPath As String = txt_Path.Text
         strDateFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
-        strInRecord = File.ReadAllLines(strPath)
-        numRows = strInRecord.Length - 1
         Dim StrPartial() As String
         Try
+            strInRecord = File.ReadAllLines(strPath)
+            numRows = strInRecord.Length - 1
             Dim tablex As DataTable
             Dim aArray As String()
             Dim adaptera As OleDb.OleDbDataAdapter
@@ -122,6 +123,7 @@ Public Class frmImportEmployees
             ' The header check has fixed the column count at 18 or 14, matching the indices filled
             ' below.
             ReDim StrPartial(tablex.Columns.Count - 1)
+            ProgressBarIncrementValue = 100 / tablex.Rows.Count
             For i = 0 To tablex.Rows.Count - 1
                 objEmployee = New Employee
                 objError = New ErrorObj
@@ -214,7 +216,11 @@ Public Class frmImportEmployees
                 lbl_DisplayError.Enabled = True
             End If
         Catch ex As Exception
-            MessageBox.Show("Please check file format.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Please check file format." & vbCrLf & ex.Message & vbCrLf & "Total " + li.ToString + " Employee Imported Successfully.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If msgstr <> "" Then
+                lbl_DisplayError.Visible = True
+                lbl_DisplayError.Enabled = True
+            End If
             Exit Sub
         End Try
 
