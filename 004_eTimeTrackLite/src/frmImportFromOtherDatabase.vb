@@ -18,7 +18,7 @@ Public Class frmImportFromOtherDatabase
         drp_AuthenticationType.SelectedItem = "Windows Authentication"
     End Sub
     Private Sub btn_Browse_Click(sender As Object, e As EventArgs) Handles btn_Browse.Click
-        ofd.Filter = "MS Access Database File|*.mdb;*.mdbx"
+        ofd.Filter = "MS Access Database File|*.mdb;*.accdb"
         If ofd.ShowDialog() = DialogResult.OK Then
             If Not ofd.FileName = "" Then
                 txt_filepath.Text = ofd.FileName
@@ -105,6 +105,7 @@ Public Class frmImportFromOtherDatabase
         eTimeTrackLiteLibrary.Manage.OtherDBManagement.ImportEmployeesFromOtherDB(DBConnection, dvEmpDBList, dvEmpSchema, Error_Renamed)
         If Not Error_Renamed.Message = "" Then
             MessageBox.Show(Error_Renamed.Message, "Error at Import Employees", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            btnImport.Enabled = True
             Exit Sub
         End If
         Dim i As Integer = 0
@@ -180,21 +181,23 @@ Public Class frmImportFromOtherDatabase
                     Application.DoEvents()
                     If Not EmployeeIdOther = 0 Then
                         eTimeTrackLiteLibrary.Manage.OtherDBManagement.SaveEmployeeBioOtherDB(EmployeeIdOther, strBioPass, strCardNumber, intEmployeeDeviceGroup, arrDevice, strdeviceGroupCode, arrFinger, strParam, Error_ObjBio, -1)
+                        If Not Error_ObjBio.Message = "" Then Throw New Exception(Error_ObjBio.Message)
                         ' Codes containing "Del_" are imported with their bio data first and then
                         ' deleted by id.
                         If objEmployee.EmployeeCode.Contains("Del_") Then
                             objEmployee.RecordStatus = 0
                             Dim curLoginName As String = objLoginUser.Login
                             eTimeTrackLiteLibrary.Manage.EmployeeManagement.DeleteEmployeeById(EmployeeIdOther, curLoginName, Error_ObjBio)
+                            If Not Error_ObjBio.Message = "" Then Throw New Exception(Error_ObjBio.Message)
                         End If
                     End If
                 End If
 
                 ' Reached only when the row raised no exception, so failed rows are skipped
-                ' silently. Employees without a matching device row still count.
+                ' and reported. Employees without a matching device row still count.
                 i += 1
             Catch ex As Exception
-
+                MessageBox.Show("Employee " & Convert.ToString(drvRow.Row.Item("EmployeeCode")) & ": " & ex.Message, "Error at Import Employees", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End Try
         Next
 
@@ -276,7 +279,9 @@ Public Class frmImportFromOtherDatabase
                                 objDevice.TimeZone = "330"
                             End Try
                             Application.DoEvents()
+                            Error_Renamed = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                             eTimeTrackLiteLibrary.Manage.OtherDBManagement.AddDeviceOtherDB(DeviceNew, objDevice, Error_Renamed)
+                            If Not Error_Renamed.Message = "" Then Throw New Exception(Error_Renamed.Message)
                             ' The device list is reloaded so later logs with the same IpAddress
                             ' find the new device instead of adding it again.
                             Fdv = New DataView
@@ -296,13 +301,15 @@ Public Class frmImportFromOtherDatabase
 
                         ' Logs whose user id is "0" are neither saved nor counted.
                         If Not IsDBNull(newDeviceLog.DeviceEmpCode) AndAlso Not newDeviceLog.DeviceEmpCode = "0" Then
+                            Error_Renamed = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                             eTimeTrackLiteLibrary.Manage.DeviceManagement.AddDeviceLogs(newDeviceLog, Error_Renamed)
-                            j += 1
+                            If Error_Renamed.Message = "" Then j += 1
 
                         End If
                     Next
                 End If
             Catch ex As Exception
+                MessageBox.Show("Log table " & logTable & ": " & ex.Message, "Error at Import Logs", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End Try
         Next
         btnImport.Enabled = True
