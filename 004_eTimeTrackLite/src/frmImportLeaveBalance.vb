@@ -25,6 +25,7 @@ Public Class frmImportLeaveBalance
         End If
         ' Leave types are reloaded on every import, and both CheckHeader and the row import read
         ' objLeaveTypeListView, so this has to run first.
+        objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         eTimeTrackLiteLibrary.Manage.LeaveTypeManagement.GetLeaveTypeDetails(objLeaveTypeListView, objError)
         Dim Str() As String
         Dim strSplit() As String
@@ -34,7 +35,12 @@ Public Class frmImportLeaveBalance
         Dim objemployee As New eTimeTrackLiteLibrary.Data.Master.Employee
         count = 0
         Dim Path As String = txt_Path.Text
-        strSplit = System.IO.File.ReadAllLines(Path)
+        Try
+            strSplit = System.IO.File.ReadAllLines(Path)
+        Catch ex As IOException
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         FileLength = strSplit.Length - 1
 
         Dim header() As String = Nothing
@@ -42,9 +48,9 @@ Public Class frmImportLeaveBalance
 
         For Each strLine In strSplit
             objemployee = New eTimeTrackLiteLibrary.Data.Master.Employee
-            ' A plain comma split, so a comma inside quotes starts a new column. Quotes are
+            ' A comma inside quotes stays in its field. Quotes are
             ' stripped later, field by field.
-            Str = strLine.Split(","c)
+            Str = SplitCsvLine(strLine)
             If count = 0 Then
                 Dim ObjError1 As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                 CheckHeader(Str, header, ObjError1)
@@ -55,15 +61,17 @@ Public Class frmImportLeaveBalance
             Else
                 ' Blank lines and rows with an empty first field are skipped.
                 If Trim(strLine) <> "" AndAlso Str(0) <> "" Then
-                    GetEmployeeLeaveBalancevalueFromCSVFile(Str, header, objemployee, objError)
-                    If objError.Message <> "" Then
-                        MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Dim rowError As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
+                    GetEmployeeLeaveBalancevalueFromCSVFile(Str, header, objemployee, rowError)
+                    If rowError.Message <> "" Then
+                        MessageBox.Show(rowError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        objError.Message = rowError.Message
                     End If
                 End If
             End If
             count += 1
         Next
-        ' objError is shared by all rows and is not cleared here, so an error in any row keeps the
+        ' objError keeps the last row error and is not cleared here, so an error in any row keeps the
         ' form open.
         If objError.Message = "" Then
             MessageBox.Show("Leave balance Imported Successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -82,12 +90,14 @@ Public Class frmImportLeaveBalance
 
     Public Sub GetEmployeeLeaveBalancevalueFromCSVFile(ByVal Str() As String, header() As String, ByRef objemployee As eTimeTrackLiteLibrary.Data.Master.Employee, ByRef ObjError As eTimeTrackLiteLibrary.Data.Common.ErrorObj)
         objemployee.EmployeeCode = Str.GetValue(0).ToString.Replace(ControlChars.Quote, "")
+        Dim InvalidValue As String = ""
         For j As Integer = 1 To Str.Length - 1
             For i As Integer = 0 To objLeaveTypeListView.Count - 1
                 ' AndAlso means only columns headed by a leave type are parsed with CDbl. The
-                ' name, company and department columns are never converted. A zero amount leaves
+                ' name, company and department columns are never converted. A zero or empty amount leaves
                 ' the balance as it is.
-                If header.GetValue(j) = objLeaveTypeListView(i)("LeaveTypeSName") AndAlso CDbl(Str.GetValue(j).ToString.Replace(ControlChars.Quote, "")) <> 0 Then
+                Dim amount As Double = 0
+                If header.GetValue(j) = objLeaveTypeListView(i)("LeaveTypeSName") AndAlso Double.TryParse(Str.GetValue(j).ToString.Replace(ControlChars.Quote, ""), amount) AndAlso amount <> 0 Then
                     eTimeTrackLiteLibrary.Manage.EmployeeManagement.getEmployeeIdbyEmployeeCode(objemployee, ObjError)
                     ' An EmployeeId of 0 means the code was not found, and that column is skipped
                     ' without a message.
@@ -110,10 +120,13 @@ Public Class frmImportLeaveBalance
                             Exit Sub
                         End If
                     End If
+                ElseIf header.GetValue(j) = objLeaveTypeListView(i)("LeaveTypeSName") AndAlso Str.GetValue(j).ToString.Replace(ControlChars.Quote, "").Trim() <> "" AndAlso Not Double.TryParse(Str.GetValue(j).ToString.Replace(ControlChars.Quote, ""), amount) Then
+                    InvalidValue = "Invalid leave value for employee " + objemployee.EmployeeCode
                 End If
             Next
 
         Next
+        If InvalidValue <> "" Then ObjError.Message = InvalidValue
     End Sub
 
     Public Sub CheckHeader(ByVal Str() As String, ByRef HeaderList() As String, ByRef ObjError As eTimeTrackLiteLibrary.Data.Common.ErrorObj)
@@ -163,6 +176,25 @@ Public Class frmImportLeaveBalance
             ObjError.Message = "File Header does not Valid."
         End If
     End Sub
+
+    Private Function SplitCsvLine(ByVal line As String) As String()
+        Dim fields As New System.Collections.Generic.List(Of String)
+        Dim sb As New System.Text.StringBuilder
+        Dim inQuotes As Boolean = False
+        For Each c As Char In line
+            If c = ControlChars.Quote Then
+                inQuotes = Not inQuotes
+                sb.Append(c)
+            ElseIf c = ","c AndAlso Not inQuotes Then
+                fields.Add(sb.ToString)
+                sb.Length = 0
+            Else
+                sb.Append(c)
+            End If
+        Next
+        fields.Add(sb.ToString)
+        Return fields.ToArray()
+    End Function
 
     Private Sub btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Close.Click
         Me.Close()
