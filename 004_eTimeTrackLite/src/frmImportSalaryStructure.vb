@@ -54,10 +54,16 @@ Public Class frmImportSalaryStructure
 
 
         strDateFormat = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
-        strFileEmployee = System.IO.File.ReadAllLines(strPath)
+        Try
+            strFileEmployee = System.IO.File.ReadAllLines(strPath)
+        Catch ex As System.IO.IOException
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         totalRowCount = strFileEmployee.Length - 1
 
 
+        btn_Import.Enabled = False
         For Each EmpSalryStructureStr In strFileEmployee
             EmpSalaryStructure = New SalaryStructure
             ' The header is excluded from totalRowCount, so 5 data rows give 20 per row. A
@@ -73,11 +79,13 @@ Public Class frmImportSalaryStructure
                 CheckHeader(strTemp, objError)
                 If Not objError.Message = "" Then
                     MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    btn_Import.Enabled = True
                     Exit Sub
                 End If
             Else
                 If Not objError.Message = "" Then
                     MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    btn_Import.Enabled = True
                     Exit Sub
                 End If
                 ' Blank lines and rows with an empty first column are skipped silently, neither
@@ -121,6 +129,7 @@ Public Class frmImportSalaryStructure
             End If
             intRow = intRow + 1
         Next
+        btn_Import.Enabled = True
 
         ' Forces 100 at the end, since the running total stops short when rows fail or are
         ' skipped.
@@ -179,10 +188,11 @@ Public Class frmImportSalaryStructure
         objSalaryStructure.Employee = Str.GetValue(0)
         Try
             ' The date is parsed with the current culture and stored as the first day of its
-            ' month. Any parse failure falls back to 1900-01-01.
+            ' month. Any parse failure is reported as an error for the row.
             objSalaryStructure.EffectiveDate = CDate(AdjustValue(CDate(Str.GetValue(1)), "1900-01-01", "Date")).ToString("yyyy-MM-01")
         Catch exp
             objSalaryStructure.EffectiveDate = "1900-01-01"
+            ObjError.Message = "Invalid Effective Date."
         End Try
 
         Try
