@@ -73,6 +73,7 @@ Public Class frmImportUsersFromUSB
         dtUserInfo.Columns.Add("sPassword", GetType(String))
         dtUserInfo.Columns.Add("iCard", GetType(String))
         dtUserInfo.Columns.Add("iGroup", GetType(String))
+        dtUserInfo.Columns.Add("iPrivilege", GetType(String))
 
         'Create the temp table
         Dim dtFP9 As New DataTable
@@ -116,7 +117,7 @@ Public Class frmImportUsersFromUSB
                 ' Keeps the form responsive between files.
                 Application.DoEvents()
                 inputFile = files(j).ToString
-                Dim fs As New FileStream(inputFile, FileMode.OpenOrCreate, FileAccess.Read)
+                Using fs As New FileStream(inputFile, FileMode.OpenOrCreate, FileAccess.Read)
                 Dim Contents() As Byte = System.IO.File.ReadAllBytes(inputFile)
                 fpSize = Convert.ToInt32(fs.Length)
 
@@ -150,7 +151,7 @@ Public Class frmImportUsersFromUSB
                                 PIN2 = Replace(PIN2, vbNullChar, "")
                                 ' MachineNO is stored as iPIN and is the key later used to join
                                 ' fingerprints and faces to this user.
-                                dtUserInfo.Rows.Add(MachineNO, PIN2, sName, sPass, iCard, iGroup)
+                                dtUserInfo.Rows.Add(MachineNO, PIN2, sName, sPass, iCard, iGroup, iPrivilege)
 
                                 Erase ssrTmpData
                             Next ' I
@@ -235,7 +236,7 @@ Public Class frmImportUsersFromUSB
                         End If
 
                 End Select
-                fs.Close()
+                End Using
             Next j
 
             'Display the contents and import
@@ -302,6 +303,7 @@ Public Class frmImportUsersFromUSB
                 Dim employeeId As Integer = 0
                 ' Snapshot the privilege before the lookup; if the lookup changes iPrivilege, the
                 ' snapshot is restored and written back to the employee.
+                iPrivilege = CInt(dtUserInfo.Rows(j)("iPrivilege"))
                 Dim currentPrivilege = iPrivilege
                 Dim returnValue As Integer = 0
                 EmployeeManagement.getEmployeeIdbyDeviceCode(deviceCode, Main.objLoginUser.UserId, employeeId, serr, iPrivilege, sName, returnValue)
