@@ -18,7 +18,7 @@ Public Class frmLeaveEntries
     ''' <summary>
     ''' Appended to the query as the sort direction. It is flipped by clicks on the Emp Code header.
     ''' </summary>
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     Dim EmployeeEnrtiesList As New ArrayList
     Dim RowSelect As New ArrayList
     ''' <summary>
@@ -489,15 +489,15 @@ Public Class frmLeaveEntries
         FilterExpression = FilterExpression & " ToDate >= #" & dtp_ToDate.Value.ToString("yyyy-MM-dd") & "# )) and "
     End Sub
     Private Sub Dg_LeaveEntry_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_LeaveEntry.ColumnHeaderMouseClick
-        ' Only Emp Code sorts, as it is the one column set to programmatic sorting. The refresh
-        ' uses the current direction, and the flip takes effect on the next click.
+        ' Only Emp Code sorts, as it is the one column set to programmatic sorting. The direction
+        ' flips first, so the refresh uses the direction this click chose.
         If Dg_LeaveEntry.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
     End Sub
 
