@@ -105,6 +105,11 @@ Public Class frmLeaveTypeDetails
     Public Sub LoadDetails()
         objError = New ErrorObj
         LeaveTypeManagement.GetLeaveTypeDetailsById(objLeaveType, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
         txt_LeaveFName.Text = objLeaveType.LeaveTypeFName
         txt_LeaveSName.Text = objLeaveType.LeaveTypeSName
         txt_YearlyLimit.Text = objLeaveType.YearlyLimit
