@@ -126,9 +126,9 @@ Public Class frmLeavesType
 
             ' Applies the same built-in rule whenever the current row changes, so Delete follows
             ' the selection after load.
-            If Dg_LeaveType.SelectedRows(0).Cells("Id").Value = 1 Or
-             Dg_LeaveType.SelectedRows(0).Cells("Id").Value = 2 Or
-             Dg_LeaveType.SelectedRows(0).Cells("Id").Value = 3 Then
+            If Dg_LeaveType.Rows(e.RowIndex).Cells("Id").Value = 1 Or
+             Dg_LeaveType.Rows(e.RowIndex).Cells("Id").Value = 2 Or
+             Dg_LeaveType.Rows(e.RowIndex).Cells("Id").Value = 3 Then
 
                 btn_Delete.Enabled = False
             Else
