@@ -46,6 +46,8 @@ Public Class frmLogin
                     Main.objLoginUser.NewPassword = eTimeTrackLiteLibrary.Utilities.EncryptPassword.getEncryptedPassword(txt_password.Text)
                 End If
             Catch ex As Exception
+                MessageBox.Show("Can't Login, unable to verify password: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Exit Sub
             End Try
         Else
             If txt_password.Text <> "" Then
