@@ -70,8 +70,9 @@ Public Class frmMailSettings
     End Sub
  
     Private Sub btn_test_Click(sender As System.Object, e As System.EventArgs) Handles btn_test.Click
-        Dim frmTestMail As New frmSendTestEmail
-        frmTestMail.Owner = Me
-        frmTestMail.ShowDialog()
+        Using frmTestMail As New frmSendTestEmail
+            frmTestMail.Owner = Me
+            frmTestMail.ShowDialog()
+        End Using
     End Sub
 End Class
