@@ -83,6 +83,7 @@ Public Class frmManuallyExportToParallelDB
                 ProgressBarIncrementValue = 100 / (dsDeviceLogs.Tables(0).Rows.Count + 1)
                 If objErr.Message <> "" Then
                     MessageBox.Show("Error: " & objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    btn_Export.Enabled = True
                     Exit Sub
                 End If
                 objErr = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
@@ -123,11 +124,14 @@ Public Class frmManuallyExportToParallelDB
                         objErr = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                         Dim bytePhoto() As Byte = Nothing
                         Manage.DeviceManagement.GetDeviceLogPhotoById(bytePhoto, tableName, DeviceLogID, objErr, "0", "0")
+                        If objErr.Message <> "" Then Throw New Exception(objErr.Message)
                         If Not bytePhoto Is Nothing And Not (objParallelDatabaseDetails.AttPhoto = "") And Not (objParallelDatabaseDetails.AttPhoto = " ") Then
                             Manage.DeviceManagement.UploadAttPhotoToParallelDatabase(objDeviceLogs, bytePhoto, objParallelDatabaseDetails)
                         End If
                     Catch ex As Exception
-
+                        If Not (objParallelDatabaseDetails.AttPhoto = "") And Not (objParallelDatabaseDetails.AttPhoto = " ") Then
+                            ErrorMessage = ex.Message
+                        End If
                     End Try
                     If ErrorMessage <> "" Then
 
@@ -165,7 +169,8 @@ Public Class frmManuallyExportToParallelDB
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show("Error: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Export.Enabled = True
         End Try
     End Sub
 
@@ -202,7 +207,7 @@ Public Class frmManuallyExportToParallelDB
 
             SQLToInsert = "Insert Into " & objParallelDatabaseDetails.TableName & "("
 
-            SQlToCheckData = "Select 1 from " & objParallelDatabaseDetails.TableName
+            SQlToCheckData = "Select 1 from " & objParallelDatabaseDetails.TableName & " where 1=1"
 
             Dim objErrcheck As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
             Dim ConnectionString As String
@@ -212,7 +217,7 @@ Public Class frmManuallyExportToParallelDB
 
             If objParallelDatabaseDetails.EmployeeCode <> "" And objParallelDatabaseDetails.EmployeeCode <> " " Then
                 SQLToInsert = SQLToInsert & objParallelDatabaseDetails.EmployeeCode & ","
-                SQlToCheckData = SQlToCheckData & " where " & objParallelDatabaseDetails.EmployeeCode & "='" & Replace(objDeviceLogs.DeviceEmpCode, "'", "''") & "' "
+                SQlToCheckData = SQlToCheckData & " and " & objParallelDatabaseDetails.EmployeeCode & "='" & Replace(objDeviceLogs.DeviceEmpCode, "'", "''") & "' "
             End If
             If objParallelDatabaseDetails.LogDateTime <> "" And objParallelDatabaseDetails.LogDateTime <> " " Then
                 SQLToInsert = SQLToInsert & objParallelDatabaseDetails.LogDateTime & ","

@@ -286,24 +286,21 @@ Namespace Manage
 
         ''' <summary>Writes a punch's photo into the parallel database's photo column of that punch.</summary>
         Public Shared Sub UploadAttPhotoToParallelDatabase(ByVal Log As DeviceLogs, ByVal Photo() As Byte, ByVal Details As ParallelDatabaseDetails)
-            Try
-                If Trim(Details.AttPhoto) = "" OrElse Trim(Details.EmployeeCode) = "" OrElse Trim(Details.LogDateTime) = "" Then Exit Sub
-                Dim Sql As String = "UPDATE " & Details.TableName & " SET " & Details.AttPhoto & "=? WHERE " & Details.EmployeeCode & "=? AND " & Details.LogDateTime & "=?"
-                Dim LogTime As String = CDate(Log.LogDateInString).ToString(If(Details.LogDateTimeFormat = "", "yyyy-MM-dd HH:mm:ss", Details.LogDateTimeFormat))
-                If Details.DatabaseType = "My Sql" Then
-                    Using Connection As New OdbcConnection(GetParallelConnectionString(Details)), Command As New OdbcCommand(Sql, Connection)
-                        Command.Parameters.AddWithValue("@p0", Photo) : Command.Parameters.AddWithValue("@p1", Log.DeviceEmpCode) : Command.Parameters.AddWithValue("@p2", LogTime)
-                        Connection.Open() : Command.ExecuteNonQuery()
-                    End Using
-                Else
-                    Sql = Sql.Replace("=?", "=@p").Replace("SET " & Details.AttPhoto & "=@p", "SET " & Details.AttPhoto & "=@p0").Replace(Details.EmployeeCode & "=@p", Details.EmployeeCode & "=@p1").Replace(Details.LogDateTime & "=@p", Details.LogDateTime & "=@p2")
-                    Using Connection As New SqlConnection(GetParallelConnectionString(Details)), Command As New SqlCommand(Sql, Connection)
-                        Command.Parameters.AddWithValue("@p0", Photo) : Command.Parameters.AddWithValue("@p1", Log.DeviceEmpCode) : Command.Parameters.AddWithValue("@p2", LogTime)
-                        Connection.Open() : Command.ExecuteNonQuery()
-                    End Using
-                End If
-            Catch ex As Exception
-            End Try
+            If Trim(Details.AttPhoto) = "" OrElse Trim(Details.EmployeeCode) = "" OrElse Trim(Details.LogDateTime) = "" Then Exit Sub
+            Dim Sql As String = "UPDATE " & Details.TableName & " SET " & Details.AttPhoto & "=? WHERE " & Details.EmployeeCode & "=? AND " & Details.LogDateTime & "=?"
+            Dim LogTime As String = CDate(Log.LogDateInString).ToString(If(Details.LogDateTimeFormat = "", "yyyy-MM-dd HH:mm:ss", Details.LogDateTimeFormat))
+            If Details.DatabaseType = "My Sql" Then
+                Using Connection As New OdbcConnection(GetParallelConnectionString(Details)), Command As New OdbcCommand(Sql, Connection)
+                    Command.Parameters.AddWithValue("@p0", Photo) : Command.Parameters.AddWithValue("@p1", Log.DeviceEmpCode) : Command.Parameters.AddWithValue("@p2", LogTime)
+                    Connection.Open() : Command.ExecuteNonQuery()
+                End Using
+            Else
+                Sql = Sql.Replace("=?", "=@p").Replace("SET " & Details.AttPhoto & "=@p", "SET " & Details.AttPhoto & "=@p0").Replace(Details.EmployeeCode & "=@p", Details.EmployeeCode & "=@p1").Replace(Details.LogDateTime & "=@p", Details.LogDateTime & "=@p2")
+                Using Connection As New SqlConnection(GetParallelConnectionString(Details)), Command As New SqlCommand(Sql, Connection)
+                    Command.Parameters.AddWithValue("@p0", Photo) : Command.Parameters.AddWithValue("@p1", Log.DeviceEmpCode) : Command.Parameters.AddWithValue("@p2", LogTime)
+                    Connection.Open() : Command.ExecuteNonQuery()
+                End Using
+            End If
         End Sub
 
         Private Shared Function GetParallelConnectionString(ByVal Details As ParallelDatabaseDetails) As String
