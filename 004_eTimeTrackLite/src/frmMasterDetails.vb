@@ -38,6 +38,10 @@ Public Class frmMasterDetails
         ' When backup is off, the days and path already on objMasterSettings from loading are
         ' saved unchanged.
         If objMasterSettings.IsAutoBackUp Then
+            If Not CommonFunctions.ValidateInteger(cmb_days.Text) Then
+                MessageBox.Show("Please select the number of days for Auto Backup.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             objMasterSettings.BackUpdays = CInt(cmb_days.Text)
             objMasterSettings.AutoBackuppath = txt_path.Text
         End If
