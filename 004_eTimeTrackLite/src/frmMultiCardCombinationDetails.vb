@@ -246,20 +246,21 @@ Public Class frmMultiCardCombinationDetails
         End If
 
         If ObjMultiCardCombination.Group3 <> 0 Then
-            ' Skipped when it equals Group4, because Group4's own step appends the same members.
-            If ObjMultiCardCombination.Group3 <> ObjMultiCardCombination.Group4 Then
+            ' Skipped when it equals Group2, because those members were already appended. A group
+            ' with several persons fills adjacent slots, so each slot is compared with the one before.
+            If ObjMultiCardCombination.Group3 <> ObjMultiCardCombination.Group2 Then
                 Value = Value & GetMultiGroup(ObjMultiCardCombination.Group3)
             End If
         End If
 
         If ObjMultiCardCombination.Group4 <> 0 Then
-            ' Skipped when it equals Group5, because Group5's own step appends the same members.
-            If ObjMultiCardCombination.Group4 <> ObjMultiCardCombination.Group5 Then
+            ' Skipped when it equals Group3, because those members were already appended.
+            If ObjMultiCardCombination.Group4 <> ObjMultiCardCombination.Group3 Then
                 Value = Value & GetMultiGroup(ObjMultiCardCombination.Group4)
             End If
         End If
 
-        If ObjMultiCardCombination.Group5 <> 0 Then
+        If ObjMultiCardCombination.Group5 <> 0 AndAlso ObjMultiCardCombination.Group5 <> ObjMultiCardCombination.Group4 Then
             Value = Value & GetMultiGroup(ObjMultiCardCombination.Group5)
         End If
 
