@@ -7,7 +7,7 @@ Public Class frmOTRegister
     Private FilterFlag As Boolean = False
     Private Month As String
     Private Year As String
-    Private AscDssc As String = " Asc"
+    Private AscDssc As String = " ASC"
     Private SelectcellsrowIndex As New Collections.ArrayList
     Private SelectcellsColumnIndex As New Collections.ArrayList
 
@@ -58,6 +58,8 @@ Public Class frmOTRegister
         GeneratColumnAccordingTodate(DateTime.DaysInMonth(drp_Year.SelectedValue, drp_Month.SelectedValue), ObjDataView)
         LoadOverTime(ObjDataView, FilterExpression)
         dg_EmployeeOTRegister.DataSource = ObjDataView
+        Month = drp_Month.SelectedValue
+        Year = drp_Year.SelectedValue
 
         lbl_TotalRecords.Text = "Total Records :  " & ObjDataView.Count
     End Sub
@@ -460,8 +462,8 @@ Public Class frmOTRegister
                     Dim AttDate As DateTime
                     Dim EmpId As Int32 = CInt(dg_EmployeeOTRegister.Rows(dg_EmployeeOTRegister.SelectedCells(counter).RowIndex).Cells("Id").Value)
                     ' The grid column index minus 2 is the day of month, e.g. column 3 is day 1
-                    ' and column 17 is day 15. Year and Month hold the values captured at load or
-                    ' on the last Go click, not the current drop-down selection.
+                    ' and column 17 is day 15. Year and Month hold the values the grid was last
+                    ' loaded with, not the current drop-down selection.
                     Dim attendenceDate As String = Year & "-" & Month & "-" & dg_EmployeeOTRegister.SelectedCells(counter).ColumnIndex - 2
                     AttDate = CDate(attendenceDate)
                     AttLogId = Manage.AttendenceManagement.GetAttLogIdByEmployeeIdAndAttDate(EmpId, AttDate, objError)
@@ -580,7 +582,7 @@ Public Class frmOTRegister
                 ' double quotes. Non-string values are written bare.
                 If TypeOf value Is String Then
                     writer.Write(""""c)
-                    writer.Write(value)
+                    writer.Write(CStr(value).Replace("""", """"""))
                     writer.Write(""""c)
                 Else
                     writer.Write(value)
@@ -596,16 +598,15 @@ Public Class frmOTRegister
     End Sub 'CSV
 
     Private Sub dg_EmployeeOTRegister_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_EmployeeOTRegister.ColumnHeaderMouseClick
-        ' PopulateDataGrid runs with the current AscDssc before it is toggled, so each click loads
-        ' with the order chosen by the previous click.
+        ' AscDssc is toggled before PopulateDataGrid runs, so each click loads with the order it
+        ' has just chosen.
         If dg_EmployeeOTRegister.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDataGrid()
-
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDataGrid()
 
         End If
 
