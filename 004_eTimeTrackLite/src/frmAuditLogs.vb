@@ -6,7 +6,7 @@ Public Class frmAuditLogs
     Dim objError As New ErrorObj
     Dim FilterExpression As String = ""
     Dim InitialgridCallFlag As Boolean = False
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     ''' <summary>
     ''' These hold the allowed window, the first to the last day of the chosen month. They are
     ''' Shared, so every open instance of this form reads and writes the same window.
@@ -152,13 +152,12 @@ Public Class frmAuditLogs
     End Sub
     Private Sub Dg_Employee_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_DeviceLog.ColumnHeaderMouseClick
         If Dg_DeviceLog.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
-
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
 
         End If
 

@@ -15,7 +15,7 @@ Public Class frmSalaryStructures
     ''' Sort direction passed to the library with each grid load. The EmployeeCode header click
     ''' flips it after the reload, so each click uses the value left by the previous click.
     ''' </summary>
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     Private Sub frmLeaveEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dg_LeaveEntry.AutoGenerateColumns = False
         ' The default window is one month back from today. The date CloseUp handlers restore this
@@ -420,11 +420,11 @@ Public Class frmSalaryStructures
 
         ' "All" here is the literal first item added in LoadEmployementType and LoadDesignation.
         If (drp_EmploymentType.SelectedItem <> "All") Then
-            FilterExpression = FilterExpression & " EmployementType = '" + drp_EmploymentType.SelectedItem + "' And "
+            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' And "
         End If
 
         If (drp_designation.Text <> "All") Then
-            FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text & "' And "
+            FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text.Replace("'", "''") & "' And "
         End If
 
         If (drp_status.SelectedItem <> "All") Then
@@ -462,12 +462,12 @@ Public Class frmSalaryStructures
         ' Only EmployeeCode uses Programmatic sort mode. Clicks on other headers do not reload the
         ' grid.
         If (Dg_LeaveEntry.Columns(e.ColumnIndex).Name = "EmployeeCode") Then
-            PopulateDatagrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
     End Sub
 End Class

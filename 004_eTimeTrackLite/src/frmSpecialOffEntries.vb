@@ -9,7 +9,7 @@ Public Class frmSpecialOffEntries
     ''' <summary>
     ''' Sort direction text passed to the query along with the filter.
     ''' </summary>
-    Private AscDssc As String = " Asc"
+    Private AscDssc As String = " ASC"
     ''' <summary>
     ''' Ids of the selected entries, passed to the status update form.
     ''' </summary>
@@ -397,7 +397,7 @@ Public Class frmSpecialOffEntries
         End If
 
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + drp_EmploymentType.SelectedItem + "'And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "'And "
         End If
         ' drp_status offers no "All" item, so this clause is always added.
         If drp_status.SelectedItem <> "All" Then
@@ -479,14 +479,12 @@ Public Class frmSpecialOffEntries
     Private Sub Dg_SpecialEntries_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Dg_SpecialEntries.ColumnHeaderMouseClick
 
         If Dg_SpecialEntries.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
-
-            ' The order is toggled after the refresh, so each click loads with the order set by
-            ' the previous click.
+            ' The order is toggled before the refresh, so each click loads with the new order.
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else : AscDssc = " ASC"
             End If
+            PopulateDatagrid()
 
         End If
 

@@ -14,7 +14,7 @@ Public Class frmUploadUsersToMultipleDevice
     Dim FilterExpression As String = ""
     Dim objError As New ErrorObj
     Dim InitialgridCallFlag As Boolean = False 'To make sure drop down events are fired only after loading all drop down, sets are thereafte making it true
-    Dim AscDssc As String = " Asc" 'Variable to store whether the value to be sorted in Ascending or Descending least
+    Dim AscDssc As String = " ASC" 'Variable to store whether the value to be sorted in Ascending or Descending least
 
     Dim eDatatransferNumber As Integer = 0
     Dim TotalDownloadLogsCount As Integer = 0
@@ -230,7 +230,7 @@ Public Class frmUploadUsersToMultipleDevice
             FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text.Replace("'", "''") & "'And "
         End If
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + drp_EmployementType.SelectedItem + "'And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'And "
         End If
         If drp_Location.Text <> "All" Then
             FilterExpression = FilterExpression & " Location = '" & drp_Location.Text.Replace("'", "''") & "' And "
@@ -388,12 +388,12 @@ Public Class frmUploadUsersToMultipleDevice
 
     Private Sub dgEmployeeBiometricDetails_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgEmployeeBiometricDetails.ColumnHeaderMouseClick
         If dgEmployeeBiometricDetails.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
         End If
     End Sub
 

@@ -16,7 +16,7 @@ Public Class frmUploadUsersToOtherDevice
     Dim FilterExpression As String = ""
     Dim objError As New eTimeTrackLiteLibrary.Data.Common.ErrorObj()
     Private InitialgridCallFlag As Boolean = False
-    Private AscDssc As String = " Asc"
+    Private AscDssc As String = " ASC"
 
     Public DeviceActivationCode As String
     Public DeviceId As String
@@ -1430,15 +1430,13 @@ Public Class frmUploadUsersToOtherDevice
     Private Sub dgEmployeeBiometricDetails_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgEmployeeBiometricDetails.ColumnHeaderMouseClick
 
         If dgEmployeeBiometricDetails.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDatagrid()
-            ' PopulateDatagrid runs before the toggle, so each click sorts by the order set on the
-            ' previous click. AscDssc starts as " Asc", which is not equal to " ASC". The first
-            ' click queries " Asc" and sets " ASC"; the second queries " ASC" and sets " DESC".
+            ' The order is toggled before PopulateDatagrid, so each click sorts by the new order.
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDatagrid()
 
         End If
 

@@ -14,7 +14,7 @@ Public Class frmleaveSummary
     Dim objLeaveTypeListView As DataView
     Dim SelectcellsrowIndex As New ArrayList
     Dim SelectcellsColumnIndex As New ArrayList
-    Dim AscDssc As String = " Asc"
+    Dim AscDssc As String = " ASC"
     Private Sub frmleaveSummary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' With auto-generation off, only the designer columns and the leave-type columns from
         ' LoadLeaveType appear. Extra data columns such as Gender stay hidden.
@@ -295,7 +295,7 @@ Public Class frmleaveSummary
         End If
 
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" + drp_EmploymentType.SelectedItem + "' and  "
+            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' and  "
         End If
         If drp_designation.Text <> "All" Then
             FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text.Replace("'", "''") & "'And  "
@@ -559,7 +559,7 @@ Public Class frmleaveSummary
                 sw.Write(strRow)
                 If TypeOf (cellData) Is String Then
                     sw.Write(""""c)
-                    sw.Write(cellData)
+                    sw.Write(CStr(cellData).Replace("""", """"""))
                     sw.Write(""""c)
                 Else
                     sw.Write(cellData)
@@ -571,15 +571,14 @@ Public Class frmleaveSummary
         sw.Close()
     End Sub
     Private Sub dg_LeaveSummary_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dg_LeaveSummary.ColumnHeaderMouseClick
-        ' The grid reloads with the current direction before AscDssc is toggled, so each click
-        ' applies the value left by the previous click.
+        ' AscDssc is toggled before the grid reloads, so each click applies the new direction.
         If dg_LeaveSummary.Columns(e.ColumnIndex).Name = "EmployeeCode" Then
-            PopulateDataGrid()
             If AscDssc = " ASC" Then
                 AscDssc = " DESC"
             Else
                 AscDssc = " ASC"
             End If
+            PopulateDataGrid()
         End If
     End Sub
     Private Sub rbtn_LeavecurrentBalance_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtn_LeavecurrentBalance.CheckedChanged
