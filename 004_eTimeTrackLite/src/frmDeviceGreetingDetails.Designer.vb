@@ -101,7 +101,7 @@ Partial Class frmDeviceGreetingDetails
         '
         'DTP_StartTime
         '
-        Me.DTP_StartTime.CustomFormat = "dd-MMM-yyyy HH:mm tt"
+        Me.DTP_StartTime.CustomFormat = "dd-MMM-yyyy hh:mm tt"
         Me.DTP_StartTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTP_StartTime.Location = New System.Drawing.Point(98, 44)
         Me.DTP_StartTime.Name = "DTP_StartTime"

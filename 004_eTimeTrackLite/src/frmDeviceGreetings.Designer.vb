@@ -128,7 +128,7 @@ Partial Class frmDeviceGreetings
         'StartTime
         '
         Me.StartTime.DataPropertyName = "StartTime"
-        DataGridViewCellStyle11.Format = "dd-MMM-yyyy HH:mm tt"
+        DataGridViewCellStyle11.Format = "dd-MMM-yyyy hh:mm tt"
         Me.StartTime.DefaultCellStyle = DataGridViewCellStyle11
         Me.StartTime.HeaderText = "Start Time"
         Me.StartTime.Name = "StartTime"

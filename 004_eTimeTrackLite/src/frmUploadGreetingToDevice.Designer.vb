@@ -201,7 +201,7 @@ Partial Class frmUploadGreetingToDevice
         '
         'DTP_StartTime
         '
-        Me.DTP_StartTime.CustomFormat = "dd-MMM-yyyy HH:mm tt"
+        Me.DTP_StartTime.CustomFormat = "dd-MMM-yyyy hh:mm tt"
         Me.DTP_StartTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DTP_StartTime.Location = New System.Drawing.Point(93, 9)
         Me.DTP_StartTime.Name = "DTP_StartTime"
@@ -255,7 +255,7 @@ Partial Class frmUploadGreetingToDevice
         'StartTime
         '
         Me.StartTime.DataPropertyName = "StartTime"
-        DataGridViewCellStyle7.Format = "dd-MMM-yyyy HH:mm tt"
+        DataGridViewCellStyle7.Format = "dd-MMM-yyyy hh:mm tt"
         Me.StartTime.DefaultCellStyle = DataGridViewCellStyle7
         Me.StartTime.HeaderText = "Start Time"
         Me.StartTime.Name = "StartTime"
