@@ -177,7 +177,7 @@ Public Class frmReportFilterNoOfLogsCount
                 ' matches the text anywhere in the value.
                 FilterExpression = FilterExpression & " VehicleNumber Like '%" & Replace(txt_VehicleNumber.Text, "'", "''") & "%' and "
             End If
-            If drp_Vehicletype.Text <> "All" Then
+            If drp_Vehicletype.Text <> "" AndAlso drp_Vehicletype.Text <> "All" Then
                 FilterExpression = FilterExpression & " VehicleType='" & Replace(drp_Vehicletype.Text, "'", "''") & "' and "
             End If
             If txt_VehicleOwnerName.Text <> "" Then

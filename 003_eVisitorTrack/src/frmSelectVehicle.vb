@@ -46,7 +46,7 @@ Public Class frmSelectVehicle
             ' Quotes are doubled so input like AB'1 becomes '%AB''1%' and stays one literal.
             FilterExpression = FilterExpression & " VehicleNumber Like '%" & Replace(Trim(txt_VehicleNumber.Text), "'", "''") & "%' and "
         End If
-        If drp_VehicleType.SelectedItem <> "All" Then
+        If drp_VehicleType.SelectedItem IsNot Nothing AndAlso drp_VehicleType.SelectedItem <> "All" Then
             FilterExpression = FilterExpression & " VehicleType = '" & Replace(CStr(drp_VehicleType.SelectedItem), "'", "''") & "' And "
         End If
         ' Each optional clause ends in "and" and this tail is always added, so the expression is
