@@ -108,6 +108,7 @@ Public Class frmDevices
         Dim IP, LogsDetails As String
         Dim EmployeeArrayId As New ArrayList
         Dim GetLastLogDate As String = "1900-01-01"
+        Dim LogSaveFailed As Boolean = False
         Dim gLogDate As String = "1900-01-01"
         Dim StrLogDate As String
         Dim EmployeeId As String
@@ -123,6 +124,8 @@ Public Class frmDevices
         While eDatatransfer < eDataTransfer1.Length
 
             Dim RowIndex As Integer = eDataTransfer1(eDatatransfer).AccessibleName
+            GetLastLogDate = "1900-01-01"
+            LogSaveFailed = False
             DisplayMessage(RowIndex, "Status", "Connecting...")
             IP = Dg_Devices("IpAddress", RowIndex).Value
             Dim connType As String = Dg_Devices("ConnectionType", RowIndex).Value
@@ -287,8 +290,8 @@ Public Class frmDevices
                                             Err = New ErrorObj
                                             If Not IsDBNull(obj.DeviceEmpCode) Then
                                                 If Not obj.DeviceEmpCode = "0" Then
-                                                    GetLastLogDate = obj.LogDateInString
                                                     Manage.DeviceManagement.AddDeviceLogs(obj, Err)
+                                                    If Err.Message = "" Then GetLastLogDate = obj.LogDateInString Else LogSaveFailed = True
                                                     Dim ActualEmployeeId As Integer = 0
                                                     Call Manage.EmployeeManagement.getEmployeeIdbyDeviceCode(EmployeeId, Main.objLoginUser.UserId, HEmployeeId, Err, 0, "", ActualEmployeeId)
 
@@ -365,7 +368,7 @@ Public Class frmDevices
                                 GetGeneralLogDatamax = CDate(Year & "-" & Month & "-" & Day & " " & Hour & ":" & minute & ":" & Second)
                             End If
                         End While
-                        If GetGeneralLogDatamax <= CDate(GetLastLogDate) Then
+                        If LogSaveFailed = False And GetGeneralLogDatamax <= CDate(GetLastLogDate) Then
                             CType(eDataTransfer1.GetValue(eDatatransfer), AxZKEMKEEPER.AxCZKEM).ClearGLog(1)
                             CType(eDataTransfer1.GetValue(eDatatransfer), AxZKEMKEEPER.AxCZKEM).RefreshData(1)
                         End If
@@ -414,6 +417,7 @@ Public Class frmDevices
                     Device.EnableDevice(1, True)
                     Device.Disconnect()
                     Me.Controls.Remove(Device)
+                    Device.Dispose()
                 Next
             End If
             eDataTransfer1 = Nothing
@@ -806,11 +810,11 @@ Public Class frmDevices
             Manage.DeviceManagement.GetDeviceDetailsById(objDevice, objError)
 
             strCommand = "Insert Into " & objParallelDatabaseDetails.TableName & "("
-            strQueryTest = "Select 1 from " & objParallelDatabaseDetails.TableName
+            strQueryTest = "Select 1 from " & objParallelDatabaseDetails.TableName & " where 1=1"
             ErrorObject = New ErrorObj
             If (Not objParallelDatabaseDetails.EmployeeCode = "" And Not objParallelDatabaseDetails.EmployeeCode = " ") Then
                 strCommand = strCommand + (objParallelDatabaseDetails.EmployeeCode) + ","
-                strQueryTest = strQueryTest & " where " & objParallelDatabaseDetails.EmployeeCode & "='" & SqlText(objDeviceLogs.DeviceEmpCode) & "' "
+                strQueryTest = strQueryTest & " and " & objParallelDatabaseDetails.EmployeeCode & "='" & SqlText(objDeviceLogs.DeviceEmpCode) & "' "
             End If
 
             If (Not objParallelDatabaseDetails.LogDateTime = "" And Not objParallelDatabaseDetails.LogDateTime = " ") Then
