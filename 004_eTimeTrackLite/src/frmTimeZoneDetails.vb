@@ -194,7 +194,7 @@ Public Class frmTimeZoneDetails
     ''' Despite the names, each time becomes hour*100+minute, not total minutes. The two values are
     ''' written in hex, joined with a "0" digit, and read back as one hex number. Example:
     ''' "08:30","17:45" gives 830 and 1745, which are "33e" and "6d1". "33e06d1" in hex is 54396625.
-    ''' Two "00:00" values give "000", which is 0.
+    ''' The end hex is padded to three digits, so the result is start * 65536 + end; two "00:00" values give 0.
     ''' </summary>
     Public Function SetDateTimingCommand(ByVal input1 As String, ByVal input2 As String) As String
         Dim Hour1 As Integer
@@ -226,7 +226,7 @@ Public Class frmTimeZoneDetails
 
         ' Convert.ToString with base 16 gives lowercase hex digits without leading zeros.
         Dim hexValue As String = Convert.ToString(TotalMin1, 16)
-        Dim hexValue2 As String = Convert.ToString(TotalMin2, 16)
+        Dim hexValue2 As String = Convert.ToString(TotalMin2, 16).PadLeft(3, "0"c)
 
         Dim DecNum As Long = Long.Parse(hexValue & "0" & hexValue2, System.Globalization.NumberStyles.HexNumber)
         ' The Long is converted to its decimal digit string because the function returns String.
