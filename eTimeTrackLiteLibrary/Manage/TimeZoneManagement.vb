@@ -40,7 +40,7 @@ Namespace Manage
 
         Public Shared Sub GetTimeZones(ByRef TimeZoneView As DataView, ByRef ErrObj As ErrorObj)
             Try
-                TimeZoneView = DatabaseConnection.GetDataTable("SELECT TimeZoneId AS Id, * FROM TimeZones ORDER BY TimeZoneId").DefaultView
+                TimeZoneView = DatabaseConnection.GetDataTable("SELECT TimeZoneId AS Id, *, WeddayTiming AS WednesdayTiming, SatdayTiming AS SaturdayTiming FROM TimeZones ORDER BY TimeZoneId").DefaultView
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
