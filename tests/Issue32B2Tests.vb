@@ -32,6 +32,21 @@ Public Class Issue32B2Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EmploymentTypeWithAnApostropheFiltersTheList()
+        Using Db As New TestDatabase
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO Employees (EmployeeCode, EmployeeName, EmployementType) VALUES ('E1', 'Asha', 'Owner''s staff'), ('E2', 'Bala', 'Staff')")
+            eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True, .PermissionNameList = New List(Of String)}
+            Dim Driver As New FormDriver
+            Dim Form As New eTimeTrackLite.frmEmployees
+            Driver.Run(Form, Sub() Form.Show())
+            Driver.Run(Form, Sub() Form.drp_EmploymentType.SelectedItem = "Owner's staff")
+            Assert.Empty(Driver.Shown)
+            Assert.Equal({"E1"}, Form.Dg_Employee.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("EmployeeCode").Value)).ToArray())
+            Form.Close()
+        End Using
+    End Sub
+
     ''' <summary>Opens the list, clears its grid's selection and clicks Edit and Delete, answering Yes.</summary>
     Private Shared Function EditAndDeleteWithNoRowSelected(ByVal Form As Form, ByVal Grid As DataGridView) As List(Of String)
         Dim Driver As New FormDriver With {.Answer = DialogResult.Yes}

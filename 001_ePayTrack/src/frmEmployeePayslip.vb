@@ -565,7 +565,7 @@ Public Class frmEmployeePayslip
             FilterExpression = FilterExpression & " EmployeesStatus = '" & drp_status.SelectedItem & "' And "
         End If
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" & Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") & "' And "
+            FilterExpression = FilterExpression & " EmployementType = '" & Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") & "' And "
         End If
         If drp_designation.Text <> "All" Then
             FilterExpression = FilterExpression + " Designation = '" & drp_designation.Text.Replace("'", "''") & "' And "

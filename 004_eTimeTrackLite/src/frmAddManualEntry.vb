@@ -236,7 +236,7 @@ Public Class frmAddManualEntry
             FilterExpression = FilterExpression & " Designation = '" + drp_designation.Text.Replace("'", "''") + "'And "
         End If
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'And "
+            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "'", "''") + "'And "
         End If
 
         FilterExpression = FilterExpression & " EmployeeId >0 "

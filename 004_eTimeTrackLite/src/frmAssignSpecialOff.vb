@@ -219,7 +219,7 @@ Public Class frmAssignSpecialOff
         End If
 
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression &= " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'" + "And "
+            FilterExpression &= " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "'", "''") + "'" + "And "
         End If
 
         ' Every condition above ends in "and", so this always-present term closes the expression.

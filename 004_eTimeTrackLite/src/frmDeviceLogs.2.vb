@@ -279,11 +279,11 @@ Public Class frmDeviceLogs
         End If
 
         If Not drp_designation.SelectedItem = "All" Then
-            FilterExpression = FilterExpression + " Designation = '" + Replace(CStr(drp_designation.SelectedItem), "\'", "\'\'") + "' And "
+            FilterExpression = FilterExpression + " Designation = '" + Replace(CStr(drp_designation.SelectedItem), "'", "''") + "' And "
         End If
 
         If Not drp_EmploymentType.SelectedItem = "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") + "' And "
         End If
 
         ' LoadLocation puts the string "All" first, and that is the value compared here.

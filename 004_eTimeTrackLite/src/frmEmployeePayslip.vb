@@ -560,7 +560,7 @@ Public Class frmEmployeePayslip
         End If
 
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" & Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") & "' And "
+            FilterExpression = FilterExpression & " EmployementType = '" & Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") & "' And "
         End If
 
         If drp_designation.Text <> "All" Then

@@ -331,7 +331,7 @@ Public Class frmEmployees
         End If
 
         If (drp_EmploymentType.SelectedItem <> "All") Then
-            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") + "' And "
         End If
         ' "All" is the first entry added by LoadDesignation and LoadLocation, and it means no
         ' clause.

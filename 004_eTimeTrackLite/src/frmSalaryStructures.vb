@@ -420,7 +420,7 @@ Public Class frmSalaryStructures
 
         ' "All" here is the literal first item added in LoadEmployementType and LoadDesignation.
         If (drp_EmploymentType.SelectedItem <> "All") Then
-            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' And "
+            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") + "' And "
         End If
 
         If (drp_designation.Text <> "All") Then

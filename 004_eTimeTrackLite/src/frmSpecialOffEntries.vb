@@ -397,7 +397,7 @@ Public Class frmSpecialOffEntries
         End If
 
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "'And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") + "'And "
         End If
         ' drp_status offers no "All" item, so this clause is always added.
         If drp_status.SelectedItem <> "All" Then

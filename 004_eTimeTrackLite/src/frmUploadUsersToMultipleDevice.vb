@@ -230,7 +230,7 @@ Public Class frmUploadUsersToMultipleDevice
             FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text.Replace("'", "''") & "'And "
         End If
         If drp_EmployementType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "\'", "\'\'") + "'And "
+            FilterExpression = FilterExpression + " EmployementType = '" + Replace(CStr(drp_EmployementType.SelectedItem), "'", "''") + "'And "
         End If
         If drp_Location.Text <> "All" Then
             FilterExpression = FilterExpression & " Location = '" & drp_Location.Text.Replace("'", "''") & "' And "

@@ -295,7 +295,7 @@ Public Class frmleaveSummary
         End If
 
         If drp_EmploymentType.SelectedItem <> "All" Then
-            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "\'", "\'\'") + "' and  "
+            FilterExpression = FilterExpression & " EmployementType = '" + Replace(CStr(drp_EmploymentType.SelectedItem), "'", "''") + "' and  "
         End If
         If drp_designation.Text <> "All" Then
             FilterExpression = FilterExpression & " Designation = '" & drp_designation.Text.Replace("'", "''") & "'And  "
