@@ -87,7 +87,9 @@ Public Class frmOnlineDownloader
             End If
 
         End If
-        Timer1.Start()
+        If StopFlag = False Then
+            Timer1.Start()
+        End If
 
     End Sub
     Private Sub PopulateDeviceLogsGrid(ByVal ControllerId As Integer)
@@ -121,7 +123,7 @@ Public Class frmOnlineDownloader
                 dg_OnlineDownloader.Rows(row).Cells("DeviceName").Value = dataview(i)("ControllerName")
                 dg_OnlineDownloader.Rows(row).Cells("DownloadDate").Value = CDate(dataview(i)("DownloadDate")).ToString("dd MMM yyyy HH:mm:ss")
                 dg_OnlineDownloader.Rows(row).Cells("Eventdescription").Value = IIf(IsDBNull(dataview(i)("EventType")), "", dataview(i)("EventType"))
-                Dim Str As String = GetEventTypeStatusColour(dataview(i)("EventType"))
+                Dim Str As String = GetEventTypeStatusColour(IIf(IsDBNull(dataview(i)("EventType")), "", dataview(i)("EventType")))
 
                 If Str = "Orange" Then
                     dg_OnlineDownloader.Rows(row).Cells("Eventdescription").Style.ForeColor = Color.Orange
@@ -158,6 +160,7 @@ Public Class frmOnlineDownloader
     End Sub
     Private Sub btn_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Exit.Click
         Timer1.Stop()
+        StopFlag = True
         StopDownLoading()
         Dispose()
         Close()
@@ -337,7 +340,8 @@ Public Class frmOnlineDownloader
         j = 0
         ' The timer is off while the grid reloads, because the DoEvents calls inside the load
         ' would otherwise let further ticks start a second reload. It is switched back on at the
-        ' end, so the next reload comes one minute after this one finishes.
+        ' end unless downloading was stopped, so the next reload comes one minute after this one
+        ' finishes.
         Timer1.Enabled = False
         ' Each tick does a full reload, not an append, so the grid always shows what the database
         ' holds at that moment.
@@ -360,7 +364,9 @@ Public Class frmOnlineDownloader
             End If
 
         End If
-        Timer1.Enabled = True
+        If StopFlag = False Then
+            Timer1.Enabled = True
+        End If
     End Sub
 #End Region
 End Class
