@@ -45,7 +45,7 @@ Public Class frmP10P20Export
 
         ' This assignment must come first because DateWiseFilterExpression appends the date range
         ' and approval condition to this field with &=.
-        FilterExpression = "AttDirection<>'' or Direction<>''"
+        FilterExpression = "(AttDirection<>'' or Direction<>'')"
 
         DateWiseFilterExpression()
         Manage.ManualEntryManagement.GetEmployeeLogsForCustomExport(dtView, Main.objLoginUser.CompanyIdList, FilterExpression, ErrorObj, Fromdate, Todate)
@@ -79,6 +79,7 @@ Public Class frmP10P20Export
                     TmpDateStr = TodateDate.ToString(Trim(drp_FileFormat.Text))
                     tmppath = txt_filepath.Text & "\" & TmpDateStr
                     sw = System.IO.File.CreateText(tmppath & "." & Txt_fileextn.Text)
+                    Try
 
                     While dvfilterLogs.Count > rowcnt
                         SecondaryAttCompCodeSnamevalue = dvfilterLogs(rowcnt).Item("DeviceSName").ToString()
@@ -170,7 +171,9 @@ Public Class frmP10P20Export
 
                         rowcnt = rowcnt + 1
                     End While
-                    sw.Close()
+                    Finally
+                        sw.Close()
+                    End Try
                 End If
                 If Math.Round(ProgressBarValue + ProgressBarIncrementValue) <= 100 Then
                     ProgressBarValue = ProgressBarValue + ProgressBarIncrementValue
