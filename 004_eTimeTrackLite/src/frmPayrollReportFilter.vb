@@ -449,6 +449,7 @@ Public Class frmPayrollReportFilter
             objPayrollReportViewer.FilterExpression = strFilterExpression
             objPayrollReportViewer.BringToFront()
             objPayrollReportViewer.ShowDialog()
+            objPayrollReportViewer.Dispose()
         Else
             btn_GenerateReport.Enabled = True
             Exit Sub
