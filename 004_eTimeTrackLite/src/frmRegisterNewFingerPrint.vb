@@ -4,7 +4,7 @@ Imports eTimeTrackLiteLibrary.Data.Employees
 
 Public Class frmRegisterNewFingerPrint
 
-    Public RegisteredFID As Integer
+    Public RegisteredFID As Integer = -1
 
     Public EmpName As String = ""
     Public EmpCode As String = ""
@@ -34,9 +34,12 @@ Public Class frmRegisterNewFingerPrint
         ' Read only after the capture dialog closes; on failure this form stays open so another
         ' slot can be tried.
         IsFingerRegisteredSuccessfully = FPEmployee.IsFingerRegisteredSuccessfully
+        FPEmployee.Dispose()
 
         If IsFingerRegisteredSuccessfully Then
             Me.Close()
+        Else
+            RegisteredFID = -1
         End If
     End Sub
 
