@@ -150,6 +150,9 @@ Public Class frmReportFilter3
             Else
                 MessageBox.Show(objError.Message, "Error", _
                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lbl_message.Visible = False
+                ProgressBar_Calculate.Visible = False
+                btn_GenerateReport.Enabled = True
                 Exit Sub
             End If
             ' Only these reports recalculate attendance before the viewer opens.
@@ -187,7 +190,14 @@ Public Class frmReportFilter3
             Dim dtEmpCountWithDesignation As New DataTable
             If ReportName = "Daily Sheet Designation" Then
                 ReportType = "Daily Sheet Designation"
+                objError = New ErrorObj()
                 eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeesDesignationGroupwise(Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, FilterExpression, dtEmpCountWithDesignation, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", _
+                               MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
                 oReportViewer.dtEmpCountWithDesignation = dtEmpCountWithDesignation
                 oReportViewer.dtEmployeesList = dtEmplist
             End If
