@@ -131,6 +131,9 @@ Public Class frmReportFilter3
                 End If
             Else
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.lbl_message.Visible = False
+                Me.ProgressBar_Calculate.Visible = False
+                Me.btn_GenerateReport.Enabled = True
                 Exit Sub
             End If
             'Call calculate attendence
@@ -170,7 +173,13 @@ Public Class frmReportFilter3
             If Me.ReportName = "Daily Sheet Designation" Then
                 ReportType = "Daily Sheet Designation"
                 'Get Employess DesignationWise
+                objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                 EmployeeManagement.GetEmployeesDesignationGroupwise(Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, FilterExpression, resultTable, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Me.btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
                 frmReportViewer.dtEmpCountWithDesignation = resultTable
                 frmReportViewer.dtEmployeesList = dtEmployee
             End If
@@ -235,7 +244,6 @@ Public Class frmReportFilter3
             End If
             If error_message <> "" Then
                 MessageBox.Show("Error: " & error_message)
-                Exit Do
             Else
                 ' ProgressBar throws if Value goes above Maximum, which is 100 here. Rounding and
                 ' then checking keeps accumulated fractions from passing that limit.
