@@ -83,7 +83,9 @@ Public Class frmReportFilterDepartmentsummary
             frmReportViewer.Owner = Me
             frmReportViewer.BringToFront()
             frmReportViewer.ShowDialog()
+            frmReportViewer.Dispose()
         Else
+            frmReportViewer.Dispose()
             btn_GenerateReport.Enabled = True
             Exit Sub
         End If
