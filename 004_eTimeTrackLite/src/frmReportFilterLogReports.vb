@@ -83,6 +83,11 @@ Public Class frmReportFilterLogReports
             ' 2024 this gives "2024-03-05 00:00" and "2024-03-05 23:59".
             FromDate = Dtp_FromDate.Value.ToString("yyyy-MM-dd " & msktxt_BeginTime.Text)
             TimeTodate = Dtp_FromDate.Value.ToString("yyyy-MM-dd " & msktxt_EndTime.Text)
+            If Not IsDate(FromDate) OrElse Not IsDate(TimeTodate) Then
+                MessageBox.Show("Please enter a valid start and end time.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                btn_GenerateReport.Enabled = True
+                Exit Sub
+            End If
             ReportType = "Device Logs Count Report"
             ' Both sides are reformatted to "yyyy-MM-dd HH:mm" before comparing, so the check
             ' works to the minute and equal start and end times pass.
@@ -150,7 +155,13 @@ Public Class frmReportFilterLogReports
             ' Closes the device-only expression so it is valid with or without a device clause,
             ' e.g. " DeviceId In(3,7) and  DeviceId>0" or just " DeviceId>0".
             DeviceFilterExpression &= " DeviceId>0"
+            objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
             Manage.DeviceManagement.GetDeviceDetails(objDeviceList, objError, "", DeviceFilterExpression)
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                btn_GenerateReport.Enabled = True
+                Exit Sub
+            End If
             objReportViewer.ReportName = ReportName
             objReportViewer.ReportType = ReportType
             objReportViewer.objEmployeeList = objEmployeeList
@@ -163,6 +174,7 @@ Public Class frmReportFilterLogReports
             objReportViewer.BringToFront()
             ' Modal, so the button is only re-enabled after the viewer closes.
             objReportViewer.ShowDialog()
+            objReportViewer.Dispose()
         Else
             btn_GenerateReport.Enabled = True
             Exit Sub
