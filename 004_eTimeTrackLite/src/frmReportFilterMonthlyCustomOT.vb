@@ -73,21 +73,28 @@ Public Class frmReportFilterMonthlyCustomOT
         Try
             NormalOTValue = CDbl(txt_NormalOTMultiplyValue.Text)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End Try
 
         Try
             NoofDaysInMonthValue = CDbl(txt_HolidayOTMultiplyValue.Text)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End Try
 
         Try
             WeeklyOffOTMultiplyBy = CDbl(txt_WeeklyOffOTMultiplyValue.Text)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End Try
         eTimeTrackLiteLibrary.Manage.ReportManagement.UpdateCustomOTSettings(txt_WorkDurationCode.Text.Trim, txt_NormalOTCode.Text.Trim, txt_HolidayOTCode.Text.Trim, txt_WeeklyOffOTCode.Text.Trim, NormalOTValue, NoofDaysInMonthValue, WeeklyOffOTMultiplyBy, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         objError = New ErrorObj
         If chk_ShowCompanyLogo.Checked Then ShowCompanyLogo = "Y"
@@ -207,6 +214,7 @@ Public Class frmReportFilterMonthlyCustomOT
         ReportFilter.WeeklyOffOTTransactionCode = txt_WeeklyOffOTCode.Text.Trim
 
         ReportFilter.ShowDialog()
+        ReportFilter.Dispose()
 
         btn_GenerateReport.Enabled = True
 
