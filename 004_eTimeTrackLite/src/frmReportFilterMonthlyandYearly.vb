@@ -73,6 +73,11 @@ Public Class frmReportFilterMonthlyandYearly
         ' The viewer takes the logo choice as "Y" or "N", not as a Boolean.
         Dim shCompanyLogo As String = "N"
         If chk_ShowCompanyLogo.Checked = True Then shCompanyLogo = "Y"
+        Dim graceValue As Integer = 0
+        If ReportName = "Monthly Late Arrival/Early Departure Report" AndAlso Not Integer.TryParse(txt_LateEarlyGraceValue.Text, graceValue) Then
+            MessageBox.Show("Please enter a valid grace value in minutes.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
 
         btn_GenerateReport.Enabled = False
         ProgressBar_Calculate.Value = 0
@@ -99,6 +104,11 @@ Public Class frmReportFilterMonthlyandYearly
                 MessageBox.Show("This report Can't be generated more than 31 Days..", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 btn_GenerateReport.Enabled = True
                 Exit Sub
+            End If
+            ' A month picked from the list that lacks the start day begins on its last day (see
+            ' LoadMothlyStatusFromAndToDate), so the user is told the period taken.
+            If drp_Month.Visible AndAlso dtp_FromDate.Value.Day < Val(Main.ObjMasterSettings.AttendanceYearStartDate) Then
+                MessageBox.Show("The chosen month has no day " & Main.ObjMasterSettings.AttendanceYearStartDate & ", so the report runs from " & dtp_FromDate.Value.ToString("dd-MMM-yyyy") & " to " & dtp_Todate.Value.ToString("dd-MMM-yyyy") & ".", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             ' Only "Monthly First In Report" takes its own name as the report type. Every other
             ' name in this branch, "Monthly Duration Summary Report" included, uses the dropdown
@@ -148,6 +158,7 @@ Public Class frmReportFilterMonthlyandYearly
                 If objEmployeeList.Count <= 0 Then
                     MessageBox.Show("No Record Found", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     btn_GenerateReport.Enabled = True
+                    frm.Dispose()
                     Exit Sub
                 Else
                     If ReportType = "Monthly Sheet Designation" Then
@@ -161,6 +172,7 @@ Public Class frmReportFilterMonthlyandYearly
                     ' button is enabled again.
                     If objError.Message <> "" Then
                         btn_GenerateReport.Enabled = True
+                        frm.Dispose()
                         Exit Sub
                     End If
                     ' Every clause from GetFilterExpressionForEmployeeArrayList ends in "and " and
@@ -187,6 +199,7 @@ Public Class frmReportFilterMonthlyandYearly
             Else
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 btn_GenerateReport.Enabled = True
+                frm.Dispose()
                 Exit Sub
             End If
 
@@ -212,12 +225,14 @@ Public Class frmReportFilterMonthlyandYearly
             If ReportName = "Monthly Late Arrival/Early Departure Report" Then
                 ' The box defaults to 15 minutes, and its KeyPress handler lets through only
                 ' digits and backspace.
-                frm.lateEarlyGraceValue = CInt(txt_LateEarlyGraceValue.Text)
+                frm.lateEarlyGraceValue = graceValue
             End If
             ' Modal: the generate button below is enabled again only after the viewer closes.
             frm.ShowDialog()
+            frm.Dispose()
         Else
             btn_GenerateReport.Enabled = True
+            frm.Dispose()
             Exit Sub
         End If
         btn_GenerateReport.Enabled = True
@@ -503,16 +518,15 @@ Public Class frmReportFilterMonthlyandYearly
                     FilterExpression = FilterExpression & " EmployeeName Like '%" & txt_EmployeeName.Text.Replace("'", "''") & "%' and "
                 End If
             End If
-            ' "All" is the first item the loaders add. Any other choice is matched as a substring,
-            ' even when Exact is checked.
+            ' "All" is the first item the loaders add. Any other choice is matched exactly.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             ' The category loader puts a record with Id 0 named "All" first, so "0" means no
             ' category filter.
@@ -769,14 +783,16 @@ Public Class frmReportFilterMonthlyandYearly
         LoadMothlyStatusFromAndToDate()
     End Sub
     Private Sub LoadMothlyStatusFromAndToDate()
-        ' The year and month handlers call this while their lists are still being bound, and a day
-        ' the month lacks also fails CDate. Any failure is swallowed, and the pickers keep their
-        ' last values.
+        ' The year and month handlers call this while their lists are still being bound. Any
+        ' failure is swallowed, and the pickers keep their last values.
         Try
             ' The period starts on the configured start day of the chosen month and ends the day
-            ' before the same day one month later. Start day 26 and month 3 give 26 Mar to 25 Apr.
-            dtp_FromDate.Value = CDate(drp_Year.SelectedValue & "-" & drp_Month.SelectedValue & "-" & Main.ObjMasterSettings.AttendanceYearStartDate)
-            dtp_Todate.Value = DateAdd(DateInterval.Day, -1, DateAdd(DateInterval.Month, 1, dtp_FromDate.Value))
+            ' before the next month's start. Start day 26 and month 3 give 26 Mar to 25 Apr. Counted
+            ' in months from that day in January, a start day the month lacks moves to its last
+            ' day: start day 30 gives 29 Feb to 29 Mar 2024, and March starts on the 30th.
+            Dim yearStart As New Date(CInt(drp_Year.SelectedValue), 1, CInt(Main.ObjMasterSettings.AttendanceYearStartDate))
+            dtp_FromDate.Value = DateAdd(DateInterval.Month, CInt(drp_Month.SelectedValue) - 1, yearStart)
+            dtp_Todate.Value = DateAdd(DateInterval.Day, -1, DateAdd(DateInterval.Month, CInt(drp_Month.SelectedValue), yearStart))
         Catch ex As Exception
 
         End Try
