@@ -13,6 +13,7 @@ Public Class frmReportFilterdaily
     Dim objError As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
     Dim ProgressBarIncrementValue As Double
     Dim ProgressBarValue As Double = 0
+    Dim AttendanceCalculated As Boolean = False
     ''' <summary>
     ''' The lists are bound before LoadDefaults, whose selection helpers walk the bound items.
     ''' LoadCheckBoxValues then disables the employee fields, because Filter Employee starts
@@ -112,6 +113,12 @@ Public Class frmReportFilterdaily
             ' from GetFilterExpressionForAttendenceLogs are added only afterwards, so they never
             ' reach the calculation.
             calculateAttendance(FromDate, ToDate, PresentFilterEpression)
+            If Not AttendanceCalculated Then
+                lbl_message.Visible = False
+                ProgressBar_Calculate.Visible = False
+                btn_GenerateReport.Enabled = True
+                Exit Sub
+            End If
 
             If GetFilterExpressionForAttendenceLogs(BeginDateFilterExpression) Then
                 ' The shift and status part ends in " and ", or is empty when neither is filtered,
@@ -153,6 +160,7 @@ Public Class frmReportFilterdaily
         objFrmReportViewer.BringToFront()
         ' Open the reportviewer which will show the report
         objFrmReportViewer.ShowDialog()
+        objFrmReportViewer.Dispose()
         btn_GenerateReport.Enabled = True
     End Sub
     ''' <summary>
@@ -160,6 +168,7 @@ Public Class frmReportFilterdaily
     ''' advances the progress bar as it goes.
     ''' </summary>
     Private Sub calculateAttendance(ByVal FromDate As Date, ByVal Todate As Date, ByVal FilterExpression As String)
+        AttendanceCalculated = False
         Dim EmployeeIdList As New ArrayList
         eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeeIdList(EmployeeIdList, Main.objLoginUser.CompanyIdList, FilterExpression, " asc")
         Dim i As Integer = 0
@@ -204,6 +213,7 @@ Public Class frmReportFilterdaily
             i = i + 1
         End While
         ProgressBar_Calculate.Value = 100
+        AttendanceCalculated = (i = EmployeeIdList.Count)
     End Sub
     Private Sub btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Close.Click
         Me.Close()
@@ -638,8 +648,8 @@ Public Class frmReportFilterdaily
             rdo_SelectAllDepartments.Enabled = False
             rdo_DeselectAllDepartments.Enabled = False
 
-            rdo_SelectAllDepartments.Enabled = False
-            rdo_DeselectAllDepartments.Enabled = False
+            lnk_SelectAllDepartments.Enabled = False
+            lnk_DeSelectAllDepartments.Enabled = False
         End If
     End Sub
     Private Sub Chk_Shift_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_Shift.CheckedChanged
