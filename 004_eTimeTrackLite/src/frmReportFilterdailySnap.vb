@@ -126,6 +126,9 @@ Public Class frmReportFilterdailySnap
                 End If
             Else
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lbl_message.Visible = False
+                ProgressBar_Calculate.Visible = False
+                btn_GenerateReport.Enabled = True
                 Exit Sub
             End If
 
@@ -161,6 +164,7 @@ Public Class frmReportFilterdailySnap
             reportViewer.Owner = Me
             reportViewer.BringToFront()
             reportViewer.ShowDialog()
+            reportViewer.Dispose()
         Else
             btn_GenerateReport.Enabled = True
             Exit Sub
@@ -647,8 +651,8 @@ Public Class frmReportFilterdailySnap
             rdo_SelectAllDepartments.Enabled = False
             rdo_DeselectAllDepartments.Enabled = False
 
-            rdo_SelectAllDepartments.Enabled = False
-            rdo_DeselectAllDepartments.Enabled = False
+            lnk_SelectAllDepartments.Enabled = False
+            lnk_DeSelectAllDepartments.Enabled = False
         End If
 
     End Sub
