@@ -118,7 +118,7 @@ Partial Public Class frmReportViewer
                         ' punch entry needs at least "HH:mm", or the index access fails.
                         Dim strArrIn2() As String = strArr(0).ToString.Split(":")
                         Dim strCheckTime As String = strArrIn2(0).ToString & ":" & strArrIn2(1).ToString
-                        If CStr(CDate(strCheckTime)) <> "00:00" Then
+                        If CDate(strCheckTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d1") = CDate(strCheckTime).ToString("HH:mm")
                         End If
 
@@ -126,7 +126,7 @@ Partial Public Class frmReportViewer
                     ElseIf strArr.Length = 2 Then
                         Dim strArrIn2() As String = strArr(0).ToString.Split(":")
                         Dim strCheckTime As String = strArrIn2(0).ToString & ":" & strArrIn2(1).ToString
-                        If CStr(CDate(strCheckTime)) <> "00:00" Then
+                        If CDate(strCheckTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d1") = CDate(strCheckTime).ToString("HH:mm")
                         End If
 
@@ -139,7 +139,7 @@ Partial Public Class frmReportViewer
                         ' colon-separated parts.
                         If strArrOutTime(2).ToString.Contains("SE") And CBool(dvDetailSource.Item(0)("MissedOutPunch")) Then
                         Else
-                            If CStr(CDate(strCheckOutSidePTime)) <> "00:00" Then
+                            If CDate(strCheckOutSidePTime).ToString("HH:mm") <> "00:00" Then
                                 drTarget(Counter + 1 & "d2") = CDate(strCheckOutSidePTime).ToString("HH:mm")
                             End If
                         End If
@@ -148,14 +148,14 @@ Partial Public Class frmReportViewer
 
                         Dim strArrIn2() As String = strArr(0).ToString.Split(":")
                         Dim strCheckTime As String = strArrIn2(0).ToString & ":" & strArrIn2(1).ToString
-                        If CStr(CDate(strCheckTime)) <> "00:00" Then
+                        If CDate(strCheckTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d1") = CDate(strCheckTime).ToString("HH:mm")
                         End If
 
                         Dim strArrOutTime() As String = strArr(1).ToString.Split(":")
 
                         Dim strCheckOutSidePTime As String = strArrOutTime(0).ToString & ":" & strArrOutTime(1).ToString
-                        If CStr(CDate(strCheckOutSidePTime)) <> "00:00" Then
+                        If CDate(strCheckOutSidePTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d2") = CDate(strCheckOutSidePTime).ToString("HH:mm")
                         End If
 
@@ -164,21 +164,21 @@ Partial Public Class frmReportViewer
                         Dim strArrOutToInTime() As String = strArr(2).ToString.Split(":")
 
                         Dim strCheckOTIPTime As String = strArrOutToInTime(0).ToString & ":" & strArrOutToInTime(1).ToString
-                        If CStr(CDate(strCheckOTIPTime)) <> "00:00" Then
+                        If CDate(strCheckOTIPTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d8") = CDate(strCheckOTIPTime).ToString("HH:mm")
                         End If
 
                     ElseIf strArr.Length > 3 Then
                         Dim strArrIn2() As String = strArr(0).ToString.Split(":")
                         Dim strCheckTime As String = strArrIn2(0).ToString & ":" & strArrIn2(1).ToString
-                        If CStr(CDate(strCheckTime)) <> "00:00" Then
+                        If CDate(strCheckTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d1") = CDate(strCheckTime).ToString("HH:mm")
                         End If
 
                         Dim strArrOutTime() As String = strArr(1).ToString.Split(":")
 
                         Dim strCheckOutSidePTime As String = strArrOutTime(0).ToString & ":" & strArrOutTime(1).ToString
-                        If CStr(CDate(strCheckOutSidePTime)) <> "00:00" Then
+                        If CDate(strCheckOutSidePTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d2") = CDate(strCheckOutSidePTime).ToString("HH:mm")
                         End If
 
@@ -186,14 +186,14 @@ Partial Public Class frmReportViewer
                         Dim strArrOutToInTime() As String = strArr(strArr.Length - 2).ToString.Split(":")
 
                         Dim strCheckOTIPTime As String = strArrOutToInTime(0).ToString & ":" & strArrOutToInTime(1).ToString
-                        If CStr(CDate(strCheckOTIPTime)) <> "00:00" Then
+                        If CDate(strCheckOTIPTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d8") = CDate(strCheckOTIPTime).ToString("HH:mm")
                         End If
 
                         Dim strArrLastTime() As String = strArr(strArr.Length - 1).ToString.Split(":")
 
                         Dim strCheckLastTime As String = strArrLastTime(0).ToString & ":" & strArrLastTime(1).ToString
-                        If CStr(CDate(strCheckLastTime)) <> "00:00" Then
+                        If CDate(strCheckLastTime).ToString("HH:mm") <> "00:00" Then
                             drTarget(Counter + 1 & "d9") = CDate(strCheckLastTime).ToString("HH:mm")
                         End If
                     End If
