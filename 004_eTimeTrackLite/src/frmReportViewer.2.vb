@@ -76,15 +76,15 @@ Partial Public Class frmReportViewer
                     dRow("ShiftBeginTime") = CStr(dView(0)("BeginTime"))
                     dRow("ShiftEndTime") = CStr(dView(0)("EndTime"))
 
-                    If Not IsDBNull(CStr(dView(0)("Break1BeginTime"))) Then
+                    If Not IsDBNull(dView(0)("Break1BeginTime")) Then
                         dRow("BreakBeginTime") = CStr(dView(0)("Break1BeginTime"))
                     End If
 
-                    If Not IsDBNull(CStr(dView(0)("Break1EndTime"))) Then
+                    If Not IsDBNull(dView(0)("Break1EndTime")) Then
                         dRow("BreakEndTime") = CStr(dView(0)("Break1EndTime"))
                     End If
 
-                    If Trim(CStr(dRow("BreakBeginTime"))) <> "" And Trim(CStr(dRow("BreakEndTime"))) <> "" Then
+                    If Trim(dRow("BreakBeginTime").ToString()) <> "" And Trim(dRow("BreakEndTime").ToString()) <> "" Then
                         ' The break length is in minutes; for example, 13:00 to 13:30 gives 30.
                         dRow("BreakDuration") = DateDiff(DateInterval.Minute, CDate(dRow("BreakBeginTime")), CDate(dRow("BreakEndTime")))
                     End If
@@ -366,6 +366,8 @@ Partial Public Class frmReportViewer
 
         If CDate(FromDate).ToString("yyyy-MM-dd") > CDate(ToDate).ToString("yyyy-MM-dd") Then
             MessageBox.Show("FromDate should Be less than ToDate", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
         End If
         If FilterExpression <> "" Then
 
