@@ -25,13 +25,13 @@ Partial Public Class frmReportViewer
             While DateTemp <= Todate
                 Dim FromDateAttendance, ToDateAttendance As String
                 FromDateAttendance = DateTemp.ToString("dd-MMM-yyyy") & " 00:00:00"
-                ToDateAttendance = DateTemp.ToString("dd-MMM-yyyy") & " 23:59:00"
+                ToDateAttendance = DateTemp.AddDays(1).ToString("dd-MMM-yyyy") & " 00:00:00"
                 Dim dtEmployeeLogRecords As DataTable
                 dtEmployeeLogRecords = dvEmployeeLogRecords.ToTable()
 
-                ' Strict comparisons bound each day's window. A punch logged at exactly 00:00:00,
-                ' or from 23:59:00 onward, matches no day.
-                Dim dvIndividualLogRecords As DataView = New DataView(dtEmployeeLogRecords, "LogDate > #" & FromDateAttendance & "# and LogDate < #" & ToDateAttendance & "#", "", DataViewRowState.CurrentRows)
+                ' Each day's window runs from its midnight, inclusive, up to the next day's
+                ' midnight, exclusive, so every punch falls in exactly one day.
+                Dim dvIndividualLogRecords As DataView = New DataView(dtEmployeeLogRecords, "LogDate >= #" & FromDateAttendance & "# and LogDate < #" & ToDateAttendance & "#", "", DataViewRowState.CurrentRows)
                 If dvIndividualLogRecords.Count > 0 Then
                     For I As Integer = 0 To dvIndividualLogRecords.Count - 1
                         Dim drNew As DataRow
