@@ -41,6 +41,10 @@ Partial Public Class frmReportViewer
 
         'Get the leavetypes for which leaves to be marked absent
         Manage.LeaveTypeManagement.GetLeaveTypeDetails(dvLeaveTypes, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         'Create a new row
         drNewRow = dsTarget.Tables("EmployeeAttendance").NewRow()
@@ -274,6 +278,7 @@ Partial Public Class frmReportViewer
         End While
 
         MonthDays = Days + 1
+        PayDays = MonthDays - intAbsent
         drNewRow.Item("PresentDays") = CStr(intPresent)
         drNewRow.Item("AbsentDays") = CStr(intAbsent)
         drNewRow.Item("WeeklyOff") = CStr(intWeeklyOff)
