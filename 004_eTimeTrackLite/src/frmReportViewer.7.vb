@@ -367,16 +367,15 @@ Partial Public Class frmReportViewer
                         FromdateTime = CDate(CDate(dv(iint)("Logdate")).ToString("yyyy-MM-dd") & " " & dview(jint)("BeginTime"))
                         TodateTime = CDate(CDate(dv(iint)("Logdate")).ToString("yyyy-MM-dd") & " " & dview(jint)("EndTime"))
 
-                        ' Begin later than end means the slot crosses midnight. The slot then runs
-                        ' from the previous day's begin to the log day's end. For example, a
-                        ' 22:00–02:00 slot covers a punch at 01:30.
+                        ' Begin later than end means the slot crosses midnight. A punch before the
+                        ' begin time falls in the slot that began the previous day; otherwise the
+                        ' slot begins on the log day. For example, a 22:00–02:00 slot covers a
+                        ' punch at 01:30.
                         If FromdateTime > TodateTime Then
                             TodateTime = DateAdd(DateInterval.Day, 1, TodateTime)
-                            If CDate(FromdateTime.ToString("yyyy-MM-dd")) >= CDate(dv(iint)("Logdate")).Date Then
+                            If CDate(dv(iint)("Logdate")) < FromdateTime Then
                                 FromdateTime = DateAdd(DateInterval.Day, -1, FromdateTime)
                                 TodateTime = DateAdd(DateInterval.Day, -1, TodateTime)
-                            Else
-                                TodateTime = DateAdd(DateInterval.Day, 1, TodateTime)
                             End If
                         End If
 
