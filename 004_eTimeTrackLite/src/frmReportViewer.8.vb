@@ -72,9 +72,11 @@ Partial Public Class frmReportViewer
 
         ' A DOB of 1900-01-01 means no birth date, and Age stays unset.
         If objEmployee.DOB.ToString("yyyy-MM-dd") <> "1900-01-01" Then
-            ' DateDiff by year counts year boundaries crossed, not completed years. Being born in
-            ' December and checked the next January gives 1.
-            CurrNewRow("Age") = DateDiff(DateInterval.Year, objEmployee.DOB, CDate(Now.ToString("yyyy-MM-dd")))
+            ' DateDiff by year counts year boundaries crossed, so one is taken off when the
+            ' birthday has not yet come this year, giving completed years.
+            Dim AgeYears As Long = DateDiff(DateInterval.Year, objEmployee.DOB, Now.Date)
+            If objEmployee.DOB.AddYears(CInt(AgeYears)) > Now.Date Then AgeYears = AgeYears - 1
+            CurrNewRow("Age") = AgeYears
         End If
 
         CurrNewRow("Designation") = objEmployee.Designation
@@ -115,13 +117,13 @@ Partial Public Class frmReportViewer
                     CurrNewRow("ShiftBeginTime") = CStr(ObjTempView.Item(0)("BeginTime"))
                     CurrNewRow("ShiftEndTime") = CStr(ObjTempView.Item(0)("EndTime"))
 
-                    If Not IsDBNull(CStr(ObjTempView.Item(0)("Break1BeginTime"))) Then
+                    If Not IsDBNull(ObjTempView.Item(0)("Break1BeginTime")) Then
                         CurrNewRow("BreakBeginTime") = CStr(ObjTempView.Item(0)("Break1BeginTime"))
                     End If
-                    If Not IsDBNull(CStr(ObjTempView.Item(0)("Break1EndTime"))) Then
+                    If Not IsDBNull(ObjTempView.Item(0)("Break1EndTime")) Then
                         CurrNewRow("BreakEndTime") = CStr(ObjTempView.Item(0)("Break1EndTime"))
                     End If
-                    If Trim(CurrNewRow("BreakBeginTime")) <> "" And Trim(CurrNewRow("BreakEndTime")) <> "" Then
+                    If Trim(CurrNewRow("BreakBeginTime").ToString()) <> "" And Trim(CurrNewRow("BreakEndTime").ToString()) <> "" Then
                         ' The break length is in minutes; a break from 13:00 to 13:30 gives 30.
                         CurrNewRow("BreakDuration") = DateDiff(DateInterval.Minute, CDate(CurrNewRow("BreakBeginTime")), CDate(CurrNewRow("BreakEndTime")))
                     End If
@@ -296,7 +298,7 @@ Partial Public Class frmReportViewer
                                 objNewRow(k + 1 & "d6") = "WO"
                             End If
                         End If
-                    ElseIf datevalue.DayOfWeek = dsSource.Tables("Employee&CategoryDetails").Rows(0).Item("WeeklyOff2") Then
+                    ElseIf datevalue.DayOfWeek = ObjWOTempView.Item(0)("WeeklyOff2") Then
                         'Check with Saturdat
                         Sat = CBool(ObjWOTempView.Item(0)("SaturdayWeeklyOff"))
                         If Sat = True Then
