@@ -32,6 +32,8 @@ Partial Public Class frmReportViewer
         ' Comparing yyyy-MM-dd strings orders them the same way as the dates themselves.
         If CDate(FromDate).ToString("yyyy-MM-dd") > CDate(ToDate).ToString("yyyy-MM-dd") Then
             MessageBox.Show("FromDate should Be less than ToDate", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
         End If
 
         If FilterExpression <> "" Then
@@ -123,12 +125,12 @@ Partial Public Class frmReportViewer
             While TempDate <= Todate
 
                 DayStartDateTime = TempDate.ToString("dd-MMM-yyyy") + " 00:00:00"
-                DayEndDateTime = TempDate.ToString("dd-MMM-yyyy") + " 23:59:00"
+                DayEndDateTime = TempDate.AddDays(1).ToString("dd-MMM-yyyy") + " 00:00:00"
 
                 ' ToTable copies the employee's rows into a new table each day, and the per-day
                 ' filter runs on that copy. The daily boundaries come from DayStartDateTime and
                 ' DayEndDateTime.
-                DayDataView = New DataView(ObjDataview.ToTable, "LogDate > #" + DayStartDateTime + "# and LogDate < #" + DayEndDateTime + "#", "", DataViewRowState.CurrentRows)
+                DayDataView = New DataView(ObjDataview.ToTable, "LogDate >= #" + DayStartDateTime + "# and LogDate < #" + DayEndDateTime + "#", "", DataViewRowState.CurrentRows)
                 If DayDataView.Count > 0 Then
                     For i = 0 To DayDataView.Count - 1
                         objNewRow = dsTarget.Tables("AttendanceLog").NewRow()
@@ -180,6 +182,11 @@ Partial Public Class frmReportViewer
         ObjEmployee = New eTimeTrackLiteLibrary.Data.Master.Employee
         DateWiseFilterExpression1()
         eTimeTrackLiteLibrary.Manage.ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, ObjErrorObj, FromDate, ToDate, " Asc")
+        If ObjErrorObj.Message <> "" Then
+            MessageBox.Show(ObjErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
         ' Each employee is processed in list order. DoEvents keeps the form responsive during long
         ' lists, but it also lets other UI events run between employees.
         While i < objEmployeeList.Count
@@ -478,6 +485,11 @@ Partial Public Class frmReportViewer
         ObjEmployee = New eTimeTrackLiteLibrary.Data.Master.Employee
         DateWiseFilterExpression1()
         eTimeTrackLiteLibrary.Manage.ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, ObjErrorObj, FromDate, ToDate, " Asc")
+        If ObjErrorObj.Message <> "" Then
+            MessageBox.Show(ObjErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
         While i < objDeviceList.ToTable.Rows.Count
 
             Calculate_LogCountReport(ObjSourceDataset, ObjAttendanceDetails, CDate(FromDate), CDate(ToDate), objDeviceList, i)
