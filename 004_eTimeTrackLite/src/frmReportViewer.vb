@@ -370,18 +370,17 @@ Partial Public Class frmReportViewer
                     begindt = CDate(CDate(EmployeeAttdView.Item(Index)("Logdate")).ToString("yyyy-MM-dd") + " " & objTimingView.Item(tindex)("BeginTime"))
                     enddt = CDate(CDate(EmployeeAttdView.Item(Index)("Logdate")).ToString("yyyy-MM-dd") + " " & objTimingView.Item(tindex)("EndTime"))
 
-                    ' A window whose end time is earlier than its begin time crosses midnight. It
-                    ' is shifted to start the day before the punch and end on the punch's date.
+                    ' A window whose end time is earlier than its begin time crosses midnight. For a
+                    ' punch before the begin time it is shifted to start the day before the punch and
+                    ' end on the punch's date.
                     ' For example, 22:00–02:00 with a punch at 01:30 on the 5th becomes 22:00 on
                     ' the 4th to 02:00 on the 5th, which contains the punch.
                     If begindt > enddt Then
                         enddt = DateAdd(DateInterval.Day, 1, enddt)
 
-                        If CDate(begindt.ToString("yyyy-MM-dd")) >= CDate(EmployeeAttdView.Item(Index)("Logdate")).Date Then
+                        If CDate(EmployeeAttdView.Item(Index)("Logdate")) < begindt Then
                             begindt = DateAdd(DateInterval.Day, -1, begindt)
                             enddt = DateAdd(DateInterval.Day, -1, enddt)
-                        Else
-                            enddt = DateAdd(DateInterval.Day, 1, enddt)
                         End If
                     End If
                     ' Both bounds are inclusive. The first window in the order returned that
