@@ -80,7 +80,7 @@ Public Class frmSMSSettings
             End If
             Me.lbl_error.Text = "SMS Settings Updated Successfully."
         Catch ex As Exception
-
+            Me.lbl_error.Text = ex.Message
         End Try
     End Sub
 
@@ -192,58 +192,58 @@ Public Class frmSMSSettings
                 ' shorter one.
                 For i As Integer = 0 To parmArray.Length - 1
                     If parmArray(i).Contains("send_to") Then
-                        finalURL = finalURL.Replace("&send_to", "&send_toold")
+                        finalURL = finalURL.Replace("&send_to", "&send_toold").Replace("?send_to", "?send_toold")
                         ' The existing key is renamed rather than removed, so the appended value
                         ' is the only one left under that name. For "?user=a&to=1&msg=hi" this
                         ' gives "?user=a&toold=1&msgold=hi&to=<number>&msg=<text>".
                         finalURL = finalURL & "&send_to=" & txt_SMSMobNo.Text
-                    ElseIf parmArray(i).Contains("to") Then
-                        finalURL = finalURL.Replace("&to", "&toold")
+                    ElseIf parmArray(i).StartsWith("to=") Then
+                        finalURL = finalURL.Replace("&to=", "&toold=").Replace("?to=", "?toold=")
                         finalURL = finalURL & "&to=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("receipientno") Then
-                        finalURL = finalURL.Replace("&receipientno", "&receipientnoold")
+                        finalURL = finalURL.Replace("&receipientno", "&receipientnoold").Replace("?receipientno", "?receipientnoold")
                         finalURL = finalURL & "&receipientno=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("mobilenumber") Then
-                        finalURL = finalURL.Replace("&mobilenumber", "&mobilenumberold")
+                        finalURL = finalURL.Replace("&mobilenumber", "&mobilenumberold").Replace("?mobilenumber", "?mobilenumberold")
                         finalURL = finalURL & "&mobilenumber=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("dest_mobileno") Then
-                        finalURL = finalURL.Replace("&dest_mobileno", "&dest_mobilenoold")
+                        finalURL = finalURL.Replace("&dest_mobileno", "&dest_mobilenoold").Replace("?dest_mobileno", "?dest_mobilenoold")
                         finalURL = finalURL & "&dest_mobileno=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("MobileNo") Then
-                        finalURL = finalURL.Replace("&MobileNo", "&MobileNoold")
+                        finalURL = finalURL.Replace("&MobileNo", "&MobileNoold").Replace("?MobileNo", "?MobileNoold")
                         finalURL = finalURL & "&MobileNo=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("Mobiles") Then
-                        finalURL = finalURL.Replace("&Mobiles", "&Mobilesold")
+                        finalURL = finalURL.Replace("&Mobiles", "&Mobilesold").Replace("?Mobiles", "?Mobilesold")
                         finalURL = finalURL & "&Mobiles=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("mobiles") Then
-                        finalURL = finalURL.Replace("&mobiles", "&mobilesold")
+                        finalURL = finalURL.Replace("&mobiles", "&mobilesold").Replace("?mobiles", "?mobilesold")
                         finalURL = finalURL & "&mobiles=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("destinationaddr") Then
-                        finalURL = finalURL.Replace("&destinationaddr", "&destinationaddrold")
+                        finalURL = finalURL.Replace("&destinationaddr", "&destinationaddrold").Replace("?destinationaddr", "?destinationaddrold")
                         finalURL = finalURL & "&destinationaddr=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("destination") Then
-                        finalURL = finalURL.Replace("&destination", "&destinationold")
+                        finalURL = finalURL.Replace("&destination", "&destinationold").Replace("?destination", "?destinationold")
                         finalURL = finalURL & "&destination=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("PhoneNumber") Then
-                        finalURL = finalURL.Replace("&PhoneNumber", "&PhoneNumberold")
+                        finalURL = finalURL.Replace("&PhoneNumber", "&PhoneNumberold").Replace("?PhoneNumber", "?PhoneNumberold")
                         finalURL = finalURL & "&PhoneNumber=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("msisdn") Then
-                        finalURL = finalURL.Replace("&msisdn", "&msisdnold")
+                        finalURL = finalURL.Replace("&msisdn", "&msisdnold").Replace("?msisdn", "?msisdnold")
                         finalURL = finalURL & "&msisdn=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("mobile") Then
-                        finalURL = finalURL.Replace("&mobile", "&mobileold")
+                        finalURL = finalURL.Replace("&mobile", "&mobileold").Replace("?mobile", "?mobileold")
                         finalURL = finalURL & "&mobile=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("Mobile") Then
-                        finalURL = finalURL.Replace("&Mobile", "&Mobileold")
+                        finalURL = finalURL.Replace("&Mobile", "&Mobileold").Replace("?Mobile", "?Mobileold")
                         finalURL = finalURL & "&Mobile=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("mob") Then
-                        finalURL = finalURL.Replace("&mob", "&mobold")
+                        finalURL = finalURL.Replace("&mob", "&mobold").Replace("?mob", "?mobold")
                         finalURL = finalURL & "&mob=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("Mob") Then
-                        finalURL = finalURL.Replace("&Mob", "&Mobold")
+                        finalURL = finalURL.Replace("&Mob", "&Mobold").Replace("?Mob", "?Mobold")
                         finalURL = finalURL & "&Mob=" & txt_SMSMobNo.Text
                     ElseIf parmArray(i).Contains("ph=") Then
-                        finalURL = finalURL.Replace("&ph", "&phold")
+                        finalURL = finalURL.Replace("&ph", "&phold").Replace("?ph", "?phold")
                         finalURL = finalURL & "&ph=" & txt_SMSMobNo.Text
 
 
@@ -257,12 +257,12 @@ Public Class frmSMSSettings
                     ElseIf parmArray(i).Contains("Message") Then
                         finalURL = finalURL.Replace("&Message", "&Messageold")
                         finalURL = finalURL & "&Message=" & tempSMSURL
-                    ElseIf parmArray(i).Contains("msg") Then
-                        finalURL = finalURL.Replace("&msg", "&msgold")
-                        finalURL = finalURL & "&msg=" & tempSMSURL
                     ElseIf parmArray(i).Contains("msgtxt") Then
                         finalURL = finalURL.Replace("&msgtxt", "&msgtxtold")
                         finalURL = finalURL & "&msgtxt=" & tempSMSURL
+                    ElseIf parmArray(i).Contains("msg") Then
+                        finalURL = finalURL.Replace("&msg", "&msgold")
+                        finalURL = finalURL & "&msg=" & tempSMSURL
                     ElseIf parmArray(i).Contains("text") Then
                         finalURL = finalURL.Replace("&text", "&textold")
                         finalURL = finalURL & "&text=" & tempSMSURL
@@ -276,14 +276,14 @@ Public Class frmSMSSettings
             Dim objRequest As WebRequest = WebRequest.Create(finalURL)
             ' GetResponse throws on a failing HTTP status. Reaching "Sms sent." only means the
             ' gateway answered with success; the body is read and discarded.
-            Dim objResponse As HttpWebResponse = objRequest.GetResponse()
-            'STEP 3: Collect Remote file contents into a DataStream
-            Dim ResponseStream As Stream = objResponse.GetResponseStream()
-            Dim objReader As New StreamReader(ResponseStream)
-            Dim datastring As String = objReader.ReadToEnd()
-            objResponse.Close()
-            ResponseStream.Close()
-            objReader.Close()
+            Using objResponse As HttpWebResponse = objRequest.GetResponse()
+                'STEP 3: Collect Remote file contents into a DataStream
+                Using ResponseStream As Stream = objResponse.GetResponseStream()
+                    Using objReader As New StreamReader(ResponseStream)
+                        Dim datastring As String = objReader.ReadToEnd()
+                    End Using
+                End Using
+            End Using
             lbl_error.Text = "Sms sent."
         Catch ex As Exception
             lbl_error.Text = "Error occured while processing msg request."
