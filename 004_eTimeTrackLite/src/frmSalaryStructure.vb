@@ -230,7 +230,7 @@ Public Class frmSalaryStructure
             ' A new entry gets SalaryStructureId 0, whereas Edit passes the selected row's id.
             frmdlgSalaryStructure.objSalaryStructure.SalaryStructureId = 0
             frmdlgSalaryStructure.objSalaryStructure.EmployeeId = frmdlg.objemployyee.EmployeeId
-            frmdlgSalaryStructure.lbl_EmployeeName.Text = frmdlg.objemployyee.EmployeeName + ":" + frmdlg.objemployyee.EmployeeCode
+            frmdlgSalaryStructure.lbl_EmployeeName.Text = frmdlg.objemployyee.EmployeeCode + ":" + frmdlg.objemployyee.EmployeeName
             frmdlgSalaryStructure.Owner = Me
 
             frmdlgSalaryStructure.ShowDialog()
