@@ -67,7 +67,6 @@ Public Class frmSendSummraryMemo
         MailContent = MailContent & "<tr><td>" & "Employee Code" & "</td><td>" & "Employee Name" & "</td><td>" & "Company" & "</td><td>" & "Department" & "</td><td>" & "InTime" & "</td><td>" & "OutTime" & "</td></tr>"
         Dim i As Integer = 0
         While (Targetdataset.Tables("AttendanceLog").Rows.Count > i)
-            MailContent = MailContent & "<td>"
             MailContent = MailContent & "<tr><td>"
             MailContent = MailContent + Targetdataset.Tables("AttendanceLog").Rows.Item(i).Item("EmployeeCode")
             MailContent = MailContent & "</td><td>"
