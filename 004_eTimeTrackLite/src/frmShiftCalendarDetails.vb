@@ -80,6 +80,11 @@ Public Class frmShiftCalendarDetails
     Private Sub LoadDetails()
         Dim err As New Data.Common.ErrorObj
         Manage.ShiftCalendarManagement.GetShiftCalendarDetailsById(ObjShiftCalendar, err)
+        If err.Message <> "" Then
+            MessageBox.Show(err.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Add.Enabled = False
+            Exit Sub
+        End If
         txt_ShiftCalendarFullName.Text = ObjShiftCalendar.ShiftCalendarFullName
         txt_ShiftCalendarShortName.Text = ObjShiftCalendar.ShiftCalendarShortName
     End Sub
