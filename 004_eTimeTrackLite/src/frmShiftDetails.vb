@@ -187,6 +187,11 @@ Public Class frmShiftDetails
         Dim objerr As New Data.Common.ErrorObj
         ' This fills ObjShift in place, using the ShiftId already set on it.
         Manage.ShiftManagement.GetShiftDetailsById(ObjShift, objerr)
+        If objerr.Message <> "" Then
+            MessageBox.Show(objerr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_Add.Enabled = False
+            Exit Sub
+        End If
         txt_ShiftFullName.Text = ObjShift.ShiftFullName
         txt_ShiftShortName.Text = ObjShift.ShiftShortName
         msktxt_BeginTime.Text = ObjShift.ShiftBeginTime
