@@ -66,6 +66,7 @@ Public Class frmShiftGroupList
             ' Main.LastAddedId.
             CommonFunctions.SelectItemRowInDatagrid(Me.Dg_ShiftGroup, Main.LastAddedId)
         End If
+        frmSG.Dispose()
     End Sub
 
     Private Sub btn_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Add.Click
@@ -79,6 +80,7 @@ Public Class frmShiftGroupList
             Call PopulateDatagrid()
             CommonFunctions.SelectItemRowInDatagrid(Me.Dg_ShiftGroup, Main.LastAddedId)
         End If
+        frmSG.Dispose()
     End Sub
 
     Private Sub PopulateDatagrid()
