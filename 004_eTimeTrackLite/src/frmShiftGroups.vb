@@ -55,6 +55,11 @@ Public Class frmShiftGroups
     Private Sub LoadDetails()
         objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         eTimeTrackLiteLibrary.Manage.ShiftGroupManagement.GetShiftGroupDetailsById(objShiftGroup, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+            btn_save.Enabled = False
+            Exit Sub
+        End If
         txt_ShiftGroupName.Text = objShiftGroup.ShiftGroupFName
         txt_Shortname.Text = objShiftGroup.ShiftGroupSName
         For i = 0 To objShiftGroup.ShiftList.Count - 1
