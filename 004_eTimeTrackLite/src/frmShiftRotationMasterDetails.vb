@@ -16,6 +16,7 @@ Public Class frmShiftRotationMasterDetails
     Public ArrDatelist As New ArrayList
     Public ArrShiftList As New ArrayList
     Public IsDirty As Boolean = False
+    Private CellFont As Font
 
     ''' <summary>
     ''' The order matters. LoadBasicDefaultValues fills ArrShiftList, which the monthly name lookups
@@ -90,7 +91,7 @@ Public Class frmShiftRotationMasterDetails
             While i < DG_Day.SelectedCells.Count
                 ' Cells after day 31 in the last row are never filled, so they are skipped here.
                 If DG_Day.SelectedCells(i).Value <> Nothing Then
-                    If (DG_Day.SelectedCells(i).Value.ToString.Split("-").Length = 2) Then
+                    If (DG_Day.SelectedCells(i).Value.ToString.Split("-").Length > 1) Then
                         If SelectedShift = "None" Then
                             ' Split("-")(0) keeps the day number. For example, "12-Night" with
                             ' None gives "12".
@@ -397,10 +398,10 @@ Public Class frmShiftRotationMasterDetails
             Else
                 Me.IsDirty = True
                 ' objError is shared by the shift call and the roster call. The single check below
-                ' covers both, and the roster update runs even if the shift call set a message.
+                ' covers both, and the roster update runs only if the shift call set no message.
                 ShiftRotationMasterManagement.AddUpdateShiftRotationMasterShifts(ObjShiftRotationMaster, objError)
                 Main.LastAddedId = ObjShiftRotationMaster.ShiftRotationMasterId
-                If ObjShiftRotationMaster.ShiftRotationMasterId <> 0 Then
+                If ObjShiftRotationMaster.ShiftRotationMasterId <> 0 AndAlso objError.Message = "" Then
 
                     ShiftRotationMasterManagement.UpdateEmployeeShiftFromRosters(ObjShiftRotationMaster, objError)
 
@@ -529,10 +530,11 @@ Public Class frmShiftRotationMasterDetails
             While Col < DG_Day.ColumnCount
 
                 Dim chkstr As String = DG_Day.Rows(Row).Cells(Col).Value.ToString
-                ' Item (1) is the text between the first and second "-", and it must equal a shift
-                ' name in ArrShiftList.
+                ' The text after the first "-" must equal a shift name in ArrShiftList; a name may
+                ' hold a "-" itself.
                 If (chkstr.Split("-").Length > 1) Then
-                    ShiftName = DG_Day.Rows(Row).Cells(Col).Value.Split("-")(1)
+                    ShiftName = chkstr.Substring(chkstr.IndexOf("-") + 1)
+                    ShiftId = 0
                     ' The loop does not stop at the first match, so with duplicate names the last
                     ' entry's id wins.
                     For i = 0 To ArrShiftList.Count - 1
@@ -760,8 +762,9 @@ Public Class frmShiftRotationMasterDetails
             While j < num_Cols
                 DG_Day.Rows(i).Cells(j).Value = CStr(PopulateVal)
                 DG_Day.Rows(i).Cells(j).Style.BackColor = Color.LightGray
-                ' A new Font is created for each of the 31 cells on every call.
-                DG_Day.Rows(i).Cells(j).Style.Font = New Font(DG_Day.DefaultCellStyle.Font.FontFamily, 7, FontStyle.Regular)
+                ' One Font is created on the first call and shared by all the cells.
+                If CellFont Is Nothing Then CellFont = New Font(DG_Day.DefaultCellStyle.Font.FontFamily, 7, FontStyle.Regular)
+                DG_Day.Rows(i).Cells(j).Style.Font = CellFont
                 If PopulateVal = 31 Then
                     Exit Sub
                 End If
