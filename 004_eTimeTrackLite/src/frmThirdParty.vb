@@ -107,6 +107,7 @@ Public Class frmThirdParty
                 ' leaves only the later day.
                 FileName = txt_filepath.Text & "\" & tempDate.ToString(Trim(drp_FileFormat.Text))
                 objStreamWriter = System.IO.File.CreateText(FileName & "." & Trim(Txt_fileextn.Text))
+                Try
 
                 ' Only this day's rows are taken. The date literal is built as yyyy-MM-dd between
                 ' # signs, so the filter does not depend on the culture's date format.
@@ -195,7 +196,9 @@ Public Class frmThirdParty
                 Next
 
                 tempDate = DateAdd(DateInterval.Day, 1, tempDate)
-                objStreamWriter.Close()
+                Finally
+                    objStreamWriter.Close()
+                End Try
                 ' The bar is only advanced while the rounded total stays within 100. For example,
                 ' 3 days add 33.33 each, which reaches 99.99.
                 If Round(ProgressBarValue + ProgressBarIncrementValue) <= 100 Then
