@@ -238,6 +238,11 @@ Public Class frmTimeZoneDetails
         ' The lookup uses the TimeZoneId already set on objTimeZone and overwrites its other
         ' fields.
         TimeZoneManagement.GetTimeZoneDetailsById(Me.objTimeZone, objError)
+        If (objError.Message) <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.btn_save.Enabled = False
+            Return
+        End If
 
         txt_TimeZoneName.Text = objTimeZone.TimeZoneName
         txt_Description.Text = objTimeZone.Description
