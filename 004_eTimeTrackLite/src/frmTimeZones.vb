@@ -74,10 +74,17 @@ Public Class frmTimeZones
 
 
                 ControllerManagement.GetControllerList(ControllerList, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
                 ' For Id 5 this gives "data delete timezone TimezoneId= 5".
                 ObjControllerCommand.ControllerCommandContent = "data delete timezone TimezoneId= " & TimeZoneId
 
                 ControllerCommandManagement.AddTimeZoneControllerCommand(ObjControllerCommand, ControllerList, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             End If
 
         End If
