@@ -57,6 +57,11 @@ Public Class frmUpadeLeaveEntry
         objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
 
         eTimeTrackLiteLibrary.Manage.LeaveEntryManagement.GetLeaveEntryDetailsById(objLeaveEntry, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_update.Enabled = False
+            Exit Sub
+        End If
 
         txt_EmployeeName.Text = objLeaveEntry.EmployeeName
         drp_LeaveType.SelectedValue = objLeaveEntry.LeaveTypeId
