@@ -63,11 +63,13 @@ Public Class frmUpdateEmployeeEntryStatus
 
         eTimeTrackLiteLibrary.Manage.EmployeeManagement.UpdateMultipleEmployeeEntries(EmployeeEntryList, Is_Approve, Remarks, UpdateName, approved_By, Login, ManualEntryTableList, ObjError)
 
-        ' On failure nothing is shown here, the dialog stays open and IsDirty stays False.
+        ' On failure the error message is shown, the dialog stays open and IsDirty stays False.
         If ObjError.Message = Nothing Then
             MessageBox.Show("Employee  " & MessageName & "  Updated Sucessfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             IsDirty = True
             Me.Close()
+        Else
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
     End Sub
