@@ -82,6 +82,11 @@ Public Class frmUpdateManualEntry
         ' Fills objManualEntry in place, so the caller must assign objManualEntry before the form
         ' loads.
         ManualEntryManagement.GetManualEntryDetailsById(objManualEntry, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_update.Enabled = False
+            Exit Sub
+        End If
         txt_EmployeeName.Text = objManualEntry.EmployeeName
         txt_UserId.Text = objManualEntry.UserId
         drp_Devicename.SelectedValue = objManualEntry.DeviceId
