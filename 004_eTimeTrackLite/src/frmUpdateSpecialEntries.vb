@@ -17,6 +17,11 @@ Public Class frmUpdateSpecialEntries
     Public Sub LoadDetails()
         Dim ErrObj As New Data.Common.ErrorObj
         Manage.SpecialEntryManagement.GetSpecialEntryDetailsById(objSpecialEntry, ErrObj)
+        If ErrObj.Message <> "" Then
+            MessageBox.Show(ErrObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            btn_update.Enabled = False
+            Exit Sub
+        End If
         txt_EmployeeName.Text = objSpecialEntry.EmployeeName
         msktxt_BeginTime.Text = objSpecialEntry.BeginTime
         msktxt_EndTime.Text = objSpecialEntry.EndTime
