@@ -24,7 +24,7 @@ Public Class frmUpdateTimeZones
             If Trim(mstxt_TZIndex.Text) = "" Then
                 MessageBox.Show("Please enter the time zone index.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
-            ElseIf Trim(mstxt_TZIndex.Text) = "0" Then
+            ElseIf Val(Trim(mstxt_TZIndex.Text)) = 0 Then
                 MessageBox.Show("Please enter the time zone index greater than Zero.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             Else
@@ -98,7 +98,7 @@ Public Class frmUpdateTimeZones
             If Trim(mstxt_TZIndex.Text) = "" Then
                 MessageBox.Show("Please enter the time zone index.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
-            ElseIf Trim(mstxt_TZIndex.Text) = "0" Then
+            ElseIf Val(Trim(mstxt_TZIndex.Text)) = 0 Then
                 MessageBox.Show("Please enter the time zone index greater than Zero.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             ElseIf CInt(Trim(mstxt_TZIndex.Text)) > 50 Then
@@ -151,7 +151,7 @@ Public Class frmUpdateTimeZones
                 Me.Close()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
