@@ -43,6 +43,11 @@ Public Class frmUploadUserFIDAndCardDetailsToDevice
         objDevice = New eTimeTrackLiteLibrary.Data.Master.Device
         objDevice.DeviceId = drp_Device.SelectedValue
         eTimeTrackLiteLibrary.Manage.DeviceManagement.GetDeviceDetailsById(objDevice, objErr)
+        If objErr.Message <> "" Then
+            objDevice = Nothing
+            MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         GetCheckedFPID()
         If UploadedFingerPrintId = "" Then
             MessageBox.Show("Please Select At Least One Finger Print.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
