@@ -147,17 +147,16 @@ Public Class frmUsersInDevice
                     Application.DoEvents()
                     If eDataTransfer.IsTFTMachine(1) Then
                         If eDataTransfer.SSR_GetUserTmpStr(1, sdwEnrollNumber, i, sTmpData, idwTmpLength) Then
-                            ' DeviceFingerprintId counts only the templates actually found, not
-                            ' the slot i that was read; templates in slots 2 and 5 give rows
-                            ' numbered 0 and 1, and Transfer later uploads with these numbers.
-                            dr1("DeviceFingerprintId") = emptmp
+                            ' DeviceFingerprintId holds the slot i that was read, so Transfer
+                            ' later uploads each template to the same finger slot.
+                            dr1("DeviceFingerprintId") = i
                             dr1("DeviceFingerprint") = sTmpData
                             dsEmployeeBiometricDetails.Tables("Employee_Biometrics_Details").Rows.Add(dr1)
                             emptmp = emptmp + 1
                         End If
                     Else
                         If eDataTransfer.GetUserTmpStr(1, sdwEnrollNumber, i, sTmpData, idwTmpLength) Then
-                            dr1("DeviceFingerprintId") = emptmp
+                            dr1("DeviceFingerprintId") = i
                             dr1("DeviceFingerprint") = sTmpData
                             dsEmployeeBiometricDetails.Tables("Employee_Biometrics_Details").Rows.Add(dr1)
                             emptmp = emptmp + 1
@@ -222,8 +221,8 @@ Public Class frmUsersInDevice
     Public Sub CheckAllCheckBoxes(ByVal status As Boolean)
         For i As Integer = 0 To dgEmployeeBiometricDetails.Rows.Count - 1
             ' "check" matches the "Check" column because grid column names are looked up without
-            ' regard to case; hidden, already deleted rows are ticked too.
-            dgEmployeeBiometricDetails("check", i).Value = status
+            ' regard to case; hidden, already deleted rows are left unticked.
+            dgEmployeeBiometricDetails("check", i).Value = status AndAlso dgEmployeeBiometricDetails.Rows(i).Visible
         Next
     End Sub
 
@@ -321,7 +320,7 @@ Public Class frmUsersInDevice
         If Not objfrmDeviceList.objDevice Is Nothing Then
             Dim objSourceDevice1 As New Device
             ' objDevice is switched to the chosen clock only so ConnectDevice reaches it, then
-            ' restored below; the eDataTransfer session stays on the chosen clock.
+            ' restored below and the eDataTransfer session reconnected to the original clock.
             objSourceDevice1 = objDevice
             objDevice = New Device
             objDevice = objfrmDeviceList.objDevice
@@ -366,6 +365,7 @@ Public Class frmUsersInDevice
                 End If
             End If
             objDevice = objSourceDevice1
+            ConnectDevice()
         End If
 
     End Sub
@@ -477,9 +477,11 @@ Public Class frmUsersInDevice
                 ' Name comes from the employee records, keyed by the code held on the device.
                 DeviceManagement.GetEmpNameByEmpDeviceCode(dgEmployeeBiometricDetails.Item("DeviceEmployeeCode", i).Value, EmpName, objErrorObj)
 
-                UpdateNames(dgEmployeeBiometricDetails.Item("DeviceEmployeeCode", i).Value, EmpName, Password, Privilege, eResult)
-                If eResult = True Then
-                    SelectedUserCount = SelectedUserCount + 1
+                If EmpName <> "" Then
+                    UpdateNames(dgEmployeeBiometricDetails.Item("DeviceEmployeeCode", i).Value, EmpName, Password, Privilege, eResult)
+                    If eResult = True Then
+                        SelectedUserCount = SelectedUserCount + 1
+                    End If
                 End If
             End If
             i = i + 1
