@@ -26,6 +26,7 @@ Public Class frmViewAttendancePhoto
                     pcb_AttendancePhoto.ImageLocation = Main.ObjMasterSettings.EmployeePhotoPath & "\noPhoto.jpg"
                 End If
             Catch ex As Exception
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
