@@ -73,15 +73,17 @@ Public Class frmWorkCodeList
             If dv.Count = 0 Then
                 btn_Edit.Enabled = False
                 btn_Delete.Enabled = False
+            Else
+                btn_Edit.Enabled = True
             End If
         End If
     End Sub
 
     Private Sub Dg_WorkCode_RowEnter(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Dg_WorkCode.RowEnter
-        If Dg_WorkCode.SelectedRows.Count > 0 Then
+        If e.RowIndex >= 0 Then
             ' Code 0 can never be deleted. Other rows enable Delete only for users holding
             ' ManageWorkCode.
-            If CInt(Dg_WorkCode.SelectedRows(0).Cells("Id").Value) = 0 Then
+            If CInt(Dg_WorkCode.Rows(e.RowIndex).Cells("Id").Value) = 0 Then
                 btn_Delete.Enabled = False
             Else
                 If Main.objLoginUser.PermissionNameList.Contains("ManageWorkCode") Then
