@@ -223,6 +223,7 @@ Public Class frm_customReport
             ' Output mode overwrites an existing file, which is why the replace prompt comes
             ' first.
             FileOpen(1, Filename, OpenMode.Output)
+            Try
             Dim i, j As Integer
             Dim Line As String = ""
             i = 0
@@ -288,7 +289,9 @@ Public Class frm_customReport
                 End While
                 PrintLine(1, Line)
             Next
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
             ' Opens the file with whatever program Windows associates with .csv (none under Mono without a
             ' desktop: the file stays written).
             Try
