@@ -105,33 +105,39 @@ Public Class frmFTPSettings
         Dim PassWord As String
         Dim UserName As String
 
-        Dim Client As New WebClient()
-        HostName = txt_HostName.Text
-        UserName = txt_UserName.Text
-        PassWord = txt_Password.Text
+        Using Client As New WebClient()
+            HostName = txt_HostName.Text
+            UserName = txt_UserName.Text
+            PassWord = txt_Password.Text
 
-        ' The host name is taken as typed, so it should not already carry a scheme.
-        Client.BaseAddress = "ftp://" + HostName
-        Client.Credentials = New NetworkCredential(UserName, PassWord)
+            Try
+                ' The host name is taken as typed, so it should not already carry a scheme.
+                Client.BaseAddress = "ftp://" + HostName
+                Client.Credentials = New NetworkCredential(UserName, PassWord)
 
+                If chk_IsProxyEnable.Checked Then
+                    Dim ProxyServer As String = txt_ProxyAddress.Text
+                    Dim ProxyPassword As String
+                    Dim ProxyUserName As String = txt_ProxyUserName.Text
+                    ProxyPassword = txt_ProxyPassword.Text
+                    Dim myproxy As New WebProxy()
 
-        If chk_IsProxyEnable.Checked Then
-            Dim ProxyServer As String = txt_ProxyAddress.Text
-            Dim ProxyPassword As String
-            Dim ProxyUserName As String = txt_ProxyUserName.Text
-            ProxyPassword = txt_ProxyPassword.Text
-            Dim myproxy As New WebProxy()
-
-            myproxy.Address = New Uri(ProxyServer)
-            myproxy.Credentials = New NetworkCredential(ProxyUserName, ProxyPassword)
-            Client.Proxy = myproxy
-        End If
-        Try
-            Dim TestConnection As Boolean = Client.IsBusy
-            MessageBox.Show("FTP connection established successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+                    myproxy.Address = New Uri(ProxyServer)
+                    myproxy.Credentials = New NetworkCredential(ProxyUserName, ProxyPassword)
+                    Client.Proxy = myproxy
+                End If
+                ' Lists the server's root folder with the same credentials and proxy as the uploads.
+                Dim Request As FtpWebRequest = CType(WebRequest.Create(Client.BaseAddress), FtpWebRequest)
+                Request.Method = WebRequestMethods.Ftp.ListDirectory
+                Request.Credentials = Client.Credentials
+                Request.Proxy = Client.Proxy
+                Using Response As FtpWebResponse = CType(Request.GetResponse(), FtpWebResponse)
+                End Using
+                MessageBox.Show("FTP connection established successfully.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End Using
 
     End Sub
 
