@@ -146,6 +146,7 @@ Partial Public Class frmMain
                         oWriter.BaseStream.Seek(0, SeekOrigin.End)
                     End If
 
+                    Try
                     For iDeviceLogs = 0 To objLogDayView.Count - 1
 
                         Dim bindLine As String
@@ -162,8 +163,10 @@ Partial Public Class frmMain
                         bindLine = CStr(objLogDayView(iDeviceLogs)("UserId")) & "," & CDate(objLogDayView(iDeviceLogs)("LogDate")).ToString("yyyy-MM-dd HH:mm:ss") & "," & Punch & "," & CStr(objLogDayView(iDeviceLogs)("WorkCode"))
                         oWriter.WriteLine(bindLine)
                     Next
-                    oWriter.Close()
-                    oMyFileStream.Close()
+                    Finally
+                        oWriter.Close()
+                        oMyFileStream.Close()
+                    End Try
 
                     'Upload  these files on remote server using ftp
                     If IsErrorOccuredFTPDeviceLogs = False Then
@@ -259,7 +262,7 @@ Partial Public Class frmMain
                 ' empty Catch then keeps the full device list.
                 Dim row As DataRow = objDt.Select("DeviceSName='Mobile'")(0)
                 Dim index As Integer = objDt.Rows.IndexOf(row)
-                If (index > 0) Then
+                If (index >= 0) Then
                     objDt.Rows.RemoveAt(index)
                 End If
                 objDataView = New DataView
