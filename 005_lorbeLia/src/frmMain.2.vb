@@ -143,7 +143,8 @@ Partial Public Class frmMain
                                         End If
                                     Catch ex As Exception
                                         iCount = iCount + 1
-                                        bContinue1 = True
+                                        bContinue1 = False
+                                        AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
                                         Continue While
                                     End Try
 
@@ -214,8 +215,8 @@ Partial Public Class frmMain
 
                                             End If
 
-                                        Catch
-
+                                        Catch ex As Exception
+                                            AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
 
 
                                         End Try
