@@ -135,7 +135,7 @@ Partial Public Class frmMain
 
                                     Catch ex As Exception
                                         DeviceLogexceptioncnt += 1
-                                        DeviceLogbClear = True
+                                        DeviceLogbClear = False
                                         Continue While
                                     End Try
 
@@ -194,6 +194,8 @@ Partial Public Class frmMain
                 eDataTransfer1(Cnt).Dispose()
 
             Catch ex As Exception
+                AddDeviceStatus(vstrDeviceId, "W Device Error , " & ex.Message)
+                eDataTransfer1(Cnt).Disconnect()
                 Application.DoEvents()
             End Try
 
