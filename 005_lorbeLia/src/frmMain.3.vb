@@ -373,17 +373,23 @@ Partial Public Class frmMain
                             syncUserStats = syncUserStats + "Fingerprints: " + CStr(fingerprintCount) + vbCrLf
                             syncUserStats = syncUserStats + "Faces: " + CStr(faceCount) + vbCrLf
                             syncUserStats = syncUserStats + "Palms: " + CStr(palmCount) + vbCrLf
-                        Else
-                            AddDeviceStatus(deviceId, "offline")
                         End If
                     Else
                         AddDeviceStatus(deviceId, "W Device Error , Failed to Connect device.")
                     End If
+                Else
+                    AddDeviceStatus(deviceId, "offline")
                 End If
 
                 eDataTransfer1SyncUserInfo(times).Disconnect()
                 eDataTransfer1SyncUserInfo(times).Dispose()
             Catch ex As Exception
+                AddDeviceStatus(deviceId, "W Device Error , " & ex.Message)
+                Try
+                    eDataTransfer1SyncUserInfo(times).Disconnect()
+                    eDataTransfer1SyncUserInfo(times).Dispose()
+                Catch exDisconnect As Exception
+                End Try
                 System.Windows.Forms.Application.DoEvents()
             End Try
 
@@ -458,7 +464,7 @@ Partial Public Class frmMain
             Try
                 Dim rowDel As DataRow = dataTableAllDeviceForSyncDateTime.Select("DeviceSName='Mobile'")(0)
                 Dim index As Integer = dataTableAllDeviceForSyncDateTime.Rows.IndexOf(rowDel)
-                If index > 0 Then
+                If index >= 0 Then
                     dataTableAllDeviceForSyncDateTime.Rows.RemoveAt(index)
                 End If
                 objDataViewSyncDeviceDateTime = New DataView()
