@@ -176,8 +176,8 @@ Partial Public Class frmMain
 #Region "Absentee SMS"
     ''' <summary>
     ''' Recalculates attendance from the day after the last SMS run through today for every included
-    ''' employee, then sends absentee SMS for that range. Returns False only when an employee
-    ''' calculation reports a message. In that case no SMS is sent.
+    ''' employee, then sends absentee SMS for that range. Returns False when the delete or an
+    ''' employee calculation reports a message or an exception is raised. In that case no SMS is sent.
     ''' </summary>
     Public Function SyncAbsentSMSAlerts() As Boolean
         Dim MonthBeginTime As Date
@@ -225,8 +225,7 @@ Partial Public Class frmMain
             ' Attendance rows in the range are deleted before recalculation, so each day is
             ' calculated from scratch.
             Call eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, AttendanceBeginDate, CDate(CurrentDate), TempErrObj)
-            ' If the delete reports an error, recalculation is skipped, but the SMS below is still
-            ' sent.
+            ' If the delete reports an error, nothing is recalculated or sent.
             If TempErrObj.Message = "" Then
                 While IncludeEmployeesIdList.Count > EmployeeIndex
                     Dim sResult As String = ""
@@ -239,8 +238,11 @@ Partial Public Class frmMain
                         Return False
                     End If
                 End While
+            Else
+                Return False
             End If
         Catch ex As Exception
+            Return False
         End Try
         ' A fresh error object, so a message from the delete or calculation steps is not carried
         ' into the send.
@@ -251,16 +253,29 @@ Partial Public Class frmMain
         Return True
     End Function
     Private Sub SendAbsentSMSAlert()
-        ' SyncAbsentSMS is cleared only at the end of UpdateSendAbsentSMSDetails. When
-        ' SyncAbsentSMSAlerts returns False, the flag stays set and the timer starts no further
-        ' SMS run.
+        ' SyncAbsentSMS is cleared at the end of UpdateSendAbsentSMSDetails, or of
+        ' MarkAbsentSMSTried when SyncAbsentSMSAlerts returns False.
         SyncAbsentSMS = True
         If SyncAbsentSMSAlerts() Then
             UpdateSendAbsentSMSDetails()
+        Else
+            MarkAbsentSMSTried()
         End If
         ' Thread.Abort raises a ThreadAbortException on this worker thread to end it. Nothing
         ' after this call runs.
         System.Threading.Thread.CurrentThread.Abort()
+    End Sub
+    ''' <summary>
+    ''' After a failed run the link shows today, so the next try comes in the next day's window
+    ''' and not on every tick. The stored last run is kept, so that try covers these days too.
+    ''' </summary>
+    Private Sub MarkAbsentSMSTried()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf MarkAbsentSMSTried))
+        Else
+            lnkSendAbsentSMS.Text = "Last Run:" & Now.ToString("yyyy-MM-dd")
+            SyncAbsentSMS = False
+        End If
     End Sub
     Public Sub UpdateSendAbsentSMSDetails()
         ' The method is called from the SMS worker thread. Controls must be updated on the UI
