@@ -164,12 +164,11 @@ Partial Public Class frmMain
             oConfiguration.AppSettings.Settings("LastSyncUserInfoDate").Value = CDate(lnkSyncUserInfo.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
             oConfiguration.AppSettings.Settings("LastSyncDeviceDateTimeDate").Value = CDate(lnkSyncDateTime.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
             oConfiguration.AppSettings.Settings("LastExportedAttendanceLogsDataDate").Value = CDate(lnkExportAttLogs.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
-            ' Slots 2 and 3 are written from lnkExportAttLogs, not from their own shared fields.
-            ' After a save, all three attendance-log last-run keys therefore hold the same date.
-            oConfiguration.AppSettings.Settings("LastExportedAttendanceLogsDataDate2").Value = CDate(lnkExportAttLogs.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
-            oConfiguration.AppSettings.Settings("LastExportedAttendanceLogsDataDate3").Value = CDate(lnkExportAttLogs.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
-            LastExportedAttendanceLogsDataDate2 = CDate(lnkExportAttLogs.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
-            LastExportedAttendanceLogsDataDate3 = CDate(lnkExportAttLogs.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
+            ' Slots 2 and 3 are written from their own shared fields, with any "Last Run:" prefix removed.
+            oConfiguration.AppSettings.Settings("LastExportedAttendanceLogsDataDate2").Value = CDate(LastExportedAttendanceLogsDataDate2.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
+            oConfiguration.AppSettings.Settings("LastExportedAttendanceLogsDataDate3").Value = CDate(LastExportedAttendanceLogsDataDate3.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
+            LastExportedAttendanceLogsDataDate2 = CDate(LastExportedAttendanceLogsDataDate2.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
+            LastExportedAttendanceLogsDataDate3 = CDate(LastExportedAttendanceLogsDataDate3.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
             oConfiguration.AppSettings.Settings("LastSentLateEarlyEamilDate").Value = CDate(lnkSendLateEarlyEmail.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
             oConfiguration.AppSettings.Settings("LastSentAbsentEamilDate").Value = CDate(lnkSendAbsentEmail.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
             oConfiguration.AppSettings.Settings("LastSentLateEarlyEamilEmployeeDate").Value = CDate(lnkSendLateEarlyEmailEmployee.Text.Replace("Last Run:", "")).ToString("yyyy-MM-dd HH:mm")
