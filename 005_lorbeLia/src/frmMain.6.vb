@@ -237,12 +237,11 @@ Partial Public Class frmMain
                                                     iCnt6 += 1
                                                 End If
                                             Else
-                                                If Not eDataTransfer1SyncUserInfo(i).GetUserTmpStr(1, sdwEnrollNumber1, iPin, sbuf1, slen1) Then
-                                                    Exit While
+                                                If eDataTransfer1SyncUserInfo(i).GetUserTmpStr(1, sdwEnrollNumber1, iPin, sbuf1, slen1) Then
+                                                    arBuffers.Add(sbuf1)
+                                                    arFnum.Add(iPin) 'save finger index instead of finger data
+                                                    iCnt6 += 1
                                                 End If
-                                                arBuffers.Add(sbuf1)
-                                                arFnum.Add(iPin) 'save finger index instead of finger data
-                                                iCnt6 += 1
                                             End If
                                             iPin += 1
                                         End While
@@ -372,19 +371,19 @@ Partial Public Class frmMain
                             message += "Fingerprints: " & iCnt6 & vbCrLf
                             message += "Faces: " & iCnt8 & vbCrLf
                             message += "Palms: " & iCnt11 & vbCrLf
-                        Else
-                            AddDeviceStatus(deviceID, "offline")
-
                         End If
                     Else
                         AddDeviceStatus(deviceID, "W Device Error , Failed to Connect device.")
                     End If
+                Else
+                    AddDeviceStatus(deviceID, "offline")
                 End If
 
-                eDataTransfer1SyncUserInfo(i).Disconnect()
-                eDataTransfer1SyncUserInfo(i).Dispose()
             Catch ex As Exception
                 Application.DoEvents()
+            Finally
+                eDataTransfer1SyncUserInfo(i).Disconnect()
+                eDataTransfer1SyncUserInfo(i).Dispose()
             End Try
 
         Next i
@@ -472,7 +471,7 @@ Partial Public Class frmMain
             Try
                 Dim drowToRemove As DataRow = objDataTableSync.Select("DeviceSName='Mobile'")(0)
                 Dim iRowNumber As Integer = objDataTableSync.Rows.IndexOf(drowToRemove)
-                If iRowNumber > 0 Then
+                If iRowNumber >= 0 Then
                     objDataTableSync.Rows.RemoveAt(iRowNumber)
                 End If
                 objDataViewSyncDeviceDateTime = New DataView()
