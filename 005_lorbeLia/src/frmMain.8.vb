@@ -472,6 +472,7 @@ Partial Public Class frmMain
                                             Try
                                                 err = eTimeTrackLiteLibrary.Manage.MailManagement.Sendmail(Emails, "Absentees Notification", strHtml, True, False)
                                             Catch ex As Exception
+                                                MessageBox.Show("Error in SendNotification: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                                 ' Continue While jumps past the increment at the
                                                 ' bottom of the loop, so the index is advanced here.
                                                 ' Without it a failing send would be retried on the
@@ -479,6 +480,9 @@ Partial Public Class frmMain
                                                 intj += 1
                                                 Continue While
                                             End Try
+                                            If err <> "" Then
+                                                MessageBox.Show("Error in SendNotification: " + err, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                            End If
                                             Exit While
 
                                         Else
@@ -487,9 +491,13 @@ Partial Public Class frmMain
                                             Try
                                                 err = eTimeTrackLiteLibrary.Manage.MailManagement.Sendmail(Emails, "Early Going/Late Coming Notification", strHtml, True, False)
                                             Catch ex As Exception
+                                                MessageBox.Show("Error in SendNotification: " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                                 intj += 1
                                                 Continue While
                                             End Try
+                                            If err <> "" Then
+                                                MessageBox.Show("Error in SendNotification: " + err, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                            End If
                                             Exit While
 
                                         End If
