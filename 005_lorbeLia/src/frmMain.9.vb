@@ -122,6 +122,8 @@ Partial Public Class frmMain
         Dim ToEmailAddress As String
         Dim MailString As String
         Dim DsAttendenceEnum As DataView
+        Dim SkippedCount As Integer = 0
+        Dim SkippedReason As String = ""
         If err.Message <> "" Then
             MessageBox.Show(err.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
@@ -139,8 +141,9 @@ Partial Public Class frmMain
                         Dim RowIndex As Integer
                         For RowIndex = 0 To DsAttendenceEnum.Count - 1
                             ' One mail is built and sent per row, meaning one per employee per
-                            ' day. Any exception in this loop reaches the outer Catch, which
-                            ' silently ends sending for the rest of the days.
+                            ' day. An exception for one row skips only that row's notice; skipped
+                            ' rows are counted and reported to the user after sending.
+                            Try
                             ToEmailAddress = CStr(DsAttendenceEnum.Item(RowIndex).Item("Email"))
                             EmailString1 = ""
                             EmailString1 = EmailString1 & "<H3 align=Center>Notification</h3>"
@@ -206,28 +209,40 @@ Partial Public Class frmMain
                             End If
                             EmailString1 = EmailString1 & "</table></P>"
                             ' Rows with a blank address are skipped. Each send has its own empty
-                            ' Catch, so one failed mail does not stop the rest, and the return
-                            ' string is not used.
+                            ' Catch, so one failed mail does not stop the rest; a send that returns
+                            ' an error is counted with the skipped rows.
                             If Trim(ToEmailAddress) <> "" Then
+                                Dim retString As String = ""
                                 If IsAbsent Then
                                     Try
-                                        Dim retString As String = MailManagement.Sendmail(ToEmailAddress, "Absentees Notification", EmailString1, True, False)
+                                        retString = MailManagement.Sendmail(ToEmailAddress, "Absentees Notification", EmailString1, True, False)
                                     Catch ex As Exception
                                     End Try
                                 Else
                                     Try
-                                        Dim retString As String = MailManagement.Sendmail(ToEmailAddress, "Early Going/Late Coming Notification", EmailString1, True, False)
+                                        retString = MailManagement.Sendmail(ToEmailAddress, "Early Going/Late Coming Notification", EmailString1, True, False)
                                     Catch ex As Exception
                                     End Try
                                 End If
+                                If retString <> "" Then
+                                    SkippedCount = SkippedCount + 1
+                                    SkippedReason = retString
+                                End If
 
                             End If
+                            Catch ex As Exception
+                                SkippedCount = SkippedCount + 1
+                                SkippedReason = ex.Message
+                            End Try
                         Next
                         SendMailDate = DateAdd(DateInterval.Day, 1, SendMailDate)
                     End While
                 Catch ex As Exception
-
+                    MessageBox.Show("Error in SendNotification: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
+                If SkippedCount > 0 Then
+                    MessageBox.Show(CStr(SkippedCount) & " notice(s) could not be built or sent: " & SkippedReason, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
 
 
             End If
