@@ -274,11 +274,9 @@ Public Class frmReportFilter3
             Else
                 Message = eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(objEmployeeList(i), FromDate, Todate, dtrd, FilterExpression, chk_RecaluculateAttendance.Checked, False)
             End If
-            ' The first failure ends the loop. Later employees are not calculated, and the bar is
-            ' still filled to 100.
+            ' A failure is reported and the loop goes on, so later employees are still calculated.
             If Message <> "" Then
                 MessageBox.Show("Error: " & Message)
-                Exit While
             End If
             ' ProgressBar.Value throws above its Maximum of 100. The rounded check keeps
             ' accumulated fractions from overshooting. Assigning the Double to the Integer Value
