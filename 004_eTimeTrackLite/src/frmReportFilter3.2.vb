@@ -469,13 +469,13 @@ Public Class frmReportFilter3
             ' These lists hold plain strings with no ValueMember, so SelectedValue is the item
             ' text itself.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             ' The category list holds RecordList items keyed by Id, so "All" shows up here as 0.
             If drp_Category.SelectedValue <> "0" Then

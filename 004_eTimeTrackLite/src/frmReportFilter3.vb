@@ -420,14 +420,14 @@ Public Class frmReportFilter3
                 End If
             End If
             If Me.drp_Designation.SelectedValue <> "All" Then
-                FilterExpression += " Designation Like '%" + Me.drp_Designation.Text.Replace("'", "''") + "%' and "
+                FilterExpression += " Designation='" + Me.drp_Designation.Text.Replace("'", "''") + "' and "
             End If
             If Me.drp_Location.SelectedValue <> "All" Then
-                FilterExpression += " Location Like '%" + Me.drp_Location.Text.Replace("'", "''") + "%' and "
+                FilterExpression += " Location='" + Me.drp_Location.Text.Replace("'", "''") + "' and "
             End If
 
             If Me.drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression += " EmployementType Like '%" + Me.drp_EmployeeType.Text.Replace("'", "''") + "%' and "
+                FilterExpression += " EmployementType='" + Me.drp_EmployeeType.Text.Replace("'", "''") + "' and "
             End If
 
             If Me.drp_Category.SelectedValue <> "0" Then

@@ -334,15 +334,15 @@ Public Class frmReportFilterLogReports
             End If
             
             ' "All" is the first item added by the loaders and means no filter. Other values are
-            ' matched as substrings with Like, not exactly.
+            ' matched exactly.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression &= " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression &= " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression &= " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression &= " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression &= " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression &= " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             ' Category "All" has Id 0, see LoadCategory.
             If drp_Category.SelectedValue <> "0" Then

@@ -516,14 +516,14 @@ Public Class frmReportFilterMonthlyCustomOT
             End If
 
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
 
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             If drp_Category.SelectedValue <> "0" Then
                 FilterExpression = FilterExpression & " CategoryId=" & drp_Category.SelectedValue & " and "

@@ -461,16 +461,16 @@ Public Class frmReportFilterdaily
             'Now checking in Combo Box 
             'Designation
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression += " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression += " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             'Location
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression += " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression += " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
 
             'Employee Type
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression += " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression += " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             'Employee Categorry
             If drp_Category.SelectedValue <> "0" Then

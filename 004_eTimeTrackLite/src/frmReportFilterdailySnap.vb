@@ -450,13 +450,13 @@ Public Class frmReportFilterdailySnap
             ' These lists are bound to plain strings, so SelectedValue is the item itself and
             ' "All" is the unfiltered first entry.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation" & " " & "Like" & " " & "'%" & drp_Designation.Text.Replace("'", "''") & "%'" & " and "
+                FilterExpression = FilterExpression & " Designation" & "=" & "'" & drp_Designation.Text.Replace("'", "''") & "'" & " and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location" & " " & "Like" & " " & "'%" & drp_Location.Text.Replace("'", "''") & "%'" & " and "
+                FilterExpression = FilterExpression & " Location" & "=" & "'" & drp_Location.Text.Replace("'", "''") & "'" & " and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType" & " " & "Like" & " " & "'%" & drp_EmployeeType.Text.Replace("'", "''") & "%'" & " and "
+                FilterExpression = FilterExpression & " EmployementType" & "=" & "'" & drp_EmployeeType.Text.Replace("'", "''") & "'" & " and "
             End If
 
             ' The "All" row added by LoadCategory has Id 0, so Id 0 adds no category clause. The
