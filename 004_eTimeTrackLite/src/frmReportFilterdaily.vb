@@ -377,7 +377,8 @@ Public Class frmReportFilterdaily
         Dim fromdate As New Date
         Dim Todate As New Date
 
-        predate = Now.Year.ToString & " " & Now.Month.ToString & " " & Main.ObjMasterSettings.AttendanceYearStartDate
+        ' A start day this month lacks is taken as its last day; the text would not be a date.
+        predate = Now.Year.ToString & " " & Now.Month.ToString & " " & Math.Min(CInt(Main.ObjMasterSettings.AttendanceYearStartDate), Date.DaysInMonth(Now.Year, Now.Month))
         fromdate = DateAdd(DateInterval.Month, 1, predate)
         Todate = DateAdd(DateInterval.Day, -1, fromdate)
         ' A status report (Present, Absent ...) filters on the status LoadDefaults preselects.

@@ -383,9 +383,9 @@ Public Class frmReportFilterdailySnap
         Dim DateString As Date
         Dim EndDate As Date
         ' The text is the current year and month followed by the AttendanceYearStartDate setting,
-        ' parsed by CDate under the current culture. Text that is not a date throws
-        ' InvalidCastException during Load.
-        DateString = CDate((Now.Year.ToString + " " + Now.Month.ToString) + " " + Main.ObjMasterSettings.AttendanceYearStartDate)
+        ' parsed by CDate under the current culture. A start day this month lacks is taken as its
+        ' last day, as the text would otherwise not be a date and throw during Load.
+        DateString = CDate((Now.Year.ToString + " " + Now.Month.ToString) + " " + CStr(Math.Min(CInt(Main.ObjMasterSettings.AttendanceYearStartDate), Date.DaysInMonth(Now.Year, Now.Month))))
         ' One month on, minus a day, gives the last day of the period. Example: a period starting
         ' on the 16th ends on the 15th of the next month, and one starting on the 1st ends on the
         ' last day of its own month.
