@@ -37,9 +37,12 @@ Partial Public Class frmReportViewer
             dRow("Sex") = "M"
         End If
         ' A DOB of 1900-01-01 counts as unset, and Age is then left empty. DateDiff by Year counts
-        ' calendar-year boundaries, not birthdays: a December birth gives 1 the following January.
+        ' calendar-year boundaries, so one is taken off when the birthday has not yet come this
+        ' year, giving completed years.
         If objEmployee.DOB.ToString("yyyy-MM-dd") <> "1900-01-01" Then
-            dRow("Age") = DateDiff(DateInterval.Year, objEmployee.DOB, CDate(Now.ToString("yyyy-MM-dd")))
+            Dim AgeYears As Long = DateDiff(DateInterval.Year, objEmployee.DOB, Now.Date)
+            If objEmployee.DOB.AddYears(CInt(AgeYears)) > Now.Date Then AgeYears = AgeYears - 1
+            dRow("Age") = AgeYears
         End If
 
         dRow("Designation") = objEmployee.Designation
