@@ -70,6 +70,11 @@ Partial Public Class frmReportViewer
         ' The source dataset is loaded once. Each employee's rows are later picked out of it by
         ' EmployeeId.
         ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, objErrorObj, FromDate, ToDate, " Asc")
+        If objErrorObj.Message <> "" Then
+            MessageBox.Show(objErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
         While Cont < objEmployeeList.Count
             ' FromDate and ToDate are strings converted to Date here, so they must parse in the
             ' current culture. Rows from every employee accumulate in the one AttReportDataset.
@@ -328,6 +333,11 @@ Partial Public Class frmReportViewer
         Dim AttReportDataset As New AttendanceDetails
         DateWiseFilterExpression1()
         ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, objErrorObj, FromDate, ToDate, " Asc")
+        If objErrorObj.Message <> "" Then
+            MessageBox.Show(objErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
         While Cont < objDeviceList.ToTable.Rows.Count
             Calculate_LogCountReport(ObjSourceDataset, AttReportDataset, CType(FromDate, Date), CType(ToDate, Date), objDeviceList, Cont)
             Cont = Cont + 1
