@@ -86,7 +86,7 @@ Public Class frmUploadUsersToMultipleDevice
         Try
             Dim targetRow As DataRow = DeviceDataTable.Select("DeviceSName='Mobile'")(0)
             Dim targetIndex As Integer = DeviceDataTable.Rows.IndexOf(targetRow)
-            If targetIndex > 0 Then DeviceDataTable.Rows.RemoveAt(targetIndex)
+            If targetIndex >= 0 Then DeviceDataTable.Rows.RemoveAt(targetIndex)
         Catch ex As Exception
 
         End Try
@@ -445,7 +445,12 @@ Public Class frmUploadUsersToMultipleDevice
     End Sub
 
     Private Sub btn_Upload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Upload.Click
-        CreateDevice()
+        btn_Upload.Enabled = False
+        Try
+            CreateDevice()
+        Finally
+            btn_Upload.Enabled = True
+        End Try
     End Sub
 
 #End Region
@@ -453,6 +458,13 @@ Public Class frmUploadUsersToMultipleDevice
 #Region "Functions"
     Public Sub CreateDevice()
         Dim intCount As Integer
+        If eDataTransfer1 IsNot Nothing Then
+            For Each oldDevice As Axzkemkeeper.AxCZKEM In eDataTransfer1
+                Me.Controls.Remove(oldDevice)
+                oldDevice.Dispose()
+            Next
+            eDataTransfer1 = Nothing
+        End If
         Application.DoEvents()
         TotalDownloadLogsCount = 0
         AnyDeviceSelected = False
@@ -525,6 +537,7 @@ Public Class frmUploadUsersToMultipleDevice
         While componentNo < eDataTransfer1.Length
 
             Dim DeviceId As Integer = CInt(eDataTransfer1(componentNo).AccessibleName)
+            IsDeviceConnected = False
             DisplayMessage(DeviceId, "Status", "Connecting...")
             Dim DeviceName As String
             Dim mnCommPwd As String
@@ -635,6 +648,7 @@ Public Class frmUploadUsersToMultipleDevice
                                 FilterDataCount = FilterDataCount + 1
                             End While
                             If FilterString = "" Then
+                                CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
                                 GoTo exit_loop
                             End If
                             If chk_Faces.Checked And chk_Fingerprints.Checked And chk_Palm.Checked Then
@@ -702,6 +716,8 @@ Public Class frmUploadUsersToMultipleDevice
                                 CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
 
                                 CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Visible = False
+                            Else
+                                CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
                             End If
 
 #End Region
@@ -719,8 +735,13 @@ exit_loop:
 
             Catch ex As Exception
                 Application.DoEvents()
-                AddDeviceStatus(CompanyId, "offline")
-                DisplayMessage(DeviceId, "Status", "Unable to connect the device")
+                If IsDeviceConnected Then
+                    CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
+                    DisplayMessage(DeviceId, "Status", "Upload failed")
+                Else
+                    AddDeviceStatus(CompanyId, "offline")
+                    DisplayMessage(DeviceId, "Status", "Unable to connect the device")
+                End If
             End Try
             componentNo = componentNo + 1
         End While
@@ -782,7 +803,12 @@ exit_loop:
         If chk_Palm.Checked = False Then FilterExpression = FilterExpression & " and BioVersion='" & Opt & "' "
 
         If chk_Faces.Checked = True Or chk_Fingerprints.Checked = True Or chk_Palm.Checked = True Then
+            objError = New ErrorObj
             EmployeeManagement.GetEmployeeBioWithFilterExperession(bioView, FilterExpression, objError)
+            If objError.Message <> "" Then
+                strResult = objError.Message
+                Exit Sub
+            End If
         End If
 
         Dim count2 As Integer
@@ -912,6 +938,8 @@ exit_loop:
                                                 Dim returnImage As Image
                                                 returnImage = Image.FromStream(ms, True)
                                                 returnImage.Save(AppDomain.CurrentDomain.BaseDirectory & "\" & "verify_biophoto_9_" & PinNumber & ".jpg")
+                                                returnImage.Dispose()
+                                                ms.Dispose()
                                                 If eDataTransfer.SendFile(1, AppDomain.CurrentDomain.BaseDirectory & "\" & "verify_biophoto_9_" & PinNumber & ".jpg") = True Then
                                                     FacesCount = FacesCount + 1
                                                 End If
