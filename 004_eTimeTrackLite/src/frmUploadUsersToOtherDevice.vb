@@ -673,7 +673,12 @@ Public Class frmUploadUsersToOtherDevice
         ' template, face and palm block below is then bypassed, and only user info and cards are
         ' sent.
         If chk_Faces.Checked = True Or chk_Fingerprints.Checked = True Or chk_Palm.Checked = True Then
+            objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj()
             eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeeBioWithFilterExperession(dvBio, FilterExpression, objError)
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End If
 
         Dim UserCount As Integer = 0
@@ -874,6 +879,8 @@ Public Class frmUploadUsersToOtherDevice
 
                                                 Dim newImage As System.Drawing.Image = Image.FromStream(ms, True)
                                                 newImage.Save(System.AppDomain.CurrentDomain.BaseDirectory & "\verify_biophoto_9_" & EmployeeCode & ".jpg")
+                                                newImage.Dispose()
+                                                ms.Dispose()
 
                                                 If eDataTransfer.SendFile(1, AppDomain.CurrentDomain.BaseDirectory & "\verify_biophoto_9_" & EmployeeCode & ".jpg") = True Then
                                                     FaceCount = FaceCount + 1
