@@ -243,8 +243,6 @@ Partial Public Class frmMain
                                                     alTemplateData.Add(lngTMPDataOne)
                                                     alTemplateIndex.Add(lngTMPIndex)
                                                     fingerprintCount = fingerprintCount + 1
-                                                Else
-                                                    Exit While
                                                 End If
                                             End If
                                             lngTMPIndex = lngTMPIndex + 1
