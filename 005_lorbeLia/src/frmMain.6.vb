@@ -380,6 +380,7 @@ Partial Public Class frmMain
                 End If
 
             Catch ex As Exception
+                AddDeviceStatus(deviceID, "W Device Error , " & ex.Message)
                 Application.DoEvents()
             Finally
                 eDataTransfer1SyncUserInfo(i).Disconnect()
