@@ -236,6 +236,11 @@ Partial Public Class frmMain
                 CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
                 CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Dispose()
             Catch ex As Exception
+                AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
+                Try
+                    CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
+                Catch exDisconnect As Exception
+                End Try
                 Application.DoEvents()
             End Try
 
