@@ -178,6 +178,7 @@ Partial Public Class frmMain
                                                 EmployeeManagement.getEmployeeIdbyDeviceCode(objDeviceLogs.DeviceEmpCode, objLoginUser.UserId, vnEmployeeId, vErrorObj, 0, "", vnStatus)
                                             End If
                                         Catch ex As Exception
+                                            AddDeviceStatus(vstrDeviceId, "W Device Error , " & ex.Message)
                                         End Try
                                     End If
                                 End While
