@@ -13,7 +13,7 @@ Public Class frmSalaryStructures
 
     ''' <summary>
     ''' Sort direction passed to the library with each grid load. The EmployeeCode header click
-    ''' flips it after the reload, so each click uses the value left by the previous click.
+    ''' flips it before the reload, so each click uses the new direction.
     ''' </summary>
     Dim AscDssc As String = " ASC"
     Private Sub frmLeaveEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -405,7 +405,7 @@ Public Class frmSalaryStructures
 
         If (objLeave.Id <> 0) Then
 
-            FilterExpression = FilterExpression & "LeaveTypeSName= '" & drp_LeaveType.Text.ToString & "' and "
+            FilterExpression = FilterExpression & "LeaveTypeSName= '" & drp_LeaveType.Text.ToString.Replace("'", "''") & "' and "
 
         End If
         ' Company is matched by Id, while category below is matched by its displayed name.
@@ -415,7 +415,7 @@ Public Class frmSalaryStructures
 
 
         If (drp_category.SelectedValue <> 0) Then
-            FilterExpression = FilterExpression & "  CategorySName= '" & drp_category.Text.ToString & "' and "
+            FilterExpression = FilterExpression & "  CategorySName= '" & drp_category.Text.ToString.Replace("'", "''") & "' and "
         End If
 
         ' "All" here is the literal first item added in LoadEmployementType and LoadDesignation.
