@@ -90,9 +90,9 @@ Public Class frmSpecialOffEntries
         objSpecialEntry.SpecialEntryId = Dg_SpecialEntries.Rows(Dg_SpecialEntries.SelectedCells(0).RowIndex).Cells("Id").Value
         objSpecialEntry.EmployeeName = Dg_SpecialEntries.Rows(Dg_SpecialEntries.SelectedCells(0).RowIndex).Cells("EmployeeName").Value
         frm.objSpecialEntry = objSpecialEntry
-        If lbl_hearder.Text = "Out Door Entry" Then
+        If lbl_hearder.Text = "OutDoor Entries" Then
             frm.Text = "Edit OutDoor Entries"
-        Else : frm.Text = "Edit OutDoor Entries"
+        Else : frm.Text = "Edit SpecialOff Entries"
         End If
         frm.ShowDialog()
         If frm.IsDirty Then
@@ -467,7 +467,7 @@ Public Class frmSpecialOffEntries
             lst_Department.SetSelected(I, True)
         Next
         txt_EmployeeCode.Text = ""
-        txt_EmployeeCode.Text = ""
+        txt_EmployeeName.Text = ""
         drp_category.SelectedValue = 0
         drp_Company.SelectedValue = 0
         drp_designation.SelectedItem = "All"
