@@ -237,7 +237,7 @@ Public Class frmleaveSummary
         Next
 
         txt_EmployeeCode.Text = ""
-        txt_EmployeeCode.Text = ""
+        txt_EmployeeName.Text = ""
         drp_category.SelectedValue = 0
         drp_Company.SelectedValue = 0
         drp_designation.SelectedItem = "All"
@@ -386,12 +386,17 @@ Public Class frmleaveSummary
     ''' taken gives 8.5.
     ''' </summary>
     Private Sub LoadLeaveCurrentBalance(ByRef objdataview As DataView)
+        objError = New ErrorObj
 
         For i As Integer = 0 To objdataview.Count - 1
 
             Dim empGender As String = objdataview(i)("Gender")
             Dim objemployeeLeaveSummary As New DataView
             EmployeeLeaveManagement.GetEmployeeLeaveSummary(CType(objdataview(i)("EmployeeId"), Integer), drp_Year.SelectedValue.ToString, objemployeeLeaveSummary, objError, "")
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
 
             Dim k As Integer = 0
@@ -416,10 +421,12 @@ Public Class frmleaveSummary
                         objdataview(i)(columnIndex) = CType(objLeaveTypeListView(k)("YearlyLimit"), Double) - CType(objdataview(i)(columnIndex), Double)
                     End If
                 Else
-                    objdataview(i)(columnIndex) = CType(objLeaveTypeListView(k)("YearlyLimit"), Double) - CType(objdataview(i)(columnIndex), Double)
-
+                    ' A type limited to the other gender has no allowance, as at year begin, so
+                    ' the balance is 0 minus the leaves taken.
                     If Not (empGender = objLeaveTypeListView(k)("Gender") Or objLeaveTypeListView(k)("Gender") = "All") Then
                         objdataview(i)(columnIndex) = 0 - CType(objdataview(i)(columnIndex), Double)
+                    Else
+                        objdataview(i)(columnIndex) = CType(objLeaveTypeListView(k)("YearlyLimit"), Double) - CType(objdataview(i)(columnIndex), Double)
                     End If
                 End If
                 k += 1
@@ -433,12 +440,17 @@ Public Class frmleaveSummary
     ''' employee's AllowedLeaves, then YearlyLimit.
     ''' </summary>
     Private Sub LoadLeaveBalanceAtStartYear(ByRef objdataview As DataView)
+        objError = New ErrorObj
 
         For i As Integer = 0 To objdataview.Count - 1
 
             Dim empGender As String = objdataview(i)("Gender")
             Dim objemployeeLeaveSummary As New DataView
             EmployeeLeaveManagement.GetEmployeeLeaveSummary(CType(objdataview(i)("EmployeeId"), Integer), drp_Year.SelectedValue.ToString, objemployeeLeaveSummary, objError, "")
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
 
             Dim k As Integer = 0
