@@ -264,9 +264,11 @@ Partial Public Class frmReportViewer
 
         ' A DOB of 1900-01-01 means no birth date was entered, and Age is then left empty.
         If objEmployee.DOB.ToString("yyyy-MM-dd") <> "1900-01-01" Then
-            ' DateDiff by year counts calendar-year changes, not completed birthdays. Someone born
-            ' in December counts one year older by January of the next year.
-            dr("Age") = DateDiff(DateInterval.Year, objEmployee.DOB, CDate(Now.ToString("yyyy-MM-dd")))
+            ' DateDiff by year counts calendar-year changes, so one is taken off when the birthday
+            ' has not yet come this year, giving completed years.
+            Dim AgeYears As Long = DateDiff(DateInterval.Year, objEmployee.DOB, Now.Date)
+            If objEmployee.DOB.AddYears(CInt(AgeYears)) > Now.Date Then AgeYears = AgeYears - 1
+            dr("Age") = AgeYears
         End If
 
         dr("Designation") = objEmployee.Designation
