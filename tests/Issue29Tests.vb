@@ -14,7 +14,7 @@ Public Class Issue29Tests
             DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET DOB=@p0 WHERE EmployeeCode='E2'", #7/23/1988#)
             DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET DOB=@p0 WHERE EmployeeCode='E3'", #1/1/1900#)
             Dim FormJ As DataTable = Issue7Tests.Report(Issue19Tests.Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "FORM J"}, #3/4/2024#, #3/8/2024#), "EmployeeAttendance")
-            Assert.Equal({"", CStr(Now.Year - 1988), ""}, {"E1", "E2", "E3"}.Select(Function(c) FormJ.Select("EmployeeCode='" & c & "'").Single()("Age").ToString()).ToArray())
+            Assert.Equal({"", CStr(Now.Year - 1988 - If(Now.Date < New Date(Now.Year, 7, 23), 1, 0)), ""}, {"E1", "E2", "E3"}.Select(Function(c) FormJ.Select("EmployeeCode='" & c & "'").Single()("Age").ToString()).ToArray())
 
             Dim Working As New frmReportFilter3 With {.ReportName = "Employee Details Report"}
             Working.drp_status.SelectedItem = "Working"
