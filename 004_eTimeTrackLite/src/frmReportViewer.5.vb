@@ -301,6 +301,11 @@ Partial Public Class frmReportViewer
             DateWiseFilterExpression()
             ' Log rows come back in ascending order.
             Manage.ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, objError, FromDate, ToDate, " Asc")
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.Close()
+                Exit Sub
+            End If
             If ReportName = "Log Records Report" Then
                 Calculate_Basic_LogReportNew(ObjSourceDataset, AttendanceDetails)
             Else
