@@ -183,7 +183,7 @@ Public Class frmSalaryStructure
             Dim FormNewSalaryStructure As New frmEmployeeSalaryStructure()
             FormNewSalaryStructure.objSalaryStructure.SalaryStructureId = 0
             FormNewSalaryStructure.objSalaryStructure.EmployeeId = FormEmployeelist.objemployyee.EmployeeId
-            FormNewSalaryStructure.lbl_EmployeeName.Text = FormEmployeelist.objemployyee.EmployeeName & ":" & FormEmployeelist.objemployyee.EmployeeCode
+            FormNewSalaryStructure.lbl_EmployeeName.Text = FormEmployeelist.objemployyee.EmployeeCode & ":" & FormEmployeelist.objemployyee.EmployeeName
             FormNewSalaryStructure.Owner = Me
             FormNewSalaryStructure.ShowDialog()
             If FormNewSalaryStructure.IsDirty = True Then
