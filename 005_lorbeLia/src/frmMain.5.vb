@@ -511,6 +511,7 @@ Partial Public Class frmMain
                                     If IsAbsent = True Then
                                         Try
                                             Dim szMessage As String = MailManagement.Sendmail(szMailId, "Absentees Notification", szMessageBody, True, False)
+                                            If szMessage <> "" Then MessageBox.Show("Error in SendNotification: " + szMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                         Catch ex As Exception
                                             ' A failed send skips that pair for this date with no
                                             ' retry. The last-run date is still advanced by the
@@ -520,6 +521,7 @@ Partial Public Class frmMain
                                     Else
                                         Try
                                             Dim szMessage As String = MailManagement.Sendmail(szMailId, "Early Going/Late Coming Notification", szMessageBody, True, False)
+                                            If szMessage <> "" Then MessageBox.Show("Error in SendNotification: " + szMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                         Catch ex As Exception
                                             Continue For
                                         End Try
