@@ -189,13 +189,13 @@ Public Class frmPayrollYearlySummaryReport
                 End If
             End If
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression + " Designation Like '%" + drp_Designation.Text.Replace("'", "''") + "%' and "
+                FilterExpression = FilterExpression + " Designation='" + drp_Designation.Text.Replace("'", "''") + "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression + " Location Like '%" + drp_Location.Text.Replace("'", "''") + "%' and "
+                FilterExpression = FilterExpression + " Location='" + drp_Location.Text.Replace("'", "''") + "' and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression + " EmployementType Like '%" + drp_EmployeeType.Text.Replace("'", "''") + "%' and "
+                FilterExpression = FilterExpression + " EmployementType='" + drp_EmployeeType.Text.Replace("'", "''") + "' and "
             End If
             If drp_Category.SelectedValue <> "0" Then
                 FilterExpression = FilterExpression + " CategoryId=" & drp_Category.SelectedValue & " and "
@@ -467,13 +467,13 @@ Public Class frmPayrollYearlySummaryReport
             ' These lists are bound to plain strings, so SelectedValue is the shown text. "All" is
             ' the entry each loader adds first.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression + " Designation Like '%" + drp_Designation.Text.Replace("'", "''") + "%' and "
+                FilterExpression = FilterExpression + " Designation='" + drp_Designation.Text.Replace("'", "''") + "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression + " Location Like '%" + drp_Location.Text.Replace("'", "''") + "%' and "
+                FilterExpression = FilterExpression + " Location='" + drp_Location.Text.Replace("'", "''") + "' and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression + " EmployementType Like '%" + drp_EmployeeType.Text.Replace("'", "''") + "%' and "
+                FilterExpression = FilterExpression + " EmployementType='" + drp_EmployeeType.Text.Replace("'", "''") + "' and "
             End If
             ' The category list is bound to records, so SelectedValue is the Id. Id 0 is the "All"
             ' entry added in LoadCategory.

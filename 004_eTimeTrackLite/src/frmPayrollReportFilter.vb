@@ -208,11 +208,10 @@ Public Class frmPayrollReportFilter
                 If txt_EmployeeName.Text <> "" Then FilterExpression = FilterExpression & " EmployeeName Like '%" & txt_EmployeeName.Text.Replace("'", "''") & "%' and "
             End If
             ' The first item of these string lists is the literal "All", added before the library
-            ' fills the rest. Any other pick is matched as a substring with Like '%...%', not as
-            ' an exact value.
-            If drp_Designation.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
-            If drp_Location.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
-            If drp_EmployeeType.SelectedValue <> "All" Then FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+            ' fills the rest. Any other pick is matched exactly.
+            If drp_Designation.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
+            If drp_Location.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
+            If drp_EmployeeType.SelectedValue <> "All" Then FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             ' Id 0 is the "All" record added in LoadCategory, so 0 means no category filter.
             If drp_Category.SelectedValue <> "0" Then FilterExpression = FilterExpression & " CategoryId=" & drp_Category.SelectedValue & " and "
         End If
@@ -473,9 +472,9 @@ Public Class frmPayrollReportFilter
                 If txt_EmployeeCode.Text <> "" Then FilterExpression = FilterExpression & " EmployeeCode Like '%" & txt_EmployeeCode.Text.Replace("'", "''") & "%' and "
                 If txt_EmployeeName.Text <> "" Then FilterExpression = FilterExpression & " EmployeeName Like '%" & txt_EmployeeName.Text.Replace("'", "''") & "%' and "
             End If
-            If drp_Designation.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
-            If drp_Location.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
-            If drp_EmployeeType.SelectedValue <> "All" Then FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+            If drp_Designation.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
+            If drp_Location.SelectedValue <> "All" Then FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
+            If drp_EmployeeType.SelectedValue <> "All" Then FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             If drp_Category.SelectedValue <> "0" Then FilterExpression = FilterExpression & " CategoryId=" & drp_Category.SelectedValue & " and "
         End If
         '----------Filter Department----------------
