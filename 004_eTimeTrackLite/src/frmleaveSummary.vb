@@ -80,8 +80,14 @@ Public Class frmleaveSummary
 
             If rbtn_LeavecurrentBalance.Checked = True Then
                 LoadLeaveCurrentBalance(objDataView)
+                If objError.Message <> "" Then
+                    Exit Sub
+                End If
             ElseIf rbtn_LeaveBalanceAtYearBegin.Checked = True Then
                 LoadLeaveBalanceAtStartYear(objDataView)
+                If objError.Message <> "" Then
+                    Exit Sub
+                End If
             End If
 
             dg_LeaveSummary.DataSource = objDataView
