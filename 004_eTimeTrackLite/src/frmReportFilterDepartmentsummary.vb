@@ -123,11 +123,9 @@ Public Class frmReportFilterDepartmentsummary
         While index < lEmployeeIdList.Count
             Dim strMessage As String = ""
             strMessage = eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(lEmployeeIdList(index), FromDate, Todate, objLogList, FilterExpression, chk_RecaluculateAttendance.Checked, False)
-            ' The first error message stops the loop, so the remaining employees are not
-            ' calculated. The bar is still set to 100 below.
+            ' A failure is reported and the loop goes on, so later employees are still calculated.
             If strMessage <> "" Then
                 MessageBox.Show("Error: " & strMessage)
-                Exit While
             End If
             ' ProgressBar.Value throws if it is set above Maximum, which the designer leaves at
             ' 100. Checking the rounded sum first keeps every assignment in range.

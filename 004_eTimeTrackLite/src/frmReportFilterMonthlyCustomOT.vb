@@ -314,7 +314,7 @@ Public Class frmReportFilterMonthlyCustomOT
             If ErrorMessage <> "" Then
 
                 MessageBox.Show("Error: " & ErrorMessage)
-                Exit While
+                Count = Count + 1
             Else
                 If Math.Round(ProgressBarValue + ProgressBarIncrementValue) <= 100 Then
                     ProgressBarValue += ProgressBarIncrementValue

@@ -338,9 +338,7 @@ Public Class frmReportFilterMonthlyandYearly
             ErrMsg = Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(arEmployeeIdList(i), FromDate, Todate, ds, FilterExpression, chk_RecalculateAttendance.Checked, False)
             If ErrMsg <> "" Then
                 MessageBox.Show("Error: " & ErrMsg)
-                ' One employee's error stops the rest of the loop. The caller still shows the
-                ' report with whatever was calculated.
-                Exit While
+                ' The loop goes on, so later employees are still calculated.
             End If
             ' ProgressBar.Value throws above its Maximum of 100, so a step that would round past
             ' it is skipped.
