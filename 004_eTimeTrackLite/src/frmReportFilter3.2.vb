@@ -163,6 +163,13 @@ Public Class frmReportFilter3
                 End If
 
                 calculateAttendance(CDate(FromDate), CDate(ToDate), FilterExpression)
+                ' A failed delete of the old logs opens no report.
+                If objError.Message <> "" Then
+                    lbl_message.Visible = False
+                    ProgressBar_Calculate.Visible = False
+                    btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
             End If
             lbl_message.Visible = False
             ProgressBar_Calculate.Visible = False
@@ -251,7 +258,7 @@ Public Class frmReportFilter3
         ProgressBarIncrementValue = (100 / (objEmployeeList.Count + 1))
         Dim dtrd As DataSet = Nothing
         ' Deletion happens once, before any employee is calculated. If it fails, nothing is
-        ' calculated.
+        ' calculated and the caller opens no report.
         If chk_RecaluculateAttendance.Checked Then
             ' delete only employee selected and wich are selected in filter 
             eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)

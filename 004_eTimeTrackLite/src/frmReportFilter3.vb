@@ -144,6 +144,13 @@ Public Class frmReportFilter3
                     ToDate = Now.ToString("yyyy-MM-dd")
                 End If
                 calculateAttendance(CDate(FromDate), CDate(ToDate), FilterExpression)
+                ' A failed delete of the old logs opens no report.
+                If objError.Message <> "" Then
+                    Me.lbl_message.Visible = False
+                    Me.ProgressBar_Calculate.Visible = False
+                    Me.btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
             End If
 
             Me.lbl_message.Visible = False
@@ -225,8 +232,8 @@ Public Class frmReportFilter3
         Dim ds As DataSet = Nothing
         If chk_RecaluculateAttendance.Checked = True Then
             ' When recalculation is requested, existing attendance logs for the filter and range
-            ' are deleted before the loop. If the delete fails, nothing is calculated, but the
-            ' caller still goes on to open the report.
+            ' are deleted before the loop. If the delete fails, nothing is calculated and the
+            ' caller opens no report.
             CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
             If objError.Message <> "" Then
                 MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

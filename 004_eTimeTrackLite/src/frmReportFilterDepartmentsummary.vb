@@ -70,6 +70,12 @@ Public Class frmReportFilterDepartmentsummary
             'Calculate attendance
             calculateAttendance(iFromdate, iTodate, FilterExpression)
             ProgressBar_Calculate.Visible = False
+            ' A failed delete of the old logs opens no report.
+            If objError.Message <> "" Then
+                frmReportViewer.Dispose()
+                btn_GenerateReport.Enabled = True
+                Exit Sub
+            End If
 
             'Show Report Viewer     
             frmReportViewer.ReportName = ReportName
@@ -111,8 +117,7 @@ Public Class frmReportFilterDepartmentsummary
         If chk_RecaluculateAttendance.Checked Then
 
             ' The old logs in the range are deleted before anything is recalculated. On an error
-            ' we return before any employee is processed, and the caller still goes on to open the
-            ' report.
+            ' we return before any employee is processed, and the caller opens no report.
             eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
             If objError.Message <> "" Then
                 MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -168,6 +168,13 @@ Public Class frmReportFilterMonthlyCustomOT
 
             Else
                 calculateAttendance(CDate(FromDate), CDate(ToDate), FilterExpression)
+                ' A failed delete of the old logs opens no report.
+                If objError.Message <> "" Then
+                    lbl_message.Visible = False
+                    ProgressBar_Calculate.Visible = False
+                    btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
             End If
         Else
 

@@ -194,6 +194,14 @@ Public Class frmReportFilterMonthlyandYearly
                         ' Every other report is calculated first, whether or not Recalculate is
                         ' checked; the checkbox only decides whether old logs are deleted first.
                         calculateAttendance(CDate(FromString), CDate(ToString), FilterExpression)
+                        ' A failed delete of the old logs opens no viewer.
+                        If objError.Message <> "" Then
+                            lbl_message.Visible = False
+                            ProgressBar_Calculate.Visible = False
+                            btn_GenerateReport.Enabled = True
+                            frm.Dispose()
+                            Exit Sub
+                        End If
                     End If
                 End If
             Else
@@ -324,8 +332,8 @@ Public Class frmReportFilterMonthlyandYearly
         Dim ds As DataSet = Nothing
         If chk_RecalculateAttendance.Checked Then
             ' With recalculation on, logs in the range for the filtered employees are deleted
-            ' before any employee is recalculated. If the delete fails, the calculation stops, but
-            ' the caller still goes on to open the viewer.
+            ' before any employee is recalculated. If the delete fails, the calculation stops and
+            ' the caller opens no viewer.
             Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
             If objError.Message <> "" Then
                 MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
