@@ -87,8 +87,9 @@ Public Class frmReportFilter3
         End If
         If ReportName = "Random Check Report" Then
             ' With the "00:00" mask, removing the colon literal and trimming leaves an empty
-            ' string only when no digit was typed. A partial time passes.
-            If Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" Then
+            ' string only when no digit was typed. A time that is no time of day (25:00) is
+            ' refused too, as the viewer could not read it.
+            If Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" OrElse Not IsDate(msktxt_BeginTime.Text) Then
                 MessageBox.Show("Please Enter Time.", "Info", _
                           MessageBoxButtons.OK, MessageBoxIcon.Information)
                 lbl_message.Visible = False

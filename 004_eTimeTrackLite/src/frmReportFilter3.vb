@@ -69,8 +69,8 @@ Public Class frmReportFilter3
             Exit Sub
         End If
         ' The mask is "00:00", so removing the colon and trimming leaves an empty string when no
-        ' digits were typed.
-        If Me.ReportName = "Random Check Report" AndAlso Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" Then
+        ' digits were typed. A time that is no time of day (25:00) is refused too.
+        If Me.ReportName = "Random Check Report" AndAlso (Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" OrElse Not IsDate(msktxt_BeginTime.Text)) Then
             MessageBox.Show("Please Enter Time.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.lbl_message.Visible = False
             Me.ProgressBar_Calculate.Visible = False

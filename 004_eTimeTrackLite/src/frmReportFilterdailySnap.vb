@@ -70,6 +70,13 @@ Public Class frmReportFilterdailySnap
         ' From picker, so the window lies within one day.
         SelectedfromDate = Dtp_FromDate.Value.ToString("yyyy-MM-dd " & msktxt_BeginTime.Text)
         SeletedtoDate = Dtp_FromDate.Value.ToString("yyyy-MM-dd " & msktxt_EndTime.Text)
+        If Not IsDate(SelectedfromDate) OrElse Not IsDate(SeletedtoDate) Then
+            MessageBox.Show("Please enter a valid start and end time.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            lbl_message.Visible = False
+            ProgressBar_Calculate.Visible = False
+            btn_GenerateReport.Enabled = True
+            Exit Sub
+        End If
         Dim selectionFilterExpression As String = ""
         Dim AttnLogFilterExpression As String = ""
         Dim reportViewer As New frmReportViewer
