@@ -670,7 +670,6 @@ Public Class frmUploadUsersToMultipleDevice
                                 DeviceMessage = DeviceMessage & vbCrLf & DeviceSName & vbTab & vbTab & UsersCount
                             Else
                                 MessageBox.Show("Please select any employee to upload.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                                Exit Sub
                             End If
 
                             CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
@@ -710,7 +709,6 @@ Public Class frmUploadUsersToMultipleDevice
                                     DeviceMessage = DeviceMessage & vbCrLf & DeviceSName & vbTab & vbTab & UsersCount
                                 Else
                                     MessageBox.Show("Please select any employee to upload.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                                    Exit Sub
                                 End If
 
                                 CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
@@ -728,6 +726,7 @@ Public Class frmUploadUsersToMultipleDevice
                     Else
                         AddDeviceStatus(CompanyId, "W Device Error , Failed to Connect device.")
                         DisplayMessage(DeviceId, "Status", "W Device Error , Failed to Connect device.")
+                        CType(eDataTransfer1.GetValue(componentNo), Axzkemkeeper.AxCZKEM).Disconnect()
                     End If
                 End If
 exit_loop:
