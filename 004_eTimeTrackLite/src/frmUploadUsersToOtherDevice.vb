@@ -450,7 +450,11 @@ Public Class frmUploadUsersToOtherDevice
                         ' give 12.5 per user.
                         ProgressBarIncrementValue = 100 / noOfUsersForSMS
 
-                        Call UploadUsersToOracle(EmpIdString, arrEmpId)
+                        Try
+                            Call UploadUsersToOracle(EmpIdString, arrEmpId)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     Else
                         MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                     End If
@@ -547,7 +551,11 @@ Public Class frmUploadUsersToOtherDevice
                         ' ticked users whose id was read.
                         ProgressBarIncrementValue = 100 / noOfUsersForSMS
 
-                        Call UploadUsers(EmpIdString)
+                        Try
+                            Call UploadUsers(EmpIdString)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     Else
                         MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                     End If
