@@ -42,7 +42,7 @@ Public Class frmUploadUsersToOtherDevice
         PopulateDatagrid()
         ' A value such as "AMD64" (match at index 3) hides the palm options; "x86" gives -1 and
         ' keeps them. Only a match at a position above 0 counts.
-        Dim environmentArchitecture = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+        Dim environmentArchitecture = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
         If environmentArchitecture.IndexOf("64") > 0 Then
             chk_Palm.Visible = False
             dgEmployeeBiometricDetails.Columns("PalmCount").Visible = False
