@@ -87,8 +87,9 @@ Public Class frmReportFilter3
         End If
         If ReportName = "Random Check Report" Then
             ' With the "00:00" mask, removing the colon literal and trimming leaves an empty
-            ' string only when no digit was typed. A partial time passes.
-            If Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" Then
+            ' string only when no digit was typed. A time that is no time of day (25:00) is
+            ' refused too, as the viewer could not read it.
+            If Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" OrElse Not IsDate(msktxt_BeginTime.Text) Then
                 MessageBox.Show("Please Enter Time.", "Info", _
                           MessageBoxButtons.OK, MessageBoxIcon.Information)
                 lbl_message.Visible = False
@@ -150,6 +151,9 @@ Public Class frmReportFilter3
             Else
                 MessageBox.Show(objError.Message, "Error", _
                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lbl_message.Visible = False
+                ProgressBar_Calculate.Visible = False
+                btn_GenerateReport.Enabled = True
                 Exit Sub
             End If
             ' Only these reports recalculate attendance before the viewer opens.
@@ -160,6 +164,13 @@ Public Class frmReportFilter3
                 End If
 
                 calculateAttendance(CDate(FromDate), CDate(ToDate), FilterExpression)
+                ' A failed delete of the old logs opens no report.
+                If objError.Message <> "" Then
+                    lbl_message.Visible = False
+                    ProgressBar_Calculate.Visible = False
+                    btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
             End If
             lbl_message.Visible = False
             ProgressBar_Calculate.Visible = False
@@ -187,7 +198,14 @@ Public Class frmReportFilter3
             Dim dtEmpCountWithDesignation As New DataTable
             If ReportName = "Daily Sheet Designation" Then
                 ReportType = "Daily Sheet Designation"
+                objError = New ErrorObj()
                 eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeesDesignationGroupwise(Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, FilterExpression, dtEmpCountWithDesignation, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", _
+                               MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
                 oReportViewer.dtEmpCountWithDesignation = dtEmpCountWithDesignation
                 oReportViewer.dtEmployeesList = dtEmplist
             End If
@@ -241,7 +259,7 @@ Public Class frmReportFilter3
         ProgressBarIncrementValue = (100 / (objEmployeeList.Count + 1))
         Dim dtrd As DataSet = Nothing
         ' Deletion happens once, before any employee is calculated. If it fails, nothing is
-        ' calculated.
+        ' calculated and the caller opens no report.
         If chk_RecaluculateAttendance.Checked Then
             ' delete only employee selected and wich are selected in filter 
             eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
@@ -264,11 +282,9 @@ Public Class frmReportFilter3
             Else
                 Message = eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(objEmployeeList(i), FromDate, Todate, dtrd, FilterExpression, chk_RecaluculateAttendance.Checked, False)
             End If
-            ' The first failure ends the loop. Later employees are not calculated, and the bar is
-            ' still filled to 100.
+            ' A failure is reported and the loop goes on, so later employees are still calculated.
             If Message <> "" Then
                 MessageBox.Show("Error: " & Message)
-                Exit While
             End If
             ' ProgressBar.Value throws above its Maximum of 100. The rounded check keeps
             ' accumulated fractions from overshooting. Assigning the Double to the Integer Value
@@ -461,13 +477,13 @@ Public Class frmReportFilter3
             ' These lists hold plain strings with no ValueMember, so SelectedValue is the item
             ' text itself.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             ' The category list holds RecordList items keyed by Id, so "All" shows up here as 0.
             If drp_Category.SelectedValue <> "0" Then

@@ -69,8 +69,8 @@ Public Class frmReportFilter3
             Exit Sub
         End If
         ' The mask is "00:00", so removing the colon and trimming leaves an empty string when no
-        ' digits were typed.
-        If Me.ReportName = "Random Check Report" AndAlso Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" Then
+        ' digits were typed. A time that is no time of day (25:00) is refused too.
+        If Me.ReportName = "Random Check Report" AndAlso (Trim(msktxt_BeginTime.Text.Replace(":", "")) = "" OrElse Not IsDate(msktxt_BeginTime.Text)) Then
             MessageBox.Show("Please Enter Time.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.lbl_message.Visible = False
             Me.ProgressBar_Calculate.Visible = False
@@ -131,6 +131,9 @@ Public Class frmReportFilter3
                 End If
             Else
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.lbl_message.Visible = False
+                Me.ProgressBar_Calculate.Visible = False
+                Me.btn_GenerateReport.Enabled = True
                 Exit Sub
             End If
             'Call calculate attendence
@@ -141,6 +144,13 @@ Public Class frmReportFilter3
                     ToDate = Now.ToString("yyyy-MM-dd")
                 End If
                 calculateAttendance(CDate(FromDate), CDate(ToDate), FilterExpression)
+                ' A failed delete of the old logs opens no report.
+                If objError.Message <> "" Then
+                    Me.lbl_message.Visible = False
+                    Me.ProgressBar_Calculate.Visible = False
+                    Me.btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
             End If
 
             Me.lbl_message.Visible = False
@@ -170,7 +180,13 @@ Public Class frmReportFilter3
             If Me.ReportName = "Daily Sheet Designation" Then
                 ReportType = "Daily Sheet Designation"
                 'Get Employess DesignationWise
+                objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj
                 EmployeeManagement.GetEmployeesDesignationGroupwise(Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, FilterExpression, resultTable, objError)
+                If objError.Message <> "" Then
+                    MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Me.btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
                 frmReportViewer.dtEmpCountWithDesignation = resultTable
                 frmReportViewer.dtEmployeesList = dtEmployee
             End If
@@ -216,8 +232,8 @@ Public Class frmReportFilter3
         Dim ds As DataSet = Nothing
         If chk_RecaluculateAttendance.Checked = True Then
             ' When recalculation is requested, existing attendance logs for the filter and range
-            ' are deleted before the loop. If the delete fails, nothing is calculated, but the
-            ' caller still goes on to open the report.
+            ' are deleted before the loop. If the delete fails, nothing is calculated and the
+            ' caller opens no report.
             CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
             If objError.Message <> "" Then
                 MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -235,7 +251,6 @@ Public Class frmReportFilter3
             End If
             If error_message <> "" Then
                 MessageBox.Show("Error: " & error_message)
-                Exit Do
             Else
                 ' ProgressBar throws if Value goes above Maximum, which is 100 here. Rounding and
                 ' then checking keeps accumulated fractions from passing that limit.
@@ -412,14 +427,14 @@ Public Class frmReportFilter3
                 End If
             End If
             If Me.drp_Designation.SelectedValue <> "All" Then
-                FilterExpression += " Designation Like '%" + Me.drp_Designation.Text.Replace("'", "''") + "%' and "
+                FilterExpression += " Designation='" + Me.drp_Designation.Text.Replace("'", "''") + "' and "
             End If
             If Me.drp_Location.SelectedValue <> "All" Then
-                FilterExpression += " Location Like '%" + Me.drp_Location.Text.Replace("'", "''") + "%' and "
+                FilterExpression += " Location='" + Me.drp_Location.Text.Replace("'", "''") + "' and "
             End If
 
             If Me.drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression += " EmployementType Like '%" + Me.drp_EmployeeType.Text.Replace("'", "''") + "%' and "
+                FilterExpression += " EmployementType='" + Me.drp_EmployeeType.Text.Replace("'", "''") + "' and "
             End If
 
             If Me.drp_Category.SelectedValue <> "0" Then

@@ -70,6 +70,12 @@ Public Class frmReportFilterDepartmentsummary
             'Calculate attendance
             calculateAttendance(iFromdate, iTodate, FilterExpression)
             ProgressBar_Calculate.Visible = False
+            ' A failed delete of the old logs opens no report.
+            If objError.Message <> "" Then
+                frmReportViewer.Dispose()
+                btn_GenerateReport.Enabled = True
+                Exit Sub
+            End If
 
             'Show Report Viewer     
             frmReportViewer.ReportName = ReportName
@@ -83,7 +89,9 @@ Public Class frmReportFilterDepartmentsummary
             frmReportViewer.Owner = Me
             frmReportViewer.BringToFront()
             frmReportViewer.ShowDialog()
+            frmReportViewer.Dispose()
         Else
+            frmReportViewer.Dispose()
             btn_GenerateReport.Enabled = True
             Exit Sub
         End If
@@ -109,8 +117,7 @@ Public Class frmReportFilterDepartmentsummary
         If chk_RecaluculateAttendance.Checked Then
 
             ' The old logs in the range are deleted before anything is recalculated. On an error
-            ' we return before any employee is processed, and the caller still goes on to open the
-            ' report.
+            ' we return before any employee is processed, and the caller opens no report.
             eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
             If objError.Message <> "" Then
                 MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -121,11 +128,9 @@ Public Class frmReportFilterDepartmentsummary
         While index < lEmployeeIdList.Count
             Dim strMessage As String = ""
             strMessage = eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(lEmployeeIdList(index), FromDate, Todate, objLogList, FilterExpression, chk_RecaluculateAttendance.Checked, False)
-            ' The first error message stops the loop, so the remaining employees are not
-            ' calculated. The bar is still set to 100 below.
+            ' A failure is reported and the loop goes on, so later employees are still calculated.
             If strMessage <> "" Then
                 MessageBox.Show("Error: " & strMessage)
-                Exit While
             End If
             ' ProgressBar.Value throws if it is set above Maximum, which the designer leaves at
             ' 100. Checking the rounded sum first keeps every assignment in range.

@@ -73,21 +73,28 @@ Public Class frmReportFilterMonthlyCustomOT
         Try
             NormalOTValue = CDbl(txt_NormalOTMultiplyValue.Text)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End Try
 
         Try
             NoofDaysInMonthValue = CDbl(txt_HolidayOTMultiplyValue.Text)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End Try
 
         Try
             WeeklyOffOTMultiplyBy = CDbl(txt_WeeklyOffOTMultiplyValue.Text)
         Catch ex As Exception
-
+            MessageBox.Show("Please enter a valid number.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
         End Try
         eTimeTrackLiteLibrary.Manage.ReportManagement.UpdateCustomOTSettings(txt_WorkDurationCode.Text.Trim, txt_NormalOTCode.Text.Trim, txt_HolidayOTCode.Text.Trim, txt_WeeklyOffOTCode.Text.Trim, NormalOTValue, NoofDaysInMonthValue, WeeklyOffOTMultiplyBy, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         objError = New ErrorObj
         If chk_ShowCompanyLogo.Checked Then ShowCompanyLogo = "Y"
@@ -161,6 +168,13 @@ Public Class frmReportFilterMonthlyCustomOT
 
             Else
                 calculateAttendance(CDate(FromDate), CDate(ToDate), FilterExpression)
+                ' A failed delete of the old logs opens no report.
+                If objError.Message <> "" Then
+                    lbl_message.Visible = False
+                    ProgressBar_Calculate.Visible = False
+                    btn_GenerateReport.Enabled = True
+                    Exit Sub
+                End If
             End If
         Else
 
@@ -207,6 +221,7 @@ Public Class frmReportFilterMonthlyCustomOT
         ReportFilter.WeeklyOffOTTransactionCode = txt_WeeklyOffOTCode.Text.Trim
 
         ReportFilter.ShowDialog()
+        ReportFilter.Dispose()
 
         btn_GenerateReport.Enabled = True
 
@@ -306,7 +321,7 @@ Public Class frmReportFilterMonthlyCustomOT
             If ErrorMessage <> "" Then
 
                 MessageBox.Show("Error: " & ErrorMessage)
-                Exit While
+                Count = Count + 1
             Else
                 If Math.Round(ProgressBarValue + ProgressBarIncrementValue) <= 100 Then
                     ProgressBarValue += ProgressBarIncrementValue
@@ -508,14 +523,14 @@ Public Class frmReportFilterMonthlyCustomOT
             End If
 
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation Like '%" & drp_Designation.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Designation='" & drp_Designation.Text.Replace("'", "''") & "' and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location Like '%" & drp_Location.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " Location='" & drp_Location.Text.Replace("'", "''") & "' and "
             End If
 
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType Like '%" & drp_EmployeeType.Text.Replace("'", "''") & "%' and "
+                FilterExpression = FilterExpression & " EmployementType='" & drp_EmployeeType.Text.Replace("'", "''") & "' and "
             End If
             If drp_Category.SelectedValue <> "0" Then
                 FilterExpression = FilterExpression & " CategoryId=" & drp_Category.SelectedValue & " and "

@@ -70,6 +70,13 @@ Public Class frmReportFilterdailySnap
         ' From picker, so the window lies within one day.
         SelectedfromDate = Dtp_FromDate.Value.ToString("yyyy-MM-dd " & msktxt_BeginTime.Text)
         SeletedtoDate = Dtp_FromDate.Value.ToString("yyyy-MM-dd " & msktxt_EndTime.Text)
+        If Not IsDate(SelectedfromDate) OrElse Not IsDate(SeletedtoDate) Then
+            MessageBox.Show("Please enter a valid start and end time.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            lbl_message.Visible = False
+            ProgressBar_Calculate.Visible = False
+            btn_GenerateReport.Enabled = True
+            Exit Sub
+        End If
         Dim selectionFilterExpression As String = ""
         Dim AttnLogFilterExpression As String = ""
         Dim reportViewer As New frmReportViewer
@@ -126,6 +133,9 @@ Public Class frmReportFilterdailySnap
                 End If
             Else
                 MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                lbl_message.Visible = False
+                ProgressBar_Calculate.Visible = False
+                btn_GenerateReport.Enabled = True
                 Exit Sub
             End If
 
@@ -161,6 +171,7 @@ Public Class frmReportFilterdailySnap
             reportViewer.Owner = Me
             reportViewer.BringToFront()
             reportViewer.ShowDialog()
+            reportViewer.Dispose()
         Else
             btn_GenerateReport.Enabled = True
             Exit Sub
@@ -379,9 +390,9 @@ Public Class frmReportFilterdailySnap
         Dim DateString As Date
         Dim EndDate As Date
         ' The text is the current year and month followed by the AttendanceYearStartDate setting,
-        ' parsed by CDate under the current culture. Text that is not a date throws
-        ' InvalidCastException during Load.
-        DateString = CDate((Now.Year.ToString + " " + Now.Month.ToString) + " " + Main.ObjMasterSettings.AttendanceYearStartDate)
+        ' parsed by CDate under the current culture. A start day this month lacks is taken as its
+        ' last day, as the text would otherwise not be a date and throw during Load.
+        DateString = CDate((Now.Year.ToString + " " + Now.Month.ToString) + " " + CStr(Math.Min(CInt(Main.ObjMasterSettings.AttendanceYearStartDate), Date.DaysInMonth(Now.Year, Now.Month))))
         ' One month on, minus a day, gives the last day of the period. Example: a period starting
         ' on the 16th ends on the 15th of the next month, and one starting on the 1st ends on the
         ' last day of its own month.
@@ -446,13 +457,13 @@ Public Class frmReportFilterdailySnap
             ' These lists are bound to plain strings, so SelectedValue is the item itself and
             ' "All" is the unfiltered first entry.
             If drp_Designation.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Designation" & " " & "Like" & " " & "'%" & drp_Designation.Text.Replace("'", "''") & "%'" & " and "
+                FilterExpression = FilterExpression & " Designation" & "=" & "'" & drp_Designation.Text.Replace("'", "''") & "'" & " and "
             End If
             If drp_Location.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " Location" & " " & "Like" & " " & "'%" & drp_Location.Text.Replace("'", "''") & "%'" & " and "
+                FilterExpression = FilterExpression & " Location" & "=" & "'" & drp_Location.Text.Replace("'", "''") & "'" & " and "
             End If
             If drp_EmployeeType.SelectedValue <> "All" Then
-                FilterExpression = FilterExpression & " EmployementType" & " " & "Like" & " " & "'%" & drp_EmployeeType.Text.Replace("'", "''") & "%'" & " and "
+                FilterExpression = FilterExpression & " EmployementType" & "=" & "'" & drp_EmployeeType.Text.Replace("'", "''") & "'" & " and "
             End If
 
             ' The "All" row added by LoadCategory has Id 0, so Id 0 adds no category clause. The
@@ -647,8 +658,8 @@ Public Class frmReportFilterdailySnap
             rdo_SelectAllDepartments.Enabled = False
             rdo_DeselectAllDepartments.Enabled = False
 
-            rdo_SelectAllDepartments.Enabled = False
-            rdo_DeselectAllDepartments.Enabled = False
+            lnk_SelectAllDepartments.Enabled = False
+            lnk_DeSelectAllDepartments.Enabled = False
         End If
 
     End Sub

@@ -25,13 +25,13 @@ Partial Public Class frmReportViewer
             While DateTemp <= Todate
                 Dim FromDateAttendance, ToDateAttendance As String
                 FromDateAttendance = DateTemp.ToString("dd-MMM-yyyy") & " 00:00:00"
-                ToDateAttendance = DateTemp.ToString("dd-MMM-yyyy") & " 23:59:00"
+                ToDateAttendance = DateTemp.AddDays(1).ToString("dd-MMM-yyyy") & " 00:00:00"
                 Dim dtEmployeeLogRecords As DataTable
                 dtEmployeeLogRecords = dvEmployeeLogRecords.ToTable()
 
-                ' Strict comparisons bound each day's window. A punch logged at exactly 00:00:00,
-                ' or from 23:59:00 onward, matches no day.
-                Dim dvIndividualLogRecords As DataView = New DataView(dtEmployeeLogRecords, "LogDate > #" & FromDateAttendance & "# and LogDate < #" & ToDateAttendance & "#", "", DataViewRowState.CurrentRows)
+                ' Each day's window runs from its midnight, inclusive, up to the next day's
+                ' midnight, exclusive, so every punch falls in exactly one day.
+                Dim dvIndividualLogRecords As DataView = New DataView(dtEmployeeLogRecords, "LogDate >= #" & FromDateAttendance & "# and LogDate < #" & ToDateAttendance & "#", "", DataViewRowState.CurrentRows)
                 If dvIndividualLogRecords.Count > 0 Then
                     For I As Integer = 0 To dvIndividualLogRecords.Count - 1
                         Dim drNew As DataRow
@@ -70,6 +70,11 @@ Partial Public Class frmReportViewer
         ' The source dataset is loaded once. Each employee's rows are later picked out of it by
         ' EmployeeId.
         ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, objErrorObj, FromDate, ToDate, " Asc")
+        If objErrorObj.Message <> "" Then
+            MessageBox.Show(objErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
         While Cont < objEmployeeList.Count
             ' FromDate and ToDate are strings converted to Date here, so they must parse in the
             ' current culture. Rows from every employee accumulate in the one AttReportDataset.
@@ -328,6 +333,11 @@ Partial Public Class frmReportViewer
         Dim AttReportDataset As New AttendanceDetails
         DateWiseFilterExpression1()
         ReportManagement.GetEmployeeLogDetailsByDatasset(ObjSourceDataset, FilterExpression, objErrorObj, FromDate, ToDate, " Asc")
+        If objErrorObj.Message <> "" Then
+            MessageBox.Show(objErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            Exit Sub
+        End If
         While Cont < objDeviceList.ToTable.Rows.Count
             Calculate_LogCountReport(ObjSourceDataset, AttReportDataset, CType(FromDate, Date), CType(ToDate, Date), objDeviceList, Cont)
             Cont = Cont + 1

@@ -42,7 +42,7 @@ Public Class frmUploadUsersToOtherDevice
         PopulateDatagrid()
         ' A value such as "AMD64" (match at index 3) hides the palm options; "x86" gives -1 and
         ' keeps them. Only a match at a position above 0 counts.
-        Dim environmentArchitecture = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE")
+        Dim environmentArchitecture = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
         If environmentArchitecture.IndexOf("64") > 0 Then
             chk_Palm.Visible = False
             dgEmployeeBiometricDetails.Columns("PalmCount").Visible = False
@@ -450,7 +450,11 @@ Public Class frmUploadUsersToOtherDevice
                         ' give 12.5 per user.
                         ProgressBarIncrementValue = 100 / noOfUsersForSMS
 
-                        Call UploadUsersToOracle(EmpIdString, arrEmpId)
+                        Try
+                            Call UploadUsersToOracle(EmpIdString, arrEmpId)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     Else
                         MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                     End If
@@ -547,7 +551,11 @@ Public Class frmUploadUsersToOtherDevice
                         ' ticked users whose id was read.
                         ProgressBarIncrementValue = 100 / noOfUsersForSMS
 
-                        Call UploadUsers(EmpIdString)
+                        Try
+                            Call UploadUsers(EmpIdString)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        End Try
                     Else
                         MessageBox.Show("W Device Error , Failed to Connect device.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                     End If
@@ -673,7 +681,12 @@ Public Class frmUploadUsersToOtherDevice
         ' template, face and palm block below is then bypassed, and only user info and cards are
         ' sent.
         If chk_Faces.Checked = True Or chk_Fingerprints.Checked = True Or chk_Palm.Checked = True Then
+            objError = New eTimeTrackLiteLibrary.Data.Common.ErrorObj()
             eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeeBioWithFilterExperession(dvBio, FilterExpression, objError)
+            If objError.Message <> "" Then
+                MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
         End If
 
         Dim UserCount As Integer = 0
@@ -874,6 +887,8 @@ Public Class frmUploadUsersToOtherDevice
 
                                                 Dim newImage As System.Drawing.Image = Image.FromStream(ms, True)
                                                 newImage.Save(System.AppDomain.CurrentDomain.BaseDirectory & "\verify_biophoto_9_" & EmployeeCode & ".jpg")
+                                                newImage.Dispose()
+                                                ms.Dispose()
 
                                                 If eDataTransfer.SendFile(1, AppDomain.CurrentDomain.BaseDirectory & "\verify_biophoto_9_" & EmployeeCode & ".jpg") = True Then
                                                     FaceCount = FaceCount + 1

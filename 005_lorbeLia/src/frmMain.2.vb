@@ -143,7 +143,8 @@ Partial Public Class frmMain
                                         End If
                                     Catch ex As Exception
                                         iCount = iCount + 1
-                                        bContinue1 = True
+                                        bContinue1 = False
+                                        AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
                                         Continue While
                                     End Try
 
@@ -214,8 +215,8 @@ Partial Public Class frmMain
 
                                             End If
 
-                                        Catch
-
+                                        Catch ex As Exception
+                                            AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
 
 
                                         End Try
@@ -235,6 +236,11 @@ Partial Public Class frmMain
                 CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
                 CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Dispose()
             Catch ex As Exception
+                AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
+                Try
+                    CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
+                Catch exDisconnect As Exception
+                End Try
                 Application.DoEvents()
             End Try
 

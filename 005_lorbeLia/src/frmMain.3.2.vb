@@ -135,7 +135,7 @@ Partial Public Class frmMain
 
                                     Catch ex As Exception
                                         DeviceLogexceptioncnt += 1
-                                        DeviceLogbClear = True
+                                        DeviceLogbClear = False
                                         Continue While
                                     End Try
 
@@ -178,6 +178,7 @@ Partial Public Class frmMain
                                                 EmployeeManagement.getEmployeeIdbyDeviceCode(objDeviceLogs.DeviceEmpCode, objLoginUser.UserId, vnEmployeeId, vErrorObj, 0, "", vnStatus)
                                             End If
                                         Catch ex As Exception
+                                            AddDeviceStatus(vstrDeviceId, "W Device Error , " & ex.Message)
                                         End Try
                                     End If
                                 End While
@@ -194,6 +195,8 @@ Partial Public Class frmMain
                 eDataTransfer1(Cnt).Dispose()
 
             Catch ex As Exception
+                AddDeviceStatus(vstrDeviceId, "W Device Error , " & ex.Message)
+                eDataTransfer1(Cnt).Disconnect()
                 Application.DoEvents()
             End Try
 
