@@ -13,7 +13,6 @@ Public Class frmReportFilterdaily
     Dim objError As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
     Dim ProgressBarIncrementValue As Double
     Dim ProgressBarValue As Double = 0
-    Dim AttendanceCalculated As Boolean = False
     ''' <summary>
     ''' The lists are bound before LoadDefaults, whose selection helpers walk the bound items.
     ''' LoadCheckBoxValues then disables the employee fields, because Filter Employee starts
@@ -112,8 +111,7 @@ Public Class frmReportFilterdaily
             ' Attendance is recalculated with the employee-only filter. The shift and status terms
             ' from GetFilterExpressionForAttendenceLogs are added only afterwards, so they never
             ' reach the calculation.
-            calculateAttendance(FromDate, ToDate, PresentFilterEpression)
-            If Not AttendanceCalculated Then
+            If Not calculateAttendance(FromDate, ToDate, PresentFilterEpression) Then
                 lbl_message.Visible = False
                 ProgressBar_Calculate.Visible = False
                 btn_GenerateReport.Enabled = True
@@ -165,10 +163,9 @@ Public Class frmReportFilterdaily
     End Sub
     ''' <summary>
     ''' Calculates attendance one employee at a time for the ids matching FilterExpression, and
-    ''' advances the progress bar as it goes.
+    ''' advances the progress bar as it goes. Returns True only when every employee was calculated.
     ''' </summary>
-    Private Sub calculateAttendance(ByVal FromDate As Date, ByVal Todate As Date, ByVal FilterExpression As String)
-        AttendanceCalculated = False
+    Private Function calculateAttendance(ByVal FromDate As Date, ByVal Todate As Date, ByVal FilterExpression As String) As Boolean
         Dim EmployeeIdList As New ArrayList
         eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeeIdList(EmployeeIdList, Main.objLoginUser.CompanyIdList, FilterExpression, " asc")
         Dim i As Integer = 0
@@ -185,7 +182,7 @@ Public Class frmReportFilterdaily
             eTimeTrackLiteLibrary.Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExpression, FromDate, Todate, objError)
             If objError.Message <> "" Then
                 MessageBox.Show("Error: " & objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
+                Return False
             End If
         End If
 
@@ -213,8 +210,8 @@ Public Class frmReportFilterdaily
             i = i + 1
         End While
         ProgressBar_Calculate.Value = 100
-        AttendanceCalculated = (i = EmployeeIdList.Count)
-    End Sub
+        Return i = EmployeeIdList.Count
+    End Function
     Private Sub btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Close.Click
         Me.Close()
     End Sub
