@@ -22,7 +22,7 @@ Public Class Issue12Tests
 
         Public Sub New()
             Directory.CreateDirectory(Exports)
-            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Scheduler).Assembly.Location), "..", "..", "005_lorbeLia", "src", "App.config"), Config)
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Scheduler).Assembly.Location), "..", "..", "lorbeLia", "App.config"), Config)
             Setup.ConfigurationFile = Config
             Utilities.CommonFunctions.RefreshAppSettings()
             lorbeLia.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1"}

@@ -20,7 +20,7 @@ Public Class Issue34FTests
 
         Public Sub New()
             Dim Config As String = Path.Combine(Db.Folder, "lorbeLia.exe.config")
-            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Scheduler).Assembly.Location), "..", "..", "005_lorbeLia", "src", "App.config"), Config)
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Scheduler).Assembly.Location), "..", "..", "lorbeLia", "App.config"), Config)
             Setup.ConfigurationFile = Config
             Utilities.CommonFunctions.RefreshAppSettings()
             lorbeLia.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1"}
