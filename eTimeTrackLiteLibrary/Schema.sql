@@ -3,7 +3,7 @@
 -- password admin), one master-settings row with no licence key and the built-in leave types.
 -- Each area keeps its tables in its own section below.
 
--- == Foundation: settings, users, permissions, audit trail
+-- == Settings, users, permissions, audit trail
 CREATE TABLE MasterSettings (
   Id INTEGER PRIMARY KEY AUTOINCREMENT, Name TEXT DEFAULT '', Version TEXT DEFAULT 'eTimeTrackLite 10.0', DatabaseType TEXT DEFAULT 'SQLite',
   License TEXT DEFAULT '', LicenseStatus TEXT DEFAULT 'Not Blocked', ActivationCode TEXT DEFAULT '', ExpiryDate DATETIME,
@@ -128,7 +128,7 @@ INSERT INTO Permissions (PermissionId, PermissionName) VALUES
 
 CREATE TABLE AuditLogs (AuditLogId INTEGER PRIMARY KEY AUTOINCREMENT, AuditLogType TEXT, UserName TEXT, OperationType TEXT, Description TEXT, IPAddress TEXT, LogDateTime DATETIME, URLDetail TEXT);
 
--- == Organisation, people and administration (issue 4)
+-- == Companies, employees, departments, categories, mail and SMS settings
 CREATE TABLE Companies (CompanyId INTEGER PRIMARY KEY AUTOINCREMENT, CompanyFName TEXT NOT NULL, CompanySName TEXT NOT NULL, Address TEXT DEFAULT '', CompanyeMail TEXT DEFAULT '', CompanyWebsite TEXT DEFAULT '', IsVisible INTEGER DEFAULT 1, Logo BLOB);
 INSERT INTO Companies (CompanyFName, CompanySName) VALUES ('Default Company', 'DC');
 CREATE TABLE Employees (EmployeeId INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -161,7 +161,7 @@ CREATE TABLE MailDetails (SMTPHost TEXT DEFAULT '', Port INTEGER DEFAULT 25, ema
 CREATE TABLE SMSDetails (SMSURL TEXT DEFAULT '', SMSEnable INTEGER DEFAULT 0, SMSTextFormat TEXT DEFAULT '', SMSForAbsentees INTEGER DEFAULT 0, SMSForSinglePunch INTEGER DEFAULT 0,
   AbsentTextFormat TEXT DEFAULT '', AbsentBeginTime TEXT DEFAULT '00:00', AbsentEndTime TEXT DEFAULT '00:00', NewLogDiffTimeinHr INTEGER DEFAULT 0, LastRunDate TEXT DEFAULT '');
 
--- == Shifts, holidays, leaves, manual entries, attendance (issue 5)
+-- == Shifts, holidays, leaves, manual entries, attendance
 -- Shifts and shift calendars share one id range (ShiftType 'Shift' or 'ShiftCalendar'), as the
 -- schedules refer to either. Shift 1 is the weekly off, shift 2 the general (fixed) shift.
 CREATE TABLE Shifts (ShiftId INTEGER PRIMARY KEY AUTOINCREMENT, ShiftFullName TEXT NOT NULL, ShiftShortName TEXT NOT NULL, ShiftType TEXT DEFAULT 'Shift',
@@ -217,7 +217,7 @@ CREATE TABLE AttendanceLogs (AttendanceLogId INTEGER PRIMARY KEY AUTOINCREMENT, 
   IsonSpecialOff INTEGER DEFAULT 0, SpecialOffType TEXT DEFAULT '', SpecialOffRemark TEXT DEFAULT '', SpecialOffDuration INTEGER DEFAULT 0,
   MissedOutPunch INTEGER DEFAULT 0, MissedInPunch INTEGER DEFAULT 0, Status TEXT DEFAULT '', StatusCode TEXT DEFAULT '', Remarks TEXT DEFAULT '');
 
--- == Devices, device logs, access control (issue 6)
+-- == Devices, device logs, access control
 CREATE TABLE Devices (DeviceId INTEGER PRIMARY KEY AUTOINCREMENT,
   DeviceFName TEXT DEFAULT '', DeviceSName TEXT DEFAULT '', DeviceDirection TEXT DEFAULT 'inout', SerialNumber TEXT DEFAULT '', ConnectionType TEXT DEFAULT 'Tcp/IP',
   IpAddress TEXT DEFAULT '', BaudRate TEXT DEFAULT '', ComPort TEXT DEFAULT '', CommKey TEXT DEFAULT '0', DownLoadType INTEGER DEFAULT 1, DeviceLocation TEXT DEFAULT '',
@@ -284,7 +284,7 @@ CREATE TABLE FirstCardMembers (FirstCardId INTEGER NOT NULL, EmployeeId INTEGER 
 CREATE TABLE LinkageSettings (LinkageSettingId INTEGER PRIMARY KEY AUTOINCREMENT, LinkageSettingName TEXT NOT NULL, ControllerId INTEGER, EventType TEXT DEFAULT '',
   InAddr TEXT DEFAULT '', OutType TEXT DEFAULT '', OutAddr TEXT DEFAULT '', OutTime INTEGER DEFAULT 0);
 
--- == Reports, canteen, memos (issues 7 and 8)
+-- == Canteen items and timings, custom report settings
 CREATE TABLE CanteenItems (CanteenItemId INTEGER PRIMARY KEY AUTOINCREMENT, CanteenItemName TEXT NOT NULL DEFAULT '', CanteenItemSName TEXT DEFAULT '',
   CanteenItemCode TEXT NOT NULL DEFAULT '', EmployeeContribution REAL DEFAULT 0, EmployerContribution REAL DEFAULT 0);
 CREATE TABLE CanteenTimings (CanteenTimingId INTEGER PRIMARY KEY AUTOINCREMENT, CanteenTimingName TEXT NOT NULL DEFAULT '', CanteenTimingCode TEXT DEFAULT '',
@@ -294,7 +294,7 @@ CREATE TABLE ExportedLists (ReportName TEXT NOT NULL, FieldOrder INTEGER NOT NUL
 CREATE TABLE CustomOTSettings (WorkDurationTransactionCode TEXT DEFAULT '', NormalOTTransactionCode TEXT DEFAULT '', HolidayOTTransactionCode TEXT DEFAULT '',
   WeeklyOffOTTransactionCode TEXT DEFAULT '', NormalOTMultiplyBy REAL DEFAULT 1, HolidayOTMultiplyBy REAL DEFAULT 1, WeekOffOTMultiplyBy REAL DEFAULT 1);
 
--- == Payroll (issue 9)
+-- == Payroll
 CREATE TABLE EmployeePayDetails (EmployeePayDetailId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, PaymentType TEXT DEFAULT '', BankName TEXT DEFAULT '', BankAccountNumber TEXT DEFAULT '', ISCECode TEXT DEFAULT '', PANCardNumber TEXT DEFAULT '', PFNumber TEXT DEFAULT '', PFScheme TEXT DEFAULT '', ESICNumber TEXT DEFAULT '');
 CREATE TABLE PayrollFormulas (FormulaName TEXT PRIMARY KEY, FormulaValue TEXT NOT NULL);
 CREATE TABLE SalaryStructures (
@@ -316,7 +316,7 @@ CREATE TABLE Loans (LoanId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER
 CREATE TABLE LoanRepayments (LoanRepaymentId INTEGER PRIMARY KEY AUTOINCREMENT, LoanId INTEGER NOT NULL, RepaymentMonth INTEGER NOT NULL, RepaymentYear INTEGER NOT NULL, TotalAmount REAL DEFAULT 0, IsAutoDeduct INTEGER DEFAULT 0, Remarks TEXT DEFAULT '');
 CREATE TABLE Reimbursements (ReimbursementId INTEGER PRIMARY KEY AUTOINCREMENT, EmployeeId INTEGER NOT NULL, ReimbursementDate DATETIME, ReimbursementReason TEXT DEFAULT '', ReimbursementAmount REAL DEFAULT 0, IsApproved INTEGER DEFAULT 0, Remarks TEXT DEFAULT '');
 
--- == Visitors, vehicles, access cards (issue 11)
+-- == Visitors, vehicles, access cards
 CREATE TABLE Visitors (VisitorId INTEGER PRIMARY KEY AUTOINCREMENT, VisitorName TEXT NOT NULL, VisitorCompany TEXT DEFAULT '', VisitorAddress TEXT DEFAULT '',
   VisitorPhoneNo TEXT DEFAULT '', VisitorMobileNo TEXT DEFAULT '', VisitorEmail TEXT DEFAULT '', VisitorRemarks TEXT DEFAULT '', VisitorLocation TEXT DEFAULT '',
   VisitorType TEXT DEFAULT '', VisitorDesignation TEXT DEFAULT '', IsRegularVisitor INTEGER DEFAULT 0, IsVIPVisitor INTEGER DEFAULT 0, FpTemplate1 TEXT DEFAULT '', FpTemplate2 TEXT DEFAULT '');
