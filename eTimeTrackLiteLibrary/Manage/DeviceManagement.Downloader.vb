@@ -1,7 +1,7 @@
 Imports eTimeTrackLiteLibrary.Data.Common
 
 Namespace Manage
-    ' The online downloader's members of DeviceManagement (issue 10); the lead folds them into DeviceManagement.vb.
+    ' The online downloader's members of DeviceManagement: the tick of a device in its grid, given as text.
     Partial Public Class DeviceManagement
 
         ''' <summary>Keeps a device's tick in the downloader's grid: "True" or "False" in the C1 column,

@@ -428,7 +428,7 @@ Namespace Manage
         End Sub
 
 
-        ' == Payroll (issue 9): pay details and bank names
+        ' == Payroll: pay details and bank names
 
         ''' <summary>The employees with their pay details (empty where none are stored yet).</summary>
         Public Shared Sub GetEmployeePayDetailsListwithFilterExpression(ByRef List As DataView, ByVal FilterExpression As String, ByVal CompanyIdList As String, ByRef ErrObj As ErrorObj)
@@ -470,7 +470,7 @@ Namespace Manage
             SalaryStructureManagement.AddDistinct(List, "SELECT BankName FROM EmployeePayDetails", ErrObj)
         End Sub
 
-        ' == Second wave: biometric lists, the employee's shifts, entry approval
+        ' == Biometric lists, the employee's shifts, entry approval
 
         ''' <summary>The filtered employees with their device password, group and privilege (C7), and the
         ''' number of fingerprints, faces, palms and AI faces stored in EmployeesBio. With OnlyWithBio,
