@@ -11,7 +11,7 @@ Namespace Manage
             Try
                 Dim Lines As New List(Of String)
                 If Trim(Command.ControllerCommandContent) <> "" Then Lines.Add(Command.ControllerCommandContent)
-                For Each Line As String In CStr(Command.ControllerCommandContentList).Split({vbCrLf, vbLf, "#"}, StringSplitOptions.RemoveEmptyEntries)
+                For Each Line As String In Command.ControllerCommandContentList.Split({vbCrLf, vbLf, "#"}, StringSplitOptions.RemoveEmptyEntries)
                     If Trim(Line) <> "" Then Lines.Add(Trim(Line))
                 Next
                 For Each Line As String In Lines

@@ -117,7 +117,7 @@ Namespace Manage
         ''' <summary>The online downloader's tick of a device, kept in column C1 as "True"/"False".</summary>
         Public Shared Sub UpdateDeviceCheckStateById(ByVal CheckState As Boolean, ByVal DeviceId As Integer, ByRef ErrObj As ErrorObj)
             Try
-                DatabaseConnection.ExecuteNonQuery("UPDATE Devices SET C1=@p0 WHERE DeviceId=@p1", CBool(CheckState).ToString(), DeviceId)
+                DatabaseConnection.ExecuteNonQuery("UPDATE Devices SET C1=@p0 WHERE DeviceId=@p1", CheckState.ToString(), DeviceId)
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
@@ -357,7 +357,7 @@ Namespace Manage
         ''' <summary>The fixed value typed for a "Reserved Field" row (1 to 9) of the custom format.</summary>
         Public Shared Sub GetFieldValueBySequenceNumber(ByVal SequenceNumber As Integer, ByRef FieldValue As String, ByRef ErrObj As ErrorObj)
             Try
-                FieldValue = CStr(If(DatabaseConnection.ExecuteScalar("SELECT Field_" & CInt(SequenceNumber) & "_Format FROM LogRecordsFormatSettings"), ""))
+                FieldValue = CStr(If(DatabaseConnection.ExecuteScalar("SELECT Field_" & SequenceNumber & "_Format FROM LogRecordsFormatSettings"), ""))
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
@@ -415,8 +415,8 @@ Namespace Manage
             Try
                 If EmployeeId <= 0 Then ErrObj.Message = "Employee not found." : Exit Sub
                 Dim Code As String = EmployeeDeviceCode(EmployeeId)
-                If CStr(Password) <> "" Then UpdateEmployeeColumn(EmployeeId, "EmployeeDevicePassword", Password)
-                If CStr(CardNumber) <> "" AndAlso CStr(CardNumber) <> "0" Then UpdateEmployeeColumn(EmployeeId, "EmployeeRFIDNumber", CardNumber)
+                If Password <> "" Then UpdateEmployeeColumn(EmployeeId, "EmployeeDevicePassword", Password)
+                If CardNumber <> "" AndAlso CardNumber <> "0" Then UpdateEmployeeColumn(EmployeeId, "EmployeeRFIDNumber", CardNumber)
                 UpdateEmployeeColumn(EmployeeId, "EmployeeDeviceGroup", CStr(Group))
                 Dim List As IList = TryCast(Templates, IList)
                 Dim Ids As IList = TryCast(FingerIds, IList)
@@ -427,7 +427,7 @@ Namespace Manage
                         DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeesBio (EmployeeId, EmployeeCodeInDevice, Bio, BioType, BioVersion, FingerIndex) VALUES (@p0,@p1,@p2,'Fingerprint',@p3,@p4)", EmployeeId, Code, CStr(List(i)), CStr(BioVersion), Index)
                     Next
                 End If
-                If CStr(Face) <> "" Then
+                If Face <> "" Then
                     DatabaseConnection.ExecuteNonQuery("DELETE FROM EmployeesBio WHERE EmployeeId=@p0 AND BioType='Face'", EmployeeId)
                     DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeesBio (EmployeeId, EmployeeCodeInDevice, Bio, BioType, BioVersion) VALUES (@p0,@p1,@p2,'Face','')", EmployeeId, Code, Face)
                 End If
@@ -517,7 +517,7 @@ Namespace Manage
 
         Public Shared Sub GetEmpNameByEmpDeviceCode(ByVal DeviceCode As String, ByRef EmployeeName As String, ByRef ErrObj As ErrorObj)
             Try
-                EmployeeName = Field(EmployeeRowByDeviceCode(CStr(DeviceCode)), "EmployeeName")
+                EmployeeName = Field(EmployeeRowByDeviceCode(DeviceCode), "EmployeeName")
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try

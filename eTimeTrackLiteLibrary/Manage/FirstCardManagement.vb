@@ -51,10 +51,10 @@ Namespace Manage
             Try
                 For Each Item As Object In FirstCard.EmplyeeIdList
                     Dim Id As Integer = MultiGroupManagement.EmployeeIdOf(Item)
-                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM FirstCardMembers WHERE FirstCardId=@p0 AND EmployeeId=@p1", FirstCard.FirstCardId, CInt(Id))) > 0 Then
+                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM FirstCardMembers WHERE FirstCardId=@p0 AND EmployeeId=@p1", FirstCard.FirstCardId, Id)) > 0 Then
                         ErrorMessage &= CStr(Id) & ","
                     Else
-                        DatabaseConnection.ExecuteNonQuery("INSERT INTO FirstCardMembers (FirstCardId, EmployeeId) VALUES (@p0,@p1)", FirstCard.FirstCardId, CInt(Id))
+                        DatabaseConnection.ExecuteNonQuery("INSERT INTO FirstCardMembers (FirstCardId, EmployeeId) VALUES (@p0,@p1)", FirstCard.FirstCardId, Id)
                     End If
                 Next
             Catch ex As Exception

@@ -55,10 +55,10 @@ Namespace Manage
             Try
                 For Each Item As Object In Group.EmplyeeIdList
                     Dim Id As Integer = EmployeeIdOf(Item)
-                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM MultiGroupMembers WHERE MultiGroupId=@p0 AND EmployeeId=@p1", Group.MultiGroupId, CInt(Id))) > 0 Then
-                        ErrorMessage &= CStr(If(DatabaseConnection.ExecuteScalar("SELECT EmployeeCode FROM Employees WHERE EmployeeId=@p0", CInt(Id)), Id)) & ","
+                    If CInt(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM MultiGroupMembers WHERE MultiGroupId=@p0 AND EmployeeId=@p1", Group.MultiGroupId, Id)) > 0 Then
+                        ErrorMessage &= CStr(If(DatabaseConnection.ExecuteScalar("SELECT EmployeeCode FROM Employees WHERE EmployeeId=@p0", Id), Id)) & ","
                     Else
-                        DatabaseConnection.ExecuteNonQuery("INSERT INTO MultiGroupMembers (MultiGroupId, EmployeeId) VALUES (@p0,@p1)", Group.MultiGroupId, CInt(Id))
+                        DatabaseConnection.ExecuteNonQuery("INSERT INTO MultiGroupMembers (MultiGroupId, EmployeeId) VALUES (@p0,@p1)", Group.MultiGroupId, Id)
                     End If
                 Next
             Catch ex As Exception
