@@ -341,7 +341,7 @@ Namespace Manage
                 Export.Columns("DeviceExpirySartDate").ColumnName = "DeviceExpiryStartDate"
                 Export.Columns.Add("ShiftRoaster")
                 For Each Row As DataRow In Export.Rows
-                    If IsDBNull(Row("DOR")) Then Row("DOR") = New Date(3000, 1, 1)
+                    If IsDBNull(Row("DOR")) Then Row("DOR") = NoResignDate
                     If IsDBNull(Row("DOJ")) Then Row("DOJ") = New Date(1900, 1, 1)
                     If IsDBNull(Row("DOC")) Then Row("DOC") = New Date(1900, 1, 1)
                 Next
