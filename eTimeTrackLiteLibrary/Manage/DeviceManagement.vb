@@ -481,11 +481,11 @@ Namespace Manage
         ''' version), each list joined with commas.</summary>
         Public Shared Sub GetEmpFPByEmpDeviceCode(ByVal DeviceCode As String, ByRef Templates As String, ByRef FingerIds As String, ByRef ErrObj As ErrorObj, Optional ByVal Version As String = "")
             Try
-                Dim T As New List(Of String), I As New List(Of String)
+                Dim TemplateList As New List(Of String), FingerIdList As New List(Of String)
                 For Each Row As DataRow In DatabaseConnection.GetDataTable("SELECT Bio, FingerIndex FROM EmployeesBio WHERE EmployeeCodeInDevice=@p0 AND BioType='Fingerprint' AND (@p1='' OR BioVersion=@p1) ORDER BY FingerIndex", DeviceCode, Version).Rows
-                    T.Add(CStr(Row(0))) : I.Add(CStr(Row(1)))
+                    TemplateList.Add(CStr(Row(0))) : FingerIdList.Add(CStr(Row(1)))
                 Next
-                Templates = String.Join(",", T) : FingerIds = String.Join(",", I)
+                Templates = String.Join(",", TemplateList) : FingerIds = String.Join(",", FingerIdList)
             Catch ex As Exception
                 ErrObj.Message = ex.Message
             End Try
