@@ -76,7 +76,7 @@ Public Class frmBackupDB
                         proc.WaitForExit()
                         If proc.ExitCode <> 0 Then
                             lbl_message.Visible = False
-                            MessageBox.Show("Error:" & "Export failed with exit code " & CStr(proc.ExitCode))
+                            MessageBox.Show("Error:" & "Export failed with exit code " & proc.ExitCode)
                             Exit Sub
                         End If
                     End Using
