@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>004's reports of issue 19: Random Check, Generate Memo's report, Attendance Logs (Employee
+''' <summary>eTimeTrackLite's reports Random Check, Generate Memo's report, Attendance Logs (Employee
 ''' Wise) and Custom Monthly Status, on a calculated week (4 to 8 March 2024).</summary>
 <Collection("Database")>
-Public Class Issue19Tests
+Public Class RandomCheckMemoAndStatusReportTests
 
     ' Asha (E1) in 09:00, out for lunch 13:00 to 13:30, out 18:00 on the 4th. Bob (E2) 09:00 to 19:30 on
     ' the 4th (1:30 overtime), 09:00 to 17:00 on the 5th (early). Chen (E3) 09:40 (late) to 18:00 on the 4th.
@@ -46,9 +46,9 @@ Public Class Issue19Tests
         Using Db As New TestDatabase
             MakeWeek()
             Dim AtTen As New frmReportFilter3 With {.ReportName = "Random Check Report"}
-            Assert.Equal({"E1", "E2", "E3"}, Codes(Issue7Tests.Report(Generate(AtTen, #3/4/2024#, #3/4/2024#, Sub() AtTen.msktxt_BeginTime.Text = "10:00"), "LogRecords")))
+            Assert.Equal({"E1", "E2", "E3"}, Codes(ReportsAndExportsTests.Report(Generate(AtTen, #3/4/2024#, #3/4/2024#, Sub() AtTen.msktxt_BeginTime.Text = "10:00"), "LogRecords")))
             Dim AtLunch As New frmReportFilter3 With {.ReportName = "Random Check Report"}
-            Dim Out As DataTable = Issue7Tests.Report(Generate(AtLunch, #3/4/2024#, #3/4/2024#, Sub()
+            Dim Out As DataTable = ReportsAndExportsTests.Report(Generate(AtLunch, #3/4/2024#, #3/4/2024#, Sub()
                                                                                        AtLunch.msktxt_BeginTime.Text = "13:15"
                                                                                        AtLunch.drp_ReportType.Text = "out"
                                                                                    End Sub), "LogRecords")
@@ -69,8 +69,8 @@ Public Class Issue19Tests
             Memo.txt_subject.Text = "Absence"
             Driver.Click(Memo, "btn_GenerateReport_Click")
             Memo.Close()
-            Assert.Equal({"E1", "E3"}, Codes(Issue7Tests.Report(Driver, "AttendanceLog")))
-            Assert.Equal("Sub: Absence", Issue7Tests.Report(Driver, "MemoDetails").Rows(0)("MemoSubject"))
+            Assert.Equal({"E1", "E3"}, Codes(ReportsAndExportsTests.Report(Driver, "AttendanceLog")))
+            Assert.Equal("Sub: Absence", ReportsAndExportsTests.Report(Driver, "MemoDetails").Rows(0)("MemoSubject"))
         End Using
     End Sub
 
@@ -91,13 +91,13 @@ Public Class Issue19Tests
     Public Sub CustomMonthlyStatusSummaryAddsUpTheDays()
         Using Db As New TestDatabase
             MakeWeek()
-            Dim Rows As DataTable = Issue7Tests.Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Custom Monthly Status Report"}, #3/4/2024#, #3/8/2024#), "EmployeeAttendance")
+            Dim Rows As DataTable = ReportsAndExportsTests.Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Custom Monthly Status Report"}, #3/4/2024#, #3/8/2024#), "EmployeeAttendance")
             Dim Bob As String = CStr(Rows.Select("EmployeeCode='E2'").Single()("LogRecords"))
             Assert.StartsWith(" Total Duration: 17:00 Hrs. Total OT: 01:30 Hrs. Present: 2 Absent: 3", Bob)
             Assert.EndsWith("Late By Days: 0 Early going By Days: 1", Bob)
             Assert.Contains("Late By Days: 1 ", CStr(Rows.Select("EmployeeCode='E3'").Single()("LogRecords")))
             Dim Periodwise As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-            Rows = Issue7Tests.Report(Generate(Periodwise, #3/4/2024#, #3/8/2024#, Sub() Periodwise.drp_ReportType.SelectedItem = "Periodwise Report"), "EmployeeAttendance")
+            Rows = ReportsAndExportsTests.Report(Generate(Periodwise, #3/4/2024#, #3/8/2024#, Sub() Periodwise.drp_ReportType.SelectedItem = "Periodwise Report"), "EmployeeAttendance")
             Assert.Equal(Bob, Rows.Select("EmployeeCode='E2'").Single()("LogRecords"))
         End Using
     End Sub

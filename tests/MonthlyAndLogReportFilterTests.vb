@@ -2,19 +2,19 @@ Imports eTimeTrackLite
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>Issue 34's mends of 004's report filters (monthly and yearly, log reports, custom OT), on
-''' issue 19's calculated week (4 to 8 March 2024).</summary>
+''' <summary>eTimeTrackLite's report filters (monthly and yearly, log reports, custom OT), on
+''' RandomCheckMemoAndStatusReportTests' calculated week (4 to 8 March 2024).</summary>
 <Collection("Database")>
-Public Class Issue34BTests
+Public Class MonthlyAndLogReportFilterTests
 
     <Fact>
     Public Sub PickedDesignationSelectsItsOwnEmployeesOnly()
         Using Db As New TestDatabase
-            Issue19Tests.MakeWeek()
+            RandomCheckMemoAndStatusReportTests.MakeWeek()
             DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET Designation=CASE EmployeeCode WHEN 'E1' THEN 'Clerk' WHEN 'E2' THEN 'Clerk''s Aide' ELSE 'Guard' END")
             For Each Picked As String() In {New String() {"Clerk", "E1"}, New String() {"Clerk's Aide", "E2"}}
                 Dim Filter As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-                Dim Rows As DataTable = Issue7Tests.Report(Issue19Tests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub()
+                Dim Rows As DataTable = ReportsAndExportsTests.Report(RandomCheckMemoAndStatusReportTests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub()
                                                                                                              Filter.chk_FilterEmployee.Checked = True
                                                                                                              Filter.drp_Designation.SelectedItem = Picked(0)
                                                                                                          End Sub), "EmployeeAttendance")
@@ -26,9 +26,9 @@ Public Class Issue34BTests
     <Fact>
     Public Sub LateEarlyReportWithNoGraceTellsTheUser()
         Using Db As New TestDatabase
-            Issue19Tests.MakeWeek()
+            RandomCheckMemoAndStatusReportTests.MakeWeek()
             Dim Filter As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Late Arrival/Early Departure Report"}
-            Dim Driver As FormDriver = Issue19Tests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub() Filter.txt_LateEarlyGraceValue.Text = "")
+            Dim Driver As FormDriver = RandomCheckMemoAndStatusReportTests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub() Filter.txt_LateEarlyGraceValue.Text = "")
             Assert.Equal({"Info|Please enter a valid grace value in minutes."}, Driver.Shown.ToArray())
             Assert.True(Filter.btn_GenerateReport.Enabled)
         End Using
@@ -37,7 +37,7 @@ Public Class Issue34BTests
     <Fact>
     Public Sub FebruaryWithStartDayThirtyRunsToTheDayBeforeMarchStartsAndSaysSo()
         Using Db As New TestDatabase
-            Issue19Tests.MakeWeek()
+            RandomCheckMemoAndStatusReportTests.MakeWeek()
             Main.ObjMasterSettings.AttendanceYearStartDate = "30"
             Dim Filter As New frmReportFilterMonthlyandYearly With {.ReportName = "FORM J"}
             Dim Driver As New FormDriver
@@ -55,9 +55,9 @@ Public Class Issue34BTests
     <Fact>
     Public Sub CountReportWithAnHourPast23TellsTheUser()
         Using Db As New TestDatabase
-            Issue19Tests.MakeWeek()
+            RandomCheckMemoAndStatusReportTests.MakeWeek()
             Dim Filter As New frmReportFilterLogReports With {.ReportName = "Device Logs Count Report"}
-            Dim Driver As FormDriver = Issue19Tests.Generate(Filter, #3/4/2024#, #3/4/2024#, Sub() Filter.msktxt_EndTime.Text = "25:00")
+            Dim Driver As FormDriver = RandomCheckMemoAndStatusReportTests.Generate(Filter, #3/4/2024#, #3/4/2024#, Sub() Filter.msktxt_EndTime.Text = "25:00")
             Assert.Equal({"Error|Please enter a valid start and end time."}, Driver.Shown.ToArray())
             Assert.True(Filter.btn_GenerateReport.Enabled)
         End Using
@@ -66,9 +66,9 @@ Public Class Issue34BTests
     <Fact>
     Public Sub CustomOTMultiplierWithTwoDotsIsNotSavedAsOne()
         Using Db As New TestDatabase
-            Issue19Tests.MakeWeek()
+            RandomCheckMemoAndStatusReportTests.MakeWeek()
             Dim Filter As New frmReportFilterMonthlyCustomOT With {.ReportName = "Custom OT Report"}
-            Dim Driver As FormDriver = Issue19Tests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub() Filter.txt_NormalOTMultiplyValue.Text = "1.5.0")
+            Dim Driver As FormDriver = RandomCheckMemoAndStatusReportTests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub() Filter.txt_NormalOTMultiplyValue.Text = "1.5.0")
             Assert.Equal({"Info|Please enter a valid number."}, Driver.Shown.ToArray())
             Assert.Equal(0L, CLng(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM CustomOTSettings")))
         End Using

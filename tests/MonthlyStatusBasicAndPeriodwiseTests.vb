@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>004's monthly reports of issue 24 (items 1 and 3) on a calculated week, 7 to 13 December 2026,
+''' <summary>eTimeTrackLite's Monthly Status Basic and Periodwise reports on a calculated week, 7 to 13 December 2026,
 ''' day shift DS 09:00-17:00, overtime "Out Punch - Shift End Time" (the default category).</summary>
 <Collection("Database")>
-Public Class Issue24aTests
+Public Class MonthlyStatusBasicAndPeriodwiseTests
 
     ' Alice (1) 08:58 to 19:00 on the 8th (two hours' overtime); Bob (2) in at 09:00 on the 11th, no out punch.
     Private Shared Function MonthlyStatus(ByVal ReportType As String) As DataTable
@@ -22,8 +22,8 @@ Public Class Issue24aTests
             Assert.Equal("", CalculateAttendenceManagement.CalculateEmployeeAttendance(Id, #12/7/2026#, #12/13/2026#, Nothing, "EmployeeId>0", True, False))
         Next
         Dim Filter As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-        Dim Driver As FormDriver = Issue19Tests.Generate(Filter, #12/7/2026#, #12/13/2026#, Sub() Filter.drp_ReportType.SelectedItem = ReportType)
-        Return Issue7Tests.Report(Driver, "EmployeeAttendance")
+        Dim Driver As FormDriver = RandomCheckMemoAndStatusReportTests.Generate(Filter, #12/7/2026#, #12/13/2026#, Sub() Filter.drp_ReportType.SelectedItem = ReportType)
+        Return ReportsAndExportsTests.Report(Driver, "EmployeeAttendance")
     End Function
 
     <Fact>

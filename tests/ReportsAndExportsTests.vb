@@ -6,10 +6,10 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Reports, exports, canteen and memos (issues 7 and 8): each report through its filter form's
+''' <summary>Reports, exports, canteen and memos: each report through its filter form's
 ''' Generate, on two employees with a week of punches (4 to 8 March 2024, Monday to Friday).</summary>
 <Collection("Database")>
-Public Class Issue7Tests
+Public Class ReportsAndExportsTests
 
     ' Asha (E1): in 4th and 5th, late both days, absent 6th to 8th. Ravi (E2): 4th with two hours'
     ' overtime, a single punch on the 6th, a hand-entered day on the 7th; a canteen lunch each on the 5th (Ravi absent).
