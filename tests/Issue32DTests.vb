@@ -91,7 +91,7 @@ Public Class Issue32DTests
     Public Sub DeletingAShiftWithNoDayChosenSaysSo()
         Using Db As New TestDatabase
             Dim Driver As New FormDriver
-            Dim Details As frmEmployeeDetails = Issue20Tests.AddInDetails(Driver)
+            Dim Details As frmEmployeeDetails = NewEmployeePayslipAndTdsTests.AddInDetails(Driver)
             Dim Reopened As New frmEmployeeDetails With {.objEmployee = New Employee With {.EmployeeId = Details.objEmployee.EmployeeId}}
             Driver.Run(Reopened, Sub() Reopened.Show())
             Reopened.dg_Schedular.ClearSelection()

@@ -6,9 +6,9 @@ Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 
-''' <summary>Issue 20: payslips of employees made in Employee Details and the import; TDS in the Yearly Summary.</summary>
+''' <summary>Payslips of employees made in Employee Details and the import; TDS in the Yearly Summary.</summary>
 <Collection("Database")>
-Public Class Issue20Tests
+Public Class NewEmployeePayslipAndTdsTests
 
     Private Shared ReadOnly Month1 As New Date(Now.Year, Now.Month, 1)
 
@@ -21,7 +21,7 @@ Public Class Issue20Tests
         Return Form
     End Function
 
-    ''' <summary>Employee 101, Ravi, saved in 004's Employee Details by the administrator; the form stays open.</summary>
+    ''' <summary>Employee 101, Ravi, saved in eTimeTrackLite's Employee Details by the administrator; the form stays open.</summary>
     Friend Shared Function AddInDetails(ByVal Driver As FormDriver) As eTimeTrackLite.frmEmployeeDetails
         eTimeTrackLite.Main.objLoginUser = New User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .AccessInvisible = True}
         MasterSettingsManagement.GetMasterSettingsDetails(eTimeTrackLite.Main.ObjMasterSettings, New ErrorObj)

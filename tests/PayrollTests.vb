@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 
-''' <summary>Payroll (issue 9): formulas, pay details, salary structures, loans, reimbursements,
+''' <summary>Payroll: formulas, pay details, salary structures, loans, reimbursements,
 ''' payslips and the payroll reports' data, through the library calls the payroll forms make.</summary>
 <Collection("Database")>
-Public Class Issue9Tests
+Public Class PayrollTests
 
     ''' <summary>An employee of company 1, department 1, as the payroll lists join them.</summary>
     Private Shared Function AddEmployee(ByVal Code As String) As Integer
@@ -240,7 +240,7 @@ Public Class Issue9Tests
         End Using
     End Sub
 
-    ' ---- Through the payroll program's own forms (001) ----
+    ' ---- Through the payroll program's own forms (ePayTrack) ----
 
     Private Shared ReadOnly Month1 As New Date(Now.Year, Now.Month, 1)
 

@@ -1,15 +1,15 @@
 Imports Xunit
 Imports eTimeTrackLiteLibrary.Data.Master
 
-''' <summary>Issue 26: Employee Details -> Other Details opens, saves and shows again.</summary>
+''' <summary>Employee Details -> Other Details opens, saves and shows again.</summary>
 <Collection("Database")>
-Public Class Issue26Tests
+Public Class EmployeeOtherDetailsTests
 
     <Fact>
     Public Sub OtherDetailsOpenSaveAndShowAgainForAnEmployeeMadeInDetails()
         Using Db As New TestDatabase
             Dim Driver As New FormDriver
-            Dim Details As eTimeTrackLite.frmEmployeeDetails = Issue20Tests.AddInDetails(Driver)
+            Dim Details As eTimeTrackLite.frmEmployeeDetails = NewEmployeePayslipAndTdsTests.AddInDetails(Driver)
             Dim Edit As New eTimeTrackLite.frmEmployeeDetails With {.objEmployee = New Employee With {.EmployeeId = Details.objEmployee.EmployeeId}}
             Driver.Run(Edit, Sub() Edit.Show())
 
