@@ -24,7 +24,7 @@ Public Class Issue32ETests
         Using Db As New TestDatabase
             LogIn()
             TwoEmployees()
-            Dim Panel As Integer = Issue17Tests.AddPanel("Panel 1")
+            Dim Panel As Integer = AccessControlScreensTests.AddPanel("Panel 1")
             Dim Id As Integer = DatabaseConnection.Insert("INSERT INTO FirstCards (FirstCardName, ControllerId, DoorId, TimeZoneId) VALUES ('Morning', @p0, (SELECT MIN(ControllerDoorId) FROM Doors), 1)", Panel)
             DatabaseConnection.ExecuteNonQuery("INSERT INTO FirstCardMembers (FirstCardId, EmployeeId) VALUES (@p0, 1), (@p0, 2)", Id)
             Dim Form As New frmFirstCardNormalOpenDetails With {.objFirstCard = New FirstCard With {.FirstCardId = Id}}

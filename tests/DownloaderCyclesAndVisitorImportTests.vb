@@ -2,10 +2,10 @@ Imports System.IO
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>Issue 32, group B1: the online downloader's timer, text export, auto clear and mailer
-''' settings, and the visitor import (002 alraFen, 003 eVisitorTrack).</summary>
+''' <summary>The online downloader's timer, text export, auto clear and mailer settings (alraFen), and
+''' the visitor import (eVisitorTrack).</summary>
 <Collection("Database")>
-Public Class Issue32B1Tests
+Public Class DownloaderCyclesAndVisitorImportTests
 
     ''' <summary>Ticked stand-in terminals, named after their address, each with its punch lines, and
     ''' the downloader window past its login.</summary>
@@ -95,7 +95,7 @@ Public Class Issue32B1Tests
                 Dim Server As Process = Nothing
                 Dim Folder As String = Path.Combine(Db.Folder, "web")
                 Directory.CreateDirectory(Folder)
-                File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Issue32B1Tests).Assembly.Location), "..", "..", "bin", "StubServer.exe"), Path.Combine(Folder, "StubServer.exe"))
+                File.Copy(Path.Combine(Path.GetDirectoryName(GetType(DownloaderCyclesAndVisitorImportTests).Assembly.Location), "..", "..", "bin", "StubServer.exe"), Path.Combine(Folder, "StubServer.exe"))
                 File.WriteAllLines(Path.Combine(Folder, "StubServer.data.txt"), {"login|web|pw", "device|FD1"})
                 Dim Port As Integer = StartLocal(Folder, "mono", "StubServer.exe {0}", Server)
                 Try

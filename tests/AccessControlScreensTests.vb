@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>004's access control screens: building locations, their lookup, controllers with their doors and
+''' <summary>eTimeTrackLite's access control screens: building locations, their lookup, controllers with their doors and
 ''' the online downloader, each opened from its own handler.</summary>
 <Collection("Database")>
-Public Class Issue17Tests
+Public Class AccessControlScreensTests
 
     Private Shared Function AddLocation(ByVal Name As String, ByVal Type As String, ByVal ParentId As Integer) As Integer
         Dim Location As New BuildingLocation With {.BuildingLocationName = Name, .BuildingLocationType = Type, .ParentBuildingLocationId = ParentId}

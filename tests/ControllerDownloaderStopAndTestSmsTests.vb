@@ -2,14 +2,14 @@ Imports System.Net
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>Issue 34's mends of 004's online downloader and SMS settings, seen through their handlers.</summary>
+''' <summary>eTimeTrackLite's online downloader of controller logs and its SMS settings, seen through their handlers.</summary>
 <Collection("Database")>
-Public Class Issue34ATests
+Public Class ControllerDownloaderStopAndTestSmsTests
 
     <Fact>
     Public Sub DownloaderListsALogWithoutEventAndStaysStoppedWhenStoppedOrClosedMidLoad()
         Using Db As New TestDatabase
-            Dim Panel As Integer = Issue17Tests.AddPanel("Panel 1")
+            Dim Panel As Integer = AccessControlScreensTests.AddPanel("Panel 1")
             DatabaseConnection.ExecuteNonQuery("INSERT INTO ControllerLogs (ControllerId, DoorNumber, UserId, EventType, LogDate, DownloadDate) VALUES (@p0,1,'7',NULL,@p1,@p1), (@p0,1,'8','Illegal access',@p1,@p1)", Panel, #1/5/2026 9:01:00 AM#)
             Dim Driver As New FormDriver
             Dim Form As New eTimeTrackLite.frmOnlineDownloader

@@ -5,9 +5,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Issue 21: mail bodies with long lines, and the company on a new visitor log's badge.</summary>
+''' <summary>Mail bodies with long lines, and the company on a new visitor log's badge.</summary>
 <Collection("Database")>
-Public Class Issue21Tests
+Public Class LongStatusMailAndVisitorBadgeTests
 
     ''' <summary>alraFen's device-status table for three devices is one line of well over 1,000
     ''' characters; it reaches an SMTP server that keeps the line limit.</summary>

@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>004's access control: the online downloader lists the controllers' logs; editing a controller keeps its interlock.</summary>
+''' <summary>eTimeTrackLite's access control: the online downloader lists the controllers' logs; editing a controller keeps its interlock.</summary>
 <Collection("Database")>
-Public Class Issue25Tests
+Public Class ControllerLogsAndInterlockTests
 
     ''' <summary>A row as the controllers' own service writes it.</summary>
     Private Shared Sub AddLog(ByVal ControllerId As Integer, ByVal UserId As String, ByVal EventType As String)
@@ -17,8 +17,8 @@ Public Class Issue25Tests
     <Fact>
     Public Sub OnlineDownloaderListsTheTickedControllersLogs()
         Using Db As New TestDatabase
-            AddLog(Issue17Tests.AddPanel("Panel 1"), "7", "Normal Punch Open")
-            Dim Second As Integer = Issue17Tests.AddPanel("Panel 2")
+            AddLog(AccessControlScreensTests.AddPanel("Panel 1"), "7", "Normal Punch Open")
+            Dim Second As Integer = AccessControlScreensTests.AddPanel("Panel 2")
             AddLog(Second, "8", "Illegal access")
             AddLog(Second, "9", "Normal Punch Open")
             Dim Driver As New FormDriver
@@ -41,7 +41,7 @@ Public Class Issue25Tests
     <Fact>
     Public Sub EditedControllerKeepsItsInterlock()
         Using Db As New TestDatabase
-            Issue17Tests.AddPanel("Panel 1", 1)
+            AccessControlScreensTests.AddPanel("Panel 1", 1)
             Dim Driver As New FormDriver
             Driver.Click(New eTimeTrackLite.frmMain, "ToolStripMenuItem15_Click")
             Dim Form As eTimeTrackLite.frmControllers = Driver.Forms(0)

@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>002 alraFen, the online downloader: its jobs through frmOnlineDownloader's own timer, over a
+''' <summary>alraFen, the online downloader: its jobs through frmOnlineDownloader's own timer, over a
 ''' stand-in terminal, a local copy of the logs web server and a local SMTP sink.</summary>
 <Collection("Database")>
-Public Class Issue10Tests
+Public Class OnlineDownloaderTests
 
     ''' <summary>A fresh database with a ticked device at 127.0.0.1 whose stand-in terminal holds three
     ''' punches, and the downloader window past its login.</summary>
@@ -82,7 +82,7 @@ Public Class Issue10Tests
             Dim Server As Process = Nothing
             Dim Folder As String = Path.Combine(D.Db.Folder, "web")
             Directory.CreateDirectory(Folder)
-            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Issue10Tests).Assembly.Location), "..", "..", "bin", "StubServer.exe"), Path.Combine(Folder, "StubServer.exe"))
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(OnlineDownloaderTests).Assembly.Location), "..", "..", "bin", "StubServer.exe"), Path.Combine(Folder, "StubServer.exe"))
             File.WriteAllLines(Path.Combine(Folder, "StubServer.data.txt"), {"login|web|pw", "device|FD1"})
             Dim Port As Integer = StartLocal(Folder, "mono", "StubServer.exe {0}", Server)
             Try
