@@ -5,7 +5,7 @@ Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
 <Collection("Database")>
-Public Class Issue6Tests
+Public Class DevicesAndAccessControlTests
 
     Private Shared Function AddDevice(ByVal Name As String, ByVal Direction As String) As Integer
         Dim Id As Integer, ErrObj As New ErrorObj

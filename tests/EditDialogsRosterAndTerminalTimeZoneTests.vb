@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary
 Imports eTimeTrackLiteLibrary.Data.Master
 Imports Xunit
 
-''' <summary>Issue 34: 004's shift, time zone and entry edit dialogs, the monthly shift roster and the terminal time zone window.</summary>
+''' <summary>eTimeTrackLite's shift, time zone and entry edit dialogs, the monthly shift roster and the terminal time zone window.</summary>
 <Collection("Database")>
-Public Class Issue34DTests
+Public Class EditDialogsRosterAndTerminalTimeZoneTests
 
     ''' <summary>A record deleted while its list was open: the dialog says so and offers no save.</summary>
     <Fact>

@@ -6,9 +6,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Issue 34, group E: 004's upload of users to several terminals.</summary>
+''' <summary>eTimeTrackLite's upload of users to several terminals.</summary>
 <Collection("Database")>
-Public Class Issue34ETests
+Public Class UploadToSeveralTerminalsTests
 
     Private Shared Function AddDevice(ByVal Name As String) As Integer
         Dim Id As Integer, ErrObj As New ErrorObj

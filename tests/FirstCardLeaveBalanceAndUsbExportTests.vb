@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary
 Imports eTimeTrackLiteLibrary.Data.Master
 Imports Xunit
 
-''' <summary>Issue 32, group E: 004's first-card members, leave balance import and summary, USB export,
+''' <summary>eTimeTrackLite's first-card members, leave balance import and summary, USB export,
 ''' group time zones and built-in leave types.</summary>
 <Collection("Database")>
-Public Class Issue32ETests
+Public Class FirstCardLeaveBalanceAndUsbExportTests
 
     Private Shared Sub LogIn(ParamArray Permissions() As String)
         Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .Login = "admin", .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True, .PermissionNameList = New List(Of String)(Permissions)}

@@ -4,9 +4,9 @@ Imports eTimeTrackLite
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>Issue 34, second reading J: a terminal an upload connects is disconnected when the run ends.</summary>
+''' <summary>A terminal an upload connects is disconnected when the run ends.</summary>
 <Collection("Database")>
-Public Class Issue34JTests
+Public Class UploadDisconnectsTerminalTests
 
     ''' <summary>The terminal "Gate" at 127.0.0.1 (TFT, fingerprint version 10, firmware "Ver 6", the
     ''' product code given) and Asha (code in devices 101) with one version 10 template; the device

@@ -5,9 +5,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Issue 32: 004's controller script, card registration, actual leaves and employee shift calendar.</summary>
+''' <summary>eTimeTrackLite's controller script, custom log format, card registration, actual leaves and employee shift calendar.</summary>
 <Collection("Database")>
-Public Class Issue32DTests
+Public Class ControllerScriptAndEmployeeDialogTests
 
     <Fact>
     Public Sub ControllerScriptSendsEachTimeZoneWithItsOwnSlots()
