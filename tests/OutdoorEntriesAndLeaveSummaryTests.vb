@@ -2,9 +2,9 @@ Imports eTimeTrackLite
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>Issue 34, group G: 004's outdoor entries and leave summary screens.</summary>
+''' <summary>eTimeTrackLite's outdoor entries and leave summary screens.</summary>
 <Collection("Database")>
-Public Class Issue34GTests
+Public Class OutdoorEntriesAndLeaveSummaryTests
 
     ''' <summary>Asha (E1) and Bob (E2) of company 1, each with an outdoor entry of today.</summary>
     Private Shared Sub TwoEmployeesOut()

@@ -4,10 +4,10 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Microsoft.VisualBasic.FileIO
 
-''' <summary>Issue 32 (004, group C): recalculating ticked attendance logs, a shift type with no
+''' <summary>eTimeTrackLite: recalculating ticked attendance logs, a shift type with no
 ''' entries, and the attendance register's CSV export.</summary>
 <Collection("Database")>
-Public Class Issue32CTests
+Public Class AttLogsShiftTypeAndRegisterExportTests
 
     ' 2026-03-02 is a Monday.
     Private Shared ReadOnly Monday As New Date(2026, 3, 2)

@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>The attendance calculation's rules of issue 18: canteen punches, one punch one day, auto shift.</summary>
+''' <summary>The attendance calculation's rules for canteen punches, one punch one day, auto shift.</summary>
 <Collection("Database")>
-Public Class Issue18Tests
+Public Class CanteenNightAndAutoShiftRulesTests
 
     ' 2026-03-02 is a Monday.
     Private Shared ReadOnly Monday As New Date(2026, 3, 2)

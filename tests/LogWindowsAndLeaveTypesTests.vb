@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Windows of 004 that read columns the library did not give them, and the built-in leave types (issue 16).</summary>
+''' <summary>Windows of eTimeTrackLite that read columns the library did not give them, and the built-in leave types.</summary>
 <Collection("Database")>
-Public Class Issue16Tests
+Public Class LogWindowsAndLeaveTypesTests
 
     Private Shared Sub LogIn(ParamArray Permissions() As String)
         eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .IsAdmin = True, .AccessInvisible = True, .PermissionNameList = New List(Of String)(Permissions)}

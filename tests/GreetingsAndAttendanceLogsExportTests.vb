@@ -4,10 +4,9 @@ Imports eTimeTrackLiteLibrary
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Issue 16, items 4 to 7: greetings assigned and listed, the logs of another database, the
-''' Attendance Logs export; each through its form.</summary>
+''' <summary>Greetings assigned and listed, and the Attendance Logs export; each through its form.</summary>
 <Collection("Database")>
-Public Class Issue16bTests
+Public Class GreetingsAndAttendanceLogsExportTests
 
     ''' <summary>The administrator, two employees (codes in the devices E001 and E002, E002 a manager)
     ''' and one greeting.</summary>

@@ -4,7 +4,7 @@ Imports eTimeTrackLiteLibrary
 Imports Xunit
 
 <Collection("Database")>
-Public Class FoundationTests
+Public Class LoginAndDatabaseSettingsTests
 
     ' frmLogin keeps its trial file beside the program that runs it (here the test runner).
     Private Shared ReadOnly TrialFile As String = Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), "Random.dat")

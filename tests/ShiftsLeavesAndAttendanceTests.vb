@@ -4,14 +4,14 @@ Imports eTimeTrackLiteLibrary.Data.Common
 Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 
-''' <summary>Shifts, holidays, leaves, manual entries and the attendance calculation (issue 5).</summary>
+''' <summary>Shifts, holidays, leaves, manual entries and the attendance calculation.</summary>
 <Collection("Database")>
-Public Class Issue5Tests
+Public Class ShiftsLeavesAndAttendanceTests
 
     ' 2026-03-01 is a Sunday: Monday is the 2nd.
     Private Shared ReadOnly Monday As New Date(2026, 3, 2)
 
-    ''' <summary>The employee, category and device-log columns of issues 4 and 6 this area reads, where
+    ''' <summary>The employee, category and device-log columns this area reads, where
     ''' their tables are not in the schema yet; one employee (code in devices "7") of category 1 (grace
     ''' 10 minutes, Sunday off).</summary>
     Private Shared Function NewEmployee() As Integer

@@ -9,7 +9,7 @@ Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
 <Collection("Database")>
-Public Class Issue4Tests
+Public Class MastersAndAdministrationTests
 
     Private Shared Function NewEmployee(ByVal Code As String) As Employee
         Return New Employee With {.EmployeeCode = Code, .EmployeeName = "Name " & Code, .CompanyId = 1, .DepartmentId = 1, .CategoryId = 1, .Status = "Working", .DOJ = #1/2/2026#, .DOC = #1/2/2026#}
@@ -200,7 +200,7 @@ Public Class Issue4Tests
         End Using
     End Sub
 
-    ' == Second wave: jobs whose logic lives in the forms, and the members the other parts call
+    ' == Jobs whose logic lives in the forms, and the members the other parts call
 
     <Fact>
     Public Sub EmployeesAndLogsImportedFromAnotherDatabaseFile()
@@ -297,7 +297,7 @@ Public Class Issue4Tests
         End Using
     End Sub
 
-    ' == Third wave: backup, employee import and export through their forms
+    ' == Backup, employee import and export through their forms
 
     <Fact>
     Public Sub BackupWritesNumberedCopiesOfTheDatabase()
