@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>The visitor program (003): visitors, visits, vehicles, access cards and the report data.</summary>
+''' <summary>The visitor program (eVisitorTrack): visitors, visits, vehicles, access cards and the report data.</summary>
 <Collection("Database")>
-Public Class Issue11Tests
+Public Class VisitorProgramTests
 
     Private Shared Function NewVisitor(ByVal Name As String, Optional ByVal Company As String = "Acme") As Visitors
         Dim Visitor As New Visitors With {.VisitorName = Name, .VisitorCompany = Company, .VisitorType = "Guest"}

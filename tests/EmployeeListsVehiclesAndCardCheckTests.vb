@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports eTimeTrackLiteLibrary.Manage
 Imports Xunit
 
-''' <summary>Mends of issue 32 in the employee lists of 003 and 004 and in 003's vehicles and card check.</summary>
+''' <summary>The employee lists of eVisitorTrack and eTimeTrackLite, and eVisitorTrack's vehicles and card check.</summary>
 <Collection("Database")>
-Public Class Issue32B2Tests
+Public Class EmployeeListsVehiclesAndCardCheckTests
 
     ''' <summary>The employee codes of the grid, top down, after one click on the EmployeeCode header.</summary>
     Private Shared Function CodesAfterHeaderClick(ByVal Form As Form, ByVal Grid As DataGridView) As String()

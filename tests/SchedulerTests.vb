@@ -3,10 +3,10 @@ Imports System.Reflection
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>005 lorbeLia, the scheduler: its jobs through frmMain's own timer and handlers, its
+''' <summary>lorbeLia, the scheduler: its jobs through frmMain's own timer and handlers, its
 ''' settings in a copy of the program's App.config.</summary>
 <Collection("Database")>
-Public Class Issue12Tests
+Public Class SchedulerTests
 
     ''' <summary>A fresh database, a copy of the shipped App.config as the settings the scheduler reads,
     ''' an export folder, and the scheduler window loaded on them.</summary>

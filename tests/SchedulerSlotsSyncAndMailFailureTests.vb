@@ -3,10 +3,10 @@ Imports System.Reflection
 Imports eTimeTrackLiteLibrary
 Imports Xunit
 
-''' <summary>Issue 34, group F: 005 lorbeLia's saved attendance slots, its user sync and its employee
+''' <summary>The scheduler lorbeLia's saved attendance slots, its user sync and its employee
 ''' mails.</summary>
 <Collection("Database")>
-Public Class Issue34FTests
+Public Class SchedulerSlotsSyncAndMailFailureTests
 
     ''' <summary>A fresh database, a copy of the shipped App.config as the program's settings, and the
     ''' scheduler window on them (shown by the test).</summary>
