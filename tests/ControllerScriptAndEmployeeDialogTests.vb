@@ -43,7 +43,7 @@ Public Class ControllerScriptAndEmployeeDialogTests
             Form.txt_filepath.Text = Db.Folder
             Driver.Click(Form, "btn_Save_Click")
             Form.Close()
-            Assert.Equal("I|O", CStr(DatabaseConnection.ExecuteScalar("SELECT In_Dir_txtbox_Value || '|' || Out_Dir_txtbox_Value FROM LogRecordsFormatSettings")))
+            Assert.Equal("I|O", DatabaseConnection.ExecuteScalar("SELECT In_Dir_txtbox_Value || '|' || Out_Dir_txtbox_Value FROM LogRecordsFormatSettings"))
             Dim Reopened As New frmCustomFormatLogs
             Driver.Run(Reopened, Sub() Reopened.Show())
             Assert.Equal({"I", "O"}, {Reopened.drp_Format9.Text, Reopened.txt_OutDirSymbol9.Text})
@@ -70,7 +70,7 @@ Public Class ControllerScriptAndEmployeeDialogTests
             Driver.Click(Good, "btn_Save_Click")
             Assert.Equal({"Error|Please Enter Valid Card Number. It Should be a Number only", "Error|Please Enter Valid Card Number. It Should be a Number only",
                           "Success|RFID Card Number Registered Successfully."}, Driver.Shown.ToArray())
-            Assert.Equal("0012345", CStr(DatabaseConnection.ExecuteScalar("SELECT EmployeeRFIDNumber FROM Employees WHERE EmployeeId=@p0", Id)))
+            Assert.Equal("0012345", DatabaseConnection.ExecuteScalar("SELECT EmployeeRFIDNumber FROM Employees WHERE EmployeeId=@p0", Id))
         End Using
     End Sub
 

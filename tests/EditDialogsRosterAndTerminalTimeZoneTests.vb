@@ -54,7 +54,7 @@ Public Class EditDialogsRosterAndTerminalTimeZoneTests
             Form.DG_Day.Rows(0).Cells(1).Value = "2-A-B"
             Driver.Click(Form, "btn_Save_Click")
             Assert.Equal({"Success|Shift Rotation Master Added Successfully. "}, Driver.Shown.ToArray())
-            Assert.Equal("2|" & Split & "|0", CStr(DatabaseConnection.ExecuteScalar("SELECT ShiftId1 || '|' || ShiftId2 || '|' || ShiftId3 FROM ShiftRotationMasters")))
+            Assert.Equal("2|" & Split & "|0", DatabaseConnection.ExecuteScalar("SELECT ShiftId1 || '|' || ShiftId2 || '|' || ShiftId3 FROM ShiftRotationMasters"))
         End Using
     End Sub
 

@@ -70,7 +70,7 @@ Public Class MonthlyAndLogReportFilterTests
             Dim Filter As New frmReportFilterMonthlyCustomOT With {.ReportName = "Custom OT Report"}
             Dim Driver As FormDriver = RandomCheckMemoAndStatusReportTests.Generate(Filter, #3/4/2024#, #3/8/2024#, Sub() Filter.txt_NormalOTMultiplyValue.Text = "1.5.0")
             Assert.Equal({"Info|Please enter a valid number."}, Driver.Shown.ToArray())
-            Assert.Equal(0L, CLng(DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM CustomOTSettings")))
+            Assert.Equal(0L, DatabaseConnection.ExecuteScalar("SELECT COUNT(*) FROM CustomOTSettings"))
         End Using
     End Sub
 
