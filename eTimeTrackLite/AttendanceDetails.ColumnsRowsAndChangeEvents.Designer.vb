@@ -1,8 +1,9 @@
 Option Strict Off
 Option Explicit On
 
-' The members of the typed DataSet AttendanceDetails that none of the AttendanceDetails.*.Designer.vb
-' slices holds, written in the generator's style (the slices and this file build one class).
+' Members of the typed DataSet AttendanceDetails: the row-change delegates and event classes, column
+' properties of its tables, and the ReportDetails, LeaveSummary, MemoDetails and CanteenRecords rows
+' (with the other AttendanceDetails.*.Designer.vb files it builds one class).
 Partial Public Class AttendanceDetails
     Inherits Global.System.Data.DataSet
     
