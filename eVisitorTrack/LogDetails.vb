@@ -1,7 +1,7 @@
 ''' <summary>
-''' The part of the typed DataSet LogDetails that none of its slices (LogDetails.Designer.vb,
-''' .2 to .5) holds: the DataSet body with its four tables, the rest of ReportDetailsDataTable,
-''' VehicleLogRow, and the row-change event classes and delegates.
+''' The typed DataSet LogDetails' body with its four tables, the rest of ReportDetailsDataTable,
+''' VehicleLogRow, and the row-change event classes and delegates (the other built LogDetails.*.vb
+''' files hold the rest of the one class).
 ''' </summary>
 Partial Public Class LogDetails
 
