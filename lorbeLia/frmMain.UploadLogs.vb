@@ -16,7 +16,7 @@ Partial Public Class frmMain
         Dim idwYear, idwMonth, idwDay, idwDummy, idwHour, idwMinute, idwSecond, idwWorkcode, IDwVerifymode, Idwdevice_id, idwAttDirection, ID, sdwEnrollNumber As Integer
         Dim iGLCount As Integer
         Dim bIsConnected As Boolean
-        Dim ErrorCode As Integer
+        Dim DeviceIndex As Integer
         Dim bRealTime As Boolean = False
         Dim TFTDevice As Boolean
         Dim bContinue As Boolean = True
@@ -28,7 +28,7 @@ Partial Public Class frmMain
 
 
         Dim Updated As Integer = 0
-        ErrorCode = 0
+        DeviceIndex = 0
         bIsConnected = False
         LogieUser = New ArrayList
         LastLogDownloadDate = "1900-01-01"
@@ -38,30 +38,30 @@ Partial Public Class frmMain
         ErrObj = New Data.Common.ErrorObj
 
         'READING LOGS ARE HERE
-        While ErrorCode < eDataTransfer1.Length
+        While DeviceIndex < eDataTransfer1.Length
 
-            Dim devId As Integer = eDataTransfer1(ErrorCode).AccessibleName
-            Dim ipAddress As String = objDataView.Table.Rows(ErrorCode).Item("IpAddress").ToString
-            Dim ConnectionType As String = objDataView.Table.Rows(ErrorCode).Item("ConnectionType").ToString
-            Dim DeviceId As String = objDataView.Table.Rows(ErrorCode).Item("DeviceId").ToString
-            Dim DeviceActivationCode As String = objDataView.Table.Rows(ErrorCode).Item("DeviceActivationCode").ToString
-            Dim DeviceSName As String = objDataView.Table.Rows(ErrorCode).Item("DeviceSName").ToString
-            Dim SerialNumber As String = objDataView.Table.Rows(ErrorCode).Item("SerialNumber").ToString
+            Dim devId As Integer = eDataTransfer1(DeviceIndex).AccessibleName
+            Dim ipAddress As String = objDataView.Table.Rows(DeviceIndex).Item("IpAddress").ToString
+            Dim ConnectionType As String = objDataView.Table.Rows(DeviceIndex).Item("ConnectionType").ToString
+            Dim DeviceId As String = objDataView.Table.Rows(DeviceIndex).Item("DeviceId").ToString
+            Dim DeviceActivationCode As String = objDataView.Table.Rows(DeviceIndex).Item("DeviceActivationCode").ToString
+            Dim DeviceSName As String = objDataView.Table.Rows(DeviceIndex).Item("DeviceSName").ToString
+            Dim SerialNumber As String = objDataView.Table.Rows(DeviceIndex).Item("SerialNumber").ToString
 
             Try
                 If ConnectionType = "Tcp/IP" Then
-                    bIsConnected = CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Connect_Net(ipAddress, 4370)
+                    bIsConnected = CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).Connect_Net(ipAddress, 4370)
                     Dim ProductCode As String = ""
-                    CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).GetProductCode(1, ProductCode)
+                    CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).GetProductCode(1, ProductCode)
                     If bIsConnected = True And Trim(ProductCode) <> "x 2008" Then
-                        CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
+                        CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).Disconnect()
                         bIsConnected = False
-                        ErrorCode = ErrorCode + 1
+                        DeviceIndex = DeviceIndex + 1
                         Continue While
                     End If
-                    CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).RegEvent(1, 32767)
+                    CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).RegEvent(1, 32767)
                 Else
-                    bIsConnected = CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Connect_USB(1)
+                    bIsConnected = CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).Connect_USB(1)
                 End If
 
                 Application.DoEvents()
@@ -75,7 +75,7 @@ Partial Public Class frmMain
                     Dim serialNo As String = ""
                     Status = False
                     Dim res As String = ""
-                    CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).GetSerialNumber(1, serialNo)
+                    CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).GetSerialNumber(1, serialNo)
                     Dim MetaDatasourceTable As New DataTable("SourceTableName")
                     Call Manage.DeviceManagement.CreateMetaDatatableForDeviceActivationService(MetaDatasourceTable, serialNo, Main.ObjMasterSettings)
                     Call Manage.DeviceManagement.GetActualDeviceActivationCode(serialNo, originalActivationKey)
@@ -112,19 +112,19 @@ Partial Public Class frmMain
                     AddDeviceStatus(DeviceId, "online")
                     If Status = True Then                          'TRUE IF DEVICE IS VALID & ACTIVE
 
-                        If CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).GetDeviceStatus(1, 6, iGLCount) = True Then
+                        If CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).GetDeviceStatus(1, 6, iGLCount) = True Then
                             Dim bLog As Boolean = False
 
-                            bLog = CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).ReadAllGLogData(1)
-                            CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).RegEvent(1, 32767)
+                            bLog = CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).ReadAllGLogData(1)
+                            CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).RegEvent(1, 32767)
                             If bLog = True Then
                                 Dim DeviceLogUser As String = ""
                                 Dim bContinue1 As Boolean = True
                                 Dim iCount As Integer = 0
                                 Dim LastDeviceLogDate As String = "1900-01-01"
-                                TFTDevice = CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).IsTFTMachine(1)
+                                TFTDevice = CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).IsTFTMachine(1)
 
-                                Call Manage.DeviceManagement.GetLastLogDownloadDate(objDataView.Table.Rows(ErrorCode).Item("DeviceId").ToString, LastDeviceLogDate, ErrObj)
+                                Call Manage.DeviceManagement.GetLastLogDownloadDate(objDataView.Table.Rows(DeviceIndex).Item("DeviceId").ToString, LastDeviceLogDate, ErrObj)
 
 
                                 Dim asc = 0
@@ -134,11 +134,11 @@ Partial Public Class frmMain
                                     asc = asc + 1
                                     Try
                                         If TFTDevice Then
-                                            bContinue1 = CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).SSR_GetGeneralLogData(1, sdwEnrollNumber, ID, IDwVerifymode, idwYear, idwMonth, idwDay, idwHour, idwMinute, idwSecond, idwWorkcode)
+                                            bContinue1 = CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).SSR_GetGeneralLogData(1, sdwEnrollNumber, ID, IDwVerifymode, idwYear, idwMonth, idwDay, idwHour, idwMinute, idwSecond, idwWorkcode)
 
                                             DeviceLogUser = idwYear & "-" & idwMonth & "-" & idwDay & " " & idwHour & ":" & idwMinute & ":" & idwSecond
                                         Else
-                                            bContinue1 = CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).GetGeneralExtLogData(1, sdwEnrollNumber, ID, IDwVerifymode, idwYear, idwMonth, idwDay, idwHour, idwMinute, idwSecond, idwWorkcode, idwDummy)
+                                            bContinue1 = CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).GetGeneralExtLogData(1, sdwEnrollNumber, ID, IDwVerifymode, idwYear, idwMonth, idwDay, idwHour, idwMinute, idwSecond, idwWorkcode, idwDummy)
                                             DeviceLogUser = idwYear & "-" & idwMonth & "-" & idwDay & " " & idwHour & ":" & idwMinute & ":" & idwSecond
                                         End If
                                     Catch ex As Exception
@@ -233,19 +233,19 @@ Partial Public Class frmMain
                     End If
 
                 End If
-                CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
-                CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Dispose()
+                CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).Disconnect()
+                CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).Dispose()
             Catch ex As Exception
                 AddDeviceStatus(DeviceId, "W Device Error , " & ex.Message)
                 Try
-                    CType(eDataTransfer1.GetValue(ErrorCode), Axzkemkeeper.AxCZKEM).Disconnect()
+                    CType(eDataTransfer1.GetValue(DeviceIndex), Axzkemkeeper.AxCZKEM).Disconnect()
                 Catch exDisconnect As Exception
                 End Try
                 Application.DoEvents()
             End Try
 
 
-            ErrorCode = ErrorCode + 1
+            DeviceIndex = DeviceIndex + 1
 
 
         End While
