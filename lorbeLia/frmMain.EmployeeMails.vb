@@ -241,7 +241,7 @@ Partial Public Class frmMain
                     MessageBox.Show("Error in SendNotification: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
                 If SkippedCount > 0 Then
-                    MessageBox.Show(CStr(SkippedCount) & " notice(s) could not be built or sent: " & SkippedReason, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(SkippedCount & " notice(s) could not be built or sent: " & SkippedReason, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 
 
