@@ -12,7 +12,7 @@ Partial Public Class frmReportViewer
     Public objEmployeeList As ArrayList
     Dim ObjSourceDataset As DataSet
 
-#If False Then ' the fuller copies of these six members (minimum punch difference) are built from frmReportViewer.7.vb
+#If False Then ' the fuller copies of these six members (minimum punch difference) are built from frmReportViewer.WorkCodeAndCanteen.vb
     ''' <summary>
     ''' Builds one LogRecords row per work code and day on which the employee punched that code.
     ''' Nothing is added for an employee with no records in SourceDataset.Tables(0).
