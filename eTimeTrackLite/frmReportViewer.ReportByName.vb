@@ -4,9 +4,9 @@ Imports eTimeTrackLiteLibrary.Data.Master
 Imports Microsoft.Reporting.WinForms
 
 ''' <summary>
-''' What the frmReportViewer files call and none of them holds: the report chosen on Load by
-''' ReportName, the monthly generate step, the shared helpers (report details, dates, source data,
-''' showing the viewer) and the daily and log calculations.
+''' The report chosen on Load by ReportName, the monthly generate step, the shared helpers (report
+''' details, dates, source data, showing the viewer), the daily and log calculations, the summary,
+''' employee details and leave summary reports, and the fields the filter forms set for them.
 ''' </summary>
 Partial Public Class frmReportViewer
     Inherits System.Windows.Forms.Form
