@@ -1,10 +1,10 @@
-#If False Then ' the attribute stands on frmReportFilter3.2.Designer.vb
+#If False Then ' the attribute stands on frmReportFilter3.Layout.Designer.vb
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 #End If
 Partial Class frmReportFilter3
     Inherits System.Windows.Forms.Form
 
-#If False Then ' Dispose and InitializeComponent of this form are built from frmReportFilter3.2.Designer.vb
+#If False Then ' Dispose and InitializeComponent of this form are built from frmReportFilter3.Layout.Designer.vb
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
