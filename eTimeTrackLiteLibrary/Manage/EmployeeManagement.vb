@@ -270,7 +270,7 @@ Namespace Manage
                     ErrObj.Message = "Unknown employee field " & FieldName & "."
                     Exit Sub
                 End If
-                ' 003's screen names the extension and workplace as its grid shows them.
+                ' eVisitorTrack's screen names the extension and workplace as its grid shows them.
                 If FieldName = "ExtensionNo" OrElse FieldName = "WorkPlace" Then FieldName = "Employee" & FieldName
                 For Each EmployeeId As Object In EmployeeList
                     DatabaseConnection.ExecuteNonQuery("UPDATE Employees SET " & FieldName & "=@p0, LastModifiedBy=@p1 WHERE EmployeeId=@p2", Value, UserName, CInt(EmployeeId))

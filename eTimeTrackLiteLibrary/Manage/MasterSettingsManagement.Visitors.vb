@@ -1,7 +1,7 @@
 Imports eTimeTrackLiteLibrary.Data.Common
 
 Namespace Manage
-    ''' <summary>The folders of the visitor program's (003) photos and fingerprint images.</summary>
+    ''' <summary>The folders of eVisitorTrack's photos and fingerprint images.</summary>
     Partial Public Class MasterSettingsManagement
 
         Private Shared Sub UpdatePath(ByVal Column As String, ByVal Path As String, ByRef ErrObj As ErrorObj)

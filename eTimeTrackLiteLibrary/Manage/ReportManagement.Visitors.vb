@@ -1,7 +1,7 @@
 Imports eTimeTrackLiteLibrary.Data.Common
 
 Namespace Manage
-    ''' <summary>The report data of the visitor program (003): its members of ReportManagement.</summary>
+    ''' <summary>The report data of eVisitorTrack: its members of ReportManagement.</summary>
     Partial Public Class ReportManagement
 
         ''' <summary>The vehicle logs of the vehicle reports, in the data set's first table.</summary>
