@@ -22,6 +22,10 @@ Public Class frmExportSalaryStructure
         Dim Dateformat As String = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
         Condition = " EmployeeId>0 "
         Manage.SalaryStructureManagement.GetSalaryStructureListForExport(objDv, Condition, Main.objLoginUser.CompanyIdList, objError)
+        If objError.Message <> "" Then
+            MessageBox.Show(objError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         ' The header is written before any row. With no matching rows the file holds only the
         ' header and success is still shown.
