@@ -170,7 +170,7 @@ Public Class frmPayrollReportViewer
             Dim p1 As New ReportParameter("ShowLogo", ShowCompanyLogo)
             params.Add(p1)
 
-            If ReportName = "Generate Payslip" Then
+            If ReportName = "Generate Payslip" Or ReportName = "Generate Paysheet" Then
 
                 ' Report files are loaded from a Reports folder beside the executable. Each .rdlc
                 ' named here must be deployed there.

@@ -343,6 +343,7 @@ Public Class PayrollTests
 
     <Theory>
     <InlineData("Generate Payslip", "PayslipDetails", "NetSalaryInWords", "Eleven Thousand Eight Hundred Only")>
+    <InlineData("Generate Paysheet", "PayslipDetails", "NetSalaryInWords", "Eleven Thousand Eight Hundred Only")>
     <InlineData("Generate Payslip With Attendance Details", "PayslipDetails", "LOPDays", "1")>
     <InlineData("Monthly PF Report", "PayslipDetails", "EmployeeCode", "E1")>
     <InlineData("Loan Details Report", "LoanDetails", "LoanType", "Housing")>
@@ -357,6 +358,7 @@ Public Class PayrollTests
                 .FromDate = If(Table = "LoanDetails", "2000-01-01", Month1.ToString("yyyy-MM-dd")), .ToDate = Month1.AddMonths(1).AddDays(-1).ToString("yyyy-MM-dd")}
             Driver.Run(Viewer, Sub() Viewer.Show())
             Assert.Empty(Driver.Shown)
+            Assert.EndsWith(".rdlc", Viewer.rptViewer.LocalReport.ReportPath)
             Dim Source As Microsoft.Reporting.WinForms.ReportDataSource = Viewer.rptViewer.LocalReport.DataSources.Cast(Of Microsoft.Reporting.WinForms.ReportDataSource)().First(Function(d) d.Name = "PayrollDetails_" & Table)
             Assert.Equal(Value, CStr(CType(Source.Value, DataTable).Rows(0)(Column)))
             Viewer.Close()
