@@ -57,11 +57,11 @@ Public Class frmImportEmployeeLeaves
         Dim id As Integer
         myFileString = txt_Path.Text
         strDateFormat = CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
-        Dim str_lines() As String
-        str_lines = System.IO.File.ReadAllLines(myFileString)
-        Dim recordcount As Integer
-        recordcount = str_lines.Length - 1
         Try
+            Dim str_lines() As String
+            str_lines = System.IO.File.ReadAllLines(myFileString)
+            Dim recordcount As Integer
+            recordcount = str_lines.Length - 1
             Dim Version_Str As String
             Version_Str = Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE") & ""
             Dim OleDbProvider As String
@@ -161,8 +161,8 @@ Public Class frmImportEmployeeLeaves
                 lbl_DisplayError.Enabled = True
             End If
         Catch ex As Exception
-            ' Any exception, such as a missing sheet, a missing column or an empty header row,
-            ' ends up as this one message.
+            ' Any exception, such as a missing or locked file, a missing sheet, a missing column or
+            ' an empty header row, ends up as this one message.
             MessageBox.Show("Please check file format.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub

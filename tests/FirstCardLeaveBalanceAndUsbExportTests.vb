@@ -55,6 +55,17 @@ Public Class FirstCardLeaveBalanceAndUsbExportTests
     End Sub
 
     <Fact>
+    Public Sub LeaveImportOfAWorkbookMovedAwayAfterBrowsingShowsTheFormatMessage()
+        Using Db As New TestDatabase
+            LogIn()
+            Dim Form As New frmImportEmployeeLeaves, Driver As New FormDriver
+            Form.txt_Path.Text = Path.Combine(Db.Folder, "leaves.xls")
+            Driver.Click(Form, "btn_Import_Click")
+            Assert.Equal("Error|Please check file format.", Driver.Shown.Single())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LeaveSummaryCountsHalfDaysAndKeepsANameWithACommaInOneColumn()
         Using Db As New TestDatabase
             LogIn()
