@@ -15,6 +15,10 @@ Public Class frmExportEmployeeLeaveSummary
         Dim errObj As New eTimeTrackLiteLibrary.Data.Common.ErrorObj
         Dim dvLeaveType As New DataView
         eTimeTrackLiteLibrary.Manage.LeaveTypeManagement.GetLeaveTypeDetails(dvLeaveType, errObj)
+        If errObj.Message <> "" Then
+            MessageBox.Show(errObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         For Each drLeaveType As DataRow In dvLeaveType.Table.Rows
             lineOut = lineOut & "Leave Allowed-" & drLeaveType("LeaveTypeSName").ToString & seperator1
             lineOut = lineOut & "Leave Taken-" & drLeaveType("LeaveTypeSName").ToString & seperator1
@@ -25,6 +29,10 @@ Public Class frmExportEmployeeLeaveSummary
         dsLeaveDetails = New DataSet
 
         eTimeTrackLiteLibrary.Manage.EmployeeManagement.GetEmployeeDetailsForExport(dsLeaveDetails, Main.objLoginUser.CompanyIdList, Main.objLoginUser.AccessInvisible, errobj1)
+        If errobj1.Message <> "" Then
+            MessageBox.Show(errobj1.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         For Each dr As DataRow In dsLeaveDetails.Tables(0).Rows
             lineOut += vbCrLf
@@ -45,6 +53,10 @@ Public Class frmExportEmployeeLeaveSummary
                 leaveAllowed = drLeaveType("YearlyLimit")
                 ' This fetches only the current year's entries for this employee and leave type.
                 eTimeTrackLiteLibrary.Manage.LeaveEntryManagement.GetLeaveSummary(Now.Year, dv1, Main.objLoginUser.CompanyIdList, filterstring, Main.objLoginUser.AccessInvisible, errobj1)
+                If errobj1.Message <> "" Then
+                    MessageBox.Show(errobj1.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
                 For Each dr1 As DataRow In dv1.Table.Rows
                     ' DateDiff counts boundaries crossed, so 1 is added to include both ends. For
                     ' example, the 3rd to the 5th gives 2 + 1 = 3 days, and a HalfDay status then

@@ -82,6 +82,21 @@ Public Class FirstCardLeaveBalanceAndUsbExportTests
     End Sub
 
     <Fact>
+    Public Sub LeaveSummaryWhoseLeavesCannotBeReadShowsTheErrorAndWritesNoFile()
+        Using Db As New TestDatabase
+            LogIn()
+            TwoEmployees()
+            DatabaseConnection.ExecuteNonQuery("DROP TABLE LeaveEntries")
+            Dim Form As New frmExportEmployeeLeaveSummary, Driver As New FormDriver
+            Form.FBD.SelectedPath = Db.Folder
+            Form.txt_Path.Text = Db.Folder
+            Driver.Click(Form, "btn_Export_Click")
+            Assert.StartsWith("Error|", Driver.Shown.Single())
+            Assert.False(File.Exists(Path.Combine(Db.Folder, "LeaveSummary.csv")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UsbExportWithTwoBiometricTypesTicked()
         Using Db As New TestDatabase
             LogIn()
