@@ -55,6 +55,17 @@ Public Class FirstCardLeaveBalanceAndUsbExportTests
     End Sub
 
     <Fact>
+    Public Sub LeaveImportOfAWorkbookMovedAwayAfterBrowsingShowsTheFormatMessage()
+        Using Db As New TestDatabase
+            LogIn()
+            Dim Form As New frmImportEmployeeLeaves, Driver As New FormDriver
+            Form.txt_Path.Text = Path.Combine(Db.Folder, "leaves.xls")
+            Driver.Click(Form, "btn_Import_Click")
+            Assert.Equal("Error|Please check file format.", Driver.Shown.Single())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LeaveSummaryCountsHalfDaysAndKeepsANameWithACommaInOneColumn()
         Using Db As New TestDatabase
             LogIn()
@@ -67,6 +78,21 @@ Public Class FirstCardLeaveBalanceAndUsbExportTests
             Dim Lines As String() = File.ReadAllLines(Path.Combine(Db.Folder, "LeaveSummary.csv"))
             Assert.Equal("E1,""Asha, K"",0,0,0,0,0.5,-0.5,0,0,0,", Lines(1))
             Assert.Equal("E2,Bob,0,0,0,0,0,0,0,0,0,", Lines(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeaveSummaryWhoseLeavesCannotBeReadShowsTheErrorAndWritesNoFile()
+        Using Db As New TestDatabase
+            LogIn()
+            TwoEmployees()
+            DatabaseConnection.ExecuteNonQuery("DROP TABLE LeaveEntries")
+            Dim Form As New frmExportEmployeeLeaveSummary, Driver As New FormDriver
+            Form.FBD.SelectedPath = Db.Folder
+            Form.txt_Path.Text = Db.Folder
+            Driver.Click(Form, "btn_Export_Click")
+            Assert.StartsWith("Error|", Driver.Shown.Single())
+            Assert.False(File.Exists(Path.Combine(Db.Folder, "LeaveSummary.csv")))
         End Using
     End Sub
 
