@@ -37,9 +37,13 @@ Public Class frmVisitorDetails
         Dim ObjError As New Common.ErrorObj
 
 
-        ' This call writes the visitor row and is not guarded. The image and template saves below
-        ' run even when it failed, and its error is shown only afterwards.
+        ' This call writes the visitor row. When it fails its error is shown and nothing else is
+        ' saved, so no image is written under an id the row did not get.
         SaveVisitor(objVisitors, ObjError)
+        If Not ObjError.Message = "" Then
+            MessageBox.Show(ObjError.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
 
         ' The images are saved in place, so a failed write does not stop the others or the visitor

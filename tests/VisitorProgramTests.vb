@@ -54,6 +54,19 @@ Public Class VisitorProgramTests
     End Sub
 
     <Fact>
+    Public Sub RefusedAddOnTheVisitorFormWritesNoImages()
+        Using Db As New TestDatabase
+            eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings With {.VisitorPhotoPath = Db.Folder, .VisitorFingerPrintPath = Db.Folder}
+            Dim Form As New eVisitorTrack.frmVisitorDetails
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "frmVisitorDetails_Load")
+            Driver.Click(Form, "btn_Save_Click")
+            Assert.Equal({"Error|Please enter the Visitor Name."}, Driver.Shown)
+            Assert.Empty(IO.Directory.GetFiles(Db.Folder, "*.jpg"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ImportFormAddsGoodRowsAndReportsTheBadOne()
         Using Db As New TestDatabase
             Dim Csv As String = IO.Path.Combine(Db.Folder, "Visitors.csv")
