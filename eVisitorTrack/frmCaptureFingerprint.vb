@@ -73,6 +73,10 @@ Public Class frmCaptureFingerprint
             ' Both templates are saved together, so the slot not scanned here is passed with
             ' whatever value the caller set.
             Manage.VisitorManagement.SaveVisitorsFPtemplate(VisitorId, FpTemplate1, FpTemplate2, objErr)
+            If objErr.Message <> "" Then
+                MessageBox.Show(objErr.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             MessageBox.Show("Visitor FingerPrint Saved Successfully", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
             IsDirty = True
             Me.Close()

@@ -67,6 +67,20 @@ Public Class VisitorProgramTests
     End Sub
 
     <Fact>
+    Public Sub FailedFingerprintSaveIsNotShownAsSaved()
+        Using Db As New TestDatabase
+            Dim Visitor As Visitors = NewVisitor("Hal")
+            eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings With {.VisitorFingerPrintPath = Db.Folder}
+            DatabaseConnection.ExecuteNonQuery("CREATE TRIGGER KeepTemplates BEFORE UPDATE OF FpTemplate1 ON Visitors BEGIN SELECT RAISE(ABORT, 'Visitor is in use.'); END")
+            Dim Form As New eVisitorTrack.frmCaptureFingerprint With {.VisitorId = Visitor.VisitorId, .FingerPrintNo = 1, .FpTemplate1 = "T1"}
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "btn_save_Click")
+            Assert.StartsWith("Error|", Driver.Shown.Single())
+            Assert.False(Form.IsDirty)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ImportFormAddsGoodRowsAndReportsTheBadOne()
         Using Db As New TestDatabase
             Dim Csv As String = IO.Path.Combine(Db.Folder, "Visitors.csv")
