@@ -54,6 +54,33 @@ Public Class VisitorProgramTests
     End Sub
 
     <Fact>
+    Public Sub RefusedAddOnTheVisitorFormWritesNoImages()
+        Using Db As New TestDatabase
+            eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings With {.VisitorPhotoPath = Db.Folder, .VisitorFingerPrintPath = Db.Folder}
+            Dim Form As New eVisitorTrack.frmVisitorDetails
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "frmVisitorDetails_Load")
+            Driver.Click(Form, "btn_Save_Click")
+            Assert.Equal({"Error|Please enter the Visitor Name."}, Driver.Shown)
+            Assert.Empty(IO.Directory.GetFiles(Db.Folder, "*.jpg"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FailedFingerprintSaveIsNotShownAsSaved()
+        Using Db As New TestDatabase
+            Dim Visitor As Visitors = NewVisitor("Hal")
+            eVisitorTrack.Main.ObjMasterSettings = New Data.Admin.MasterSettings With {.VisitorFingerPrintPath = Db.Folder}
+            DatabaseConnection.ExecuteNonQuery("CREATE TRIGGER KeepTemplates BEFORE UPDATE OF FpTemplate1 ON Visitors BEGIN SELECT RAISE(ABORT, 'Visitor is in use.'); END")
+            Dim Form As New eVisitorTrack.frmCaptureFingerprint With {.VisitorId = Visitor.VisitorId, .FingerPrintNo = 1, .FpTemplate1 = "T1"}
+            Dim Driver As New FormDriver
+            Driver.Click(Form, "btn_save_Click")
+            Assert.StartsWith("Error|", Driver.Shown.Single())
+            Assert.False(Form.IsDirty)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ImportFormAddsGoodRowsAndReportsTheBadOne()
         Using Db As New TestDatabase
             Dim Csv As String = IO.Path.Combine(Db.Folder, "Visitors.csv")
