@@ -235,9 +235,9 @@ Partial Public Class frmReportViewer
                 End If
                 objNewRow(k + 1 & "d6") = ""
                 ' Shift precedence: an employee shift range covering the day, then a department
-                ' shift range. The department ranges are only consulted when the employee has
-                ' shift rows but not exactly one covers the day.
-                If ObjEmployeeShiftView.Count > 0 Then
+                ' shift range. The department ranges are consulted when no employee shift row,
+                ' or several, cover the day.
+                If ObjEmployeeShiftView.Count > 0 OrElse ObjDepartmentShiftView.Count > 0 Then
                     ObjTempView = New DataView(ObjEmployeeShiftView.ToTable, "FromDate<=#" & datevalue.ToString("yyyy-MM-dd") & "# and ToDate>=#" & datevalue.ToString("yyyy-MM-dd") & "#", "", DataViewRowState.CurrentRows)
                     If ObjTempView.Count = 1 Then
                         ShiftId = CInt(CStr(ObjTempView.Item(0)("ShiftId")))

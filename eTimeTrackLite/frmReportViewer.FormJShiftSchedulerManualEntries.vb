@@ -206,9 +206,9 @@ Partial Public Class frmReportViewer
                 End If
                 drow(CStr(fday + 1) & "d6") = ""
 
-                ' The department shift is consulted only when the employee has some EmployeeShift
-                ' rows but none, or several, cover this date.
-                If dvEmployeeShift.Count > 0 Then
+                ' The department shift is consulted when no EmployeeShift row, or several, cover
+                ' this date.
+                If dvEmployeeShift.Count > 0 OrElse dvDeptShift.Count > 0 Then
                     Dim expenditure = dvEmployeeShift.ToTable
 
                     Dim dvTempEmployeeShift As New DataView(expenditure, "FromDate<=#" & fDate.ToString("yyyy-MM-dd") & "# and ToDate>=#" & fDate.ToString("yyyy-MM-dd") & "#", "", DataViewRowState.CurrentRows)

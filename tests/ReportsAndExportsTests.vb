@@ -104,6 +104,16 @@ Public Class ReportsAndExportsTests
     End Sub
 
     <Fact>
+    Public Sub ShiftSchedulerFallsBackToTheDepartmentShift()
+        Using Db As New TestDatabase
+            MakeWeek()
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO CompanyDepartmentShifts (CompanyId, DepartmentId, ShiftId, FromDate, ToDate) VALUES (1,1,2,'2024-03-01','2024-03-31')")
+            Dim Roster As DataTable = Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Employee Shift Scheduler"}), "EmployeeAttendance")
+            Assert.Equal("GS", Row(Roster, "E1")("1d6"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FormJMusterRollAndCustomOTHoldEachEmployee()
         Using Db As New TestDatabase
             MakeWeek()
