@@ -17,9 +17,8 @@ Partial Public Class frmReportViewer
         Dim FileName As String
         Dim BuilderString As String
         Dim Count As Integer
-        ' File number 1 is opened in Output mode, which replaces any earlier file of this name.
-        ' The name is relative to the current directory, while the file opened at the end is
-        ' looked up in the application directory, so both must be the same folder.
+        ' File number 1 is opened in Output mode, which replaces any earlier file of this name,
+        ' in the application directory, where the file opened at the end is looked up too.
         FileOpen(1, My.Application.Info.DirectoryPath & "\MonthlySummaryDetails.csv", OpenMode.Output)
         Count = 0
         Dim objDateFormat As eTimeTrackLiteLibrary.Utilities.DateFormat = New eTimeTrackLiteLibrary.Utilities.DateFormat()

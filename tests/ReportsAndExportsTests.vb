@@ -94,7 +94,13 @@ Public Class ReportsAndExportsTests
         Using Db As New TestDatabase
             MakeWeek()
             Dim Export As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-            Generate(Export, Sub() Export.drp_ReportType.SelectedItem = "CSV Export")
+            Dim Here As String = Directory.GetCurrentDirectory()
+            Directory.SetCurrentDirectory(Path.GetTempPath())
+            Try
+                Generate(Export, Sub() Export.drp_ReportType.SelectedItem = "CSV Export")
+            Finally
+                Directory.SetCurrentDirectory(Here)
+            End Try
             Dim Written As String = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "MonthlySummaryDetails.csv")
             Dim Lines() As String = File.ReadAllLines(Written)
             File.Delete(Written)
