@@ -94,12 +94,28 @@ Public Class ReportsAndExportsTests
         Using Db As New TestDatabase
             MakeWeek()
             Dim Export As New frmReportFilterMonthlyandYearly With {.ReportName = "Monthly Status Report"}
-            Generate(Export, Sub() Export.drp_ReportType.SelectedItem = "CSV Export")
+            Dim Here As String = Directory.GetCurrentDirectory()
+            Directory.SetCurrentDirectory(Path.GetTempPath())
+            Try
+                Generate(Export, Sub() Export.drp_ReportType.SelectedItem = "CSV Export")
+            Finally
+                Directory.SetCurrentDirectory(Here)
+            End Try
             Dim Written As String = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "MonthlySummaryDetails.csv")
             Dim Lines() As String = File.ReadAllLines(Written)
             File.Delete(Written)
             Assert.StartsWith("Employee Code ,Present Days,Absent Days", Lines(0))
             Assert.StartsWith("E1,2,3,", Lines(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShiftSchedulerFallsBackToTheDepartmentShift()
+        Using Db As New TestDatabase
+            MakeWeek()
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO CompanyDepartmentShifts (CompanyId, DepartmentId, ShiftId, FromDate, ToDate) VALUES (1,1,2,'2024-03-01','2024-03-31')")
+            Dim Roster As DataTable = Report(Generate(New frmReportFilterMonthlyandYearly With {.ReportName = "Employee Shift Scheduler"}), "EmployeeAttendance")
+            Assert.Equal("GS", Row(Roster, "E1")("1d6"))
         End Using
     End Sub
 
