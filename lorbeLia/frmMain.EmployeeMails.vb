@@ -14,8 +14,9 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Recalculates attendance from Fromdate through today, then mails each employee a notice per
     ''' flagged day. IsAbsent picks absence notices; otherwise late-coming or early-going notices.
+    ''' Returns False when a step stopped on an error or a notice could not be built or sent.
     ''' </summary>
-    Private Sub SendNotificationEmployee(ByVal IsAbsent As Boolean, ByVal Fromdate As String)
+    Private Function SendNotificationEmployee(ByVal IsAbsent As Boolean, ByVal Fromdate As String) As Boolean
         Dim FromDt As Date
         Dim ToDt As Date
         Dim FromDtString As String
@@ -51,12 +52,15 @@ Partial Public Class frmMain
         Dim Ds As DataSet = Nothing
 
         Dim FilterExpression As String = GenerateFilterExpression(CompanyNameList, DepartmentNameList)
+        ' Absences are reported from the day before Fromdate, the last run's day, which was not
+        ' over at that run, so that day is recalculated too.
+        If IsAbsent Then Fromdate = DateAdd(DateInterval.Day, -1, CDate(Fromdate)).ToString("yyyy-MM-dd")
         ' Existing logs in the date range are deleted before recalculation. If this step reports
         ' an error, nothing is recalculated and no mail is sent.
         CalculateAttendenceManagement.DeleteAttendanceLogByFilter(objLoginUser.CompanyIdList, FilterExpression, CType(Fromdate, Date), CType(ToDtString, Date), err)
         If err.Message <> "" Then
             System.Windows.Forms.MessageBox.Show("Error: " & err.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return
+            Return False
         End If
         Dim ErrorString As String = ""
         While count < EmployeeIdList.Count
@@ -65,7 +69,7 @@ Partial Public Class frmMain
             ErrorString = CalculateAttendenceManagement.CalculateEmployeeAttendance(CInt(EmployeeIdList(count)), CDate(Fromdate), CDate(ToDtString), Ds, "EmployeeId>0", True, False)
             If ErrorString <> "" Then
                 System.Windows.Forms.MessageBox.Show("Error in SendNotification: " & ErrorString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Return
+                Return False
             End If
             Dim tmpEmployee As New Employee
             tmpEmployee.EmployeeId = CInt(EmployeeIdList(count))
@@ -101,9 +105,8 @@ Partial Public Class frmMain
         err = New ErrorObj
         Dim DsAttendence As New DataView
         If IsAbsent Then
-            ' Absent mode moves the window back one day, so it runs from the day before Fromdate
-            ' through yesterday. Today is never reported as absent.
-            Fromdate = DateAdd(DateInterval.Day, -1, CDate(Fromdate)).ToString("yyyy-MM-dd")
+            ' Absent mode runs from Fromdate, moved back one day above, through yesterday. Today is
+            ' never reported as absent.
             ToDtString = DateAdd(DateInterval.Day, -1, Now).ToString("yyyy-MM-dd")
             FromDt = CDate(Fromdate)
             ToDt = CDate(ToDtString)
@@ -126,6 +129,7 @@ Partial Public Class frmMain
         Dim SkippedReason As String = ""
         If err.Message <> "" Then
             MessageBox.Show(err.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
         Else
             If DsAttendence.Count > 0 Then
                 Try
@@ -239,16 +243,18 @@ Partial Public Class frmMain
                     End While
                 Catch ex As Exception
                     MessageBox.Show("Error in SendNotification: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
                 End Try
                 If SkippedCount > 0 Then
                     MessageBox.Show(SkippedCount & " notice(s) could not be built or sent: " & SkippedReason, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return False
                 End If
 
 
             End If
         End If
-
-    End Sub
+        Return True
+    End Function
 
     Private Sub lnkSendLateEarlyEmailEmployee_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSendLateEarlyEmailEmployee.LinkClicked
         Dim fdp As New frmDatePicker

@@ -42,14 +42,13 @@ Partial Public Class frmMain
         ' characters as yyyy-MM-dd, then add one day. A last run on day 5 at 06:30 gives a start
         ' of day 6. Text that does not begin with a date makes CDate throw.
         Dim l_Fromdate As String = DateAdd(DateInterval.Day, 1, CDate(Mid(lnkSendLateEarlyEmailEmployee.Text.Replace("Last Run:", ""), 1, 10))).ToString("yyyy-MM-dd")
-        SendNotificationEmployee(False, l_Fromdate)
-        Return True
+        Return SendNotificationEmployee(False, l_Fromdate)
     End Function
 
     Private Sub SendAbsentEmailNotification()
         SendAbsentEmailNotificationRunning = True
-        ' SyncSendAbsentEmail always returns True, so the last-run date is stamped even when
-        ' SendNotification stopped early on an error.
+        ' SyncSendAbsentEmail returns False when SendNotification stopped on an error or a send
+        ' failed, and the last-run date is then kept.
         If SyncSendAbsentEmail() Then
             UpdateSendAbsentEmailFlag()
         End If
@@ -73,8 +72,7 @@ Partial Public Class frmMain
 
     Public Function SyncSendAbsentEmail() As Boolean
         Dim l_Fromdate As String = DateAdd(DateInterval.Day, 1, CDate(Mid(lnkSendAbsentEmail.Text.Replace("Last Run:", ""), 1, 10))).ToString("yyyy-MM-dd")
-        SendNotification(True, l_Fromdate)
-        Return True
+        Return SendNotification(True, l_Fromdate)
     End Function
 
     Private Sub SendEmployeeAbsentEmailNotification()
@@ -102,8 +100,7 @@ Partial Public Class frmMain
 
     Public Function SyncEmployeeSendAbsentEmail() As Boolean
         Dim l_Fromdate As String = DateAdd(DateInterval.Day, 1, CDate(Mid(lnkSendAbsentEmailEmployee.Text.Replace("Last Run:", ""), 1, 10))).ToString("yyyy-MM-dd")
-        SendNotificationEmployee(True, l_Fromdate)
-        Return True
+        Return SendNotificationEmployee(True, l_Fromdate)
     End Function
 
 #End Region
@@ -313,7 +310,7 @@ Partial Public Class frmMain
         End If
         Return strCondition
     End Function
-    Private Sub SendNotification(ByVal IsAbsent As Boolean, ByVal Fromdate As String)
+    Private Function SendNotification(ByVal IsAbsent As Boolean, ByVal Fromdate As String) As Boolean
         ' l_Todate is yesterday and ToTodate is today. Recalculation runs up to ToTodate, and the
         ' report end is reset further down.
         Dim l_Todate As String = DateAdd(DateInterval.Day, -1, Now()).ToString("yyyy-MM-dd")
@@ -347,12 +344,15 @@ Partial Public Class frmMain
         Dim l_DataSet As DataSet = Nothing
         Dim FilterExp As String
         FilterExp = GenerateFilterExpression(arrCompanyList, arrDepartmentList)
+        ' Absences are reported from the day before Fromdate, the last run's day, which was not
+        ' over at that run, so that day is recalculated too.
+        If (IsAbsent = True) Then Fromdate = DateAdd(DateInterval.Day, -1, CDate(Fromdate)).ToString("yyyy-MM-dd")
         ' The old attendance logs for the range are deleted before each employee is recalculated.
         ' Keep this order, or the recalculation runs against stale rows.
         Manage.CalculateAttendenceManagement.DeleteAttendanceLogByFilter(Main.objLoginUser.CompanyIdList, FilterExp, CDate(Fromdate), CDate(ToTodate), l_ErrorObj)
         If (l_ErrorObj.Message <> "") Then
             MessageBox.Show("Error: " & l_ErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
+            Return False
         End If
         While (i < arrEmployees.Count)
             Dim CalcMessage As String = ""
@@ -363,7 +363,7 @@ Partial Public Class frmMain
 
             If CalcMessage <> "" Then
                 MessageBox.Show("Error in SendNotification: " & CalcMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Return
+                Return False
             End If
 
             'Get Department & Company of the employee
@@ -400,10 +400,9 @@ Partial Public Class frmMain
         l_ErrorObj = New Common.ErrorObj
         Dim l_DataView As New DataView
         If (IsAbsent = True) Then
-            ' For absences the start moves back one day and the end stops at yesterday, so today's
-            ' unfinished day is never reported. After a last run on day 5, a run on day 6
-            ' recalculates from day 6 but reports day 5 only.
-            Fromdate = DateAdd(DateInterval.Day, -1, CDate(Fromdate)).ToString("yyyy-MM-dd")
+            ' For absences the start was moved back one day above and the end stops at yesterday,
+            ' so today's unfinished day is never reported. After a last run on day 5, a run on
+            ' day 6 recalculates from day 5 and reports day 5 only.
             l_Todate = DateAdd(DateInterval.Day, -1, Now()).ToString("yyyy-MM-dd")
             Manage.AttendenceManagement.GetEmployeeAttendenceDetails(CDate(Fromdate), CDate(l_Todate), l_DataView, Main.objLoginUser.CompanyIdList, "EmployeeId>0 and Absent>0", Main.objLoginUser.AccessInvisible, l_ErrorObj)
         Else
@@ -414,11 +413,11 @@ Partial Public Class frmMain
         End If
         If (l_ErrorObj.Message <> "") Then
             MessageBox.Show(l_ErrorObj.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
+            Return False
         End If
         ' No matching rows means no mail at all, and the method exits quietly.
         If (l_DataView.Count <= 0) Then
-            Exit Sub
+            Return True
         End If
 
         Dim m As Integer = 0
@@ -511,18 +510,20 @@ Partial Public Class frmMain
                                     If IsAbsent = True Then
                                         Try
                                             Dim szMessage As String = MailManagement.Sendmail(szMailId, "Absentees Notification", szMessageBody, True, False)
-                                            If szMessage <> "" Then MessageBox.Show("Error in SendNotification: " + szMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                            If szMessage <> "" Then MessageBox.Show("Error in SendNotification: " + szMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) : l_ErrorObj.Message = szMessage
                                         Catch ex As Exception
                                             ' A failed send skips that pair for this date with no
-                                            ' retry. The last-run date is still advanced by the
-                                            ' caller.
+                                            ' retry. The error is kept, so the caller keeps the
+                                            ' last-run date.
+                                            l_ErrorObj.Message = ex.Message
                                             Continue For
                                         End Try
                                     Else
                                         Try
                                             Dim szMessage As String = MailManagement.Sendmail(szMailId, "Early Going/Late Coming Notification", szMessageBody, True, False)
-                                            If szMessage <> "" Then MessageBox.Show("Error in SendNotification: " + szMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                            If szMessage <> "" Then MessageBox.Show("Error in SendNotification: " + szMessage, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) : l_ErrorObj.Message = szMessage
                                         Catch ex As Exception
+                                            l_ErrorObj.Message = ex.Message
                                             Continue For
                                         End Try
 
@@ -539,8 +540,8 @@ Partial Public Class frmMain
 
             Next
         Next
-
-    End Sub
+        Return l_ErrorObj.Message = ""
+    End Function
     Private Sub drp_SyncUserInfoHour_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drp_SyncUserInfoHour.SelectedIndexChanged
         SaveSettings()
     End Sub

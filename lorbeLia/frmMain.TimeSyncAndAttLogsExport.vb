@@ -397,8 +397,7 @@ Partial Public Class frmMain
     Public Function SyncSendLateEarlyEmail() As Boolean
         Dim strAttendanceStartDate As String
         strAttendanceStartDate = DateAdd(DateInterval.Day, 1, CDate(Mid(lnkSendLateEarlyEmail.Text.Replace("Last Run:", ""), 1, 10))).ToString("yyyy-MM-dd")
-        SendNotification(False, strAttendanceStartDate)
-        Return True
+        Return SendNotification(False, strAttendanceStartDate)
     End Function
     Private Sub SendEmployeeLateEarlyEmailNotification()
         Me.SendEmployeeLateEarlyEmailNotificationRunning = True

@@ -28,11 +28,11 @@ Public Class SchedulerSlotsSyncAndMailFailureTests
         End Sub
 
         ''' <summary>One tick of tmrMain; waits, answering the windows the job opens, until it stamps its link.</summary>
-        Public Sub Tick(ByVal Link As LinkLabel)
+        Public Sub Tick(ByVal Link As LinkLabel, Optional ByVal Seconds As Integer = 30)
             Dim Before As String = Link.Text
             Driver.Run(Form, Sub()
                                  Form.GetType().GetMethod("tmrMain_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {Form, EventArgs.Empty})
-                                 Dim Until As Date = Now.AddSeconds(30)
+                                 Dim Until As Date = Now.AddSeconds(Seconds)
                                  While Link.Text = Before AndAlso Now < Until
                                      Application.DoEvents()
                                      Threading.Thread.Sleep(20)
@@ -83,7 +83,8 @@ Public Class SchedulerSlotsSyncAndMailFailureTests
         End Using
     End Sub
 
-    ''' <summary>The employee absent mail, with no mail server listening: the user is told.</summary>
+    ''' <summary>The employee absent mail, with no mail server listening: the user is told, and the
+    ''' last run stays, so the next run sends the notices again.</summary>
     <Fact>
     Public Sub EmployeeMailTheServerRefusesIsReported()
         Using S As New Scheduler
@@ -91,11 +92,31 @@ Public Class SchedulerSlotsSyncAndMailFailureTests
             DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ, Email) VALUES ('E-9','Vijay','9',1,'2020-01-01','vijay@example.com')")
             S.Form.Show()
             S.Form.lnkSendAbsentEmail.Text = "Last Run:" & Today.ToString("yyyy-MM-dd") & " 00:00"
-            S.Form.lnkSendAbsentEmailEmployee.Text = "Last Run:" & Today.AddDays(-2).ToString("yyyy-MM-dd") & " 00:00"
+            Dim LastRun As String = "Last Run:" & Today.AddDays(-2).ToString("yyyy-MM-dd") & " 00:00"
+            S.Form.lnkSendAbsentEmailEmployee.Text = LastRun
             S.Form.chk_AbsentMailToEmp.Checked = True
-            S.Tick(S.Form.lnkSendAbsentEmailEmployee)
+            S.Tick(S.Form.lnkSendAbsentEmailEmployee, 10)
             Assert.StartsWith("Error|", S.Driver.Shown.Single())
             Assert.Contains("notice(s) could not be built or sent", S.Driver.Shown.Single())
+            Assert.Equal(LastRun, S.Form.lnkSendAbsentEmailEmployee.Text)
+        End Using
+    End Sub
+
+    ''' <summary>The department heads' absent mail, with no mail server listening: the user is told,
+    ''' and the last run stays.</summary>
+    <Fact>
+    Public Sub HeadsAbsentMailTheServerRefusesKeepsTheLastRun()
+        Using S As New Scheduler
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO MailDetails (SMTPHost, Port, email) VALUES ('127.0.0.1', @p0, 'scheduler@example.com')", FreePort())
+            Dim Head As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ, Email, IsRecieveNotification) VALUES ('E-1','Ravi','1',1,'2020-01-01','ravi@example.com',1)")
+            DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeeDepartments (EmployeeId, DepartmentId) VALUES (@p0, 1)", Head)
+            S.Form.Show()
+            Dim LastRun As String = "Last Run:" & Today.AddDays(-1).ToString("yyyy-MM-dd") & " 00:00"
+            S.Form.lnkSendAbsentEmail.Text = LastRun
+            S.Form.Chk_SendAbsentNotification.Checked = True
+            S.Tick(S.Form.lnkSendAbsentEmail, 10)
+            Assert.StartsWith("Error|Error in SendNotification: ", S.Driver.Shown.Single())
+            Assert.Equal(LastRun, S.Form.lnkSendAbsentEmail.Text)
         End Using
     End Sub
 End Class

@@ -162,6 +162,38 @@ Public Class SchedulerTests
         End Using
     End Sub
 
+    ''' <summary>The heads' absent mail after a run early yesterday, which calculated yesterday before the
+    ''' day's punches came in: yesterday is calculated again from them before it is reported.</summary>
+    <Fact>
+    Public Sub HeadsAbsentMailReportsTheDayOfTheLastRunFromItsPunches()
+        Using S As New Scheduler
+            Dim Sink As Process = Nothing
+            Dim Port As Integer = StartLocal(S.Db.Folder, "/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:{0}", Sink)
+            Dim Day As Date = Today.AddDays(-1)
+            Try
+                DatabaseConnection.ExecuteNonQuery("INSERT INTO MailDetails (SMTPHost, Port, email) VALUES ('127.0.0.1', @p0, 'scheduler@example.com')", Port)
+                Dim Head As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ, Email, IsRecieveNotification) VALUES ('E-1','Ravi','1',1,'2020-01-01','ravi@example.com',1)")
+                DatabaseConnection.ExecuteNonQuery("INSERT INTO EmployeeDepartments (EmployeeId, DepartmentId) VALUES (@p0, 1)", Head)
+                Dim Employee As Integer = DatabaseConnection.Insert("INSERT INTO Employees (EmployeeCode, EmployeeName, DeviceCode, CompanyId, DOJ) VALUES ('E-7','Asha','7',1,'2020-01-01')")
+                For Each Id As Integer In {Head, Employee}
+                    Manage.CalculateAttendenceManagement.CalculateEmployeeAttendance(Id, Day, Day, Nothing, "EmployeeId>0", True, False)
+                Next
+                DatabaseConnection.Insert("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (3,'7',@p0,'in')", Day.AddHours(9))
+                DatabaseConnection.Insert("INSERT INTO DeviceLogs (DeviceId, UserId, LogDate, Direction) VALUES (3,'7',@p0,'out')", Day.AddHours(18))
+                S.Form.lnkSendAbsentEmail.Text = "Last Run:" & Day.ToString("yyyy-MM-dd") & " 06:00"
+                S.Form.Chk_SendAbsentNotification.Checked = True
+                Assert.True(S.Tick(S.Form.lnkSendAbsentEmail))
+            Finally
+                Threading.Thread.Sleep(500)
+                Sink.Kill()
+            End Try
+            Dim Received As String = DecodeBodies(Sink.StandardOutput.ReadToEnd())
+            Assert.Contains("Attendance date : " & Day.ToString("dd-MMM-yyyy") & "</div>", Received)
+            Assert.Contains("E-1", Received)
+            Assert.DoesNotContain("E-7", Received)
+        End Using
+    End Sub
+
     ''' <summary>With FTP upload set, the device-log job's day file reaches the FTP server's folder.</summary>
     <Fact>
     Public Sub DeviceLogsFileIsUploadedToTheFtpServer()
