@@ -245,7 +245,8 @@ Public Class frmDoorDetails
     End Sub
     ''' <summary>
     ''' Sensor types are plain string items and are saved and matched by their text. The Load
-    ''' handler and SelectedIndexChanged compare against "None".
+    ''' handler and SelectedIndexChanged compare against "None". Their index (0 None, 1 Normal
+    ''' Open, 2 Normal Close) is the sensor type sent to the device.
     ''' </summary>
     Private Sub LoadSensorType()
         Dim datas() As String = New String() {"None", "Normal Open", "Normal Close"}
@@ -336,39 +337,39 @@ Public Class frmDoorDetails
                 ' Every door gets the same values from this form.
                 x = CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).DoorCount
                 If (x = 1) Then
-                    DoorCommand = DoorCommand + "option set Door1SensorType=" & drp_DoorSensorType.SelectedValue & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
+                    DoorCommand = DoorCommand + "option set Door1SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door1Detectortime=" & txt_DoorStatusDelay.Text & ",Door1CloseAndLock=" & DoorCloseAndLock & ",Door1VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door1ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door1KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader1WGType=1" & ",Door1Intertime=" & txt_PunchInterval.Text & ",Door1ReaderType=0," & "Door1ForcePassWord=" & txt_DuressPassword.Text & _
                     ",Door1SupperPassWord=" & txt_EmergencyPassword.Text & "','" & CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).ControllerId & ";"
                 ElseIf (x = 2) Then
-                    DoorCommand = DoorCommand + "option set Door1SensorType=" & drp_DoorSensorType.SelectedValue & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
+                    DoorCommand = DoorCommand + "option set Door1SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
                       ",Door1Detectortime=" & txt_DoorStatusDelay.Text & ",Door1CloseAndLock=" & DoorCloseAndLock & ",Door1VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door1ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door1KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader1WGType=1" & ",Door1Intertime=" & txt_PunchInterval.Text & ",Door1ReaderType=0," & "Door1ForcePassWord=" & txt_DuressPassword.Text & _
                     ",Door1SupperPassWord=" & txt_EmergencyPassword.Text & "','" & CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).ControllerId & _
-                    ";option set Door2SensorType=" & drp_DoorSensorType.SelectedValue & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
+                    ";option set Door2SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door2Detectortime=" & txt_DoorStatusDelay.Text & ",Door2CloseAndLock=" & DoorCloseAndLock & ",Door2VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door2ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door2KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader2WGType=1" & ",Door2Intertime=" & txt_PunchInterval.Text & ",Door2ReaderType=0," & "Door2ForcePassWord=" & txt_DuressPassword.Text & _
                      ",Door2SupperPassWord=" & txt_EmergencyPassword.Text & "','" & CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).ControllerId & ";"
                 Else
-                    DoorCommand = DoorCommand + "option set Door1SensorType=" & drp_DoorSensorType.SelectedValue & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
+                    DoorCommand = DoorCommand + "option set Door1SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door1Detectortime=" & txt_DoorStatusDelay.Text & ",Door1CloseAndLock=" & DoorCloseAndLock & ",Door1VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door1ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door1KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader1WGType=1" & ",Door1Intertime=" & txt_PunchInterval.Text & ",Door1ReaderType=0," & "Door1ForcePassWord=" & txt_DuressPassword.Text & _
                     ",Door1SupperPassWord=" & txt_EmergencyPassword.Text & "','" & CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).ControllerId & _
-                    ";option set Door2SensorType=" & drp_DoorSensorType.SelectedValue & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
+                    ";option set Door2SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door2Detectortime=" & txt_DoorStatusDelay.Text & ",Door2CloseAndLock=" & DoorCloseAndLock & ",Door2VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door2ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door2KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader2WGType=1" & ",Door2Intertime=" & txt_PunchInterval.Text & ",Door2ReaderType=0," & "Door2ForcePassWord=" & txt_DuressPassword.Text & _
                      ",Door2SupperPassWord=" & txt_EmergencyPassword.Text & "','" & CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).ControllerId & _
-                    ";option set Door3SensorType=" & drp_DoorSensorType.SelectedValue & ",Door3Drivertime=" & txt_LockDriveDuration.Text & _
+                    ";option set Door3SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door3Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door3Detectortime=" & txt_DoorStatusDelay.Text & ",Door3CloseAndLock=" & DoorCloseAndLock & ",Door3VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door3ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door3KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader3WGType=1" & ",Door3Intertime=" & txt_PunchInterval.Text & ",Door3ReaderType=0," & "Door3ForcePassWord=" & txt_DuressPassword.Text & _
                     ",Door3SupperPassWord=" & txt_EmergencyPassword.Text & "','" & CType(ControllerList(y), eTimeTrackLiteLibrary.Data.Master.Controller).ControllerId & _
-                   ";option set Door4SensorType=" & drp_DoorSensorType.SelectedValue & ",Door4Drivertime=" & txt_LockDriveDuration.Text & _
+                   ";option set Door4SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door4Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door4Detectortime=" & txt_DoorStatusDelay.Text & ",Door4CloseAndLock=" & DoorCloseAndLock & ",Door4VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door4ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door4KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader4WGType=1" & ",Door4Intertime=" & txt_PunchInterval.Text & ",Door4ReaderType=0," & "Door4ForcePassWord=" & txt_DuressPassword.Text & _
@@ -377,12 +378,12 @@ Public Class frmDoorDetails
                 y = y + 1
             End While
         ElseIf (chk_CurrentPanel.Checked = True) Then
-            DoorCommand = "option set Door1SensorType=" & drp_DoorSensorType.SelectedValue & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
+            DoorCommand = "option set Door1SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
              ",Door1Detectortime=" & txt_DoorStatusDelay.Text & ",Door1CloseAndLock=" & DoorCloseAndLock & ",Door1VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door1ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door1KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader1WGType=1" & ",Door1Intertime=" & txt_PunchInterval.Text & ",Door1ReaderType=0," & "Door1ForcePassWord=" & txt_DuressPassword.Text & _
                     ",Door1SupperPassWord=" & txt_EmergencyPassword.Text & ";" & _
-            "option set Door2SensorType=" & drp_DoorSensorType.SelectedValue & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
+            "option set Door2SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
             ",Door2Detectortime=" & txt_DoorStatusDelay.Text & ",Door2CloseAndLock=" & DoorCloseAndLock & ",Door2VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door2ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door2KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader2WGType=1" & ",Door2Intertime=" & txt_PunchInterval.Text & ",Door2ReaderType=0," & "Door2ForcePassWord=" & txt_DuressPassword.Text & _
@@ -393,25 +394,25 @@ Public Class frmDoorDetails
             ' "3", lock drive 5 and punch interval 2, the text starts "option set
             ' Door3SensorType=" and contains "Door3Drivertime=5" and "Door3Intertime=2".
             If DoorNo = 1 Then
-                DoorCommand = "option set Door1SensorType=" & drp_DoorSensorType.SelectedValue & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
+                DoorCommand = "option set Door1SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door1Drivertime=" & txt_LockDriveDuration.Text & _
                     ",Door1Detectortime=" & txt_DoorStatusDelay.Text & ",Door1CloseAndLock=" & DoorCloseAndLock & ",Door1VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door1ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door1KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader1WGType=1" & ",Door1Intertime=" & txt_PunchInterval.Text & ",Door1ReaderType=0," & "Door1ForcePassWord=" & txt_DuressPassword.Text & _
                      ",Door1SupperPassWord=" & txt_EmergencyPassword.Text & ";"
             ElseIf DoorNo = 2 Then
-                DoorCommand = "option set Door2SensorType=" & drp_DoorSensorType.SelectedValue & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
+                DoorCommand = "option set Door2SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door2Drivertime=" & txt_LockDriveDuration.Text & _
                ",Door2Detectortime=" & txt_DoorStatusDelay.Text & ",Door2CloseAndLock=" & DoorCloseAndLock & ",Door2VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door2ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door2KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader2WGType=1" & ",Door2Intertime=" & txt_PunchInterval.Text & ",Door2ReaderType=0," & "Door2ForcePassWord=" & txt_DuressPassword.Text & _
                ",Door2SupperPassWord=" & txt_EmergencyPassword.Text & ";"
             ElseIf DoorNo = 3 Then
-                DoorCommand = "option set Door3SensorType=" & drp_DoorSensorType.SelectedValue & ",Door3Drivertime=" & txt_LockDriveDuration.Text & _
+                DoorCommand = "option set Door3SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door3Drivertime=" & txt_LockDriveDuration.Text & _
              ",Door3Detectortime=" & txt_DoorStatusDelay.Text & ",Door3CloseAndLock=" & DoorCloseAndLock & ",Door3VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door3ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door3KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader3WGType=1" & ",Door3Intertime=" & txt_PunchInterval.Text & ",Door3ReaderType=0," & "Door3ForcePassWord=" & txt_DuressPassword.Text & _
              ",Door3SupperPassWord=" & txt_EmergencyPassword.Text & ";"
             Else
-                DoorCommand = "option set Door4SensorType=" & drp_DoorSensorType.SelectedValue & ",Door4Drivertime=" & txt_LockDriveDuration.Text & _
+                DoorCommand = "option set Door4SensorType=" & drp_DoorSensorType.SelectedIndex & ",Door4Drivertime=" & txt_LockDriveDuration.Text & _
             ",Door4Detectortime=" & txt_DoorStatusDelay.Text & ",Door4CloseAndLock=" & DoorCloseAndLock & ",Door4VerifyType=" & drp_VerifyMode.SelectedValue & _
                     ",Door4ValidTZ=" & drp_DoorValidTimeZone.SelectedValue & ",Door4KeepOpenTimeZone=" & drp_NormalOpenTimeZone.SelectedValue & _
                     ",Reader4WGType=1" & ",Door4Intertime=" & txt_PunchInterval.Text & ",Door4ReaderType=0," & "Door4ForcePassWord=" & txt_DuressPassword.Text & _

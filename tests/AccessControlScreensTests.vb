@@ -76,10 +76,12 @@ Public Class AccessControlScreensTests
             Driver.Click(Form, "btn_Edit_Click")
             Dim Door As eTimeTrackLite.frmDoorDetails = Driver.Forms(3)
             Door.txt_DoorName.Text = "Exit"
+            Door.drp_DoorSensorType.Text = "Normal Close"
             Driver.Click(Door, "btn_save_Click")
             Assert.Equal({"Success|Controller Updated Successfully. ", "Success|Door Updated Successfully. "}, Driver.Shown.Where(Function(S) S.StartsWith("Success")).ToArray())
             Assert.Equal("Panel East", DatabaseConnection.ExecuteScalar("SELECT ControllerName FROM Controllers"))
             Assert.Equal("Exit", DatabaseConnection.ExecuteScalar("SELECT DoorName FROM Doors WHERE DoorNumber=2"))
+            Assert.StartsWith("option set Door2SensorType=2,", CStr(DatabaseConnection.ExecuteScalar("SELECT ControllerCommandContent FROM ControllerCommands WHERE ControllerCommandContent LIKE '%SensorType%'")))
         End Using
     End Sub
 
