@@ -105,6 +105,7 @@ Public Class frmEmployeesInDevice
             For i = 0 To Me.dgEmployeeBiometricDetails.Rows.Count - 1
                 Try
                     If DirectCast(dgEmployeeBiometricDetails.Item("check", i), System.Windows.Forms.DataGridViewCheckBoxCell).EditedFormattedValue = True Then
+                        Valid = Valid + 1
                         Dim UserId As String = ""
                         Dim Password As String = ""
                         Dim CardNumber As String = ""
@@ -161,15 +162,14 @@ Public Class frmEmployeesInDevice
                         End If
 
                         RecordCount = RecordCount + 1
-                        Valid = Valid + 1
                     End If
                 Catch ex As Exception
-
+                    MessageBox.Show(dgEmployeeBiometricDetails.Item("DeviceEmployeeCode", i).Value & ": " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Next
 
-            ' Valid counts only checked rows that got through without an exception. So this
-            ' message also appears when every checked row threw.
+            ' Valid counts the checked rows and RecordCount those sent. A row that threw was
+            ' reported above and is left out of RecordCount.
             If Valid = 0 Then
 
                 MessageBox.Show("Please Select At Least one User", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

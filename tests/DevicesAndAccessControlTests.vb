@@ -387,6 +387,26 @@ Public Class DevicesAndAccessControlTests
     End Sub
 
     <Fact>
+    Public Sub ATickedUserThatFailsToSyncIsReported()
+        Using Db As New TestDatabase
+            Terminal(Db)
+            Dim Users As New DataTable
+            For Each Name As String In {"DeviceEmployeeCode", "DeviceEmployeeName", "DevicePrivilege", "DeviceCardNumber", "DevicePassword", "EmployeePassword", "DeviceFingerprint", "DeviceFingerprintId"}
+                Users.Columns.Add(Name)
+            Next
+            Users.Rows.Add("101", "Asha", DBNull.Value, "998877")
+            Dim Driver As New FormDriver
+            Dim Form As New eTimeTrackLite.frmEmployeesInDevice With {.objEmployeeInDeviceDataView = Users.DefaultView, .IpAddress = "127.0.0.1", .ConnectionType = "Tcp/IP"}
+            Driver.Run(Form, Sub() Form.Show())
+            Form.dgEmployeeBiometricDetails("check", 0).Value = True
+            Driver.Click(Form, "btn_SyncToServer_Click")
+            Form.Close()
+            Assert.StartsWith("Error|101: ", Driver.Shown(0))
+            Assert.Equal({"Success|0 Finger prints Template Send to Database Successfully."}, Driver.Shown.Skip(1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UsersExportedToUsbAreImportedBack()
         Using Db As New TestDatabase
             eTimeTrackLite.Main.objLoginUser = New Data.Admin.User With {.UserId = 1, .CompanyIdList = "1", .IsAdmin = True}
