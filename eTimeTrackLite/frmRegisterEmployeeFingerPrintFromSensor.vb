@@ -101,6 +101,7 @@ Public Class frmRegisterEmployeeFingerPrintFromSensor
         Dim g As Graphics = pctbox_Fp.CreateGraphics()
         Dim hdc As System.IntPtr = g.GetHdc()
         AxZKFPEngX1.PrintImageAt(hdc.ToInt32(), 0, 0, pctbox_Fp.Width, pctbox_Fp.Height)
+        g.ReleaseHdc(hdc)
         g.Dispose()
         ' Shown starts the count at 1, so the first image shows "Take 2".
         RegisteredIdCount = RegisteredIdCount + 1

@@ -75,6 +75,27 @@ Public Class ControllerScriptAndEmployeeDialogTests
     End Sub
 
     <Fact>
+    Public Sub AFingerTakenFromTheReaderIsSavedWithItsVersion()
+        Using Db As New TestDatabase
+            Dim Id As Integer = AddEmployee()
+            AxZKFPEngXControl.AxZKFPEngX.TemplateFile = System.IO.Path.Combine(Db.Folder, "fingerprint.txt")
+            System.IO.File.WriteAllText(AxZKFPEngXControl.AxZKFPEngX.TemplateFile, "TEMPLATE-1")
+            Dim Form As New frmRegisterEmployeeFingerPrintFromSensor With {.EmployeeId = Id, .EmpCode = "E1", .RegisterFID = 2, .FPVersion = "10"}
+            Dim Driver As New FormDriver
+            Driver.Run(Form, Sub()
+                                 Form.Show()
+                                 Dim Until As Date = Now.AddSeconds(10)
+                                 While Not Form.IsFingerRegisteredSuccessfully AndAlso Now < Until
+                                     Application.DoEvents()
+                                 End While
+                             End Sub)
+            Form.Close()
+            Assert.Equal({"Success|FId 2 for Employee E1 Register Successfully."}, Driver.Shown)
+            Assert.Equal("TEMPLATE-1|10|2", DatabaseConnection.ExecuteScalar("SELECT Bio || '|' || BioVersion || '|' || FingerIndex FROM EmployeesBio WHERE EmployeeId=@p0", Id))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub HalfADayIsSavedAsActualLeave()
         Using Db As New TestDatabase
             Dim Id As Integer = AddEmployee()
