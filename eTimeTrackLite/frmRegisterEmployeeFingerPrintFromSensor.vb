@@ -25,6 +25,9 @@ Public Class frmRegisterEmployeeFingerPrintFromSensor
 
     Private Sub frmRegisterEmployeeFingerPrintFromSensor_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Application.DoEvents()
+        ' The engine version must be set before InitEngine, so the templates are made in the
+        ' version that the saved record is labelled with.
+        AxZKFPEngX1.FPEngineVersion = FPVersion
         Dim Isconnected As Boolean = IsSensorConnected()
         If Isconnected Then
             RegisteredIdCount = 1
@@ -33,9 +36,6 @@ Public Class frmRegisterEmployeeFingerPrintFromSensor
             lblStatus.Text = "Take 1. Please Press Finger.."
             Thread.Sleep(3000)
             AxZKFPEngX1.BeginEnroll()
-            ' The engine version is set after BeginEnroll and is passed on unchanged to the saved
-            ' record.
-            AxZKFPEngX1.FPEngineVersion = FPVersion
         Else
             MessageBox.Show("Unable To Connect the Sensor ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
